@@ -1,0 +1,54 @@
+Partial Class GedcomConverterForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmdMtagSrtFst As System.Windows.Forms.Button
+    Friend WithEvents cmdMtagSrtUp As System.Windows.Forms.Button
+    Friend WithEvents cmdMtagSrtDwn As System.Windows.Forms.Button
+    Friend WithEvents cmdMtagSrtLst As System.Windows.Forms.Button
+    Friend WithEvents cmdMtagLstLoe As System.Windows.Forms.Button
+    Friend WithEvents cmdMtagLb2In As System.Windows.Forms.Button
+    Friend WithEvents cmdMtagIn2Lb As System.Windows.Forms.Button
+    Friend WithEvents cmdMtagLoeGrp As System.Windows.Forms.Button
+    Friend WithEvents lstMovTag As System.Windows.Forms.ListBox
+    Friend WithEvents chkMoveTag As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlGp52 As System.Windows.Forms.Panel
+    Friend WithEvents lblGp521Exp As System.Windows.Forms.Label
+    Friend WithEvents cmdMtagLoeEin As System.Windows.Forms.Button
+    Friend WithEvents lblGp520 As System.Windows.Forms.Label
+    Friend WithEvents lblGp524 As System.Windows.Forms.Label
+    Friend WithEvents txtNeuTg4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAltTg4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNeuTg3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAltTg3 As System.Windows.Forms.TextBox
+    Friend WithEvents lblGp52Exp As System.Windows.Forms.Label
+    Friend WithEvents lblGp523 As System.Windows.Forms.Label
+    Friend WithEvents lblGp522 As System.Windows.Forms.Label
+    Friend WithEvents lblGp521 As System.Windows.Forms.Label
+    Friend WithEvents lblGp52Alt As System.Windows.Forms.Label
+    Friend WithEvents lblGp52Neu As System.Windows.Forms.Label
+    Friend WithEvents txtNeuTg2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNeuTg1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNeuTg0 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAltTg2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAltTg1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAltTg0 As System.Windows.Forms.TextBox
+    Friend WithEvents grpSopt31 As System.Windows.Forms.GroupBox
+    Friend WithEvents grpTopt32 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkDateAddYr As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlOrphanRecs As System.Windows.Forms.Panel
+    Friend WithEvents chkOrphSour As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOrphObje As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOrphNote As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOrphanRecs As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelBlockText As System.Windows.Forms.CheckBox
+    Friend WithEvents lblNamBlockText2 As System.Windows.Forms.Label
+    Friend WithEvents lblNamBlockText1 As System.Windows.Forms.Label
+    Friend WithEvents chkOrphFam2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOrphFam As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEliFamX As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelTagBlock As System.Windows.Forms.CheckBox
+    Friend WithEvents lblDateForm As Label
+    Friend WithEvents lblRefnCreat As Label
+    Friend WithEvents cmbRefnCreat As ComboBox
+    Friend WithEvents lblMtagMsg As Label
+End Class

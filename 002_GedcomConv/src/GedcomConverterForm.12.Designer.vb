@@ -1,0 +1,49 @@
+Partial Class GedcomConverterForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chkMoveTagText As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateRem2 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlEliNameText As System.Windows.Forms.Panel
+    Friend WithEvents lblEliNameTextE As System.Windows.Forms.Label
+    Friend WithEvents lblEliNameTextA As System.Windows.Forms.Label
+    Friend WithEvents txtEliNameTextE As System.Windows.Forms.TextBox
+    Friend WithEvents txtEliNameTextA As System.Windows.Forms.TextBox
+    Friend WithEvents chkEliNameText As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEliMisRef As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEmptEvents As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDel_XXXinHead As System.Windows.Forms.CheckBox
+    Friend WithEvents chkObjeFile As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEvFaType As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEmptyEvFa As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLatiLong As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEmptyRec As System.Windows.Forms.CheckBox
+    Friend WithEvents grpSopt81 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkDelSpiKlaNote As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelSpiKlaText As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEntity2Char As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEmptEvFa As System.Windows.Forms.CheckBox
+    Friend WithEvents chkTag2TagY As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMulLineBlocks As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelSpiKlaSour As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelIndiMarr As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNote2Www As System.Windows.Forms.CheckBox
+    Friend WithEvents tabStrukOpt6 As System.Windows.Forms.TabPage
+    Friend WithEvents grpOptStrukt6 As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdStrOptAus6 As System.Windows.Forms.Button
+    Friend WithEvents lblStrukExp6 As System.Windows.Forms.Label
+    Friend WithEvents chkOrph_Loc As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOrphRepo As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAddrResi As System.Windows.Forms.CheckBox
+    Friend WithEvents chkId2Uc As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMulRecId As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdEditHead As System.Windows.Forms.Button
+    Friend WithEvents chkPathFileInet As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDate2Uc As System.Windows.Forms.CheckBox
+    Friend WithEvents chkTrans2Plac As System.Windows.Forms.CheckBox
+    Friend WithEvents txtModTextVon As System.Windows.Forms.TextBox
+    Friend WithEvents chkModTextVon As System.Windows.Forms.CheckBox
+    Friend WithEvents nudDelPlac As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblDelPlac As System.Windows.Forms.Label
+    Friend WithEvents chkDelPlacTrailCom As System.Windows.Forms.CheckBox
+    Friend WithEvents chkName0 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,56 @@
+Partial Class GedcomConverterForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents grpGedDatei As System.Windows.Forms.GroupBox
+    Friend WithEvents lblGedNeu As System.Windows.Forms.Label
+    Friend WithEvents lblGenRmrk1 As System.Windows.Forms.Label
+    Friend WithEvents grpOptStrukt1 As System.Windows.Forms.GroupBox
+    Friend WithEvents grpOptText As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdEditGed As System.Windows.Forms.Button
+    Friend WithEvents cmdGedLade As System.Windows.Forms.Button
+    Friend WithEvents txtGedDatei As System.Windows.Forms.TextBox
+    Friend WithEvents lblGedNeuFile As System.Windows.Forms.Label
+    Friend WithEvents grpGcsdDatei As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdInitGcsd As System.Windows.Forms.Button
+    Friend WithEvents cmdGcsdLade As System.Windows.Forms.Button
+    Friend WithEvents cmdSchliessen As System.Windows.Forms.Button
+    Friend WithEvents cmdConv As System.Windows.Forms.Button
+    Friend WithEvents cmdHilfe As System.Windows.Forms.Button
+    Friend WithEvents lblCopyR As System.Windows.Forms.Label
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents lblVersion As System.Windows.Forms.Label
+    Friend WithEvents chkTag2Con As System.Windows.Forms.CheckBox
+    Friend WithEvents chkConx2Cont As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEven2Note As System.Windows.Forms.CheckBox
+    Friend WithEvents chkBapm As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateStruk As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPhot As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPlac As System.Windows.Forms.CheckBox
+    Friend WithEvents chkModText As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateQuay As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelLine As System.Windows.Forms.CheckBox
+    Friend WithEvents chkModLine As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateText As System.Windows.Forms.CheckBox
+    Friend WithEvents tssLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents fileLade As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents tabBase As System.Windows.Forms.TabControl
+    Friend WithEvents tabStrukOpt1 As System.Windows.Forms.TabPage
+    Friend WithEvents tabTextDef As System.Windows.Forms.TabPage
+    Friend WithEvents lblGenRmrk2 As System.Windows.Forms.Label
+    Friend WithEvents lblStrukExp1 As System.Windows.Forms.Label
+    Friend WithEvents lblTextExp As System.Windows.Forms.Label
+    Friend WithEvents cmdGcsdSpeicher As System.Windows.Forms.Button
+    Friend WithEvents grpText As System.Windows.Forms.GroupBox
+    Friend WithEvents lblDatGrpExp As System.Windows.Forms.Label
+    Friend WithEvents cmbTextGrp As System.Windows.Forms.ComboBox
+    Friend WithEvents grpDatFeld As System.Windows.Forms.GroupBox
+    Friend WithEvents lblNamExp3 As System.Windows.Forms.Label
+    Friend WithEvents NameLabel2 As System.Windows.Forms.Label
+    Friend WithEvents cmdIn2Lb As System.Windows.Forms.Button
+    Friend WithEvents txtNam1 As System.Windows.Forms.TextBox
+    Friend WithEvents cmdLoeGrp As System.Windows.Forms.Button
+    Friend WithEvents cmdDatFeldEinAus As System.Windows.Forms.Button
+    Friend WithEvents lblNamExp2 As System.Windows.Forms.Label
+    Friend WithEvents lblNamExp1 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,53 @@
+Partial Class GedcomConverterForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lstTextDef As System.Windows.Forms.ListBox
+    Friend WithEvents NameLabel1 As System.Windows.Forms.Label
+    Friend WithEvents EliminateLabel As System.Windows.Forms.Label
+    Friend WithEvents lblNamExp4 As System.Windows.Forms.Label
+    Friend WithEvents fileSave As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents txtNam2 As System.Windows.Forms.TextBox
+    Friend WithEvents cmdLb2In As System.Windows.Forms.Button
+    Friend WithEvents SortFirstButton As System.Windows.Forms.Button
+    Friend WithEvents SortUpButton As System.Windows.Forms.Button
+    Friend WithEvents SortDownButton As System.Windows.Forms.Button
+    Friend WithEvents cmdSrtLst As System.Windows.Forms.Button
+    Friend WithEvents cmdLstLoe As System.Windows.Forms.Button
+    Friend WithEvents chkGodp As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPict As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSite2Page As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMoveText As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlGp5 As Panel
+    Friend WithEvents lblGp5Exp As Label
+    Friend WithEvents lblGp513 As Label
+    Friend WithEvents lblGp512 As Label
+    Friend WithEvents lblGp511 As Label
+    Friend WithEvents lblGp5Alt As Label
+    Friend WithEvents lblGp5Neu As Label
+    Friend WithEvents txtNeu3 As TextBox
+    Friend WithEvents txtNeu2 As TextBox
+    Friend WithEvents txtNeu1 As TextBox
+    Friend WithEvents txtAlt3 As TextBox
+    Friend WithEvents txtAlt2 As TextBox
+    Friend WithEvents txtAlt1 As TextBox
+    Friend WithEvents cmdInfo As Button
+    Friend WithEvents chkDelBlock As CheckBox
+    Friend WithEvents cmdEditGedN As Button
+    Friend WithEvents tabTextOpt As TabPage
+    Friend WithEvents grpSopt24 As GroupBox
+    Friend WithEvents cmdStrOptAus1 As Button
+    Friend WithEvents cmdTxtOptAus As Button
+    Friend WithEvents chkSourRec As CheckBox
+    Friend WithEvents chkNoteRec As CheckBox
+    Friend WithEvents chkInsGcsd As CheckBox
+    Friend WithEvents chkConc2Note As CheckBox
+    Friend WithEvents lblGp514 As Label
+    Friend WithEvents txtNeu4 As TextBox
+    Friend WithEvents txtAlt4 As TextBox
+    Friend WithEvents tabMovText As TabPage
+    Friend WithEvents lstMovText As ListBox
+    Friend WithEvents cmdMtSrtFst As Button
+    Friend WithEvents cmdMtSrtUp As Button
+    Friend WithEvents cmdMtSrtDwn As Button
+    Friend WithEvents cmdMtSrtLst As Button
+End Class

@@ -1,0 +1,54 @@
+Partial Class GedcomConverterForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chkDelMulTag As System.Windows.Forms.CheckBox
+    Friend WithEvents tssLabelB As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblSourExpl As System.Windows.Forms.Label
+    Friend WithEvents cmdHome As System.Windows.Forms.Button
+    Friend WithEvents chkDate1Parenth As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateTextList32 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateTextList33 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLines255 As System.Windows.Forms.CheckBox
+    Friend WithEvents grpTopt23 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkMoveTagBlock As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdLoeText As System.Windows.Forms.Button
+    Friend WithEvents chkAddrNote2Cont As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNameNnVn As System.Windows.Forms.CheckBox
+    Friend WithEvents grpSopt12 As System.Windows.Forms.GroupBox
+    Friend WithEvents pnlMultiRec As System.Windows.Forms.Panel
+    Friend WithEvents chkMulSour As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMulObje As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMulOthr As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMulNote As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMultiRec As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNote As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdStrOptAus4 As System.Windows.Forms.Button
+    Friend WithEvents tabStrukOpt5 As System.Windows.Forms.TabPage
+    Friend WithEvents grpOptStrukt5 As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdStrOptAus5 As System.Windows.Forms.Button
+    Friend WithEvents lblStrukExp5 As System.Windows.Forms.Label
+    Friend WithEvents grpSopt62 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkNachnameN As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNachnameG As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSZchange As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNoErrList As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGermDate As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGermText As System.Windows.Forms.CheckBox
+    Friend WithEvents tabStrukDat As System.Windows.Forms.TabPage
+    Friend WithEvents grpDateCheck As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdStrOptAusD As System.Windows.Forms.Button
+    Friend WithEvents lblStrukExpD As System.Windows.Forms.Label
+    Friend WithEvents chkDelSubTags As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelPlac1 As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdDelDef As System.Windows.Forms.Button
+    Friend WithEvents cmdEditDef As System.Windows.Forms.Button
+    Friend WithEvents cmdSourText As System.Windows.Forms.Button
+    Friend WithEvents chkAttr2Note As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelLineEnd As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelBlockEnd As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateExpa As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateEliFill As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateEliList As System.Windows.Forms.CheckBox
+    Friend WithEvents ToolTip4 As System.Windows.Forms.ToolTip
+    Friend WithEvents chkDateAllBC As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,57 @@
+Partial Class GedDup
+	Inherits System.Windows.Forms.Form
+
+	Friend WithEvents tabBase As System.Windows.Forms.TabControl
+	Friend WithEvents tabOptDupl As System.Windows.Forms.TabPage
+	Friend WithEvents tabResult As System.Windows.Forms.TabPage
+	Friend WithEvents fileLade As System.Windows.Forms.OpenFileDialog
+	Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+	Friend WithEvents tssLabel As System.Windows.Forms.ToolStripStatusLabel
+	Friend WithEvents fileSave As System.Windows.Forms.SaveFileDialog
+	Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+	Friend WithEvents grpGedDatei As System.Windows.Forms.GroupBox
+	Friend WithEvents cmdGedLade As System.Windows.Forms.Button
+	Friend WithEvents txtGedDatei As System.Windows.Forms.TextBox
+	Friend WithEvents lblVersion As System.Windows.Forms.Label
+	Friend WithEvents lblCopyR As System.Windows.Forms.Label
+	Friend WithEvents cmdDelLog As System.Windows.Forms.Button
+	Friend WithEvents cmdEditLog As System.Windows.Forms.Button
+	Friend WithEvents cmdEditGed As System.Windows.Forms.Button
+	Friend WithEvents cmdHilfe As System.Windows.Forms.Button
+	Friend WithEvents cmdStart As System.Windows.Forms.Button
+    Friend WithEvents cmdSchliessen As System.Windows.Forms.Button
+    Friend WithEvents grpGdsdDatei As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdGdsdSpeicher As System.Windows.Forms.Button
+    Friend WithEvents cmdInitGdsd As System.Windows.Forms.Button
+    Friend WithEvents cmdGdsdLade As System.Windows.Forms.Button
+    Friend WithEvents prbMain As System.Windows.Forms.ProgressBar
+    Friend WithEvents chkEli_Vn As System.Windows.Forms.CheckBox
+    Friend WithEvents grpReadOption As System.Windows.Forms.GroupBox
+    Friend WithEvents tabDupl As System.Windows.Forms.TabPage
+    Friend WithEvents cmdZielDup As System.Windows.Forms.Button
+    Friend WithEvents lblZielDup As System.Windows.Forms.Label
+    Friend WithEvents txtZielDup As System.Windows.Forms.TextBox
+    Friend WithEvents cmdSub1 As System.Windows.Forms.Button
+    Friend WithEvents cmdAdd1 As System.Windows.Forms.Button
+    Friend WithEvents cmdSub2 As System.Windows.Forms.Button
+    Friend WithEvents cmdAdd2 As System.Windows.Forms.Button
+    Friend WithEvents cmdAdd3 As System.Windows.Forms.Button
+    Friend WithEvents cmdSub3 As System.Windows.Forms.Button
+    Friend WithEvents cmdAdd5 As System.Windows.Forms.Button
+    Friend WithEvents cmdSub4 As System.Windows.Forms.Button
+    Friend WithEvents cmdAdd4 As System.Windows.Forms.Button
+    Friend WithEvents cmdSub5 As System.Windows.Forms.Button
+    Friend WithEvents lblFontDup As System.Windows.Forms.Label
+    Friend WithEvents cmdDecDup As System.Windows.Forms.Button
+    Friend WithEvents cmdIncDup As System.Windows.Forms.Button
+    Friend WithEvents pnlBaseDup As System.Windows.Forms.Panel
+    Friend WithEvents txtId As System.Windows.Forms.TextBox
+    Friend WithEvents pnl2Ged As System.Windows.Forms.Panel
+    Friend WithEvents cmdClear2Ged As System.Windows.Forms.Button
+    Friend WithEvents cmdGed2Lade As System.Windows.Forms.Button
+    Friend WithEvents txtGed2Datei As System.Windows.Forms.TextBox
+    Friend WithEvents cmdEdit2Ged As System.Windows.Forms.Button
+    Friend WithEvents lblGed1 As System.Windows.Forms.Label
+    Friend WithEvents lblGed2 As System.Windows.Forms.Label
+    Friend WithEvents grpCheck As System.Windows.Forms.GroupBox
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmMerge
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmdReturn As System.Windows.Forms.Button
+    Friend WithEvents cmdHilfe As System.Windows.Forms.Button
+    Friend WithEvents pnlIndiButton As System.Windows.Forms.Panel
+    Friend WithEvents cmdSub2 As System.Windows.Forms.Button
+    Friend WithEvents cmdDecDup As System.Windows.Forms.Button
+    Friend WithEvents cmdIncDup As System.Windows.Forms.Button
+    Friend WithEvents lblFontDup As System.Windows.Forms.Label
+    Friend WithEvents cmdSub5 As System.Windows.Forms.Button
+    Friend WithEvents cmdAdd4 As System.Windows.Forms.Button
+    Friend WithEvents cmdSub4 As System.Windows.Forms.Button
+    Friend WithEvents cmdZielDup As System.Windows.Forms.Button
+    Friend WithEvents cmdAdd5 As System.Windows.Forms.Button
+    Friend WithEvents lblZielDup As System.Windows.Forms.Label
+    Friend WithEvents cmdSub1 As System.Windows.Forms.Button
+    Friend WithEvents txtZielDup As System.Windows.Forms.TextBox
+    Friend WithEvents cmdSub3 As System.Windows.Forms.Button
+    Friend WithEvents cmdAdd1 As System.Windows.Forms.Button
+    Friend WithEvents cmdAdd3 As System.Windows.Forms.Button
+    Friend WithEvents cmdAdd2 As System.Windows.Forms.Button
+    Friend WithEvents cmdSwitch As System.Windows.Forms.Button
+    Friend WithEvents cmdSaveRec As System.Windows.Forms.Button
+    Friend WithEvents cmdChain As System.Windows.Forms.Button
+    Friend WithEvents cmdDelete As System.Windows.Forms.Button
+    Friend WithEvents cmdCopy As System.Windows.Forms.Button
+    Friend WithEvents pnlButtons As System.Windows.Forms.Panel
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents pnlIndi As System.Windows.Forms.Panel
+    Friend WithEvents pnlIndi1 As System.Windows.Forms.Panel
+    Friend WithEvents cmdChilB As System.Windows.Forms.Button
+    Friend WithEvents cmdHWB As System.Windows.Forms.Button
+    Friend WithEvents cmdFamcB As System.Windows.Forms.Button
+    Friend WithEvents cmdFamsB As System.Windows.Forms.Button
+    Friend WithEvents cmdFamc As System.Windows.Forms.Button
+    Friend WithEvents cmdHW As System.Windows.Forms.Button
+    Friend WithEvents cmdChil As System.Windows.Forms.Button
+    Friend WithEvents cmdFams As System.Windows.Forms.Button
+    Friend WithEvents lstIndiN As System.Windows.Forms.ListBox
+    Friend WithEvents lstIndi1 As System.Windows.Forms.ListBox
+    Friend WithEvents cmdNoDup As System.Windows.Forms.Button
+    Friend WithEvents lstIndi2 As System.Windows.Forms.ListBox
+    Friend WithEvents pnlFam As System.Windows.Forms.Panel
+    Friend WithEvents lstFamN As System.Windows.Forms.ListBox
+    Friend WithEvents lstFam2 As System.Windows.Forms.ListBox
+    Friend WithEvents lstFam1 As System.Windows.Forms.ListBox
+    Friend WithEvents lblFam As System.Windows.Forms.Label
+    Friend WithEvents lblIndi As System.Windows.Forms.Label
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents lblIndiN As System.Windows.Forms.Label
+    Friend WithEvents lblChain As System.Windows.Forms.Label
+    Friend WithEvents txtChain As System.Windows.Forms.TextBox
+    Friend WithEvents grpSwitch As System.Windows.Forms.GroupBox
+    Friend WithEvents rdbBaseFam As System.Windows.Forms.RadioButton
+End Class

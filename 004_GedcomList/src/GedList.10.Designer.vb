@@ -1,0 +1,51 @@
+Partial Class GedList
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblSrtIdx1 As System.Windows.Forms.Label
+    Friend WithEvents grpOutOpt As System.Windows.Forms.GroupBox
+    Friend WithEvents lblOutColSum1N As System.Windows.Forms.Label
+    Friend WithEvents lblOutColSum1T As System.Windows.Forms.Label
+    Friend WithEvents nudOut7 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudOut8 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudOut6 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudOut4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudOut5 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudOut3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudOut1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudOut2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblOutX2 As System.Windows.Forms.Label
+    Friend WithEvents grpOutStdCol As System.Windows.Forms.GroupBox
+    Friend WithEvents nudColIdI As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudColLnr As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudColNam As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblOutX1 As System.Windows.Forms.Label
+    Friend WithEvents cmbSortSoFe As System.Windows.Forms.ComboBox
+    Friend WithEvents lblSortSoFe As System.Windows.Forms.Label
+    Friend WithEvents lblColNam As System.Windows.Forms.Label
+    Friend WithEvents lblColIdI As System.Windows.Forms.Label
+    Friend WithEvents lblColLnr As System.Windows.Forms.Label
+    Friend WithEvents lblOutColSum2N As System.Windows.Forms.Label
+    Friend WithEvents lblOutColSum2T As System.Windows.Forms.Label
+    Friend WithEvents pnlSortSoFe As System.Windows.Forms.Panel
+    Friend WithEvents grpEliSoZei As System.Windows.Forms.GroupBox
+    Friend WithEvents lblEliSoZeiSF As System.Windows.Forms.Label
+    Friend WithEvents txtEliSoZeiSF As System.Windows.Forms.TextBox
+    Friend WithEvents lblEliSoZeiNN As System.Windows.Forms.Label
+    Friend WithEvents txtEliSoZeiVN As System.Windows.Forms.TextBox
+    Friend WithEvents txtEliSoZeiNN As System.Windows.Forms.TextBox
+    Friend WithEvents lblEliSoZeiVN As System.Windows.Forms.Label
+    Friend WithEvents lblCsvList As System.Windows.Forms.Label
+    Friend WithEvents tabListOutOpt As System.Windows.Forms.TabPage
+    Friend WithEvents pnlCsvList As System.Windows.Forms.Panel
+    Friend WithEvents txtCsvList As System.Windows.Forms.TextBox
+    Friend WithEvents chkSetAus As System.Windows.Forms.CheckBox
+    Friend WithEvents tabAddSpec As System.Windows.Forms.TabPage
+    Friend WithEvents lblAddSpec As System.Windows.Forms.Label
+    Friend WithEvents grpUnehe As System.Windows.Forms.GroupBox
+    Friend WithEvents chkUneheBvM As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlUnehe As System.Windows.Forms.Panel
+    Friend WithEvents chkUnehe As System.Windows.Forms.CheckBox
+    Friend WithEvents chkUneheE As System.Windows.Forms.CheckBox
+    Friend WithEvents chkUneheV As System.Windows.Forms.CheckBox
+    Friend WithEvents chkUneheM As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class GedList
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class GedList
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtSelT7B As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT71 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT72 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT8B As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT81 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT82 As System.Windows.Forms.TextBox
+    Friend WithEvents lblSelStd As System.Windows.Forms.Label
+    Friend WithEvents lblSelIF As System.Windows.Forms.Label
+    Friend WithEvents lblSelT1 As System.Windows.Forms.Label
+    Friend WithEvents txtSelT1B As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT11 As System.Windows.Forms.TextBox
+    Friend WithEvents lblSelTB As System.Windows.Forms.Label
+    Friend WithEvents lblSelT2 As System.Windows.Forms.Label
+    Friend WithEvents txtSelT2B As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT3B As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT31 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT32 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT4B As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT41 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT42 As System.Windows.Forms.TextBox
+    Friend WithEvents lblNo2 As System.Windows.Forms.Label
+    Friend WithEvents lblNo8 As System.Windows.Forms.Label
+    Friend WithEvents lblNo7 As System.Windows.Forms.Label
+    Friend WithEvents lblNo6 As System.Windows.Forms.Label
+    Friend WithEvents lblNo5 As System.Windows.Forms.Label
+    Friend WithEvents lblNo4 As System.Windows.Forms.Label
+    Friend WithEvents lblNo3 As System.Windows.Forms.Label
+    Friend WithEvents lblNo1 As System.Windows.Forms.Label
+    Friend WithEvents lblSelCol As System.Windows.Forms.Label
+    Friend WithEvents txtSelT5T As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT53 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT63 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT6T As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT73 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT7T As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT83 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT8T As System.Windows.Forms.TextBox
+    Friend WithEvents lblSelT3 As System.Windows.Forms.Label
+    Friend WithEvents txtSelT1T As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT13 As System.Windows.Forms.TextBox
+    Friend WithEvents lblSelTT As System.Windows.Forms.Label
+    Friend WithEvents txtSelT23 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT2T As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT33 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT3T As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT43 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSelT4T As System.Windows.Forms.TextBox
+End Class

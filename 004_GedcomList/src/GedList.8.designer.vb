@@ -1,0 +1,49 @@
+Partial Class GedList
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents grpMoveLin As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdSortColDwn As System.Windows.Forms.Button
+    Friend WithEvents cmdSortColUp As System.Windows.Forms.Button
+    Friend WithEvents lblMoveLin As System.Windows.Forms.Label
+    Friend WithEvents cmdExplSel As System.Windows.Forms.Button
+    Friend WithEvents cmbSel8 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbSel7 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbSel6 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbSel5 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbSel4 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbSel3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbSel2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbSel1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbStd8 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbStd7 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbStd6 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbStd5 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbStd4 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbStd3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbStd2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbStd1 As System.Windows.Forms.ComboBox
+    Friend WithEvents pnlSel1 As System.Windows.Forms.Panel
+    Friend WithEvents pnlSel2 As System.Windows.Forms.Panel
+    Friend WithEvents pnlSel8 As System.Windows.Forms.Panel
+    Friend WithEvents pnlSel7 As System.Windows.Forms.Panel
+    Friend WithEvents pnlSel6 As System.Windows.Forms.Panel
+    Friend WithEvents pnlSel5 As System.Windows.Forms.Panel
+    Friend WithEvents pnlSel4 As System.Windows.Forms.Panel
+    Friend WithEvents pnlSel3 As System.Windows.Forms.Panel
+    Friend WithEvents cmdSel8 As System.Windows.Forms.Button
+    Friend WithEvents cmdSel7 As System.Windows.Forms.Button
+    Friend WithEvents cmdSel6 As System.Windows.Forms.Button
+    Friend WithEvents cmdSel5 As System.Windows.Forms.Button
+    Friend WithEvents cmdSel4 As System.Windows.Forms.Button
+    Friend WithEvents cmdSel3 As System.Windows.Forms.Button
+    Friend WithEvents cmdSel2 As System.Windows.Forms.Button
+    Friend WithEvents cmdSel1 As System.Windows.Forms.Button
+    Friend WithEvents grpAddSel As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdAdd3 As System.Windows.Forms.Button
+    Friend WithEvents cmdAdd2 As System.Windows.Forms.Button
+    Friend WithEvents cmdAdd1 As System.Windows.Forms.Button
+    Friend WithEvents pnlAdd3 As System.Windows.Forms.Panel
+    Friend WithEvents txtAddT33 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddT3T As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddT31 As System.Windows.Forms.TextBox
+End Class

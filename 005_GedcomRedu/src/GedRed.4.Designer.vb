@@ -1,0 +1,55 @@
+Partial Class GedRed
+	Inherits System.Windows.Forms.Form
+
+	Friend WithEvents fileLade As System.Windows.Forms.OpenFileDialog
+	Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents lblVersion As System.Windows.Forms.Label
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents tssLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents grpGedDatei As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdEditGedN As System.Windows.Forms.Button
+    Friend WithEvents lblGedNeu As System.Windows.Forms.Label
+    Friend WithEvents txtGedDatei As System.Windows.Forms.TextBox
+    Friend WithEvents cmdEditGed As System.Windows.Forms.Button
+    Friend WithEvents lblGedNeuFile As System.Windows.Forms.Label
+    Friend WithEvents chkInsGrsd As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdGedLade As System.Windows.Forms.Button
+    Friend WithEvents fileSave As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents lblCopyR As System.Windows.Forms.Label
+    Friend WithEvents cmdHilfe As System.Windows.Forms.Button
+    Friend WithEvents cmdStart As System.Windows.Forms.Button
+    Friend WithEvents cmdSchliessen As System.Windows.Forms.Button
+    Friend WithEvents grpGrsdDatei As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdGrsdSpeicher As System.Windows.Forms.Button
+    Friend WithEvents cmdInitGrsd As System.Windows.Forms.Button
+    Friend WithEvents cmdGrsdLade As System.Windows.Forms.Button
+    Friend WithEvents grpOptSel As System.Windows.Forms.GroupBox
+    Friend WithEvents chkNachK As System.Windows.Forms.CheckBox
+    Friend WithEvents chkObje As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKind As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAsso As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPartner As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdInfo As System.Windows.Forms.Button
+    Friend WithEvents cmdPersAusw As System.Windows.Forms.Button
+    Friend WithEvents fbdMedienVerz As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents lblExplLoc As System.Windows.Forms.Label
+    Friend WithEvents grpOrtFeld As System.Windows.Forms.GroupBox
+    Friend WithEvents chkOrtEvenI As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOrtEvenF As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdOrtNameEinAus As System.Windows.Forms.Button
+    Friend WithEvents chkOrtHeirat As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOrtBuerger As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOrtLeben As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOrtBestatt As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOrtSterbe As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOrtTauf As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOrtGeburt As System.Windows.Forms.CheckBox
+    Friend WithEvents grpOrtFilt As System.Windows.Forms.GroupBox
+    Friend WithEvents rdbOrtNamExc As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbOrtNamInc As System.Windows.Forms.RadioButton
+    Friend WithEvents lblOrtFilt As System.Windows.Forms.Label
+    Friend WithEvents txtOrtFilt As System.Windows.Forms.TextBox
+    Friend WithEvents grpNoSo As System.Windows.Forms.GroupBox
+    Friend WithEvents lblNoSoExpl As System.Windows.Forms.Label
+    Friend WithEvents chkSourSel As System.Windows.Forms.CheckBox
+End Class

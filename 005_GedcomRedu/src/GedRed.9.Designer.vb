@@ -1,0 +1,63 @@
+Partial Class GedRed
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblWe0 As System.Windows.Forms.Label
+    Friend WithEvents grpAddSel As System.Windows.Forms.GroupBox
+    Friend WithEvents lblAdd4N As System.Windows.Forms.Label
+    Friend WithEvents cmdAdd4 As System.Windows.Forms.Button
+    Friend WithEvents cmdAdd3 As System.Windows.Forms.Button
+    Friend WithEvents cmdAdd2 As System.Windows.Forms.Button
+    Friend WithEvents pnlAdd4 As System.Windows.Forms.Panel
+    Friend WithEvents txtAddT43 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddT4T As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddT41 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddT42 As System.Windows.Forms.TextBox
+    Friend WithEvents cmbAdd4 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdAdd1 As System.Windows.Forms.Button
+    Friend WithEvents pnlAdd3 As System.Windows.Forms.Panel
+    Friend WithEvents txtAddT33 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddT3T As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddT31 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddT32 As System.Windows.Forms.TextBox
+    Friend WithEvents pnlAdd2 As System.Windows.Forms.Panel
+    Friend WithEvents txtAddT23 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddT2T As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddT21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddT22 As System.Windows.Forms.TextBox
+    Friend WithEvents pnlAdd1 As System.Windows.Forms.Panel
+    Friend WithEvents txtAddT13 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddT1T As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddT12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddT11 As System.Windows.Forms.TextBox
+    Friend WithEvents cmbAdd3 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblAddIF As System.Windows.Forms.Label
+    Friend WithEvents cmbAdd2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbAdd1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdExplAdd As System.Windows.Forms.Button
+    Friend WithEvents lblAdd2N As System.Windows.Forms.Label
+    Friend WithEvents lblAdd3N As System.Windows.Forms.Label
+    Friend WithEvents lblAdd1N As System.Windows.Forms.Label
+    Friend WithEvents lblAddSel As System.Windows.Forms.Label
+    Friend WithEvents lblAddT3 As System.Windows.Forms.Label
+    Friend WithEvents lblAddTT As System.Windows.Forms.Label
+    Friend WithEvents lblAddT1 As System.Windows.Forms.Label
+    Friend WithEvents lblAddT2 As System.Windows.Forms.Label
+    Friend WithEvents grpVergleich As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdLoe1 As System.Windows.Forms.Button
+    Friend WithEvents cmdLoe2 As System.Windows.Forms.Button
+    Friend WithEvents cmdLoe3 As System.Windows.Forms.Button
+    Friend WithEvents cmdLoe0 As System.Windows.Forms.Button
+    Friend WithEvents cmbDf1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbDf0 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblDate1 As System.Windows.Forms.Label
+    Friend WithEvents lblDate0 As System.Windows.Forms.Label
+    Friend WithEvents lblBd1 As System.Windows.Forms.Label
+    Friend WithEvents lblVd1 As System.Windows.Forms.Label
+    Friend WithEvents txtVd1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBd1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDf3 As System.Windows.Forms.TextBox
+    Friend WithEvents cmbDf3 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblBd0 As System.Windows.Forms.Label
+    Friend WithEvents lblVd0 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,65 @@
+Partial Class GedRen
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmdInfo As System.Windows.Forms.Button
+    Friend WithEvents grpGedDatei As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdEditGedN As System.Windows.Forms.Button
+    Friend WithEvents cmdEditGed As System.Windows.Forms.Button
+    Friend WithEvents lblGedNeuFile As System.Windows.Forms.Label
+    Friend WithEvents lblGedNew As System.Windows.Forms.Label
+    Friend WithEvents txtGedDatei As System.Windows.Forms.TextBox
+    Friend WithEvents cmdGedLade As System.Windows.Forms.Button
+    Friend WithEvents prbMain As System.Windows.Forms.ProgressBar
+    Friend WithEvents cmdEditLog As System.Windows.Forms.Button
+    Friend WithEvents lblVersion As System.Windows.Forms.Label
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents tssLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblCopyR As System.Windows.Forms.Label
+    Friend WithEvents cmdHelp As System.Windows.Forms.Button
+    Friend WithEvents cmdRenum As System.Windows.Forms.Button
+    Friend WithEvents cmdSchliessen As System.Windows.Forms.Button
+    Friend WithEvents grpGnsdFile As System.Windows.Forms.GroupBox
+    Friend WithEvents cmbGnsdDatei As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdGnsdSpeicher As System.Windows.Forms.Button
+    Friend WithEvents cmdInitGnsd As System.Windows.Forms.Button
+    Friend WithEvents cmdGnsdLade As System.Windows.Forms.Button
+    Friend WithEvents grpRenumIndi As System.Windows.Forms.GroupBox
+    Friend WithEvents grpSelectDate As System.Windows.Forms.GroupBox
+    Friend WithEvents rdbChrTag2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbChrTag1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbDatSrt2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbDatSrt1 As System.Windows.Forms.RadioButton
+    Friend WithEvents chkSelectDateRepl As System.Windows.Forms.CheckBox
+    Friend WithEvents rdbDeat As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbBirt As System.Windows.Forms.RadioButton
+    Friend WithEvents pnlSortSequI As System.Windows.Forms.Panel
+    Friend WithEvents lblSortSequI As System.Windows.Forms.Label
+    Friend WithEvents cmbSortSequI As System.Windows.Forms.ComboBox
+    Friend WithEvents grpOptIndi12 As System.Windows.Forms.GroupBox
+    Friend WithEvents grpIndi2 As System.Windows.Forms.GroupBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents fileLade As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents fileSave As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ToolTip2 As System.Windows.Forms.ToolTip
+    Friend WithEvents pnlSortIndi As System.Windows.Forms.Panel
+    Friend WithEvents lblSortIndi As System.Windows.Forms.Label
+    Friend WithEvents cmbSortIndi As System.Windows.Forms.ComboBox
+    Friend WithEvents nudIndiStart As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblIndiStart As System.Windows.Forms.Label
+    Friend WithEvents tssLabelB As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents cmdHome As System.Windows.Forms.Button
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents tabIndi As System.Windows.Forms.TabPage
+    Friend WithEvents tabFNSRLO As System.Windows.Forms.TabPage
+    Friend WithEvents grpFNSRLO As System.Windows.Forms.GroupBox
+    Friend WithEvents lblFNSRLstart As System.Windows.Forms.Label
+    Friend WithEvents pnlRepo As System.Windows.Forms.Panel
+    Friend WithEvents pnlRepoRenum As System.Windows.Forms.Panel
+    Friend WithEvents txtRepoMark As System.Windows.Forms.TextBox
+    Friend WithEvents nudRepoStart As System.Windows.Forms.NumericUpDown
+    Friend WithEvents chkRepo As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlSour As System.Windows.Forms.Panel
+    Friend WithEvents chkSour As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlSourRenum As System.Windows.Forms.Panel
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class GedSor
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmbGssdDatei As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTagGrp As System.Windows.Forms.Label
+    Friend WithEvents cmbTagGrp As System.Windows.Forms.ComboBox
+    Friend WithEvents lblSortGedTag1 As System.Windows.Forms.Label
+    Friend WithEvents tssLabelB As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents cmdHome As System.Windows.Forms.Button
+    Friend WithEvents cmdOptOff As System.Windows.Forms.Button
+    Friend WithEvents chkSortOrec As System.Windows.Forms.CheckBox
+    Friend WithEvents tabSequ2 As System.Windows.Forms.TabPage
+    Friend WithEvents grpSortTag2 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtTagAdd1I As System.Windows.Forms.TextBox
+    Friend WithEvents lblSortExp21 As System.Windows.Forms.Label
+    Friend WithEvents grpSortExp2 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblSortExp25 As System.Windows.Forms.Label
+    Friend WithEvents lblSortTag2 As System.Windows.Forms.Label
+    Friend WithEvents cmdListI As System.Windows.Forms.Button
+    Friend WithEvents cmdListF As System.Windows.Forms.Button
+    Friend WithEvents lblSortExp23 As System.Windows.Forms.Label
+    Friend WithEvents txtTagAdd1F As System.Windows.Forms.TextBox
+    Friend WithEvents lblTagAdd1F As System.Windows.Forms.Label
+    Friend WithEvents lblTagAdd1I As System.Windows.Forms.Label
+    Friend WithEvents chkSortTag2 As System.Windows.Forms.CheckBox
+    Friend WithEvents grpSortTag1_2 As System.Windows.Forms.GroupBox
+    Friend WithEvents pnlTagAdd1I As System.Windows.Forms.Panel
+    Friend WithEvents pnlTagAdd1F As System.Windows.Forms.Panel
+    Friend WithEvents tabSourLoc As System.Windows.Forms.TabPage
+    Friend WithEvents grpSourLoc As System.Windows.Forms.GroupBox
+    Friend WithEvents grpSortLoc As System.Windows.Forms.GroupBox
+    Friend WithEvents lstSortLoc As System.Windows.Forms.ListBox
+    Friend WithEvents lblSourLoc2 As System.Windows.Forms.Label
+    Friend WithEvents lblSourLoc1 As System.Windows.Forms.Label
+    Friend WithEvents chkSortLoc As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSortSour As System.Windows.Forms.CheckBox
+    Friend WithEvents grpSortSour As System.Windows.Forms.GroupBox
+    Friend WithEvents lstSortSour As System.Windows.Forms.ListBox
+    Friend WithEvents cmbSortSrec As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbSortLrec As System.Windows.Forms.ComboBox
+    Friend WithEvents lblSortSrecTag As System.Windows.Forms.Label
+    Friend WithEvents lblSort2rec1 As System.Windows.Forms.Label
+    Friend WithEvents lblSortIFrec As System.Windows.Forms.Label
+    Friend WithEvents lblSortLrec As System.Windows.Forms.Label
+    Friend WithEvents lblSortSrec As System.Windows.Forms.Label
+    Friend WithEvents lblSortSLrecTag As System.Windows.Forms.Label
+    Friend WithEvents lblSort2rec0 As System.Windows.Forms.Label
+    Friend WithEvents lblSortLrecTag As System.Windows.Forms.Label
+    Friend WithEvents lblSortFrec As System.Windows.Forms.Label
+    Friend WithEvents lblSortIrec As System.Windows.Forms.Label
+    Friend WithEvents chkDateEnd As System.Windows.Forms.CheckBox
+    Friend WithEvents lblSortTag2Name As System.Windows.Forms.Label
+    Friend WithEvents chkSdate As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdEditHead As System.Windows.Forms.Button
+    Friend WithEvents grpSortSLrec As System.Windows.Forms.GroupBox
+End Class

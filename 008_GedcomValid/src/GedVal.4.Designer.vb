@@ -1,0 +1,65 @@
+Partial Class GedVal
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tabBase As System.Windows.Forms.TabControl
+    Friend WithEvents lblGenRmrk13 As System.Windows.Forms.Label
+    Friend WithEvents lblDateRmrk As System.Windows.Forms.Label
+    Friend WithEvents chkDateBiDe As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateMaDe As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateMaBi As System.Windows.Forms.CheckBox
+    Friend WithEvents tabResult As System.Windows.Forms.TabPage
+    Friend WithEvents fileLade As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents tssLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents fileSave As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents grpGedDatei As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdGedLade As System.Windows.Forms.Button
+    Friend WithEvents txtGedDatei As System.Windows.Forms.TextBox
+    Friend WithEvents lblVersion As System.Windows.Forms.Label
+    Friend WithEvents lblCopyR As System.Windows.Forms.Label
+    Friend WithEvents cmdDelLog As System.Windows.Forms.Button
+    Friend WithEvents cmdEditLog As System.Windows.Forms.Button
+    Friend WithEvents cmdEditGed As System.Windows.Forms.Button
+    Friend WithEvents cmdHilfe As System.Windows.Forms.Button
+    Friend WithEvents cmdValid As System.Windows.Forms.Button
+    Friend WithEvents cmdSchliessen As System.Windows.Forms.Button
+    Friend WithEvents grpGvsdDatei As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdGvsdSpeicher As System.Windows.Forms.Button
+    Friend WithEvents cmdInitGvsd As System.Windows.Forms.Button
+    Friend WithEvents cmdGvsdLade As System.Windows.Forms.Button
+    Friend WithEvents grpDateDef As System.Windows.Forms.GroupBox
+    Friend WithEvents lblDateBiBiM1 As System.Windows.Forms.Label
+    Friend WithEvents nudDateBiBiM1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudDateDeBi As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudDateMaBi As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblDateMaBi As System.Windows.Forms.Label
+    Friend WithEvents lblDateDeBi As System.Windows.Forms.Label
+    Friend WithEvents chkDateDeBi As System.Windows.Forms.CheckBox
+    Friend WithEvents lblDateBiBiM2 As System.Windows.Forms.Label
+    Friend WithEvents lblDateBiBiS As System.Windows.Forms.Label
+    Friend WithEvents lblDateBiDeF As System.Windows.Forms.Label
+    Friend WithEvents lblDateBiBiF As System.Windows.Forms.Label
+    Friend WithEvents nudDateBiBiS As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudDateBiDeF As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudDateBiBiF As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudDateBiBiM2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents chkDateBiBiS As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateBiDeF As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateBiBiM2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateBiBiF As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateBiBiM1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateBuDe As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateChBi As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateBiDeM As System.Windows.Forms.CheckBox
+    Friend WithEvents prbMain As System.Windows.Forms.ProgressBar
+    Friend WithEvents chkOthOption As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDate As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSex As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEli_Vn As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdDatDefOnOf As System.Windows.Forms.Button
+    Friend WithEvents chkDateBiMa As System.Windows.Forms.CheckBox
+    Friend WithEvents grpReadOption As System.Windows.Forms.GroupBox
+    Friend WithEvents txtId As System.Windows.Forms.TextBox
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class GedVal
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents grpCheck As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdInfo As System.Windows.Forms.Button
+    Friend WithEvents tabDate As System.Windows.Forms.TabPage
+    Friend WithEvents pnlBaseDate As System.Windows.Forms.Panel
+    Friend WithEvents cmdCopyDat As System.Windows.Forms.Button
+    Friend WithEvents cmdBrowseDat As System.Windows.Forms.Button
+    Friend WithEvents cmdSubDa2 As System.Windows.Forms.Button
+    Friend WithEvents cmdDecDate As System.Windows.Forms.Button
+    Friend WithEvents cmdIncDate As System.Windows.Forms.Button
+    Friend WithEvents cmdCopyAllDat As System.Windows.Forms.Button
+    Friend WithEvents lblFontDate As System.Windows.Forms.Label
+    Friend WithEvents cmdSubDa5 As System.Windows.Forms.Button
+    Friend WithEvents cmdAddDa4 As System.Windows.Forms.Button
+    Friend WithEvents cmdSubDa4 As System.Windows.Forms.Button
+    Friend WithEvents cmdZielDate As System.Windows.Forms.Button
+    Friend WithEvents cmdAddDa5 As System.Windows.Forms.Button
+    Friend WithEvents lblZielDate As System.Windows.Forms.Label
+    Friend WithEvents cmdSubDa1 As System.Windows.Forms.Button
+    Friend WithEvents txtZielDat As System.Windows.Forms.TextBox
+    Friend WithEvents cmdSubDa3 As System.Windows.Forms.Button
+    Friend WithEvents cmdAddDa1 As System.Windows.Forms.Button
+    Friend WithEvents cmdAddDa3 As System.Windows.Forms.Button
+    Friend WithEvents cmdAddDa2 As System.Windows.Forms.Button
+    Friend WithEvents cmdCancel As System.Windows.Forms.Button
+    Friend WithEvents tabOptBase As System.Windows.Forms.TabPage
+    Friend WithEvents grpSkipName As System.Windows.Forms.GroupBox
+    Friend WithEvents lblSkipName2 As System.Windows.Forms.Label
+    Friend WithEvents lblSkipName1 As System.Windows.Forms.Label
+    Friend WithEvents cmdAddSkipName As System.Windows.Forms.Button
+    Friend WithEvents cmdDelSelSkipName As System.Windows.Forms.Button
+    Friend WithEvents cmdDelAllSkipName As System.Windows.Forms.Button
+    Friend WithEvents txtSkipName As System.Windows.Forms.TextBox
+    Friend WithEvents lstSkipName As System.Windows.Forms.ListBox
+    Friend WithEvents tabOptSonst As System.Windows.Forms.TabPage
+    Friend WithEvents lblDateDeBu As System.Windows.Forms.Label
+    Friend WithEvents nudDateDeBu As System.Windows.Forms.NumericUpDown
+    Friend WithEvents chkDateDeBu As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateEvDe As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateBiMaP As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDateDiMa As System.Windows.Forms.CheckBox
+    Friend WithEvents grpWarn2 As System.Windows.Forms.GroupBox
+    Friend WithEvents grpWarn1 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkSurNam1Ch As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSurNamCapit As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSurNamMF As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNamSpecChar As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNamMisBlk As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNamInit As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNamQm As System.Windows.Forms.CheckBox
+    Friend WithEvents lblNamSpecChar As System.Windows.Forms.Label
+    Friend WithEvents txtNamSpecChar As System.Windows.Forms.TextBox
+    Friend WithEvents cmdOpt2wOnOf As System.Windows.Forms.Button
+End Class

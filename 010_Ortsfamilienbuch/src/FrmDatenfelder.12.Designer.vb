@@ -1,0 +1,67 @@
+Partial Class FrmDatenfelder
+    Inherits System.Windows.Forms.Form
+
+
+    Friend WithEvents txtHistSpLaU As System.Windows.Forms.TextBox
+    Friend WithEvents txtHistSpLoO As System.Windows.Forms.TextBox
+    Friend WithEvents txtHistSpLaO As System.Windows.Forms.TextBox
+    Friend WithEvents lblOptHistSpec As System.Windows.Forms.Label
+    Friend WithEvents lblLatiSp As System.Windows.Forms.Label
+    Friend WithEvents lblPlacesLaLo As System.Windows.Forms.Label
+    Friend WithEvents cmbOptHist As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdOptHistSpec As System.Windows.Forms.Button
+    Friend WithEvents cmdOptHist As System.Windows.Forms.Button
+    Friend WithEvents cmbOptHistSpec As System.Windows.Forms.ComboBox
+    Friend WithEvents lblLoRsp As System.Windows.Forms.Label
+    Friend WithEvents lblLoLsp As System.Windows.Forms.Label
+    Friend WithEvents lblLaUsp As System.Windows.Forms.Label
+    Friend WithEvents lblLaOsp As System.Windows.Forms.Label
+    Friend WithEvents lblLongSp As System.Windows.Forms.Label
+    Friend WithEvents lblLoR As System.Windows.Forms.Label
+    Friend WithEvents lblLoL As System.Windows.Forms.Label
+    Friend WithEvents lblLaU As System.Windows.Forms.Label
+    Friend WithEvents lblLaO As System.Windows.Forms.Label
+    Friend WithEvents lblLong As System.Windows.Forms.Label
+    Friend WithEvents pnlOptContRela As System.Windows.Forms.Panel
+    Friend WithEvents chkPaHofname As System.Windows.Forms.CheckBox
+    Friend WithEvents chkHofname As System.Windows.Forms.CheckBox
+    Friend WithEvents lblSonstOptRuf As System.Windows.Forms.Label
+    Friend WithEvents chkRedFuss As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLz3Cmt As System.Windows.Forms.CheckBox
+    Friend WithEvents grpSonstOptDB As System.Windows.Forms.GroupBox
+    Friend WithEvents chkDelFamId As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelI As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaKommHof As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKommHof As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdExplHofname As System.Windows.Forms.Button
+    Friend WithEvents lblMultSou As System.Windows.Forms.Label
+    Friend WithEvents chkMultSouDes As System.Windows.Forms.CheckBox
+    Friend WithEvents chkQdesRestZei As System.Windows.Forms.CheckBox
+    Friend WithEvents lblRestZei As System.Windows.Forms.Label
+    Friend WithEvents lblAusIta As System.Windows.Forms.Label
+    Friend WithEvents tabPlaces0 As System.Windows.Forms.TabControl
+    Friend WithEvents tabPlaces1 As System.Windows.Forms.TabPage
+    Friend WithEvents tabPlaces2 As System.Windows.Forms.TabPage
+    Friend WithEvents grpPlacesUmap As GroupBox
+    Friend WithEvents pibPlacesUmap As PictureBox
+    Friend WithEvents chkPlacesUmap As CheckBox
+    Friend WithEvents lblPlacesUmap As Label
+    Friend WithEvents cmbPlacesUmapSer As ComboBox
+    Friend WithEvents lblPlacesUmapSer As Label
+    Friend WithEvents lblPlacesUmapZoom As Label
+    Friend WithEvents nudPlacesUmap As NumericUpDown
+    Friend WithEvents txtPlacesUmap As TextBox
+    Friend WithEvents tabLayout4 As TabPage
+    Friend WithEvents chkAusKindAll As CheckBox
+    Friend WithEvents grpSonstOptExid As GroupBox
+    Friend WithEvents rdbExidLink As RadioButton
+    Friend WithEvents rdbExidText As RadioButton
+    Friend WithEvents chkExidLink As CheckBox
+    Friend WithEvents chkKiOccu As CheckBox
+    Friend WithEvents chkCalcAgeDM As CheckBox
+    Friend WithEvents rdbMedKopieSub As RadioButton
+    Friend WithEvents rdbMedKopieAus As RadioButton
+    Friend WithEvents grpAgeTrim As GroupBox
+    Friend WithEvents chkAgeTrim As CheckBox
+    Friend WithEvents lblAgeTrim As Label
+End Class

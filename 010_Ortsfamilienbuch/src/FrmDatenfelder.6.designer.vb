@@ -1,0 +1,66 @@
+Partial Class FrmDatenfelder
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents fileLade As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents stsPanel As System.Windows.Forms.StatusStrip
+    Friend WithEvents tssLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents fbdMedienVerz As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents tabMain As System.Windows.Forms.TabControl
+    Friend WithEvents tabDatFeld As System.Windows.Forms.TabPage
+    Friend WithEvents grpDatFeld As System.Windows.Forms.GroupBox
+    Friend WithEvents chkKiSpGrp As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKiNnam As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKiZd As System.Windows.Forms.CheckBox
+    Friend WithEvents lblKind As System.Windows.Forms.Label
+    Friend WithEvents chkPaQuelleE As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaKomEEven As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaKommEhe As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaStdEveEhe As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaSpGrpEhe As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdDfPartEinAus As System.Windows.Forms.Button
+    Friend WithEvents chkStdEveEhe As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSpGrpEhe As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKommEhe As System.Windows.Forms.CheckBox
+    Friend WithEvents chkQuelleP As System.Windows.Forms.CheckBox
+    Friend WithEvents chkQuelleE As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKomEEven As System.Windows.Forms.CheckBox
+    Friend WithEvents lblPerson3 As System.Windows.Forms.Label
+    Friend WithEvents lblPerson2 As System.Windows.Forms.Label
+    Friend WithEvents lblPerson1 As System.Windows.Forms.Label
+    Friend WithEvents chkPaKommLBo As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaKommBer As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaKommName As System.Windows.Forms.CheckBox
+    Friend WithEvents lblPartner3 As System.Windows.Forms.Label
+    Friend WithEvents chkPaStdLds As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaStdAtt As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaStdEvePers As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaSpGrpPers As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaLebensOrt As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaQuelleP As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaReligion As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaTodUrsache As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaKommPers As System.Windows.Forms.CheckBox
+    Friend WithEvents lblPartner2 As System.Windows.Forms.Label
+    Friend WithEvents lblPartner1 As System.Windows.Forms.Label
+    Friend WithEvents chkPaBeruf As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaBuergOrt As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaDivers As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaFamName As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaKarteiNr As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaAusbild As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPaAdresse As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdDatFeldEinAus As System.Windows.Forms.Button
+    Friend WithEvents lblEinAus As System.Windows.Forms.Label
+    Friend WithEvents chkPaKomPEven As System.Windows.Forms.CheckBox
+    Friend WithEvents chkTodesUrsache As System.Windows.Forms.CheckBox
+    Friend WithEvents chkReligion As System.Windows.Forms.CheckBox
+    Friend WithEvents chkFamName As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLebensOrt As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKarteiNr As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDbId As System.Windows.Forms.CheckBox
+    Friend WithEvents chkBuergOrt As System.Windows.Forms.CheckBox
+    Friend WithEvents chkBeruf As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAusbild As System.Windows.Forms.CheckBox
+
+End Class

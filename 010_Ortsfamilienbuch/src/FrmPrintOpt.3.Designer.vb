@@ -1,0 +1,4 @@
+Partial Class FrmPrintOpt
+    Inherits System.Windows.Forms.Form
+
+End Class

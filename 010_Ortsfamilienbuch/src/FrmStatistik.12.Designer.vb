@@ -1,0 +1,4 @@
+Partial Class FrmStatistik
+    Inherits System.Windows.Forms.Form
+
+End Class

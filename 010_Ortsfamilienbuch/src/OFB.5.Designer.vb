@@ -1,0 +1,53 @@
+Partial Class OFB
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chkVnDeta As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPerHori As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNnDeta As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOnHori As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCauKomf As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOccDeta As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOccKomf As System.Windows.Forms.CheckBox
+    Friend WithEvents nudLutCau As System.Windows.Forms.NumericUpDown
+    Friend WithEvents chkNnKomf As System.Windows.Forms.CheckBox
+    Friend WithEvents lblVlDeta As System.Windows.Forms.Label
+    Friend WithEvents chkVnKomf As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCauDeta As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPerKomf As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOnKomf As System.Windows.Forms.CheckBox
+    Friend WithEvents grpVzForm As System.Windows.Forms.GroupBox
+    Friend WithEvents chkNamKomp As System.Windows.Forms.CheckBox
+    Friend WithEvents chkVlSplit As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlHori As System.Windows.Forms.Panel
+    Friend WithEvents pnlDarstDk As System.Windows.Forms.Panel
+    Friend WithEvents pnlDarstLut As System.Windows.Forms.Panel
+    Friend WithEvents grpUnknParShip As System.Windows.Forms.GroupBox
+    Friend WithEvents pnlUnknParShip As System.Windows.Forms.Panel
+    Friend WithEvents txtUnknParShip As System.Windows.Forms.TextBox
+    Friend WithEvents lblUnknParShip As System.Windows.Forms.Label
+    Friend WithEvents chkUnknParShip As System.Windows.Forms.CheckBox
+    Friend WithEvents lblUnknParShipNr As System.Windows.Forms.Label
+    Friend WithEvents chkDokJahrTag As System.Windows.Forms.CheckBox
+    Friend WithEvents grpVzlZuWe As System.Windows.Forms.GroupBox
+    Friend WithEvents chkVzlZuWe1Plac As System.Windows.Forms.CheckBox
+    Friend WithEvents lblVzlZuWe As System.Windows.Forms.Label
+    Friend WithEvents txtVzlZuWe As System.Windows.Forms.TextBox
+    Friend WithEvents chkDokZuWe As System.Windows.Forms.CheckBox
+    Friend WithEvents nudLutVorNm As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudLutNachNm As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudLutOccm As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudLutOrtNm As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudLutCaum As System.Windows.Forms.NumericUpDown
+    Friend WithEvents grpVzSortNRSL As System.Windows.Forms.GroupBox
+    Friend WithEvents chkVlNameDelLz As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdUsb As System.Windows.Forms.Button
+    Friend WithEvents lblItaName As System.Windows.Forms.Label
+    Friend WithEvents cmbItaName As System.Windows.Forms.ComboBox
+    Friend WithEvents nudNameFont As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblNameFont1 As System.Windows.Forms.Label
+    Friend WithEvents lblNameFont As System.Windows.Forms.Label
+    Friend WithEvents cmbNameFont As System.Windows.Forms.ComboBox
+    Friend WithEvents pnlNameFont As System.Windows.Forms.Panel
+    Friend WithEvents lblVlSpec As System.Windows.Forms.Label
+    Friend WithEvents chkNnKurz As System.Windows.Forms.CheckBox
+End Class

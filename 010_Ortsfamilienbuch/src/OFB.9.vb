@@ -1,0 +1,7 @@
+Partial Public Class OFB
+    Inherits System.Windows.Forms.Form
+
+#Region "Controls"
+#End Region 'Controls
+
+End Class

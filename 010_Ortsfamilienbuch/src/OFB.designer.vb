@@ -1,0 +1,55 @@
+Partial Class OFB
+	Inherits System.Windows.Forms.Form
+
+	Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+	Friend WithEvents fileLade As System.Windows.Forms.OpenFileDialog
+	Friend WithEvents fbdAusgabeVerz As System.Windows.Forms.FolderBrowserDialog
+	Friend WithEvents stsPanel As System.Windows.Forms.StatusStrip
+	Friend WithEvents tssLabel As System.Windows.Forms.ToolStripStatusLabel
+	Friend WithEvents fileSave As System.Windows.Forms.SaveFileDialog
+	Friend WithEvents prbMain As System.Windows.Forms.ProgressBar
+	Friend WithEvents cmdEnde As Button
+	Friend WithEvents cmdOrtAusw As Button
+	Friend WithEvents cmdNam As Button
+	Friend WithEvents cmdPreface As Button
+	Friend WithEvents cmdBrowser As Button
+	Friend WithEvents grpAusgabe As GroupBox
+	Friend WithEvents cmdLang As Button
+	Friend WithEvents chkSubDirAus As CheckBox
+	Friend WithEvents cmdEditOcf As Button
+	Friend WithEvents cmdColFontLade As Button
+	Friend WithEvents cmdColFontNeu As Button
+	Friend WithEvents txtColFontDatei As TextBox
+	Friend WithEvents lblAusVerz As Label
+	Friend WithEvents txtAusgabeVerz As TextBox
+	Friend WithEvents cmdAusgabeVerz As Button
+	Friend WithEvents lblColFont As Label
+	Friend WithEvents lblVersion As Label
+	Friend WithEvents grpDokumente As GroupBox
+	Friend WithEvents chkAhnPart As CheckBox
+	Friend WithEvents cmbSourVerz As ComboBox
+	Friend WithEvents chkDokSour As CheckBox
+	Friend WithEvents chkDokAhnen As CheckBox
+	Friend WithEvents chkDokBeruf As CheckBox
+	Friend WithEvents chkDokBuergOrt As CheckBox
+	Friend WithEvents chkDokOrtsNam As CheckBox
+	Friend WithEvents chkDokMannFrau As CheckBox
+	Friend WithEvents chkDokPerson As CheckBox
+	Friend WithEvents chkDokFamNam As CheckBox
+	Friend WithEvents cmdListenEinAus As Button
+	Friend WithEvents chkDokPart As CheckBox
+	Friend WithEvents chkPerNam As CheckBox
+	Friend WithEvents chkAhnNr As CheckBox
+	Friend WithEvents lblDatLst As Label
+	Friend WithEvents lblOrtLst As Label
+	Friend WithEvents nudOrtLst As NumericUpDown
+	Friend WithEvents nudDatLst As NumericUpDown
+	Friend WithEvents nudNnLst As NumericUpDown
+	Friend WithEvents nudPerLst As NumericUpDown
+	Friend WithEvents lblPersLst As Label
+	Friend WithEvents lblNnLst As Label
+	Friend WithEvents chkDatNam As CheckBox
+	Friend WithEvents chkDokHeiratDatum As CheckBox
+	Friend WithEvents chkDokTodDatum As CheckBox
+	Friend WithEvents chkDokNachNam As CheckBox
+End Class

@@ -1,0 +1,57 @@
+Partial Class frmColorFont
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmdHelp As System.Windows.Forms.Button
+    Friend WithEvents grpOfbBericht As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdFontGrpL As System.Windows.Forms.Button
+    Friend WithEvents cmdFontVzlGp As System.Windows.Forms.Button
+    Friend WithEvents cmdGrpLBg As System.Windows.Forms.Button
+    Friend WithEvents cmdFontNam As System.Windows.Forms.Button
+    Friend WithEvents cmdFontGrpN As System.Windows.Forms.Button
+    Friend WithEvents cmdFontMenLi As System.Windows.Forms.Button
+    Friend WithEvents cmdFontH2 As System.Windows.Forms.Button
+    Friend WithEvents cmdFontH1 As System.Windows.Forms.Button
+    Friend WithEvents lblOfbBericht As System.Windows.Forms.Label
+    Friend WithEvents cmdMenuBg As System.Windows.Forms.Button
+    Friend WithEvents cmdBaseBg As System.Windows.Forms.Button
+    Friend WithEvents cmdLinkOfb As System.Windows.Forms.Button
+    Friend WithEvents cmdLinkMenu As System.Windows.Forms.Button
+    Friend WithEvents cmdFontSepa As System.Windows.Forms.Button
+    Friend WithEvents cmdSepaBg As System.Windows.Forms.Button
+    Friend WithEvents cmdFontOFB As System.Windows.Forms.Button
+    Friend WithEvents cmdFontMenu As System.Windows.Forms.Button
+    Friend WithEvents grpGenSymb As System.Windows.Forms.GroupBox
+    Friend WithEvents lblGenSymb As System.Windows.Forms.Label
+    Friend WithEvents grpGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents lblFamCol As System.Windows.Forms.Label
+    Friend WithEvents lblIndCol As System.Windows.Forms.Label
+    Friend WithEvents lblFemCol As System.Windows.Forms.Label
+    Friend WithEvents lblMalCol As System.Windows.Forms.Label
+    Friend WithEvents rdbFam As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbFem As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbInd As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbMal As System.Windows.Forms.RadioButton
+    Friend WithEvents grpCol As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdCol9 As System.Windows.Forms.Button
+    Friend WithEvents cmdCol1 As System.Windows.Forms.Button
+    Friend WithEvents cmdCol10 As System.Windows.Forms.Button
+    Friend WithEvents cmdCol12 As System.Windows.Forms.Button
+    Friend WithEvents cmdCol5 As System.Windows.Forms.Button
+    Friend WithEvents cmdCol11 As System.Windows.Forms.Button
+    Friend WithEvents cmdCol6 As System.Windows.Forms.Button
+    Friend WithEvents cmdCol8 As System.Windows.Forms.Button
+    Friend WithEvents cmdCol3 As System.Windows.Forms.Button
+    Friend WithEvents cmdCol2 As System.Windows.Forms.Button
+    Friend WithEvents cmdCol4 As System.Windows.Forms.Button
+    Friend WithEvents cmdCol7 As System.Windows.Forms.Button
+    Friend WithEvents grpLayout As System.Windows.Forms.GroupBox
+    Friend WithEvents lblVzlGp As System.Windows.Forms.Label
+    Friend WithEvents lblGrpL As System.Windows.Forms.Label
+    Friend WithEvents lblNam As System.Windows.Forms.Label
+    Friend WithEvents lblNamTxt As System.Windows.Forms.Label
+    Friend WithEvents lblSepL As System.Windows.Forms.Label
+    Friend WithEvents lblGrpN As System.Windows.Forms.Label
+    Friend WithEvents lblOfbTxt3 As System.Windows.Forms.Label
+    Friend WithEvents lblOfbTxt As System.Windows.Forms.Label
+    Friend WithEvents lblMenuB2 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,55 @@
+Partial Class FrmGedcom
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chkEhe8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPer5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPer8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPer7 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPer6 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtSpGp53 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpGp52 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpGp51 As System.Windows.Forms.TextBox
+    Friend WithEvents chkEhe1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEhe2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEhe3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEhe4 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtSpGp63 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpGp61 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpGp62 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpGp73 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpGp71 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpGp72 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpGp83 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpGp81 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpGp82 As System.Windows.Forms.TextBox
+    Friend WithEvents lblSpGpF As System.Windows.Forms.Label
+    Friend WithEvents lblSpGpI As System.Windows.Forms.Label
+    Friend WithEvents lblSpGpT1 As System.Windows.Forms.Label
+    Friend WithEvents txtSpGp13 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpGp12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpGp11 As System.Windows.Forms.TextBox
+    Friend WithEvents chkPer1 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblSpGpNam As System.Windows.Forms.Label
+    Friend WithEvents lblSpGpT2 As System.Windows.Forms.Label
+    Friend WithEvents chkPer4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPer3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPer2 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtSpGp23 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpGp21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpGp22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpGp33 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpGp31 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpGp32 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpGp43 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpGp41 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSpGp42 As System.Windows.Forms.TextBox
+    Friend WithEvents tabIndi As System.Windows.Forms.TabPage
+    Friend WithEvents grpIexpl As System.Windows.Forms.GroupBox
+    Friend WithEvents lstIexpl As System.Windows.Forms.ListBox
+    Friend WithEvents lblIexpl2 As System.Windows.Forms.Label
+    Friend WithEvents lblIexpl1 As System.Windows.Forms.Label
+    Friend WithEvents grpIeven As System.Windows.Forms.GroupBox
+    Friend WithEvents lblIevenSel As System.Windows.Forms.Label
+    Friend WithEvents lblIevenAva As System.Windows.Forms.Label
+    Friend WithEvents cmdIeven4 As System.Windows.Forms.Button
+End Class

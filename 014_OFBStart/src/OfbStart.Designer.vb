@@ -1,0 +1,52 @@
+Partial Class OfbStart
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblDe As System.Windows.Forms.Label
+    Friend WithEvents lblEn As System.Windows.Forms.Label
+    Friend WithEvents cmdGedPro As System.Windows.Forms.Button
+    Friend WithEvents cmdOfbMain As System.Windows.Forms.Button
+    Friend WithEvents cmdGedSrt As System.Windows.Forms.Button
+    Friend WithEvents cmdGedCon As System.Windows.Forms.Button
+    Friend WithEvents cmdColFnt As System.Windows.Forms.Button
+    Friend WithEvents cmdEnde As System.Windows.Forms.Button
+    Friend WithEvents cmdLang As System.Windows.Forms.Button
+    Friend WithEvents cmdLizenz As System.Windows.Forms.Button
+    Friend WithEvents lblCopyR As System.Windows.Forms.Label
+    Friend WithEvents lblVersion As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents fileLade As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents lblLng As System.Windows.Forms.Label
+    Friend WithEvents cmdUsb As System.Windows.Forms.Button
+    Friend WithEvents fbdUsb As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents cmdInfo As System.Windows.Forms.Button
+    Friend WithEvents cmdGedAna As System.Windows.Forms.Button
+    Friend WithEvents cmdGedVal As System.Windows.Forms.Button
+    Friend WithEvents cmdNewVers As System.Windows.Forms.Button
+    Friend WithEvents cmdGedRed As System.Windows.Forms.Button
+    Friend WithEvents cmdHilfe As System.Windows.Forms.Button
+    Friend WithEvents cmdHome As System.Windows.Forms.Button
+    Friend WithEvents cmdGedRen As System.Windows.Forms.Button
+    Friend WithEvents cmdSpec1 As System.Windows.Forms.Button
+    Friend WithEvents cmdSpec2 As System.Windows.Forms.Button
+    Friend WithEvents cmdGedList As System.Windows.Forms.Button
+    Friend WithEvents cmdGedDup As System.Windows.Forms.Button
+    Friend WithEvents cmdSpec3 As System.Windows.Forms.Button
+    Friend WithEvents cmdSpec4 As System.Windows.Forms.Button
+    Friend WithEvents cmdSpec5 As System.Windows.Forms.Button
+    Friend WithEvents cmdSpec6 As System.Windows.Forms.Button
+    Friend WithEvents cmdDe As System.Windows.Forms.Button
+    Friend WithEvents cmdEn As System.Windows.Forms.Button
+    Friend WithEvents cmdSpec7 As System.Windows.Forms.Button
+    Friend WithEvents cmdSpec8 As System.Windows.Forms.Button
+    Friend WithEvents cmdSpec9 As System.Windows.Forms.Button
+    Friend WithEvents cmdSpec10 As System.Windows.Forms.Button
+    Friend WithEvents cmdSpec11 As System.Windows.Forms.Button
+    Friend WithEvents cmdSpec12 As System.Windows.Forms.Button
+    Friend WithEvents cmdGedDef As System.Windows.Forms.Button
+    Friend WithEvents cmdSpec13 As System.Windows.Forms.Button
+    Friend WithEvents cmdSpec14 As System.Windows.Forms.Button
+    Friend WithEvents cmdSpec15 As System.Windows.Forms.Button
+    Friend WithEvents cmdSpec16 As System.Windows.Forms.Button
+    Friend WithEvents cmdSpec18 As System.Windows.Forms.Button
+    Friend WithEvents cmdSpec17 As System.Windows.Forms.Button
+End Class
