@@ -52,6 +52,8 @@ Partial Class FrmUsbTrans
         Me.txtRenameTitOfb = New System.Windows.Forms.TextBox()
         Me.rdbRenameTitOfb = New System.Windows.Forms.RadioButton()
         Me.chkDelUsbFold = New System.Windows.Forms.CheckBox()
+        Me.chkLicDat = New System.Windows.Forms.CheckBox()
+        Me.lblLicDat = New System.Windows.Forms.Label()
         Me.stsPanel.SuspendLayout()
         Me.pnlStartRename.SuspendLayout()
         Me.SuspendLayout()
@@ -304,6 +306,20 @@ Partial Class FrmUsbTrans
         Me.chkDelUsbFold.Text = "Lösche nach ""Start"" vorhandene Daten im Transferverzeichnis"
         Me.chkDelUsbFold.UseVisualStyleBackColor = True
         '
+        'chkLicDat
+        '
+        Me.chkLicDat.AutoSize = True
+        Me.chkLicDat.Location = New System.Drawing.Point(350, 90)
+        Me.chkLicDat.Name = "chkLicDat"
+        Me.chkLicDat.TabIndex = 76
+        Me.chkLicDat.UseVisualStyleBackColor = True
+        '
+        'lblLicDat
+        '
+        Me.lblLicDat.AutoSize = True
+        Me.lblLicDat.Location = New System.Drawing.Point(350, 110)
+        Me.lblLicDat.Name = "lblLicDat"
+        '
         'frmUsbTrans
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -311,6 +327,8 @@ Partial Class FrmUsbTrans
         Me.ClientSize = New System.Drawing.Size(484, 322)
         Me.Controls.Add(Me.lblStartFile)
         Me.Controls.Add(Me.chkDelUsbFold)
+        Me.Controls.Add(Me.chkLicDat)
+        Me.Controls.Add(Me.lblLicDat)
         Me.Controls.Add(Me.txtStartFile)
         Me.Controls.Add(Me.pnlStartRename)
         Me.Controls.Add(Me.chkStartRename)
@@ -369,4 +387,6 @@ End Sub
     Friend WithEvents lblStartFileNew As System.Windows.Forms.Label
     Friend WithEvents txtStartFileNew As System.Windows.Forms.TextBox
     Friend WithEvents chkDelUsbFold As CheckBox
+    Friend WithEvents chkLicDat As CheckBox
+    Friend WithEvents lblLicDat As Label
 End Class

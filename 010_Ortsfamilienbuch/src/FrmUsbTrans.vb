@@ -344,9 +344,9 @@ Public Class FrmUsbTrans
 
         prbMain.Value = 0
         For Each fi As System.IO.FileInfo In source.GetFiles
-            ' Maximum counts every file, including .log files, but only non-log files advance
+            ' Maximum counts every file, including .log and .lic files, but only copied files advance
             ' iCnt. The bar can stop short of full, and Min keeps Value within Maximum.
-            If Not fi.Name.EndsWith(".log") Then
+            If Not fi.Name.EndsWith(".log") AndAlso (chkLicDat.Checked OrElse Not fi.Name.EndsWith(".lic")) Then
                 iCnt += 1
                 iCop += 1
                 WriteTss(lMs(270) & iCop)

@@ -10,8 +10,8 @@ Partial Public Class OfbStart
     Private Sub frmOfbMain_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Base.GetProjectDirs(ProjectAppDir, ProjectLngDir)
         ' Drops the last path segment of sAppDir, e.g. "C:\Prog\bin" becomes "C:\Prog". A path
-        ' without "\" makes Substring throw.
-        sAppDir = sAppDir.Substring(0, sAppDir.LastIndexOf("\"))
+        ' without "\" or "/" makes Substring throw.
+        sAppDir = sAppDir.Substring(0, sAppDir.LastIndexOfAny("\/"))
         Base.DefineDirs_Lng(sAppDir, sUsrDir, ProjectAppDir, ProjectLngDir, sOfbIniDir, sLngDir, boIniUsrDir, sOfbLng, "o")
         sLngFile = sLngDir & sOfbLng(0)
 

@@ -238,6 +238,7 @@ Partial Public Class OfbStart
     End Sub
 
     Private Sub cmdUsb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUsb.Click
+        sAusPath = sAppDir & "\" : sAusVerz = sAusPath
         UtFrm.ShowDialog()
     End Sub
 

@@ -158,6 +158,10 @@ Partial Public Class OfbStart
     ''' Leading backslash, as in sSpecButton, so the name is appended directly to a folder path.
     ''' </summary>
     Public Shared sDownExe As String = "\ofb-setup.exe"
+    ' What frmUsbTrans copies: the program folder, set by cmdUsb_Click.
+    Public Shared sAusPath As String = "", sAusVerz As String = "", sMedAusPath As String = ""
+    Public Shared boMedAus As Boolean = False, bTyp As Integer = 0
+    Public Shared sOutTit As String = "OFB", sIdxFiNa As String = "OFBStart.exe"
     Public Shared sSetUpStart As String = ""
 
     ' Arrays für die Sprachversionen 

@@ -7,10 +7,10 @@ Imports System.Windows.Forms
 Imports Microsoft.Win32
 Imports System.Security.Cryptography
 
-Namespace AlsaNor
-Partial Public Class AlsaNor
+Namespace OFB_Base
+Partial Public Class OFB_Base
 
-  Public Function Umlaut2Duden(ByVal sOri As String) As String
+  Public Shared Function Umlaut2Duden(ByVal sOri As String) As String
     Dim sErg As String
     Dim j As Integer
 
@@ -169,7 +169,7 @@ Partial Public Class AlsaNor
     Umlaut2Duden = sErg
   End Function
 
-  Public Function Conv2Roman(ByVal n As Integer) As String
+  Public Shared Function Conv2Roman(ByVal n As Integer) As String
     Dim nn As Integer ' 1. Betrag von n bilden
     Dim sErg As String ' 2. Ergebnis ist nach Voreinstellung " "
     Dim l As Integer ' 3. Zeichenposition mit 1 initialisieren
@@ -208,7 +208,7 @@ Partial Public Class AlsaNor
     End If
   End Function
 
-  Public Function ConvAL2SA(ByVal arr As ArrayList) As String()
+  Public Shared Function ConvAL2SA(ByVal arr As ArrayList) As String()
     Dim m As Integer
     Dim i As Integer
     Dim sErg() As String
@@ -222,7 +222,7 @@ Partial Public Class AlsaNor
     Next i
     ConvAL2SA = sErg
   End Function
-  Public Function ConvAL2ST(ByVal arr As ArrayList, ByVal cDel As Char) As String
+  Public Shared Function ConvAL2ST(ByVal arr As ArrayList, ByVal cDel As Char) As String
     Dim m As Integer
     Dim i As Integer
     Dim sErg As String
@@ -236,7 +236,7 @@ Partial Public Class AlsaNor
     ' string is empty and Substring(1) throws ArgumentOutOfRangeException.
     ConvAL2ST = sErg.Substring(1)
   End Function
-  Public Function ConvSA2AL(ByVal sTxt() As String) As ArrayList
+  Public Shared Function ConvSA2AL(ByVal sTxt() As String) As ArrayList
     Dim m As Integer
     Dim i As Integer
     Dim arr As New ArrayList
@@ -249,7 +249,7 @@ Partial Public Class AlsaNor
     Next i
     ConvSA2AL = arr
   End Function
-  Public Function ConvSA2ST(ByVal sTxt() As String, ByVal cDel As Char) As String
+  Public Shared Function ConvSA2ST(ByVal sTxt() As String, ByVal cDel As Char) As String
     Dim m As Integer
     Dim i As Integer
     Dim sErg As String
@@ -262,7 +262,7 @@ Partial Public Class AlsaNor
     ' As in ConvAL2ST, at least one element is required.
     ConvSA2ST = sErg.Substring(1)
   End Function
-  Public Function ConvST2AL(ByVal sTxt As String, ByVal cDel As Char) As ArrayList
+  Public Shared Function ConvST2AL(ByVal sTxt As String, ByVal cDel As Char) As ArrayList
     ' TrimEnd strips every trailing delimiter before splitting. "a;;b;;" gives "a", "", "b": inner
     ' empty fields stay, trailing ones are lost. An empty string gives one empty entry.
     Dim arrS() As String = sTxt.TrimEnd(cDel).Split(cDel)
@@ -278,7 +278,7 @@ Partial Public Class AlsaNor
     Next i
     ConvST2AL = arr
   End Function
-  Public Function ConvST2SA(ByVal sTxt As String, ByVal cDel As Char) As String()
+  Public Shared Function ConvST2SA(ByVal sTxt As String, ByVal cDel As Char) As String()
     Return sTxt.TrimEnd(cDel).Split(cDel)
   End Function
 
@@ -287,7 +287,7 @@ Partial Public Class AlsaNor
   ''' least aArr.Count columns. Keys must be distinct so BinarySearch gives every original column
   ''' its own target.
   ''' </summary>
-  Public Sub SortData_AL_SA(ByRef aArr As ArrayList, ByRef sTxt(,) As String)
+  Public Shared Sub SortData_AL_SA(ByRef aArr As ArrayList, ByRef sTxt(,) As String)
     Dim m As Integer
     Dim i, j As Integer
     Dim ub As Integer
@@ -316,7 +316,7 @@ Partial Public Class AlsaNor
       Next l
     Next i
   End Sub
-  Public Sub SortData_AL_SA(ByRef aArr As ArrayList, ByRef sTxt() As String)
+  Public Shared Sub SortData_AL_SA(ByRef aArr As ArrayList, ByRef sTxt() As String)
     Dim m As Integer
     Dim i, j As Integer
     Dim ub As Integer
@@ -341,7 +341,7 @@ Partial Public Class AlsaNor
   ''' aArrId(k) follows aArr(k) into its sorted slot. aArrId needs at least aArr.Count items, and
   ''' keys must be distinct.
   ''' </summary>
-  Public Sub SortData_AL_AL(ByRef aArr As ArrayList, ByRef aArrId As ArrayList)
+  Public Shared Sub SortData_AL_AL(ByRef aArr As ArrayList, ByRef aArrId As ArrayList)
     Dim m As Integer
     Dim i, j As Integer
     Dim arrOri As New ArrayList
@@ -359,7 +359,7 @@ Partial Public Class AlsaNor
       aArrId(j) = arrIdOri(i)
     Next i
   End Sub
-  Public Sub SortData_IA_SA(ByRef iVal() As Integer, ByRef sTxt(,) As String)
+  Public Shared Sub SortData_IA_SA(ByRef iVal() As Integer, ByRef sTxt(,) As String)
     Dim m As Integer
     Dim i, j As Integer
     Dim ub As Integer
@@ -388,7 +388,7 @@ Partial Public Class AlsaNor
   ''' Bubble sort of columns von2..bis2 by the text in row Para, moving every row of a column
   ''' together. bis2 must not exceed the last column, since X + 1 reaches it.
   ''' </summary>
-  Public Sub SortStringZbu(ByRef SrtArr(,) As String, ByVal von2 As Integer, ByVal bis2 As Integer, ByVal Para As Integer)
+  Public Shared Sub SortStringZbu(ByRef SrtArr(,) As String, ByVal von2 As Integer, ByVal bis2 As Integer, ByVal Para As Integer)
     Dim X As Integer, j As Integer, Tmp As String, ub As Integer, lb As Integer
     ub = UBound(SrtArr, 1) : lb = LBound(SrtArr, 1)
     ' Each pass carries the largest remaining key to z + 1, so the next pass stops one column
@@ -409,7 +409,7 @@ Partial Public Class AlsaNor
   ''' <summary>
   ''' Same bubble sort on a flat Integer array over von..bis inclusive.
   ''' </summary>
-  Public Sub SortInt_1Dbu(ByRef SrtArr() As Integer, ByVal von As Integer, ByVal bis As Integer)
+  Public Shared Sub SortInt_1Dbu(ByRef SrtArr() As Integer, ByVal von As Integer, ByVal bis As Integer)
     Dim X As Integer, j As Integer, Arr As Integer
     For z = bis - 1 To von Step -1
       For X = von To z
@@ -421,7 +421,7 @@ Partial Public Class AlsaNor
       Next
     Next
   End Sub
-  Public Sub SortString_1Dbu(ByRef SrtArr() As String, ByVal von As Integer, ByVal bis As Integer)
+  Public Shared Sub SortString_1Dbu(ByRef SrtArr() As String, ByVal von As Integer, ByVal bis As Integer)
     Dim X As Integer, j As String
     For z = bis - 1 To von Step -1
       For X = von To z
@@ -438,7 +438,7 @@ Partial Public Class AlsaNor
   ''' Recursive quicksort of columns First..Last keyed on row PriSrt, swapping all rows of a column
   ''' together. Ascending False reverses every comparison.
   ''' </summary>
-  Public Sub SortString_1Z(ByRef SrtArr(,) As String, ByVal First As Long, ByVal Last As Long, ByVal PriSrt As Integer, ByVal Ascending As Boolean)
+  Public Shared Sub SortString_1Z(ByRef SrtArr(,) As String, ByVal First As Long, ByVal Last As Long, ByVal PriSrt As Integer, ByVal Ascending As Boolean)
     Dim i As Long, j As Long, z As Long, Pivot As String, ub As Integer, lb As Integer, Temp() As String
     lb = LBound(SrtArr, 1) : ub = UBound(SrtArr, 1)
     ReDim Temp(ub)
@@ -466,7 +466,7 @@ Partial Public Class AlsaNor
     If First < j Then SortString_1Z(SrtArr, First, j, PriSrt, Ascending)
     If i < Last Then SortString_1Z(SrtArr, i, Last, PriSrt, Ascending)
   End Sub
-  Public Sub SortString_2Z(ByRef SrtArr(,) As String, ByVal First As Long, ByVal Last As Long, ByVal PriSrt As Integer, ByVal SecSrt As Integer, ByVal Ascending As Boolean)
+  Public Shared Sub SortString_2Z(ByRef SrtArr(,) As String, ByVal First As Long, ByVal Last As Long, ByVal PriSrt As Integer, ByVal SecSrt As Integer, ByVal Ascending As Boolean)
     Dim i As Long, j As Long, z As Long, Pivot As String, ub As Integer, lb As Integer, Pivot2 As String, Temp() As String
     ub = UBound(SrtArr, 1) : lb = LBound(SrtArr, 1)
     ReDim Temp(ub)
@@ -491,7 +491,7 @@ Partial Public Class AlsaNor
     If First < j Then SortString_2Z(SrtArr, First, j, PriSrt, SecSrt, Ascending)
     If i < Last Then SortString_2Z(SrtArr, i, Last, PriSrt, SecSrt, Ascending)
   End Sub
-  Public Sub SortString_3Z(ByRef SrtArr(,) As String, ByVal First As Long, ByVal Last As Long, ByVal PriSrt As Integer, ByVal SecSrt As Integer, ByVal TriSrt As Integer, ByVal Ascending As Boolean)
+  Public Shared Sub SortString_3Z(ByRef SrtArr(,) As String, ByVal First As Long, ByVal Last As Long, ByVal PriSrt As Integer, ByVal SecSrt As Integer, ByVal TriSrt As Integer, ByVal Ascending As Boolean)
     Dim i As Long, j As Long, z As Long, Pivot As String, ub As Integer, lb As Integer, Pivot2 As String, Pivot3 As String, Temp() As String
     ub = UBound(SrtArr, 1) : lb = LBound(SrtArr, 1)
     ReDim Temp(ub)

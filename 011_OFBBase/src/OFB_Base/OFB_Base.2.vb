@@ -9,7 +9,7 @@ Partial Public Class OFB_Base
     ''' <summary>
     ''' check german date, correct date if ok
     ''' </summary>
-    Public Function IsGermanDateOk(ByRef sDat As String, ByRef boDat As Boolean) As Boolean
+    Public Shared Function IsGermanDateOk(ByRef sDat As String, ByRef boDat As Boolean) As Boolean
         ' boDat is only ever set to False, when leading characters were removed, so the caller
         ' must preset it. When nothing matches, sDat is left unchanged and False is returned.
         Dim boRes As Boolean = False
@@ -74,7 +74,7 @@ Partial Public Class OFB_Base
     ''' </summary>
     ''' <param name="sDat">original date</param>
     ''' <returns>corrected date</returns>
-    Public Function BuildDate_Corr(ByVal sDat As String) As String
+    Public Shared Function BuildDate_Corr(ByVal sDat As String) As String
 
         Return RemMultBlank(sDat.Replace(",", " ").Replace("..", "."))
 
@@ -85,7 +85,7 @@ Partial Public Class OFB_Base
     ''' </summary>
     ''' <param name="dDate"></param>
     ''' <returns>date as YYYYMMDD</returns>
-    Public Function Date2YYYYMMDD(ByVal dDate As Date) As String
+    Public Shared Function Date2YYYYMMDD(ByVal dDate As Date) As String
 
         ' Example: 3 April 812 gives "08120403". Padding keeps the text sortable as a string.
         Return dDate.Year.ToString.PadLeft(4, "0") & dDate.Month.ToString.PadLeft(2, "0") & dDate.Day.ToString.PadLeft(2, "0")
@@ -103,7 +103,7 @@ Partial Public Class OFB_Base
     ''' <param name="iDatV2And">sort order of 2ter date prefix</param>
     ''' <param name="iDatV2To">sort order of 2ter date prefix</param>
     ''' <param name="boLong">flag, month long: JAN-DEZ or JAN-DECEMBER</param>
-    Public Sub GetDateTexte(ByVal boGerm As Boolean, ByRef sDatV As String(), ByRef sMon As String(),
+    Public Shared Sub GetDateTexte(ByVal boGerm As Boolean, ByRef sDatV As String(), ByRef sMon As String(),
             ByRef bDatV As Integer(), ByRef bMon As Integer(), ByRef iDatV2And As Integer(),
             ByRef iDatV2To As Integer(), Optional ByVal boLong As Boolean = False)
 
@@ -175,7 +175,7 @@ Partial Public Class OFB_Base
     ''' <param name="cCode">DD, EE or EB</param>
     ''' <param name="sMon">2 dimensional array of month texts</param>
     ''' <remarks>append blank for start, end or in the middle of date</remarks>
-    Public Sub GetMonthText(ByVal cCode As Char, ByRef sMon As String(,))
+    Public Shared Sub GetMonthText(ByVal cCode As Char, ByRef sMon As String(,))
 
         Dim alMon_D As New ArrayList From {"JAN;Januar", "FEB;Februar", "MAR;März", "APR;April", "MAY;Mai", "JUN;Juni",
             "JUL;Juli", "AUG;August", "SEP;September", "OCT;Oktober", "NOV;November", "DEC;Dezember"}
@@ -220,7 +220,7 @@ Partial Public Class OFB_Base
     ''' </summary>
     ''' <returns>searchtext, insert</returns>
     ''' <remarks>for pre- and post- text of existing dates</remarks>
-    Public Function GetDateVorsatzGerm() As String(,)
+    Public Shared Function GetDateVorsatzGerm() As String(,)
 
         ' The blanks around " AND; und" make "und" match only as a separate word.
         Dim alVor As ArrayList = New ArrayList From {"FROM;ab", "CAL;ber", "TO;bis", "ABT;ca.", "ABT;ca ", "CAL;err.",
@@ -249,7 +249,7 @@ Partial Public Class OFB_Base
     ''' </summary>
     ''' <returns>searchtext, insert</returns>
     ''' <remarks></remarks>
-    Public Function GetMonTextGerm() As String(,)
+    Public Shared Function GetMonTextGerm() As String(,)
 
         Dim alMon As ArrayList = New ArrayList From {"DEC;Dez", "MAY;Mai", "MAR;Mrz", "MAR;Mär", "OCT;Okt"}
         Dim sArr(1, alMon.Count - 1) As String
@@ -271,7 +271,7 @@ Partial Public Class OFB_Base
     ''' check, if date text is a freetext in brackets
     ''' </summary>
     ''' <param name="sDat">date</param>
-    Public Function IsDateFreitext(ByVal sDat As String) As Boolean
+    Public Shared Function IsDateFreitext(ByVal sDat As String) As Boolean
         ' boolean : true = freetext
         Return sDat.StartsWith("(") AndAlso sDat.EndsWith(")")
 
@@ -287,7 +287,7 @@ Partial Public Class OFB_Base
     ''' <param name="iDatVA">date vorsatz 2ter from/and</param>
     ''' <param name="iDatVT">date vorsatz 2ter to</param>
     ''' <returns>date is ok</returns>
-    Public Function IsDateOk(ByVal sDat As String, ByVal boGerman As Boolean, ByVal sDatV As String(), ByVal sMon As String(), ByVal iDatVA As Integer(), ByVal iDatVT As Integer()) As Boolean
+    Public Shared Function IsDateOk(ByVal sDat As String, ByVal boGerman As Boolean, ByVal sDatV As String(), ByVal sMon As String(), ByVal iDatVA As Integer(), ByVal iDatVT As Integer()) As Boolean
 
         Dim boRes As Boolean, boY As Boolean, iL As Integer
 
@@ -479,7 +479,7 @@ Partial Public Class OFB_Base
     ''' <param name="dat1">date 1</param>
     ''' <param name="dat2">date 2</param>
     ''' <returns>date1>date2</returns>
-    Public Function Date1gt2(ByVal dat1 As String, ByVal dat2 As String) As Boolean
+    Public Shared Function Date1gt2(ByVal dat1 As String, ByVal dat2 As String) As Boolean
 
         ' Both dates must be zero-padded "YYYY.MM.DD" of at least 7 characters, otherwise Remove
         ' throws. An unknown day (".00") on either side reduces both to "YYYY.MM", and a remaining
@@ -510,7 +510,7 @@ Partial Public Class OFB_Base
     ''' <param name="path">start path</param>
     ''' <returns>existing path</returns>
     '''<remarks>searches upwards until path exists, done when firstly reading directory "ged", if the gedcom file name is a new one</remarks>
-    Public Function BuildPath(ByVal path As String) As String
+    Public Shared Function BuildPath(ByVal path As String) As String
 
         Dim sNewPath As String = path
 
@@ -544,7 +544,7 @@ Partial Public Class OFB_Base
     ''' <param name="TextFont">font for print</param>
     ''' <returns>shortened path</returns>
     ''' <remarks></remarks>
-    Public Function BuildShortPath(ByVal Path As String, ByVal Length As Integer, ByVal TextFont As Font) As String
+    Public Shared Function BuildShortPath(ByVal Path As String, ByVal Length As Integer, ByVal TextFont As Font) As String
 
         Dim PathArray() As String = Split(Path, "\")
         Dim iii As String = PathArray.Length - 1
@@ -578,7 +578,7 @@ Partial Public Class OFB_Base
     ''' check, if file to read exists
     ''' </summary>
     ''' <param name="oFiR">file to read</param>
-    Public Sub CheckAndCloseFile_R(ByVal oFiR As StreamReader)
+    Public Shared Sub CheckAndCloseFile_R(ByVal oFiR As StreamReader)
 
         If Not oFiR Is Nothing Then
 
@@ -593,7 +593,7 @@ Partial Public Class OFB_Base
     ''' check, if file to write exists
     ''' </summary>
     ''' <param name="oFiW">file to write</param>
-    Public Sub CheckAndCloseFile_W(ByVal oFiW As StreamWriter)
+    Public Shared Sub CheckAndCloseFile_W(ByVal oFiW As StreamWriter)
 
         If Not oFiW Is Nothing Then
 
@@ -613,7 +613,7 @@ Partial Public Class OFB_Base
     ''' <param name="tit">message header</param>
     ''' <returns>Save/load path invalid</returns>
     ''' <remarks>file saving in the program or in the program files directory is doubtful: other users can delete the directory</remarks>
-    Public Function CheckOutFolder_Ok(ByVal sFiNa As String, ByVal sInvDir As String, ByVal msg As String, ByVal tit As String) As Boolean
+    Public Shared Function CheckOutFolder_Ok(ByVal sFiNa As String, ByVal sInvDir As String, ByVal msg As String, ByVal tit As String) As Boolean
 
         Dim boNok As Boolean = True
 
@@ -648,7 +648,7 @@ Partial Public Class OFB_Base
     ''' <param name="tit">message header</param>
     ''' <returns>boolean: Path in programfiles or sAppDir path; Result for delete file: if true the file cannot be deleted </returns>
     ''' <remarks></remarks>
-    Public Function CheckPgmFolder(ByVal sFiNa As String, ByVal sAppDir As String, ByVal msg As String, ByVal tit As String) As Boolean
+    Public Shared Function CheckPgmFolder(ByVal sFiNa As String, ByVal sAppDir As String, ByVal msg As String, ByVal tit As String) As Boolean
 
         Dim ist As Boolean = False
 
@@ -684,7 +684,7 @@ Partial Public Class OFB_Base
     ''' <param name="boIniUsrDir">ini files are in the user's folder</param>
     ''' <param name="OfbLng">lang files names: ofb; output, ofb; events, ofb; maps</param>
     ''' <param name="typ">type of lang file: o=ofb; g=gedcom; maps=maps</param>
-    Public Sub DefineDirs_Lng(ByVal AppDir As String, ByVal UsrDir As String,
+    Public Shared Sub DefineDirs_Lng(ByVal AppDir As String, ByVal UsrDir As String,
             ByVal ProjectAppDir As String, ByVal ProjectLngDir As String,
             ByRef OfbIniDir As String, ByRef LngDir As String, ByRef boIniUsrDir As Boolean,
             ByRef OfbLng As String(), Optional ByVal typ As Char = "o"c)
@@ -758,7 +758,7 @@ Partial Public Class OFB_Base
     ''' else try to get path from path
     ''' else get last defined path
     ''' </remarks>
-    Public Sub GetFileLoadPara(ByRef sFiNaL As String, ByRef sIniDir As String, ByVal sFiNaO As String, ByVal sBaseDir As String)
+    Public Shared Sub GetFileLoadPara(ByRef sFiNaL As String, ByRef sIniDir As String, ByVal sFiNaO As String, ByVal sBaseDir As String)
         '''' sIniDir: last defined path
         '''' sFiNaO: file name to load
         '''' sFiNaL = full load path
@@ -805,7 +805,7 @@ Partial Public Class OFB_Base
     ''' <param name="fina">file name</param>
     ''' <returns>lines</returns>
     ''' <remarks></remarks>
-    Public Function GetLinesOfFile(ByVal fina As String) As Integer
+    Public Shared Function GetLinesOfFile(ByVal fina As String) As Integer
         '**************************************************************************
         '
         ' returns: count of lines in file
@@ -829,7 +829,7 @@ Partial Public Class OFB_Base
     ''' <param name="iDays">max time in days</param>
     ''' <param name="sFina">file name</param>
     ''' <returns>file is older than .. days</returns>
-    Public Function IsLastSaveOlderThan(ByVal iDays As Integer, ByVal sFina As String) As Boolean
+    Public Shared Function IsLastSaveOlderThan(ByVal iDays As Integer, ByVal sFina As String) As Boolean
 
         Dim datSav As DateTime = File.GetLastWriteTime(sFina)
         Dim iDiff As TimeSpan = New TimeSpan(Now.Ticks - datSav.Ticks)
@@ -844,7 +844,7 @@ Partial Public Class OFB_Base
     ''' copy file and add ".bak" to file name
     ''' </summary>
     ''' <param name="fina">file name</param>
-    Public Sub Copy2Bak(ByVal fina As String)
+    Public Shared Sub Copy2Bak(ByVal fina As String)
         '**************************************************************************
         '
         ' copies 'fina' to 'fina.bak'
@@ -864,7 +864,7 @@ Partial Public Class OFB_Base
     ''' <param name="dirna">directory</param>
     ''' <param name="fina">mask</param>
     ''' <remarks></remarks>
-    Public Sub DeleteFiles(ByVal dirna As String, ByVal fina As String)
+    Public Shared Sub DeleteFiles(ByVal dirna As String, ByVal fina As String)
         '**************************************************************************
         '
         ' deletes all files in 'dirna' with mask 'fina':
@@ -891,7 +891,7 @@ Partial Public Class OFB_Base
     ''' <param name="dirna">directory</param>
     ''' <param name="arrFina">array of file names</param>
     ''' <remarks>shorter than 'delete(string)'</remarks>
-    Public Sub DeleteFiles(ByVal dirna As String, ByVal arrFina As String())
+    Public Shared Sub DeleteFiles(ByVal dirna As String, ByVal arrFina As String())
         '**************************************************************************
         '
         ' deletes all files in 'dirna' with name in array
@@ -917,7 +917,7 @@ Partial Public Class OFB_Base
     ''' <param name="sMsgHead">error message header</param>
     ''' <param name="sMsgTxt">error message</param>
     ''' <remarks>use path of editor to open file if path is defined, otherwise open file with standard settings</remarks>
-    Public Sub EditFile(ByVal fina As String, ByVal sEditorPath As String, ByVal sMsgHead As String, ByVal sMsgTxt As String)
+    Public Shared Sub EditFile(ByVal fina As String, ByVal sEditorPath As String, ByVal sMsgHead As String, ByVal sMsgTxt As String)
         '**************************************************************************
         '
         '  show the file in 'fina' in the editor defined in EditorPath
@@ -964,7 +964,7 @@ Partial Public Class OFB_Base
     ''' <param name="tgtDir">target directory</param>
     ''' <param name="fina">file name</param>
     ''' <remarks></remarks>
-    Public Sub MoveFiles(ByVal sourDir As String, ByVal tgtDir As String, ByVal fina As String)
+    Public Shared Sub MoveFiles(ByVal sourDir As String, ByVal tgtDir As String, ByVal fina As String)
         '**************************************************************************
         '
         ' move 'fina' from 'sourDir' to 'targetDir' *** (NOT COPY)
@@ -1022,7 +1022,7 @@ Partial Public Class OFB_Base
     ''' </summary>
     ''' <param name="fina">file name</param>
     ''' <param name="boUtf8">file is utf-8 (on privious file: "utf-8" was in file head's meta-content</param>
-    Public Function FileOpen4Read(ByVal fina As String, ByVal boUtf8 As Boolean) As StreamReader
+    Public Shared Function FileOpen4Read(ByVal fina As String, ByVal boUtf8 As Boolean) As StreamReader
         '********************************************************************
         '
         ' returns: filestream-handle
@@ -1045,7 +1045,7 @@ Partial Public Class OFB_Base
     ''' </summary>
     ''' <param name="fina">file name</param>
     ''' <param name="boUtf8">file is utf-8 (on privious file: "utf-8" was in file head's meta-content</param>
-    Public Function FileOpen4Write(ByVal fina As String, ByVal boUtf8 As Boolean) As StreamWriter
+    Public Shared Function FileOpen4Write(ByVal fina As String, ByVal boUtf8 As Boolean) As StreamWriter
 
         If boUtf8 Then
             ' False overwrites the file. Encoding.UTF8 writes a byte order mark, and
@@ -1062,7 +1062,7 @@ Partial Public Class OFB_Base
     ''' </summary>
     ''' <param name="fina">file name</param>
     ''' <param name="boUtf8">file is utf-8 (on privious file: "utf-8" was in file head's meta-content</param>
-    Public Function FileOpen4Append(ByVal fina As String, ByVal boUtf8 As Boolean) As StreamWriter
+    Public Shared Function FileOpen4Append(ByVal fina As String, ByVal boUtf8 As Boolean) As StreamWriter
 
         If boUtf8 Then
             Return New StreamWriter(fina, True, Encoding.UTF8)
@@ -1077,7 +1077,7 @@ Partial Public Class OFB_Base
     ''' </summary>
     ''' <param name="fina">file name</param>
     ''' <remarks></remarks>
-    Public Sub ReadOnly2Archive(ByVal fina As String)
+    Public Shared Sub ReadOnly2Archive(ByVal fina As String)
 
         Dim attr As FileAttributes
 
@@ -1101,7 +1101,7 @@ Partial Public Class OFB_Base
     ''' <param name="sAppFile">file with path</param>
     ''' <returns>line</returns>
     ''' <remarks>if path not exists, return empty string</remarks>
-    Public Function Get1LineFile(ByVal sAppFile As String) As String
+    Public Shared Function Get1LineFile(ByVal sAppFile As String) As String
 
         Dim sResu As String = ""
 

@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Namespace OFB_Base
 Partial Public Class OFB_Base
 
-    Public Function Get1LineIniFile(sIniFile As String, sAppIniFile As String, Optional chkExist As Boolean = True) As String
+    Public Shared Function Get1LineIniFile(sIniFile As String, sAppIniFile As String, Optional chkExist As Boolean = True) As String
         Dim sRet As String = ""
         Dim line As String
         Dim sIni As String
@@ -39,7 +39,7 @@ Prut:
         Return sRet
     End Function
 
-    Public Function GetMultiLineIniFile(sIniFile As String, sAppIniFile As String) As String()
+    Public Shared Function GetMultiLineIniFile(sIniFile As String, sAppIniFile As String) As String()
         ' Holds at most 101 lines, indexes 0 to 100.
         Dim sRet(100) As String
         Dim line As String
@@ -76,7 +76,7 @@ Prut:
     ''' <summary>
     ''' Appends to aFileLst without clearing it. sFileEnd is a wildcard pattern such as "*.ged".
     ''' </summary>
-    Public Sub GetDirFileList(ByRef aFileLst As ArrayList, sDir As String, boSubDir As Boolean, Optional sFileEnd As String = "*.*")
+    Public Shared Sub GetDirFileList(ByRef aFileLst As ArrayList, sDir As String, boSubDir As Boolean, Optional sFileEnd As String = "*.*")
         If boSubDir Then
             For Each s As String In My.Computer.FileSystem.GetFiles(sDir, FileIO.SearchOption.SearchAllSubDirectories, sFileEnd)
                 If s.Length > 0 Then
@@ -92,7 +92,7 @@ Prut:
         End If
     End Sub
 
-    Public Function GetFileSize(sFina As String, typ As Char) As Single
+    Public Shared Function GetFileSize(sFina As String, typ As Char) As Single
         Dim fRet As Single = 0
         If File.Exists(sFina) Then
             Dim fi As New IO.FileInfo(sFina)
@@ -110,7 +110,7 @@ Prut:
         Return fRet
     End Function
 
-    Public Function ChkRange(bLo As Object, bHi As Object, Data As Object, typ As String, mTxt As String, mCap As String) As Short
+    Public Shared Function ChkRange(bLo As Object, bHi As Object, Data As Object, typ As String, mTxt As String, mCap As String) As Short
         Dim sRet As Short
 
         Try
@@ -137,7 +137,7 @@ Prut:
     ''' <param name="sLogTextEditor">Editor f LOG-Files(vllt auch für GedOrg-Files)</param>
     ''' <param name="sBaseDir">Basis-DIR f GED-Files</param>
     ''' <param name="iAnzDefFiles">Anzahl der Standardnamen von  GED-Files</param>
-    Public Sub GetBaseSetting(sIniDir As String, sAppDir As String,
+    Public Shared Sub GetBaseSetting(sIniDir As String, sAppDir As String,
                               ByRef sGedTextEditor As String,
                               ByRef sLogTextEditor As String,
                               ByRef sBaseDir As String,
@@ -235,7 +235,7 @@ Prut:
     ''' <param name="sBaseDir">Basis-DIR f GED-Files</param>
     ''' <param name="iAnzDefFiles">Anzahl der Standardnamen von  GED-Files</param>
     '''  <param name="boHead">ob project head haben</param>
-    Public Sub GetBaseSettingBritetix(sIniDir As String, sAppDir As String,
+    Public Shared Sub GetBaseSettingBritetix(sIniDir As String, sAppDir As String,
                               ByRef sGedTextEditor As String,
                               ByRef sLogTextEditor As String,
                               ByRef sBaseDir As String,
@@ -324,7 +324,7 @@ Prut:
     ''' </summary>
     ''' <param name="sIniDir">Projektdir/lng</param>
     ''' <param name="sAppDir">Exec-Dir</param>
-    Public Sub RenameGedSetting(sIniDir As String, sAppDir As String)
+    Public Shared Sub RenameGedSetting(sIniDir As String, sAppDir As String)
         ' Copies rather than renames, and never overwrites an existing BritetixSetting.ini.
         If File.Exists(sIniDir & "\GedSetting.ini") Then
             If Not File.Exists(sIniDir & "\BritetixSetting.ini") Then
@@ -349,7 +349,7 @@ Prut:
     ''' <param name="sBaseDir">Basis-DIR f GED-Files</param>
     ''' <param name="iAnzDefFiles">Anzahl der Standardnamen von  GED-Files</param>
     ''' <param name="sName">Chartname</param>
-    Public Sub GetBaseSettingMap(sIniDir As String, sAppDir As String,
+    Public Shared Sub GetBaseSettingMap(sIniDir As String, sAppDir As String,
                               ByRef sGedTextEditor As String,
                               ByRef sLogTextEditor As String,
                               ByRef sBaseDir As String,
@@ -403,7 +403,7 @@ Prut:
     ''' zerlegt die Kommandozeile an Kommas
     ''' </summary>
     ''' <returns>Array mit Sub-Command-Line-Args</returns>
-    Public Function GetCommandLineArgs() As String()
+    Public Shared Function GetCommandLineArgs() As String()
         Dim sSplit As String = ","
         ' Command() is the text after the program name. An empty command line gives one empty
         ' element.
@@ -422,7 +422,7 @@ Prut:
     ''' <param name="msgTit">MsgTitle f wrong Character Set</param>
     ''' <param name="msgTxt">MsgTxt f wrong Character Set</param>
     ''' <returns>true bei Fehler</returns>
-    Public Function GetHeadData_G(fina As String,
+    Public Shared Function GetHeadData_G(fina As String,
                                      ByRef iCntLin As Integer,
                                      ByRef bCharSet As Byte,
                                      ByRef sCharSet As String,
@@ -555,7 +555,7 @@ schluss:
     ''' <param name="msgTit">MsgTitle f wrong Character Set</param>
     ''' <param name="msgTxt">MsgTxt f wrong Character Set</param>
     ''' <returns>true bei Fehler</returns>
-    Public Function GetHeadData_G7(fina As String,
+    Public Shared Function GetHeadData_G7(fina As String,
                                      ByRef iCntLin As Integer,
                                      ByRef bCharSet As Byte,
                                      ByRef sCharSet As String,
@@ -674,7 +674,7 @@ schluss:
     ''' </summary>
     ''' <param name="path">file for check</param>
     ''' <returns>true if utf-8 </returns>
-    Public Function IsBom_Utf8(ByVal path As String) As Boolean
+    Public Shared Function IsBom_Utf8(ByVal path As String) As Boolean
         Dim reader As New FileStream(path, FileMode.Open, FileAccess.Read, FileShare.Read)
         Dim ret As Boolean = False
         ' A stream that cannot seek is reported as not UTF-8.
@@ -698,7 +698,7 @@ schluss:
     ''' <param name="fina">Projekt-GED-Fina</param>
     ''' <param name="bCharSet">8 Bit -Definition</param>
     ''' <param name="sCharSet">Zusatz</param>
-    Public Sub GetHeadData(fina As String, ByRef bCharSet As Byte, ByRef sCharSet As String, ByRef sSourSys As String)
+    Public Shared Sub GetHeadData(fina As String, ByRef bCharSet As Byte, ByRef sCharSet As String, ByRef sSourSys As String)
         Dim srg As StreamReader
         Dim dsln, vers As String
 
@@ -767,7 +767,7 @@ nextln:
     ''' <param name="sCharSet">Zusatz</param>
     ''' <param name="sSourSys">Source-Program-ID</param>
     ''' <param name="sVers">GEDC-VERS</param>
-    Public Sub GetHeadData7(fina As String, ByRef bCharSet As Byte, ByRef sCharSet As String,
+    Public Shared Sub GetHeadData7(fina As String, ByRef bCharSet As Byte, ByRef sCharSet As String,
                             ByRef sSourSys As String, ByRef sVers As String)
         Dim srg As StreamReader
         Dim dsln As String
@@ -827,7 +827,7 @@ nextln:
     ''' entnimmt die obigen Werte für GenFiles 
     ''' </summary>
     ''' <param name="ProjectLngDir">lng-/hlp-Dir im Entwicklerprojekt</param>
-    Public Sub GetProjectDirs(ByRef ProjectAppDir As String, ByRef ProjectLngDir As String)
+    Public Shared Sub GetProjectDirs(ByRef ProjectAppDir As String, ByRef ProjectLngDir As String)
         ProjectAppDir = "C:\DatVS\VS 2015\Projects"
         ProjectLngDir = ProjectAppDir & "\BasisFiles\lng"
 
@@ -839,7 +839,7 @@ nextln:
     ''' <param name="aTxt">ArrayText, to be modified</param>
     ''' <param name="sMsg1">Info 1</param>
     ''' <param name="sMsg2">Info 2</param>
-    Public Sub HeaderAddInfoA(ByRef aTxt As ArrayList, sMsg1 As String, sMsg2 As String)
+    Public Shared Sub HeaderAddInfoA(ByRef aTxt As ArrayList, sMsg1 As String, sMsg2 As String)
         ' Example: "0 HEAD", "1 NOTE a", "2 CONT b" becomes "0 HEAD", "1 NOTE a", "2 CONT b", "2
         ' CONT " & sMsg1 & date, "2 CONT " & sMsg2.
         Dim iTxt As New ArrayList
@@ -880,7 +880,7 @@ nextln:
     ''' <param name="j">index of last head-line </param>
     ''' <param name="sMsg1">Info 1</param>
     ''' <param name="sMsg2">Info 2</param>
-    Public Sub HeaderAddInfoS(ByRef sTxt() As String, j As Integer, sMsg1 As String, sMsg2 As String)
+    Public Shared Sub HeaderAddInfoS(ByRef sTxt() As String, j As Integer, sMsg1 As String, sMsg2 As String)
 
         Dim iTxt() As String
         Dim i As Integer = 0
@@ -916,7 +916,7 @@ nextln:
         End If
     End Sub
 
-    Public Function CalcRemainingTime(startTick As Long, iNr As Integer, iAnz As Integer) As Long
+    Public Shared Function CalcRemainingTime(startTick As Long, iNr As Integer, iAnz As Integer) As Long
         ' Ticks are 100 ns, so dividing by 10000 gives milliseconds. startTick must be in the same
         ' unit.
         Dim ms_elapsed = CLng(DateTime.Now.Ticks / 10000) - startTick

@@ -4,7 +4,7 @@ Imports System.Text
 Namespace OFB_Base
 Partial Public Class OFB_Base
 
-    Public Function GetTimecode(ByVal ms As Long) As String
+    Public Shared Function GetTimecode(ByVal ms As Long) As String
         ' The divisions are floating point and the results are rounded to Long, so the minutes can
         ' come out one too high and the seconds negative. Example: 90000 ms gives 90 s, 90 / 60 =
         ' 1.5 rounds to 2, 90 - 120 = -30, and the step below turns that into "1m 30s".
@@ -17,7 +17,7 @@ Partial Public Class OFB_Base
         End If
         Return iMin & "m " & IIf(iSec < 10, "0", "") & iSec & "s"
     End Function
-    Public Sub Delay(ByVal Zeit As Long)
+    Public Shared Sub Delay(ByVal Zeit As Long)
         Dim p As Long = Environment.TickCount
         Do
             ' Waits at least Zeit ms while still handling window messages, so events can run
@@ -25,11 +25,11 @@ Partial Public Class OFB_Base
             Application.DoEvents()
         Loop While Environment.TickCount - p <= Zeit
     End Sub
-    Public Function CountChars(ByVal sTxt As String, ByVal c1 As Char) As Integer
+    Public Shared Function CountChars(ByVal sTxt As String, ByVal c1 As Char) As Integer
         ' Example: "a;b;c" with ";" gives 5 - 3 = 2.
         CountChars = sTxt.Length - sTxt.Replace(c1, "").Length
     End Function
-    Public Function Count_Del_Chars(ByRef sTxt As String, ByVal cTxt As Char, ByVal boChar As Boolean) As Integer
+    Public Shared Function Count_Del_Chars(ByRef sTxt As String, ByVal cTxt As Char, ByVal boChar As Boolean) As Integer
         Dim cnt As Integer = 0
         If sTxt.Length > 0 Then
             If boChar Then
@@ -50,7 +50,7 @@ Partial Public Class OFB_Base
         End If
         Count_Del_Chars = cnt
     End Function
-    Public Function DoesContain(ByVal sDat As String, ByVal sSrch() As String) As Boolean
+    Public Shared Function DoesContain(ByVal sDat As String, ByVal sSrch() As String) As Boolean
         For Each s As String In sSrch
             If sDat.Contains(s) Then
                 Return True
@@ -58,7 +58,7 @@ Partial Public Class OFB_Base
         Next
         Return False
     End Function
-    Public Function FindLowest(ByVal iArr(,) As Integer,
+    Public Shared Function FindLowest(ByVal iArr(,) As Integer,
                                ByVal von As Integer, ByVal bis As Integer,
                                ByVal Id As Integer, ByVal Zei As Integer) As Integer
         Dim idx As Integer = -1
@@ -84,7 +84,7 @@ Partial Public Class OFB_Base
         End If
         Return idx
     End Function
-    Public Function GetIdNo0(ByVal sTxt) As String
+    Public Shared Function GetIdNo0(ByVal sTxt) As String
         GetIdNo0 = ""
         Dim p2 As Integer = sTxt.IndexOf("@ ")
         Dim p1 As Integer = sTxt.IndexOf("@")
@@ -92,7 +92,7 @@ Partial Public Class OFB_Base
             GetIdNo0 = sTxt.Substring(p1, p2 - 1)
         End If
     End Function
-    Public Function GetIdNo(ByVal sTxt As String) As String
+    Public Shared Function GetIdNo(ByVal sTxt As String) As String
         Dim lIdNr1 As Integer = sTxt.IndexOf("@")
         Dim lIdNr2 As Integer = sTxt.LastIndexOf("@")
         If lIdNr1 > -1 AndAlso lIdNr1 < lIdNr2 Then
@@ -103,7 +103,7 @@ Partial Public Class OFB_Base
             GetIdNo = ""
         End If
     End Function
-    Public Function GetLvlTag(ByVal r As String) As String
+    Public Shared Function GetLvlTag(ByVal r As String) As String
         ' Lines are expected as one level digit, a blank and the tag. Example: "1 BIRT Y" gives "1
         ' BIRT", so po + 2 adds back the skipped "1 ".
         Dim s As String = r.Substring(2)
@@ -114,7 +114,7 @@ Partial Public Class OFB_Base
             Return r.Substring(0, po + 2)
         End If
     End Function
-    Public Function GetMerkmal(ByVal r As String) As String
+    Public Shared Function GetMerkmal(ByVal r As String) As String
         If r.Length > 2 Then
             r = r.Substring(2)
             Dim po As Integer = r.IndexOf(" ")
@@ -127,7 +127,7 @@ Partial Public Class OFB_Base
             GetMerkmal = ""
         End If
     End Function
-    Public Function GetRecName(ByVal rec As String) As String
+    Public Shared Function GetRecName(ByVal rec As String) As String
         rec = rec.Substring(2)
         Dim p1 As Integer = rec.IndexOf(" ")
         If p1 < 0 Then
@@ -136,7 +136,7 @@ Partial Public Class OFB_Base
             GetRecName = rec.Substring(p1 + 1).Trim
         End If
     End Function
-    Public Function GetTag(ByVal sTxt As String) As String
+    Public Shared Function GetTag(ByVal sTxt As String) As String
         sTxt = sTxt.Substring(2).Trim
         Dim p As Integer = sTxt.IndexOf(" ")
         If p > -1 Then
@@ -145,7 +145,7 @@ Partial Public Class OFB_Base
             Return sTxt
         End If
     End Function
-    Public Function GetUpTo1stSep(ByVal sTxt As String, ByVal sSep As String) As String
+    Public Shared Function GetUpTo1stSep(ByVal sTxt As String, ByVal sSep As String) As String
         Dim ps As Integer = sTxt.IndexOf(sSep)
         ' A separator at position 0, or none at all, returns the text untrimmed.
         If ps > 0 Then
@@ -153,7 +153,7 @@ Partial Public Class OFB_Base
         End If
         Return sTxt
     End Function
-    Public Function InsDat(ByVal s As String, ByVal p1 As String,
+    Public Shared Function InsDat(ByVal s As String, ByVal p1 As String,
                            Optional ByVal p2 As String = "",
                            Optional ByVal p3 As String = "",
                            Optional ByVal p4 As String = "") As String
@@ -170,7 +170,7 @@ Partial Public Class OFB_Base
             InsDat = s
         End If
     End Function
-    Public Function InsDat5(ByVal s As String, ByVal p1 As String,
+    Public Shared Function InsDat5(ByVal s As String, ByVal p1 As String,
                             Optional ByVal p2 As String = "",
                             Optional ByVal p3 As String = "",
                             Optional ByVal p4 As String = "",
@@ -188,7 +188,7 @@ Partial Public Class OFB_Base
             InsDat5 = s
         End If
     End Function
-    Public Function IsRoemisch(ByVal sTxt As String) As Boolean
+    Public Shared Function IsRoemisch(ByVal sTxt As String) As Boolean
         IsRoemisch = False
         If sTxt.Chars(0) Like "[IVX]" Then
             sTxt = sTxt.TrimEnd("."c)
@@ -203,7 +203,7 @@ Partial Public Class OFB_Base
             End If
         End If
     End Function
-    Public Sub LngTxtBuild(ByVal s As String, ByRef arr() As String)
+    Public Shared Sub LngTxtBuild(ByVal s As String, ByRef arr() As String)
         If s.Length > 0 Then
             Dim i = s.IndexOf("=")
             If i >= 0 Then
@@ -219,10 +219,10 @@ Partial Public Class OFB_Base
             End If
         End If
     End Sub
-    Public Function IntOut(ByVal iDat As Integer) As String
+    Public Shared Function IntOut(ByVal iDat As Integer) As String
         IntOut = iDat.ToString("#,##0")
     End Function
-    Public Function ReduceMulti2One(ByVal aDat As ArrayList) As ArrayList
+    Public Shared Function ReduceMulti2One(ByVal aDat As ArrayList) As ArrayList
         Dim aDatNew As New ArrayList
         Dim i As Integer
         Dim s1 As String
@@ -240,7 +240,7 @@ Partial Public Class OFB_Base
         Next
         Return aDatNew
     End Function
-    Public Function ReduceMultiElKiBez(ByRef sBas As String, ByRef sNew As String) As Boolean
+    Public Shared Function ReduceMultiElKiBez(ByRef sBas As String, ByRef sNew As String) As Boolean
         ' Verringerung mehrerer Query/ Index -Begriffe durch Sortieren und Mehrfachverwendung verkleinern
         ' Führt zu Einsparung von SUS-Fuß-Informationen bei viellen Feldern, unabhängig von Unterschieden
         ' Verwendet ReduceMulti2One
@@ -271,7 +271,7 @@ Partial Public Class OFB_Base
             sBas &= sNew & ";"
         End If
     End Function
-    Public Function Reduce2Limit(ByVal sTxt As String, ByVal bCnt As Byte, ByVal cTz As Char) As String
+    Public Shared Function Reduce2Limit(ByVal sTxt As String, ByVal bCnt As Byte, ByVal cTz As Char) As String
         Dim saDau() As String = sTxt.Split(cTz)
         If saDau.Length > bCnt Then
             ReDim Preserve saDau(bCnt - 1)
@@ -279,14 +279,14 @@ Partial Public Class OFB_Base
         End If
         Return sTxt
     End Function
-    Public Function Rem1Parenthesis(ByVal sDat As String) As String
+    Public Shared Function Rem1Parenthesis(ByVal sDat As String) As String
         If IsDateFreitext(sDat) Then
             Return sDat.Substring(1, sDat.Length - 2)
         Else
             Return sDat
         End If
     End Function
-    Public Function RemParenthesis(ByVal sDat As String) As String
+    Public Shared Function RemParenthesis(ByVal sDat As String) As String
         ' Klammern müssen VOR Blank stehen, dann ok.
         ' Homonyme in Normdaten Personen mit Zusatz in Klammern
         Dim ip As Integer = sDat.IndexOf(" (")
@@ -295,7 +295,7 @@ Partial Public Class OFB_Base
         End If
         Return sDat
     End Function
-    Public Function RemEnclText(ByVal sTxt As String, ByVal cOpn As Char) As String
+    Public Shared Function RemEnclText(ByVal sTxt As String, ByVal cOpn As Char) As String
         Dim ip1, ip2, ic As Integer
         Dim c As Char
         Dim sOp As String = "([{<"
@@ -350,10 +350,10 @@ Partial Public Class OFB_Base
         End If
         Return sTxt
     End Function
-    Public Function RemMultBlank(ByVal sTxt As String) As String
+    Public Shared Function RemMultBlank(ByVal sTxt As String) As String
         Dim ln1, ln2 As Integer
         ln2 = sTxt.Length
-        sTxt = sTxt.Replace("", " ")
+        sTxt = sTxt.Replace(ChrW(160), " ")
         Do
             ln1 = ln2
             ' One pass only halves runs of blanks, so it repeats until the length stops shrinking.
@@ -363,7 +363,7 @@ Partial Public Class OFB_Base
         Loop While ln1 > ln2
         Return sTxt
     End Function
-    Public Sub SplitArr(ByRef arr() As String, ByRef arr1() As String)
+    Public Shared Sub SplitArr(ByRef arr() As String, ByRef arr1() As String)
         ' Byte limits arr to 255 entries. Entries with no ";" or with ";" first leave arr1 Nothing
         ' and arr unchanged.
         Dim ln As Byte = arr.Length
@@ -380,7 +380,7 @@ Partial Public Class OFB_Base
             Next
         End If
     End Sub
-    Public Sub SplitNameText(ByRef name As String, ByRef text As String, ByVal OrigText As String,
+    Public Shared Sub SplitNameText(ByRef name As String, ByRef text As String, ByVal OrigText As String,
                              Optional ByVal SepChar As Char = "="c)
         Dim Ind As Integer
         Ind = OrigText.IndexOf(SepChar)
@@ -392,7 +392,7 @@ Partial Public Class OFB_Base
             text = OrigText.Substring(Ind + 1)
         End If
     End Sub
-    Public Sub SplitRec(ByRef s1 As String, ByRef s2 As String, ByRef s3 As String, ByVal sRec As String, ByVal such As String)
+    Public Shared Sub SplitRec(ByRef s1 As String, ByRef s2 As String, ByRef s3 As String, ByVal sRec As String, ByVal such As String)
         Dim iPo As Integer = sRec.IndexOf(such)
         If iPo < 0 Then
             s1 = ""
@@ -414,7 +414,7 @@ Partial Public Class OFB_Base
             End If
         End If
     End Sub
-    Public Sub SplitTagMerkmal(ByRef s1 As String, ByRef s2 As String,
+    Public Shared Sub SplitTagMerkmal(ByRef s1 As String, ByRef s2 As String,
                                ByVal r As String, Optional ByVal boTrimStart As Boolean = True)
         ' verwendet der Löschult im OFB_Main
         s1 = r.Substring(2)
@@ -432,7 +432,7 @@ Partial Public Class OFB_Base
             s2 = r.Substring(pm + 3)
         End If
     End Sub
-    Public Sub SplitTextKlammer(ByRef sDat As String, ByRef sKlam As String)
+    Public Shared Sub SplitTextKlammer(ByRef sDat As String, ByRef sKlam As String)
         ' Homonyme in Normdaten Personen mit Zusatz in Klammern
         ' Klammern müssen VOR Blank stehen, dann ok.
         Dim ip As Integer
@@ -443,7 +443,7 @@ Partial Public Class OFB_Base
             sDat = sDat.Remove(ip)
         End If
     End Sub
-    Public Sub String2Arr(ByVal s As String, ByRef arr() As String, Optional ByVal boVari As Boolean = False)
+    Public Shared Sub String2Arr(ByVal s As String, ByRef arr() As String, Optional ByVal boVari As Boolean = False)
         ' default max Anzahl Elemnte 51, bei boVari = true 81 Elemente
         Dim i As Byte
         Dim p As Integer
@@ -470,7 +470,7 @@ Partial Public Class OFB_Base
             End If
         End If
     End Sub
-    Public Sub String2ArrS(ByVal s As String, ByRef arr() As String, ByVal sSep As String)
+    Public Shared Sub String2ArrS(ByVal s As String, ByRef arr() As String, ByVal sSep As String)
         Dim i As Byte
         Dim p As Integer
         i = 0
@@ -491,7 +491,7 @@ Partial Public Class OFB_Base
             ReDim Preserve arr(i) ' restlicher Aansatz
         End If
     End Sub
-    Public Function Text1Ucase(ByVal sTxt As String, Optional ByVal boToLower As Boolean = False) As String
+    Public Shared Function Text1Ucase(ByVal sTxt As String, Optional ByVal boToLower As Boolean = False) As String
         ' für Nachname-Voname Verarbeitung  " " wird auch berücksichtigt
         ' Ucase nur für 1. Zeichen (max. 2 bei " ", wegen laufender Numemrn
         Dim ln As Integer = sTxt.Length
@@ -518,7 +518,7 @@ Partial Public Class OFB_Base
             End If
         End If
     End Function
-    Public Sub PrepRecIdData(ByRef aRecNr As ArrayList, ByRef iRecNr(,) As Integer)
+    Public Shared Sub PrepRecIdData(ByRef aRecNr As ArrayList, ByRef iRecNr(,) As Integer)
         Dim max, ix, i As Integer
         max = aRecNr.Count - 1
         Dim oSuch(0, max) As Object
@@ -540,7 +540,7 @@ Partial Public Class OFB_Base
         Next
         If max > 0 Then SortInt_1Z(iRecNr, 0, max, 1, True)
     End Sub
-    Public Function GetLizenz(ByRef sLic As String, ByVal xDat As String, ByVal boTestLic As Boolean, ByVal sDir() As String) As Integer
+    Public Shared Function GetLizenz(ByRef sLic As String, ByVal xDat As String, ByVal boTestLic As Boolean, ByVal sDir() As String) As Integer
         Dim sGrp() As String = {""}
         Dim iRet As Integer = 0
         Dim sFile As String = ""
@@ -586,7 +586,7 @@ Partial Public Class OFB_Base
         End If
         Return iRet
     End Function
-    Public Function GetLizCode(ByVal sName As String, ByVal j As Integer, ByVal LenLizCode As Integer) As String
+    Public Shared Function GetLizCode(ByVal sName As String, ByVal j As Integer, ByVal LenLizCode As Integer) As String
         Dim sCode(8) As String
         Dim sAdd() As String = {"ofd", "ged", "OFB", "pdf"}
         sCode(0) = "<LICENSE_CODE_TABLE_0>"
@@ -617,7 +617,7 @@ Partial Public Class OFB_Base
         End If
         GetLizCode = Codieren(sCode(j), sName, LenLizCode)
     End Function
-    Public Sub GetLizenzGruppe(ByVal grp As Char, ByRef lg() As String)
+    Public Shared Sub GetLizenzGruppe(ByVal grp As Char, ByRef lg() As String)
         ' An unknown group leaves lg unchanged.
         Select Case grp
             Case "a"c
@@ -632,7 +632,7 @@ Partial Public Class OFB_Base
                 lg = New String() {"m1", "m2"}
         End Select
     End Sub
-    Public Function Codieren(ByVal sCode As String, ByVal sName As String, ByVal len As Integer) As String
+    Public Shared Function Codieren(ByVal sCode As String, ByVal sName As String, ByVal len As Integer) As String
         Dim iMax As Integer
         Dim sTeil(3) As String
         Dim iTeil As Integer = 0
@@ -681,7 +681,7 @@ Partial Public Class OFB_Base
         ' c3 c0 c4 c2. The joined text must be at least len long or Substring throws.
         Codieren = (sTeil(1) & sTeil(3) & sTeil(0) & sTeil(2)).Substring(0, len)
     End Function
-    Public Function ChkLizenzDataN(ByVal sIniDir As String, ByVal sApplDir As String, ByVal PgmGrp As Char, ByVal sPre() As String) As String
+    Public Shared Function ChkLizenzDataN(ByVal sIniDir As String, ByVal sApplDir As String, ByVal PgmGrp As Char, ByVal sPre() As String) As String
         Dim sr As StreamReader
         Dim sFile As String = ""
         Dim sName As String = ""
@@ -715,7 +715,7 @@ Partial Public Class OFB_Base
         End If
         Return ""
     End Function
-    Public Function ModLizName(ByVal sCode As String, ByVal sName As String) As String
+    Public Shared Function ModLizName(ByVal sCode As String, ByVal sName As String) As String
         Dim sRet As String = ""
         Dim sZei As String
         Dim iPos, iStep As Integer

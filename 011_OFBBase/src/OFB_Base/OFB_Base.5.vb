@@ -12,7 +12,7 @@ Partial Public Class OFB_Base
     ''' "Mueller" and "ß" becomes "ss". When boConv is False the input comes back as it is, even
     ''' Nothing. Otherwise a Nothing input throws.
     ''' </summary>
-    Public Function Umlaut2Text_Lic(ByVal sOri As String, ByVal boConv As Boolean) As String
+    Public Shared Function Umlaut2Text_Lic(ByVal sOri As String, ByVal boConv As Boolean) As String
         If boConv Then
             Dim sTxt As String = ""
             For i As Integer = 0 To sOri.Length - 1
@@ -156,7 +156,7 @@ Partial Public Class OFB_Base
     ''' in LizGr, and the rest must equal GetLizCode for sName. Keys shorter than two characters
     ''' throw at Substring.
     ''' </summary>
-    Public Function VerifyLizenzKey(ByVal sKey As String, ByVal sName As String, ByVal sPre() As String) As Boolean
+    Public Shared Function VerifyLizenzKey(ByVal sKey As String, ByVal sName As String, ByVal sPre() As String) As Boolean
         Dim sKeyA As String
         Dim boOK As Boolean = False
 
@@ -192,7 +192,7 @@ Partial Public Class OFB_Base
     ''' in the alphabet string is the number. Returns False, and writes nothing, once the stored
     ''' count is outside iCntMin to iCntMax - 1. iAdd needs at least three entries.
     ''' </summary>
-    Public Function VerifyRegCount(ByVal sKey As String, ByVal sAdd As String, ByVal iAdd() As Integer, ByVal iCntMin As Integer, ByVal iCntMax As Integer) As Boolean
+    Public Shared Function VerifyRegCount(ByVal sKey As String, ByVal sAdd As String, ByVal iAdd() As Integer, ByVal iCntMin As Integer, ByVal iCntMax As Integer) As Boolean
         Dim PastRegDate(2) As Integer
         Dim NewRegDate(2) As Integer
 
@@ -252,7 +252,7 @@ Partial Public Class OFB_Base
     ''' spaces. If nothing is kept, the fallback file is used. If that is also missing, sAus(1) is
     ''' returned, so sAus needs two entries.
     ''' </summary>
-    Public Function GetLicInfoN(ByVal sIniDir As String, ByVal sFina As String, ByVal sAus() As String) As String
+    Public Shared Function GetLicInfoN(ByVal sIniDir As String, ByVal sFina As String, ByVal sAus() As String) As String
         Dim strTxt As String
         Dim result As String
         Dim sLic As String = ""
@@ -303,7 +303,7 @@ Partial Public Class OFB_Base
     ''' Same filtering as GetLicInfoN, on a full path. sTit2 is returned when the file is missing or
     ''' has only "//" lines.
     ''' </summary>
-    Public Function GetLicInfo(ByVal fina As String, ByVal sTit1 As String, ByVal sTit2 As String) As String
+    Public Shared Function GetLicInfo(ByVal fina As String, ByVal sTit1 As String, ByVal sTit2 As String) As String
         Dim strTxt As String
         Dim result As String
         Dim sLic As String = ""
@@ -334,7 +334,7 @@ Partial Public Class OFB_Base
     ''' be at least 1, because 0 makes Substring throw. Characters before bStart are copied
     ''' unchanged.
     ''' </summary>
-    Public Function Ansel2Ansi(ByVal IpStr As String, Optional ByVal bStart As Integer = 1) As String
+    Public Shared Function Ansel2Ansi(ByVal IpStr As String, Optional ByVal bStart As Integer = 1) As String
         Dim iAs As Integer
         Dim iAEnd As Integer
         Dim t As String
@@ -562,7 +562,7 @@ Partial Public Class OFB_Base
     ''' so the caller skips both marks. For example, &amp;HE2 &amp;HE8 "a" gives "a". If nothing
     ''' usable follows, an empty string is returned.
     ''' </summary>
-    Public Function AnselSkip(ByVal IpStr As String, ByRef i As Integer) As String
+    Public Shared Function AnselSkip(ByVal IpStr As String, ByRef i As Integer) As String
         AnselSkip = ""
         If Asc(IpStr(i + 1)) < &HE0 Then
             AnselSkip = IpStr(i + 1)
@@ -576,7 +576,7 @@ Partial Public Class OFB_Base
     ''' string. Characters that code page cannot hold are changed by its fallback. Bytes become
     ''' UTF-8 only when the result is written.
     ''' </summary>
-    Public Function Ansi2Utf8(ByVal sTxt As String) As String
+    Public Shared Function Ansi2Utf8(ByVal sTxt As String) As String
         Dim unicode As Encoding = Encoding.Default
         Dim utf8 As Encoding = Encoding.UTF8
 
@@ -597,7 +597,7 @@ Partial Public Class OFB_Base
     ''' Returns True when the file is not UTF-8 and was left unconverted. A missing file, a
     ''' converted file, or a path starting "C:\Program" returns False.
     ''' </summary>
-    Public Function CheckAndConvert2Utf8(ByVal sFiNaO As String, ByVal boConv As Boolean) As Boolean
+    Public Shared Function CheckAndConvert2Utf8(ByVal sFiNaO As String, ByVal boConv As Boolean) As Boolean
         Dim strTxt As String
         Dim sr As StreamReader
         Dim sw As StreamWriter
@@ -647,7 +647,7 @@ Partial Public Class OFB_Base
     ''' was converted, or does not exist. False means it is not UTF-8 and boConv was False. Program
     ''' folders are not excluded here.
     ''' </summary>
-    Public Function CheckAndConvert2Utf8N(ByVal sFiNaO As String, ByVal boConv As Boolean) As Boolean
+    Public Shared Function CheckAndConvert2Utf8N(ByVal sFiNaO As String, ByVal boConv As Boolean) As Boolean
         Dim strTxt As String
         Dim sr As StreamReader
         Dim sw As StreamWriter
@@ -683,10 +683,10 @@ Partial Public Class OFB_Base
     ''' ToString uses the current culture. Replacing the comma gives a dot decimal, e.g. 12,5
     ''' becomes "12.5".
     ''' </summary>
-    Public Function ConvSin2Str(ByVal siFS As Single) As String
+    Public Shared Function ConvSin2Str(ByVal siFS As Single) As String
         Return siFS.ToString.Replace(",", ".")
     End Function
-    Public Function ConvStr2Sin(ByVal sTxt As String) As Single
+    Public Shared Function ConvStr2Sin(ByVal sTxt As String) As Single
         ' Both attempts parse with the current culture. A FormatException from the retry reaches
         ' the caller.
         Try
@@ -700,7 +700,7 @@ Partial Public Class OFB_Base
     ''' Like Umlaut2Text_Lic, but "_" follows every replaced letter, e.g. "Größe" becomes
     ''' "Groe_ss_e". The conversion is always done.
     ''' </summary>
-    Public Function Umlaut2Text(ByVal sOri As String) As String
+    Public Shared Function Umlaut2Text(ByVal sOri As String) As String
         Dim sTxt As String
 
         sTxt = ""

@@ -8,7 +8,7 @@ Namespace OFB_Base
 Partial Public Class OFB_Base
 
     '----------------------------------- Sortieren mit 4 Ebenen ------------------------------------------------------------------------------------------------------------------------------
-    Public Sub SortString_4Z(ByRef SrtArr(,) As String, ByVal First As Long, ByVal Last As Long, ByVal PriSrt As Integer, ByVal SecSrt As Integer,
+    Public Shared Sub SortString_4Z(ByRef SrtArr(,) As String, ByVal First As Long, ByVal Last As Long, ByVal PriSrt As Integer, ByVal SecSrt As Integer,
                               ByVal TriSrt As Integer, ByVal QuaSrt As Integer, ByVal Ascending As Boolean)
         'Sortiert die erste Dimension des zweidimensionalen Arrays SrtArr mit String-Elementen nach den Ziffern an den Positionen PriSrt, SecSrt, TriSrt, QuaSrt innerhalb von Last und First
         'Ziffern-Reihenfolge: PriSrt > SecSrt > TriSrt > QuaSrt. Aufsteigend Ascending=True, sonst absteigend. Ascending:True oder False
@@ -62,7 +62,7 @@ C:          If I <= J Then
     End Sub
     '-----------------------------------Ende Sortieren mit 4 Ebenen------------------------------------------------------------------------------------------------------------------------------
     '----------------------------------- Sortieren mit drei Ebenen ------------------------------------------------------------------------------------------------------------------------------
-    Public Sub SortString_3S(ByRef SrtArr(,) As String, ByVal First As Long, ByVal Last As Long, ByVal PriSrt As Integer,
+    Public Shared Sub SortString_3S(ByRef SrtArr(,) As String, ByVal First As Long, ByVal Last As Long, ByVal PriSrt As Integer,
                              ByVal SecSrt As Integer, ByVal TriSrt As Integer, ByVal Ascending As Boolean)
         'Sortiert die zweite Dimension (mit fester erster Dimension) des zweidimensionalen Arrays SrtArr mit String-Elementen nach den Ziffern an den Positionen PriSrt, SecSrt, TriSrt innerhalb von Last und First
         'Ziffern-Reihenfolge: PriSrt > SecSrt > TriSrt. Aufsteigend Ascending=True, sonst absteigend.Ascending:True oder False
@@ -105,7 +105,7 @@ C:          If I <= J Then
     '-----------------------------------Ende Sortieren mit drei Ebenen------------------------------------------------------------------------------------------------------------------------------
 
     '----------------------------------- Sortieren von Integer-Zahlen nach Ebene 1 --------------------------------------------------------------------------------------------------------------------
-    Public Sub SortInt_1Z(ByRef SrtArr(,) As Integer, ByVal First As Long, ByVal Last As Long, ByVal PriSrt As Integer, ByVal Ascending As Boolean)
+    Public Shared Sub SortInt_1Z(ByRef SrtArr(,) As Integer, ByVal First As Long, ByVal Last As Long, ByVal PriSrt As Integer, ByVal Ascending As Boolean)
         'Sortiert die Spalten des zweidimensionalen Arrays SrtArr mit Integer-Elementen nach der Zahl an der Stelle PriSrt innerhalb von Last und First
         'aufsteigend: Ascending=True, sonst absteigend.
         Dim Dum As Long
@@ -139,7 +139,7 @@ C:          If I <= J Then
     End Sub
     '-----------------------------------Ende Sortieren von Integer-Zahlen nach Ebene 1--------------------------------------------------------------------------------------------------------------
     '----------------------------------- Sortieren von Integer-Zahlen nach zwei Ebenen ----------------------------------------------------------------------------------------------------------------
-    Public Sub SortInt_2Z(ByRef SrtArr(,) As Integer, ByVal First As Long, ByVal Last As Long, ByVal PriSrt As Integer, ByVal SecSrt As Integer, ByVal Ascending As Boolean)
+    Public Shared Sub SortInt_2Z(ByRef SrtArr(,) As Integer, ByVal First As Long, ByVal Last As Long, ByVal PriSrt As Integer, ByVal SecSrt As Integer, ByVal Ascending As Boolean)
         'Sortiert die Spalten des zweidimensionalen Arrays SrtArr mit Integer-Elementen nach den Zahlen an den Stellen PriSrt und SecSrt innerhalb von Last und First
         'aufsteigend: Ascending=True, sonst absteigend.
         Dim Dum As Long
@@ -170,7 +170,7 @@ C:          If I <= J Then
     End Sub
     '-----------------------------------Ende Sortieren von Integer-Zahlen nach zwei Ebenen ----------------------------------------------------------------------------------------------------------
     '----------------------------------- Sortieren von Long-Integer-Zahlen nach Ebene 1 ----------------------------------------------------------------------------------------------------------------------------------------------------
-    Public Sub SortLong_1Z(ByRef SrtArr(,) As Long, ByVal First As Long, ByVal Last As Long, ByVal PriSrt As Integer, ByVal Ascending As Boolean)
+    Public Shared Sub SortLong_1Z(ByRef SrtArr(,) As Long, ByVal First As Long, ByVal Last As Long, ByVal PriSrt As Integer, ByVal Ascending As Boolean)
         'Sortiert die Spalten des zweidimensionalen Arrays SrtArr mit Long-Integer-Elementen nach der Zahl an der Stelle PriSrt innerhalb von Last und First
         'aufsteigend: Ascending=True, sonst absteigend.
         Dim Dum, LBo, UBo As Long
@@ -200,7 +200,7 @@ C:          If I <= J Then
     End Sub
     '-----------------------------------Ende Sortieren von Long-Integer-Zahlen nach Ebene 1 ----------------------------------------------------------------------------------------------------------------------------------------------
     '----------------------------------- Sortieren von Long-Integer-Zahlen nach zwei Ebenen ------------------------------------------------------------------------------------------------------------------------------------------
-    Public Sub SortLong_2Z(ByRef SrtArr(,) As Long, ByVal First As Long, ByVal Last As Long, ByVal PriSrt As Integer, ByVal SecSrt As Integer, ByVal Ascending As Boolean)
+    Public Shared Sub SortLong_2Z(ByRef SrtArr(,) As Long, ByVal First As Long, ByVal Last As Long, ByVal PriSrt As Integer, ByVal SecSrt As Integer, ByVal Ascending As Boolean)
         'Sortiert die Spalten des zweidimensionalen Arrays SrtArr mit Long-Integer-Elementen nach den Zahlen an den Stellen PriSrt und SecSrt innerhalb von Last und First
         'aufsteigend: Ascending=True, sonst absteigend.
         Dim Dum, LBo, UBo As Long
@@ -229,7 +229,7 @@ C:          If I <= J Then
     '-----------------------------------Ende Sortieren von Long-Integer-Zahlen nach zwei Ebenen ------------------------------------------------------------------------------------------------------------------------------------------
 
     '------------------------------------- Get_Ged_Gdz---------------------------------------------------------------------------------------------------------------
-    Public Function ExtractGedGdz(ByVal sDatFile As String, ByRef sGedFile As String, ByRef boGdz As Boolean, ByVal sErr() As String) As String
+    Public Shared Function ExtractGedGdz(ByVal sDatFile As String, ByRef sGedFile As String, ByRef boGdz As Boolean, ByVal sErr() As String) As String
         'sDatfile kann zip-Datei oder ged-Datei sein.
         'In sDatFile kann GEDCOM-Version-7-Datei stecken. In diesem Fall ist sDatfile keine zip.Datei sondern eine ged-Datei
         'Es wird nur eine GedCom-Datei berücksichtigt. Wenn es mehrere sind, wird eine Fehlermitteilung zurückgegeben
@@ -300,7 +300,7 @@ C:          If I <= J Then
 
     End Function
     '---------------------------------------------------------------------------------------------------------------------------
-    Public Function CreateGedGdz(ByVal sDatFile As String, ByRef sGedFileO As String, ByRef sGedFileM As String,
+    Public Shared Function CreateGedGdz(ByVal sDatFile As String, ByRef sGedFileO As String, ByRef sGedFileM As String,
                                  ByVal sAddFiNa As String, ByVal sErr() As String) As String
         ' The new archive goes beside sDatFile with sAddFiNa added to its base name. For example,
         ' C:\a\fam.gdz with "_neu" gives C:\a\fam_neu.gdz. If sDatFile is a .gdz and sAddFiNa is

@@ -5,7 +5,7 @@ Partial Public Class OFB_Base
     ''' only for an exact date. bPre gets the code of a leading qualifier word found in sMon, else
     ''' 0. boRepLc lets an unreadable last year digit become 5.
     ''' </summary>
-    Public Function Build1DatePre(ByVal sDat As String, ByRef boDa As Boolean, ByRef bPre As Integer, _
+    Public Shared Function Build1DatePre(ByVal sDat As String, ByRef boDa As Boolean, ByRef bPre As Integer, _
                             Optional ByVal boRepLc As Boolean = True, Optional ByVal sDatSep As String = ".") As String
         Dim sRet As String
         Dim sMon(0) As String, sMonG(0) As String
@@ -264,7 +264,7 @@ Partial Public Class OFB_Base
     ''' least four slots. typ "E" turns slash ranges into BEF/AFT/BET-AND wording, any other value
     ''' into FROM/TO.
     ''' </summary>
-    Public Sub Build2Date(ByRef bDa() As Integer, ByRef sDaJMT() As String, ByRef boDa As Boolean, ByVal sDatG As String,
+    Public Shared Sub Build2Date(ByRef bDa() As Integer, ByRef sDaJMT() As String, ByRef boDa As Boolean, ByVal sDatG As String,
                              ByVal typ As Char, ByVal sDat0 As String, ByVal sDatV() As String, ByVal sMon() As String,
                              ByVal bDatV() As Integer, ByVal bMon() As Integer, ByVal boCorr As Boolean)
         Dim sTeil() As String = New String() {"", ""}, i As Integer
@@ -396,7 +396,7 @@ Partial Public Class OFB_Base
         sDaJMT(2) &= txt
     End Sub
     '************************************************************************************
-    Public Sub Build2_1Date(ByRef bDa() As Integer, ByRef sDa(,) As String, ByRef boDa As Boolean, ByVal sDatO As String,
+    Public Shared Sub Build2_1Date(ByRef bDa() As Integer, ByRef sDa(,) As String, ByRef boDa As Boolean, ByVal sDatO As String,
                                ByVal idx As Byte, ByVal sDatV() As String, ByVal sMon() As String,
                                ByVal bDatV() As Integer, ByVal bMon() As Integer)
         ' Fills row idx of sDa (year, month, day, trailing text) from one date part; qualifier
@@ -563,7 +563,7 @@ Partial Public Class OFB_Base
     ''' "1890.05.12" gives start "1890.05.05". boDat is True only when a start was rebuilt and is
     ''' not after the end as text. Keyword search is case-sensitive.
     ''' </summary>
-    Public Sub CorrDate1YearMon(ByVal sDat As String, ByRef sDaJMT() As String, ByRef boDat As Boolean,
+    Public Shared Sub CorrDate1YearMon(ByVal sDat As String, ByRef sDaJMT() As String, ByRef boDat As Boolean,
                                  ByVal sDatV() As String, ByVal sMon() As String, ByVal bDatV() As Integer, ByVal bMon() As Integer)
         Dim i As Integer = sDat.IndexOf(" TO ")
         If i < 0 Then
@@ -601,7 +601,7 @@ Partial Public Class OFB_Base
         End If
     End Sub
     '************************************************************************************
-    Public Function CheckAndModDate(ByVal sDat() As String) As String()
+    Public Shared Function CheckAndModDate(ByVal sDat() As String) As String()
         ' Each part is split at its first blank into keyword (blank included) and rest. The passed
         ' array itself is changed and returned.
         Dim sKy(1) As String, sSc(1) As String, i As Integer, p As Integer
@@ -640,7 +640,7 @@ Partial Public Class OFB_Base
         Return sDat
     End Function
 
-    Public Function IsDateAccetable(ByVal sDat As String) As Boolean
+    Public Shared Function IsDateAccetable(ByVal sDat As String) As Boolean
         Dim boDa As Boolean = True
 
         ' Short numbers starting with "-" are refused, while a five-char "-1..." goes on to the BC
@@ -654,7 +654,7 @@ Partial Public Class OFB_Base
         End If
         Return boDa
     End Function
-    Public Function IsDate_Bc_NonGreg(ByVal sDat As String) As Boolean
+    Public Shared Function IsDate_Bc_NonGreg(ByVal sDat As String) As Boolean
         Dim sDa As String = GetUpTo1stSep(sDat, " ")
         ' All matches are case-sensitive.
         Return (sDat.EndsWith("B.C.") OrElse sDat.EndsWith("BCE") OrElse
@@ -666,7 +666,7 @@ Partial Public Class OFB_Base
     ''' and year and is not reset here. The year may not exceed the current year, and the day is
     ''' checked only against 31.
     ''' </summary>
-    Public Function IsGermDateOk(ByVal sDat As String, ByRef bDat As Byte) As Boolean
+    Public Shared Function IsGermDateOk(ByVal sDat As String, ByRef bDat As Byte) As Boolean
         ' A leading dot before a digit is dropped, so ".05.1890" reads as month and year.
         If sDat Like ".#*" Then sDat = sDat.Substring(1)
 
