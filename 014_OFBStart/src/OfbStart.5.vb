@@ -317,7 +317,7 @@ Partial Public Class OfbStart
             Else
                 sFilOutL = sGifPath & "fl_ger_82_18.jpg"
             End If
-            cmdLang.Image = Image.FromFile(sFilOutL)   ' show Button with Flag
+            cmdLang.Image = Image.FromStream(File.OpenRead(sFilOutL))   ' show Button with Flag
         Else
             ' This message is hard-coded in both languages because lMs may not be loaded yet. End
             ' follows, so sFilLng is always set below.
