@@ -50,7 +50,7 @@ Partial Public Class OfbStart
             Else
                 MessageBox.Show(Base.InsDat(lMs(5), sLicFileOut, sLicFileIn, "", ""), lMs(0), MessageBoxButtons.OK, MessageBoxIcon.Information)    '  File {0} not saved in file {1}, all license data from {0} already exists in {1}  !
             End If
-        ElseIf File.Exists(sLicFileOut) AndAlso sLicFileOut.LastIndexOf("\") > -1 Then
+        ElseIf File.Exists(sLicFileOut) AndAlso sLicFileOut.LastIndexOfAny("\/") > -1 Then
             Try
                 File.Copy(sLicFileOut, sLicIni, True)   ' overwrite target if it exists
                 MessageBox.Show(Base.InsDat(lMs(2), sLicFileOut, sLicIni, "", ""), lMs(0), MessageBoxButtons.OK, MessageBoxIcon.Information) '  File {0} saved in file {1} !
