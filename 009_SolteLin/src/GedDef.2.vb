@@ -54,7 +54,7 @@ Partial Public Class GedDef
         Base.GetProjectDirs(ProjectAppDir, ProjectLngDir)
         ' Cuts the executable's file name off the path; the OFB.exe check and every later path
         ' build on the folder alone.
-        sAppDir = sAppDir.Substring(0, sAppDir.LastIndexOf("\"))
+        sAppDir = sAppDir.Substring(0, sAppDir.LastIndexOfAny("\/"))
         ' The user data folder name depends on whether OFB.exe sits next to this program.
         sUsrDir &= IIf(File.Exists(sAppDir & "\OFB.exe"), "\OFB", "\GedcomSerPro")
         Dim s() As String = Base.GetCommandLineArgs()

@@ -188,7 +188,7 @@ Public Class GxpdInOut
 
         ' If the file is recognised as UTF-8 it is read as UTF-8. Otherwise it is read with the
         ' system's default ANSI code page.
-        If GedDef.Base.CheckAndConvert2Utf8N(GedDef.sGxpdFile) Then  ' wenn mittels BOM bereits als UTF8 codiert erkannt
+        If GedDef.Base.CheckAndConvert2Utf8N(GedDef.sGxpdFile, True) Then  ' wenn mittels BOM bereits als UTF8 codiert erkannt
             oFiR = New StreamReader(GedDef.sGxpdFile, System.Text.Encoding.UTF8)  ' .Net-StreamReader wird instanziiert und mit UTF8
         Else
             oFiR = New StreamReader(GedDef.sGxpdFile, System.Text.Encoding.Default) ' oder mit Default-Zeichencodierung geöffnet
