@@ -287,19 +287,20 @@ Partial Public Class GedAna
         ' 12) and iTag = 2.
         sTag = sOut1.Substring(1).Split(".")
         iTag = (sTag.Length - 1)
-        GetTag_Text = New String(iTag, 1) {}
+        Dim sA As String(,) = New String(iTag, 1) {}
         For i = 0 To iTag
             ' Only the first space separates name from attribute; any further spaces stay in the
             ' attribute.
             ii = sTag(i).IndexOf(" ")
             If ii > -1 Then
-                GetTag_Text(i, 0) = sTag(i).Substring(0, ii)
-                GetTag_Text(i, 1) = sTag(i).Substring(ii + 1)
+                sA(i, 0) = sTag(i).Substring(0, ii)
+                sA(i, 1) = sTag(i).Substring(ii + 1)
             Else
-                GetTag_Text(i, 0) = sTag(i)
-                GetTag_Text(i, 1) = ""
+                sA(i, 0) = sTag(i)
+                sA(i, 1) = ""
             End If
         Next
+        GetTag_Text = sA
     End Function
     ' Prepare all tag names and write to output file
     Private Sub PrepOutTagName()

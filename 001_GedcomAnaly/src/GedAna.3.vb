@@ -20,7 +20,7 @@ Partial Public Class GedAna
         '
         Base.GetProjectDirs(ProjectAppDir, ProjectLngDir)
         '
-        sAppDir = sAppDir.Substring(0, sAppDir.LastIndexOf("\"))
+        sAppDir = sAppDir.Substring(0, sAppDir.LastIndexOfAny("\/"))
         ' The user folder gets the subfolder OFB when OFB.exe sits in the program folder,
         ' otherwise GedcomSerPro. sAppDir has already been cut back to its parent folder at this
         ' point.
@@ -91,7 +91,8 @@ Partial Public Class GedAna
         End If
         ' An empty or missing path fails File.Exists, so nothing is added.
         If File.Exists(sGasd) Then Add1CmbGasdDatei(sGasd)
-        '
+        ' A .ged named on the command line replaces the GED file of the loaded .gasd.
+        If sGasdA.EndsWith(".ged") AndAlso File.Exists(sGasdA) Then TransData("GedFile", sGasdA)
         TransMaskGasdData(MskOld)
         '
         If tssLabel.Visible AndAlso tssLabel.Text = "" OrElse tssLabelB.Visible AndAlso tssLabelB.Text = "" Then WriteTss(lMs(0))

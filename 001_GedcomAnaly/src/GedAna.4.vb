@@ -575,7 +575,7 @@ Partial Public Class GedAna
         lTage = Base.IsLastSaveOlderThan(iDaysSave, fina) ' True if date of saved file is too old
         ' Files converted to UTF-8 are read as UTF-8; all others are read with the system ANSI
         ' code page.
-        If Base.CheckAndConvert2Utf8N(fina) Then ' Cnvert UTF16, UTF8BOM -> UTF8N
+        If Base.CheckAndConvert2Utf8N(fina, True) Then ' Cnvert UTF16, UTF8BOM -> UTF8N
             oFiR = New StreamReader(fina, Encoding.UTF8) ' File reading UTF8 with BOM
         Else
             oFiR = New StreamReader(fina, Encoding.Default) ' File reading Windows-1252 Ansi

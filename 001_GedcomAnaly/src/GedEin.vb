@@ -54,9 +54,9 @@ Public Class GedEin
 
     aBuff.Clear()
     If boUtf8RW Then
-      oFiR = New IO.StreamReader(sDataFile, Text.Encoding.UTF8)
+      oFiR = New IO.StreamReader(sDataFile, System.Text.Encoding.UTF8)
     Else
-      oFiR = New IO.StreamReader(sDataFile, Text.Encoding.Default)
+      oFiR = New IO.StreamReader(sDataFile, System.Text.Encoding.Default)
     End If
 
     bRtyp = 20 'NoAnaly

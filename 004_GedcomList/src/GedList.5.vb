@@ -16,7 +16,7 @@ Partial Public Class GedList
 
         ' Drops the last path segment of sAppDir. An existing folder given on the command line
         ' replaces the result.
-        sAppDir = sAppDir.Substring(0, sAppDir.LastIndexOf("\"))
+        sAppDir = sAppDir.Substring(0, sAppDir.LastIndexOfAny("\/"))
 
         For Each sArg As String In Base.GetCommandLineArgs()                 ' Lesen CommandoLine-Argumente
             ' A .glsd path may arrive with its closing quote still attached, so both endings are

@@ -131,7 +131,6 @@ Partial Public Class GedList
 
     ' Ged-Indi
     Public Const bsDaI As Int32 = 50
-    Public Const bsDaF As Int32 = 13
 
     Public Const bboDaI As Int32 = 4
     Public Const bboDaF As Int32 = 4
@@ -145,7 +144,6 @@ Partial Public Class GedList
     Public Shared iRecFd As Int32
     Public Shared iCntGed As Int32
     Public Const bOut As Int32 = 9
-    Public Const bOut3 As Int32 = 12
     Public Shared iOutIdxMax As Int32
     Private boSelOut As Boolean
     Public Shared iAnzP As Int32

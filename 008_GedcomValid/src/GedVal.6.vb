@@ -245,6 +245,7 @@ Partial Friend Class GedVal
                 Else
                     i = aTodoFid.IndexOf(sIi)
                     Do While i >= 0
+                        TodoAddLine(aTodoFtxt(i))
                         aTodoFid.RemoveAt(i)
                         aTodoFtxt.RemoveAt(i)
                         i = aTodoFid.IndexOf(sIi)

@@ -93,6 +93,8 @@ Partial Friend Class GedVal
         iFontSize = 9
         cColF = {SystemColors.ControlText, Color.Red, Color.Blue}
         ReDim iDate(1, 0) : ReDim sDateChk(1, 0)
+        ChkDate_CheckedChanged(Nothing, EventArgs.Empty)
+        ChkOthOption_CheckedChanged(Nothing, EventArgs.Empty)
     End Sub
 
     Private Function LizenzFehlt() As Object
@@ -287,7 +289,7 @@ Partial Friend Class GedVal
         boReadFam = True
         sDatR(0) = DateRangeText(txtDateFrom.Text)
         sDatR(1) = DateRangeText(txtDateTo.Text)
-        boChkDateRange = chkDate.Checked AndAlso pnlDateFT.Enabled AndAlso sDatR(0) <> "" AndAlso sDatR(1) <> "" AndAlso sDatR(0) <= sDatR(1)
+        boChkDateRange = chkDate.Checked AndAlso (chkDateBirtFT.Checked OrElse chkDateChrFT.Checked OrElse chkDateDeatFT.Checked OrElse chkDateBuriFT.Checked) AndAlso sDatR(0) <> "" AndAlso sDatR(1) <> "" AndAlso sDatR(0) <= sDatR(1)
         boChkMissDateI = chkMissDatesBC1.Checked OrElse chkMissDatesBC2.Checked OrElse chkMissDatesDB1.Checked OrElse chkMissDatesDB2.Checked OrElse chkMissDatesBCDB.Checked
         boChkMissDateF = chkMissDatesM.Checked OrElse chkMissDatesD.Checked
         boChkMissDate = boChkMissDateI OrElse boChkMissDateF
@@ -486,12 +488,18 @@ Partial Friend Class GedVal
 
 #Region " Options"
 
+    ''' <summary>
+    ''' The date option groups are usable only while dates are checked.
+    ''' </summary>
     Private Sub ChkDate_CheckedChanged(sender As Object, e As EventArgs) Handles chkDate.CheckedChanged
-        tabOptDate.Enabled = chkDate.Checked
+        For Each g As GroupBox In {grpDateDef, grpDateRange, grpDateDeat, grpDateMarr, grpDateTodo, grpTagNameExp}
+            g.Enabled = chkDate.Checked
+        Next
     End Sub
 
     Private Sub ChkOthOption_CheckedChanged(sender As Object, e As EventArgs) Handles chkOthOption.CheckedChanged
-        tabOptSonst.Enabled = chkOthOption.Checked
+        tabOthOpt.Enabled = chkOthOption.Checked
+        chkLZvGrp.Enabled = chkOthOption.Checked
     End Sub
 
     Private Sub ChkEli_CheckedChanged(sender As Object, e As EventArgs) Handles chkEli_Vn.CheckedChanged, chkEli_Nn.CheckedChanged, chkEli_On.CheckedChanged
@@ -535,7 +543,7 @@ Partial Friend Class GedVal
     ''' Writes the definition (all options of the form by group) as text into sListFile.
     ''' </summary>
     Public Sub ListGvsd()
-        If cmbGvsdDatei.Text = "" Then sListFile = sGedIniDir & "\GedcomValid.gvsd.txt"
+        sListFile = CStr(IIf(cmbGvsdDatei.Text = "", sGedIniDir & "\GedcomValid.gvsd", cmbGvsdDatei.Text)) & ".txt"
         oFiWl = Base.FileOpen4Write(sListFile, True)
         oFiWl.WriteLine(lMs(1) & " - " & PgmName & " " & PgmVer & " - " & Now.ToString)
         oFiWl.WriteLine(lMb(90) & cmbGvsdDatei.Text)
@@ -647,6 +655,7 @@ Partial Friend Class GedVal
             lstDataOut.Items.Add(s.Replace("¤", " | "))
         Next
         lstDataOut.EndUpdate()
+        pnlDelFC.Enabled = iNoDat > 0
         cmdNoDat.Text = "NoDat: " & iNoDat
         lblNoDatInFile.Text = iNoDat & lMs(88)
     End Sub

@@ -367,8 +367,7 @@ Partial Friend Class GedVal
     Private boAddNoDat As Boolean           'X no.Name.dat - row = ok if true
 
     ''' <summary>
-    ''' ReadOnly fixes only the array reference; its elements can still be changed. With no
-    ''' initializer it is Nothing unless a constructor assigns it.
+    ''' ReadOnly fixes only the array reference; its elements can still be changed.
     ''' </summary>
     Private ReadOnly sDatFC() As String = {"10", "11", "12", "13", "14", "15", "16", "20", "21", "25", "26", "30", "31", "32", "33", "35",
                                            "38", "39", "40", "41", "45", "46", "47", "49", "50", "53", "54", "55", "56", "90", "91", "92", "93"}         'S array mit sms f. -C Date        fam
