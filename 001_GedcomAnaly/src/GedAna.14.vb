@@ -126,7 +126,7 @@ Partial Public Class GedAna
         sOfbOptSoCo = {".PEDI", ".STAT", "._STAT", ".MEDI", ".QUAY"}
         sOfbOptNo = {".AFN", ".ANCI", ".BAPL", ".CONL", ".DESI", ".ENDL", ".INIL", ".RFN", ".RIN", ".SLGC", ".SLGS", ".SUBM"}
         sOfbOptNoNo = New String() {}
-        sOfbOptSg = {".CAST", ".DSCR", ".EDUC", ".FACT", ".IDNO", ".NATI", ".OCCU", ".PROP", ".RELI", ".TITL"}
+        sOfbOptSg = {"INDI.CAST", "INDI.DSCR", "INDI.EDUC", "INDI.FACT", "INDI.IDNO", "INDI.NATI", "INDI.OCCU", "INDI.PROP", "INDI.RELI", "INDI.TITL"}
         sOfbOptAd = {"._"}
         sOfbOptNoAd = {"._UID", "._PRIM"}
     End Sub

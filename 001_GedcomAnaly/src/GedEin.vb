@@ -253,7 +253,7 @@ Public Class GedEin
     '
     Do While iB < iBuff
       SplitGedLine(lvl, sTag, iB)
-      If aSkipTag.Count > 0 AndAlso aSkipTag.IndexOf(sTag) > -1 Then
+      If aSkipTag.Count > 0 AndAlso aSkipTag.IndexOf(sTag.Split(" "c)(0)) > -1 Then
         ' Chr(1 + Asc(digit)) gives the next level digit; level 1 gives "2". SkipSubLvl then
         ' passes over the whole subtree of the skipped tag.
         SkipSubLvl(CChar(Chr(1 + Asc(lvl.ToString))), iB)
