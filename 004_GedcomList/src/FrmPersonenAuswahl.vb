@@ -129,10 +129,9 @@ Public Class FrmPersonenAuswahl
     End Sub
 
     Private Sub FrmPersonenAuswahl_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' The dialog is kept for the next call; closing only checks the formula and hides it.
+        ' Shown as a dialog, the form is only hidden on closing and kept for the next call.
         boPaNoErr = CheckFormelPa()
         GedList.SetPersAuswColor(1)
-        If e.CloseReason = CloseReason.UserClosing Then e.Cancel = True : Hide()
     End Sub
 
 End Class

@@ -364,7 +364,7 @@ End If
 Next
 ' Rows go through OfbAusColLin to alternate the colors. The header row is written
 ' directly and is not counted.
-OfbAusColLin(sFinl & "</tr>")                               ' Set alternating colors
+OfbAusColLin(sFinl)                               ' Set alternating colors
 End If
 Next
 ' Closes the table and the centered div that Kopfzeilen opened.

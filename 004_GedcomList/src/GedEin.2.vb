@@ -95,7 +95,7 @@ Partial Public Class GedEin
         ' Rows of sTagDef: 0 occupation -> 16, 3 living place -> 18, 2 citizenship place -> 20.
         For Each r As Int32 In {0, 3, 2}
             Dim col As Int32 = {16, 0, 20, 18}(r)
-            If (sTagDef(r, 0) <> "" AndAlso s1 = sTagDef(r, 0)) OrElse (sTagDef(r, 0) = "" AndAlso sTagDef(r, 2) <> "" AndAlso sTyp = sTagDef(r, 2)) OrElse
+            If (sTagDef(r, 0) <> "" AndAlso s1 = sTagDef(r, 0)) OrElse (r = 0 AndAlso bGedMeth(0) = 0 AndAlso s1 = "1 OCCU") OrElse (sTagDef(r, 0) = "" AndAlso sTagDef(r, 2) <> "" AndAlso sTyp = sTagDef(r, 2)) OrElse
                (r = 3 AndAlso bGedMeth(3) = 6 AndAlso s1 = "1 RESI") Then
                 boUsed = True
                 ' The value itself, or its level-2 PLAC where the method asks for a place.
@@ -225,6 +225,7 @@ Partial Public Class GedEin
                 sDaF(12, iAssF(0, k)) &= IIf(sDaF(12, iAssF(0, k)) = "", "", sTs1) & sAssF(1, k)
             End If
         Next
+        iAnzAr = iRecAssI + iRecBezE + iRecAssF
         For k = 0 To iRecId - 1
             For Each col As Int32 In {44, 45, 47, 48}
                 sDaI(col, k) = SplitReduJoin(sDaI(col, k), sTs1)

@@ -269,7 +269,7 @@ Partial Public Class GedEin
                 If sProcFullPathName.Length > 0 Then
                     myProcess = New Process
                     ' Arguments take the form "profile","appdir\" followed by ,/o.
-                    sPara = """" & sGxpdFiNa & """,""" & sAppDir & "\"""
+                    sPara = """" & sGxpdFiNa & """,""" & sAppDir & "\\"""
                     myProcess.StartInfo.FileName = sProcFullPathName
                     myProcess.StartInfo.Arguments = sPara & ",/o"
                     myProcess.Start()

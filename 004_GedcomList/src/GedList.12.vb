@@ -1,5 +1,3 @@
-Imports System.IO
-
 Partial Public Class GedList
     Inherits System.Windows.Forms.Form
 
@@ -29,6 +27,15 @@ Partial Public Class GedList
             Exit Sub
         End If
         SelectPersons()
+        ' Ancestors and descendants can grow the list a lot; above the warning limit the user decides.
+        If Not boQuiet AndAlso boVN AndAlso nudWarn.Value > 0 AndAlso iAnzI > nudWarn.Value * 1000 Then
+            If MessageBox.Show(InsDat(lMs(34), CStr(iAnzI)), lMs(11), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
+                GedEin.oLogFile.Close()
+                WriteTss(lMb(26))
+                cmdStart.Enabled = True
+                Exit Sub
+            End If
+        End If
         GedEin.oLogFile.WriteLine(vbNewLine & InsDat(lMs(31), sGedFiNaL, CStr(iAnzI)))
         GedEin.oLogFile.Close()
         If iAnzI = 0 Then
@@ -326,12 +333,14 @@ Partial Public Class GedList
 #Region "Definitionen"
     Private Sub CmdEditDef_Click(sender As Object, e As EventArgs) Handles cmdEditDef.Click
         If cmbGlsdDatei.Text.Length = 0 Then WriteTss(InsDat(lMb(35), "glsd")) : Exit Sub
+        sListFile = cmbGlsdDatei.Text & ".txt"
         ListGlsd()
         EditFile(sListFile, sLogTxtEdit, lMb(5), lMb(6))
     End Sub
 
     Private Sub CmdDelDef_Click(sender As Object, e As EventArgs) Handles cmdDelDef.Click
-        If sListFile.Length > 0 AndAlso File.Exists(sListFile) Then
+        sListFile = cmbGlsdDatei.Text & ".txt"
+        If cmbGlsdDatei.Text.Length > 0 AndAlso File.Exists(sListFile) Then
             Try
                 File.Delete(sListFile)
                 WriteTss(InsDat(lMb(85), sListFile))

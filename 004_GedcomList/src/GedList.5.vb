@@ -282,7 +282,7 @@ Partial Public Class GedList
             proGxpd.StartInfo.FileName = sPgm
             ' The editor receives the quoted profile path and the quoted program folder with a
             ' trailing backslash, separated by a comma.
-            proGxpd.StartInfo.Arguments = Chr(34) & sGxpdFiNa & Chr(34) & "," & Chr(34) & sAppDir & "\" & Chr(34)
+            proGxpd.StartInfo.Arguments = Chr(34) & sGxpdFiNa & Chr(34) & "," & Chr(34) & sAppDir & "\\" & Chr(34)
             proGxpd.Start()
             cmdGxpdReload.Enabled = True
         End If
