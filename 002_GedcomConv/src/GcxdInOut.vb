@@ -10,6 +10,99 @@ Public Class GcxdInOut
 
 #Region "read line from Gcxd-File"
     Private oFiR As StreamReader    ' StreamReader der gcxd-Datei
+
+    Private Function ReadLineAndTrim() As String
+        Dim s As String = oFiR.ReadLine
+        If s IsNot Nothing Then s = s.Trim
+        Return s
+    End Function
+
+    ''' <summary>
+    ''' Reads a gcsd file: "key=value" lines go to TransData, a line starting with "[" opens a
+    ''' text group whose following lines are its entries ("key¤replacement"). Comment lines
+    ''' start with "//".
+    ''' </summary>
+    Public Sub ReadGcsdData(ByVal fina As String)
+        Dim sLine As String, sGrp As String = ""
+        Dim aGrp As New Dictionary(Of String, ArrayList)
+        Dim iP As Integer
+
+        Try
+            oFiR = GedcomConverterForm.Base.FileOpen4Read(fina, GedcomConverterForm.boGcsdEinUtf8 OrElse GedcomConverterForm.Base.IsBom_Utf8(fina))
+            sLine = ReadLineAndTrim()
+            While sLine IsNot Nothing
+                If sLine.Length = 0 OrElse sLine.StartsWith("//") Then
+                ElseIf sLine.StartsWith("[") Then
+                    sGrp = sLine
+                    If Not aGrp.ContainsKey(sGrp) Then aGrp.Add(sGrp, New ArrayList)
+                ElseIf sGrp.Length > 0 Then
+                    aGrp(sGrp).Add(sLine)
+                Else
+                    iP = sLine.IndexOf("=")
+                    If iP > 0 Then TransData(sLine.Substring(0, iP), sLine.Substring(iP + 1))
+                End If
+                sLine = ReadLineAndTrim()
+            End While
+            oFiR.Close()
+        Catch ex As Exception
+            GedcomConverterForm.WriteTss(GedcomConverterForm.Messages(4))
+            MessageBox.Show(GedcomConverterForm.Base.InsDat(GedcomConverterForm.lMb(6), "ReadGcsdData", fina, "", "") & ex.Message,
+                            GedcomConverterForm.lMb(5), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End Try
+
+        For Each sKey As String In aGrp.Keys
+            Dim aL As ArrayList = aGrp(sKey)
+            Dim n As Integer = Array.IndexOf(GedcomConverterForm.sTxtGrp, sKey)
+            Select Case n
+                Case 0 : GedcomConverterForm.sConvDO = Lines2Arr(aL, 1)
+                Case 1 : GedcomConverterForm.sConvQO = Lines2Arr(aL, 1)
+                Case 2 : GedcomConverterForm.sConvPO = Lines2Arr(aL, 1)
+                Case 3 : GedcomConverterForm.sConvLO = Lines2Arr(aL, 1)
+                Case 4 : GedcomConverterForm.sConvEO = Lines2Arr(aL, 0)
+                Case 5 : GedcomConverterForm.sConvTO = Lines2Arr(aL, 1)
+                Case 6 : GedcomConverterForm.sConvBO = Lines2Arr(aL, 0)
+                Case 7 : GedcomConverterForm.sConvNO = Lines2Arr(aL, 1)
+                Case 8 : GedcomConverterForm.sConvMtO = Lines2Arr(aL, 0)
+                Case 9 : GedcomConverterForm.sConvTbO = Lines2Arr(aL, 1)
+                Case 10 : GedcomConverterForm.sConvOO = Lines2Arr(aL, 1)
+                Case 11 : GedcomConverterForm.sConvStO = Lines2Arr(aL, 0)
+                Case 12 : GedcomConverterForm.sConvZeO = Lines2Arr(aL, 0)
+                Case 13 : GedcomConverterForm.sConvBeO = Lines2Arr(aL, 0)
+                Case 14 : GedcomConverterForm.sConvLeO = Lines2Arr(aL, 1)
+                Case 15 : GedcomConverterForm.sConvEtO = Lines2Arr(aL, 0)
+                Case 16 : GedcomConverterForm.sConvBtO = Lines2Arr(aL, 1)
+                Case 17 : GedcomConverterForm.sConvTgO = Lines2Arr(aL, 0)
+                Case 18 : GedcomConverterForm.sConvTmO = Lines2Arr(aL, 1)
+                Case 19 : GedcomConverterForm.sConvTvO = Lines2Arr(aL, 1)
+                Case 20 : GedcomConverterForm.sConvSlO = Lines2Arr(aL, 1)
+                Case Else
+                    Select Case sKey
+                        Case GedcomConverterForm.sMoveText
+                            GedcomConverterForm.sConvMO = Lines2Arr(aL, 1) : GedcomConverterForm.bCntMO = aL.Count
+                        Case GedcomConverterForm.sMoveTag
+                            GedcomConverterForm.sConvMGO = Lines2Arr(aL, 1) : GedcomConverterForm._moveTagCount = aL.Count
+                        Case GedcomConverterForm.sXchText
+                            GedcomConverterForm.sConvXO = Lines2Arr(aL, 3) : GedcomConverterForm._exchangeTextCount = aL.Count
+                    End Select
+            End Select
+            If n >= 0 AndAlso n <= GedcomConverterForm.iCntTxt Then GedcomConverterForm.bCntO(n) = aL.Count
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Entries "a¤b¤..." into a table with rows 0 to iDim; missing parts are "".
+    ''' </summary>
+    Private Function Lines2Arr(ByVal aL As ArrayList, ByVal iDim As Integer) As String(,)
+        Dim arr(iDim, aL.Count - 1) As String
+        For j As Integer = 0 To aL.Count - 1
+            Dim sP() As String = aL(j).ToString.Split({"¤"c}, iDim + 1)
+            For i As Integer = 0 To iDim
+                arr(i, j) = IIf(i < sP.Length, sP(i), "")
+            Next
+        Next
+        Return arr
+    End Function
 #End Region
 
 #Region "initialize values in form"

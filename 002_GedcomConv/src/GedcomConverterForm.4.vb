@@ -13,7 +13,6 @@ Partial Public Class GedcomConverterForm
 #Region "Declarations"
 
 #Region "Shared"
-    Public Const iCntTxt As Int32 = 20
 
     ' ---------- RecID Data for Repositories ----------
 
@@ -21,10 +20,6 @@ Partial Public Class GedcomConverterForm
 
 #Region "Local"
 
-    ''' <summary>
-    ''' Growth step and initial upper bound of the record arrays.
-    ''' </summary>
-    Private Const iMaxAdd As Int32 = 100
 
 #End Region
 
@@ -32,27 +27,27 @@ Partial Public Class GedcomConverterForm
 
     Public Shared Base As OFB_Base.OFB_Base
     Public Shared sGedFiNaM, sGedFiNaT As String
-    Public Shared bCntS As Int32() ' Statistics
+    Public Shared bCntS(iCntStr) As Int32 ' Statistics
 
-    Public Shared iCntRi() As Int32  ' Statistics Ri
+    Public Shared iCntRi(2) As Int32  ' Statistics Ri
 
 #Region "Note"
-    Public Shared aNote, aNoteSo As ArrayList    ' aNote Id,RecLine       - Records 'Notes'
+    Public Shared aNote, aNoteSo As New ArrayList    ' aNote Id,RecLine       - Records 'Notes'
     Public Shared sNote(,) As String
     Public Shared iNote(,) As Int32
 #End Region
 
-    Public Shared aSour, aSourSo As ArrayList ' aSour Id,RecLine - Records 'Sources'
+    Public Shared aSour, aSourSo As New ArrayList ' aSour Id,RecLine - Records 'Sources'
 
     Public Shared sSour(,) As String
     Public Shared iSour(,) As Int32
     Public Shared sSourNam(,) As String
-    Public Shared iBez(,) As Int32, sBez(,) As String, arrBez As ArrayList
+    Public Shared iBez(,) As Int32, sBez(,) As String, arrBez As New ArrayList
     Public Shared idxBez(,) As Int32
 
-    Public Shared aEmptyRec As ArrayList
+    Public Shared aEmptyRec As New ArrayList
 
-    Public Shared iStep As Int32
+    Public Shared iStep As Int32 = 500
 
 #End Region
 

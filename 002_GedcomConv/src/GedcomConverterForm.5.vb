@@ -685,7 +685,7 @@ Partial Public Class GedcomConverterForm
     i = -1
 
     ' Leerzeichen für Vergleich nach codes umsetzen
-    TransMaskGcsdData(MskTmp)
+    Gcxd.TransMaskGcsdData(MskTmp)
 
     Try
       s = New StreamWriter(f, False, Encoding.Default)
@@ -717,7 +717,7 @@ Partial Public Class GedcomConverterForm
 
   Private Sub CmdInitGcsd_Click(sender As Object, e As EventArgs) Handles cmdInitGcsd.Click
 
-    InitFormGcsd()
+    Gcxd.InitFormGcsd()
 
   End Sub  'cmdInitGcsd_Click
 

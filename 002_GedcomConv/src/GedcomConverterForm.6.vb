@@ -2,12 +2,11 @@ Partial Public Class GedcomConverterForm
     Inherits System.Windows.Forms.Form
 
 #Region "Variablendefinitionen"
-    Public Const iCntTxt As Int32 = 20
     ''' <summary>
     ''' bCntO is indexed by group number 0 to iCntTxt, so it needs at least iCntTxt + 1 entries. The
     ''' three single counters are Bytes and cap their lists at 255.
     ''' </summary>
-    Public Shared bCntO() As Int32
+    Public Shared bCntO(iCntTxt) As Int32
 
     ''' <summary>
     ''' Each list item is key, this separator, then replacement. The write-back turns it into "¤"
@@ -23,8 +22,8 @@ Partial Public Class GedcomConverterForm
 
     Public Shared Messages() As String
     Public Shared FieldLabels() As String
-    Public Shared EliminatedGroups() As String
-    Public Shared idx2grp() As Int32
+    Public Shared EliminatedGroups() As String = {"4", "6", "8", "11", "12", "13", "15", "17"}
+    Public Shared idx2grp() As Int32 = {0, 1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20}
 
     ''' <summary>
     ''' Fills lstTextDef from the table of group grp and sets labels and layout for that group.

@@ -143,7 +143,7 @@ Partial Public Class GedcomConverterForm
     Public Shared _exchangeTextCount As Byte
     '
     '' 3. Gcsd nötig für 'Doppel' Zutaten-Suche
-    Private aRepo, aRepoSo As ArrayList
+    Private aRepo, aRepoSo As New ArrayList
     ''' <summary>
     ''' These two-dimensional arrays are Nothing until they are sized with ReDim. Only the last
     ''' dimension can be changed by ReDim Preserve.
@@ -171,18 +171,15 @@ Partial Public Class GedcomConverterForm
     Private iRecIdI As Integer
     Private iMaxBez As Integer 'max Anzahl zu sperrender Datensätze - Refern Obje, Note, Sour
     ''' <summary>
-    ''' Both lists start as Nothing and hold untyped Object items, so values need a cast when read.
+    ''' Both lists hold untyped Object items, so values need a cast when read.
     ''' </summary>
-    Private a_Plac, a_PlacDat As ArrayList 'Titel, indi/fam/even/deatDate als Abfragekriterien'
+    Private a_Plac, a_PlacDat As New ArrayList 'Titel, indi/fam/even/deatDate als Abfragekriterien'
     ''' <summary>
     ''' This is Shared, so it is one counter for the whole program, not one per form.
     ''' </summary>
     Public Shared iRecP As Integer '!< Anzahl der aktuellen Placedat Records des aktuellen Datensatzes
     Private boMissFamX As Boolean  'Flag fehlende ID bei Fam 
-    ''' <summary>
-    ''' This list starts as Nothing and must be created before Add is called.
-    ''' </summary>
-    Private aRec2Rem As ArrayList 'Datum 2 als Remark bei BIRT DEAT BURI CHR Records
+    Private aRec2Rem As New ArrayList 'Datum 2 als Remark bei BIRT DEAT BURI CHR Records
 
     '' 4. ItemsGcsd 2. Dim
     Private iNrTagTyp As Integer '!< Anzahl der angefragten Tags für jeden RecTyp
@@ -190,13 +187,13 @@ Partial Public Class GedcomConverterForm
     ''' The value 9 is fixed when the code is compiled. Any array sized from it has indexes 0 to 9.
     ''' </summary>
     Private Const iRecMax As Integer = 9 '!< Anzahl Records insges
-    Private iRecBel As Integer '!< Aktueller Record-Type
-    Private iAnzN() As Integer '!< Anzahl der untergeordneten Tags / Record-Type
+    Private iRecBel As Integer = 5 '!< Aktueller Record-Type
+    Private iAnzN(iRecMax) As Integer '!< Anzahl der untergeordneten Tags / Record-Type
     ''' <summary>
-    ''' ReadOnly fixes only which array the field refers to. Its elements can still be changed, and
-    ''' without a constructor assignment the field stays Nothing.
+    ''' ReadOnly fixes only which array the field refers to. Its elements can still be changed:
+    ''' slots 5 to 9 take the names of user-defined records.
     ''' </summary>
-    Private ReadOnly sRecN() As String  ' enthält die Tags der Records, die nur einmal gesetzt werden dürfen
+    Private ReadOnly sRecN() As String = {"INDI", "FAM", "NOTE", "SOUR", "OBJE", "", "", "", "", ""} ' enthält die Tags der Records, die nur einmal gesetzt werden dürfen
 
     '' 5.Gcsd ZiDatenb
     Private Const iMaxAdd As Integer = 100 '!< maximale Anzahl der  Zieleinträge (TxtGrp  )
@@ -216,23 +213,18 @@ Partial Public Class GedcomConverterForm
     ''' Both arrays are Shared and stay Nothing until they are sized.
     ''' </summary>
     Public Shared sTagNoAtt(), sTag2TagY() As String '!< Tags ohne x-Attribute
+    Private aRef2Del As New ArrayList '!< Ziel-Record
     ''' <summary>
-    ''' This list starts as Nothing until it is created with New.
+    ''' Tags whose pointer values must name an existing record.
     ''' </summary>
-    Private aRef2Del As ArrayList '!< Ziel-Record
-    ''' <summary>
-    ''' ReadOnly keeps this reference fixed, but the ArrayList contents can still be changed. If no
-    ''' constructor creates it, calling Add throws NullReferenceException.
-    ''' </summary>
-    Private ReadOnly aTagRef As ArrayList '!< Strukturtyp
+    Private ReadOnly aTagRef As New ArrayList From {"ALIA", "ANCI", "ASSO", "CHIL", "DESI", "FAMC", "FAMS", "HUSB", "NOTE", "OBJE", "REPO", "SNOTE", "SOUR", "SUBM", "SUBN", "WIFE", "_LOC"} '!< Strukturtyp
     ' für die richtige Reihenfolge von Names und Sex - Strukturen in den Indi-Records
     Private bRtyp, iBuff, _bufferIndex As Integer  ' Record-Type ,  Anzahl der Header-Daten
     Private _firstLine As String  ' erster Struktur-Tag (name od sex) in einem Record
     ''' <summary>
-    ''' None of these five lists exists until it is created with New. Their items are untyped
-    ''' Objects.
+    ''' Their items are untyped Objects.
     ''' </summary>
-    Private aBuff, aNoteDat, aSourDat, aObjeDat, aOthrDat As ArrayList
+    Private aBuff, aNoteDat, aSourDat, aObjeDat, aOthrDat As New ArrayList
     ''' <summary>
     ''' This Shared array stays Nothing until it is sized, and any class can replace it.
     ''' </summary>
@@ -240,11 +232,7 @@ Partial Public Class GedcomConverterForm
     Private _currentDataType As Byte  ' 0=BASIS; 1=BIRT; 2=DEAT; 3=BURI
 
     'Gedcom -File
-    ''' <summary>
-    ''' This is ReadOnly, so it can only be assigned here or in a constructor. Otherwise it stays
-    ''' Nothing.
-    ''' </summary>
-    Private ReadOnly sTab As String '!< Tabulator-Text
+    Private ReadOnly sTab As String = "@" & vbTab '!< Tabulator-Text
     ''' <summary>
     ''' This reader holds the input file open until it is closed or disposed. Until then, other
     ''' programs may be unable to replace or delete that file.

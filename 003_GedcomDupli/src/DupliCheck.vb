@@ -1,4 +1,4 @@
-Public Class DupliCheck
+Partial Public Class DupliCheck
     Private Const iRecIdVis As Integer = 1000
     Private Const iRecIdVis5 As Integer = 500
     ''' <summary>

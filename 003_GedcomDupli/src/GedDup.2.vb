@@ -146,7 +146,7 @@ Partial Friend Class GedDup
 	End Sub
 
 
-	Private Sub CmdAddDupSkip_Click(ByVal sender As Object, ByVal e As EventArgs)
+	Private Sub CmdAddDupSkip_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdAddSkipDup.Click
 		Dim sTst As String
 		sTst = txtSkipDup.Text
 		If sTst.Length <> 0 Then
@@ -160,11 +160,11 @@ Partial Friend Class GedDup
 		End If
 	End Sub
 
-	Private Sub CmdDelAllDupSkip_Click(ByVal sender As Object, ByVal e As EventArgs)
+	Private Sub CmdDelAllDupSkip_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdDelAllSkipDup.Click
 		lstSkipDup.Items.Clear()
 	End Sub
 
-	Private Sub CmdDelSelDupSkip_Click(ByVal sender As Object, ByVal e As EventArgs)
+	Private Sub CmdDelSelDupSkip_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdDelSelSkipDup.Click
 		If lstSkipDup.SelectedItems.Count > 0 Then
 			lstSkipDup.Items.RemoveAt(lstSkipDup.SelectedIndices(0))
 		End If
@@ -211,7 +211,7 @@ Partial Friend Class GedDup
 		WriteTss(IIf(txtSkipName.Text = "", "", lMb(79)))
 	End Sub
 
-	Private Sub TxtSkipDup_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+	Private Sub TxtSkipDup_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtSkipDup.TextChanged
 		WriteTss(IIf(txtSkipDup.Text = "", "", lMb(79)))
 	End Sub
 	Private Sub TxtDupNnamSep_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtDupNnamSep.KeyPress
@@ -257,7 +257,7 @@ Partial Friend Class GedDup
 		End If
 	End Sub
 
-	Private Sub TxtDupOnamSep_LostFocus(ByVal sender As Object, ByVal e As EventArgs)
+	Private Sub TxtDupOnamSep_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtDupOnamSep.LostFocus
 		Dim i As Integer
 		Dim sDelim As String = txtDupOnamSep.Text
 		Dim sDelimClean As String
@@ -281,7 +281,7 @@ Partial Friend Class GedDup
 		End If
 	End Sub
 
-	Private Sub TxtSkipDup_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
+	Private Sub TxtSkipDup_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtSkipDup.KeyPress
 		Dim i As Int32 = Asc(e.KeyChar)
 		' Rejects control characters and space, except backspace (8).
 		If (i >= 0 AndAlso i <= 7) OrElse (i >= 9 AndAlso i <= 32) Then

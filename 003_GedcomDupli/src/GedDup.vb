@@ -92,7 +92,7 @@ Partial Friend Class GedDup
     Public Shared sLogFileH As String
     Public Shared sTodoFile As String
     Private sDupFile As String
-    Private boDupFile As Boolean
+    Private boDupFile As Boolean = True
     Public Shared sDupliPath As String          ' enthält tägliches Laufverzeichnis für Log-Files
     Private boGedOk As Boolean
     Public Shared boGedErr As Boolean
@@ -151,7 +151,7 @@ Partial Friend Class GedDup
     ''' row would collapse into one.
     ''' </summary>
     Private Const sFill As String = "&nbsp;&nbsp;&nbsp;&nbsp;"
-    Private iNoLicDl As Integer
+    Private iNoLicDl As Integer = 10
     '   Variables for next Gedcom
     Public Shared iMaxGd As Integer
     Public Shared iAnzGd As Integer

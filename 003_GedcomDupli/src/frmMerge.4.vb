@@ -152,9 +152,9 @@ Partial Public Class frmMerge
           End If
         Next
         If boProcI Then
-          sDat = SortGedDataI(sDat.TrimEnd("¤"c))
+          sDat = Ged.SortGedDataI(sDat.TrimEnd("¤"c))
         Else
-          sDat = SortGedDataF(sDat.TrimEnd("¤"c))
+          sDat = Ged.SortGedDataF(sDat.TrimEnd("¤"c))
         End If
         FillListBox_N(sDat, idx, IIf(boProcI, "I"c, "F"c))
         BufferModify("N"c, IIf(boProcI, "I"c, "F"c))
@@ -343,8 +343,8 @@ Partial Public Class frmMerge
         '### Status der Daten bestimmen ###
         If sa.StartsWith("0") Then
           If cGroup = "H" Then
-            HeaderAddInfoA(aHeaderRows, InsDat(lMb(51), TextBreak(My.Forms.GedDup.Text, "  - ").Insert(TextBreak(My.Forms.GedDup.Text, "  - ").IndexOf("  - "), " V 5.1.3"), , , )) 'VERSION
-            HeaderAddInfoA(aHeaderRows, InsDat(lMb(52), sGedFiNaO, My.Forms.GedDup.cmbGdsdDatei.Text))  'CHARSET
+            HeaderAddInfoA(aHeaderRows, InsDat(lMb(51), TextBreak(My.Forms.GedDup.Text, "  - ").Insert(TextBreak(My.Forms.GedDup.Text, "  - ").IndexOf("  - "), " V 5.1.3"), , , ), _
+                           InsDat(lMb(52), sGedFiNaO, My.Forms.GedDup.cmbGdsdDatei.Text))  'VERSION, CHARSET
             For i = 0 To aHeaderRows.Count - 1
               GedAus(aHeaderRows(i))
             Next

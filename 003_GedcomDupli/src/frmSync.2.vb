@@ -311,7 +311,7 @@ Partial Public Class frmSync
     End Sub
 
     ''' <summary> Deselektieren aller Records </summary>
-    Private Sub CmdMark_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CmdMark_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMark.Click
         ' boProcI decides whether the individual or the family lists are cleared.
         If boProcI Then
             lstIndi1.ClearSelected() : lstIndi2.ClearSelected()
@@ -323,7 +323,7 @@ Partial Public Class frmSync
 
 #Region "EditTodo"
     ''' <summary> TodoFile editieren </summary>
-    Private Sub CmdEditTodo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CmdEditTodo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEditTodo.Click
         Base.EditFile(sTodoFile, sLogTxtEdit, lMb(5), lMb(6))
     End Sub
 #End Region

@@ -123,7 +123,7 @@ Partial Public Class GedRen
     cmbSortSequI.SelectedIndex = 0
     ' Cuts the executable name off, leaving its folder without a trailing backslash. The path must
     ' contain a backslash, or Substring(0, -1) throws.
-    sAppDir = sAppDir.Substring(0, sAppDir.LastIndexOf("\"))
+    sAppDir = sAppDir.Substring(0, sAppDir.LastIndexOfAny("\/".ToCharArray))
     Dim sArgs() As String = Base.GetCommandLineArgs()
     For i As Integer = 0 To sArgs.Length - 1
       ' A project file argument is accepted with or without a trailing quote; the quotes are

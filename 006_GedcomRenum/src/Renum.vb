@@ -400,6 +400,143 @@ Partial Public Class Renum
     End Sub
 
     '========================================================================================================
+    '---       Read the Gedcom file record by record into the tables of the record types
+    '========================================================================================================
+    Private Sub ReadGedData()
+        Dim sLn As String
+        Dim s As String
+        Dim k As Integer
+        Dim iLn As Integer                   'line number of the record's first line
+        Dim iNxt As Integer = 1              'line number of the line last read
+
+        If GedRen.boUtf8RW Then
+            oFiR = New System.IO.StreamReader(GedRen.sGedFiNaO, System.Text.Encoding.UTF8)
+        Else
+            oFiR = New System.IO.StreamReader(GedRen.sGedFiNaO, System.Text.Encoding.Default)
+        End If
+        GedRen.prbMain.Maximum = GedRen.iCntGedO
+        GedRen.prbMain.Value = 0
+        GedRen.prbMain.Visible = True
+        iCnt = 0
+
+        sFrst = oFiR.ReadLine
+        Do Until sFrst Is Nothing
+            iLn = iNxt
+            sFrst = sFrst.Replace(sRepO, sRepT)
+            cRtyp = FindRtyp()
+            sLn = oFiR.ReadLine : iNxt += 1
+            Do Until sLn Is Nothing OrElse sLn.StartsWith("0")
+                If iBuff > iMaxBuf Then
+                    iMaxBuf += 30 : ReDim Preserve sBuff(iMaxBuf)
+                End If
+                sBuff(iBuff) = sLn.Replace(sRepO, sRepT)
+                iBuff += 1
+                If iNxt Mod iStep = 0 Then
+                    GedRen.WriteTss(GedRen.lMs(5) & GedRen.lMb(31) & iNxt.ToString("#,##0") & " (=> " & GedRen.iCntGedO.ToString("#,##0") & ")")
+                    GedRen.prbMain.Value = Math.Min(iNxt, GedRen.prbMain.Maximum)
+                    Application.DoEvents()
+                End If
+                sLn = oFiR.ReadLine : iNxt += 1
+            Loop
+
+            xRef = GedRen.Base.GetIdNo0(sFrst)
+            Select Case cRtyp
+                Case "I"c
+                    If GedRen.chkIndi1.Checked AndAlso GedRen.cmbSortSequI.SelectedIndex > 0 Then GetSortData()
+                    If GedRen.chkIndi2.Checked Then
+                        sRefn(0, iCnt) = xRef
+                        sRefn(1, iCnt) = ""
+                        For k = 1 To iBuff - 1
+                            If sBuff(k).StartsWith("1 REFN ") Then sRefn(1, iCnt) &= "¤" & sBuff(k).Substring(7).Trim
+                        Next
+                        sRefn(1, iCnt) = sRefn(1, iCnt).TrimStart("¤"c)
+                    End If
+                    s = BufferJoin()
+                    sIdI(0, iCnt) = If(GedRen.boIndi, GetIndiNo(s, xRef), xRef)
+                    sIdI(2, iCnt) = GetFamNo(s)
+                    sIdI(1, iCnt) = GetNSRLOrecNo(s, False)
+                    aIndi.Add(s) : aIndiLn.Add(iLn)
+                    iCnt += 1
+                Case "F"c
+                    s = BufferJoin()
+                    k = aFam.Count
+                    sIdF(0, k) = If(GedRen.boIndi, GetIndiNo(s), "")
+                    sIdF(1, k) = GetNSRLOrecNo(s, False)
+                    aFam.Add(s) : aFamLn.Add(iLn)
+                Case "N"c : AddNSRLOrec(sNor, aNorLn, iLn)
+                Case "S"c : AddNSRLOrec(sSor, aSorLn, iLn)
+                Case "R"c : AddNSRLOrec(sRer, aRerLn, iLn)
+                Case "L"c : AddNSRLOrec(sLor, aLorLn, iLn)
+                Case "O"c : AddNSRLOrec(sObr, aObrLn, iLn)
+                Case "H"c, "B"c
+                    s = BufferJoin()
+                    If cRtyp = "H"c Then
+                        Dim aLines As New ArrayList(s.Split("¤"c))
+                        HeaderAddInfo(aLines, GedRen.lMs(42), GedRen.Base.InsDat(GedRen.lMs(43), GedRen.PgmVer, "", "", ""))
+                        s = Join(aLines.ToArray, "¤")
+                    End If
+                    k = aHead.Count
+                    ' A SUBN record counts as SUBM here but not in the form's record count.
+                    If k > sIdHB.GetUpperBound(1) Then ReDim Preserve sIdHB(1, k)
+                    sIdHB(0, k) = xRef
+                    sIdHB(1, k) = GetNSRLOrecNo(s, False)
+                    aHead.Add(s) : aHeadLn.Add(iLn)
+                Case "U"c
+                    s = BufferJoin()
+                    k = a_Usr.Count
+                    sIdU(0, k) = If(GedRen.boIndi, GetIndiNo(s), "")
+                    sIdU(1, k) = GetNSRLOrecNo(s, False)
+                    a_Usr.Add(s) : a_UsrLn.Add(iLn)
+                Case "T"c
+                    aTrlr.Add(BufferJoin())
+                Case Else
+                    aRecUnknown.Add(BufferJoin())
+            End Select
+            sFrst = sLn
+        Loop
+        oFiR.Close()
+
+        '--- Sort sequence of the persons for the new ids (type 1)
+        If GedRen.iAnzI > 0 AndAlso GedRen.chkIndi1.Checked Then
+            Select Case GedRen.cmbSortSequI.SelectedIndex
+                Case 1 : GedRen.Base.SortString_3Z(sSrtI, 0, GedRen.iAnzI - 1, 2, 1, 3, True)   'Last - First - Date
+                Case 2 : GedRen.Base.SortString_3Z(sSrtI, 0, GedRen.iAnzI - 1, 3, 2, 1, True)   'Date - Last - First
+            End Select
+        End If
+    End Sub
+
+    '========================================================================================================
+    Private Sub AddNSRLOrec(ByRef sArr(,) As String, aLn As ArrayList, iLn As Integer)
+        ' Column 1 starts with the record's own id, so RenumNSRLOidsInNRSLO renumbers it too.
+        Dim s As String = BufferJoin()
+        sArr(1, aLn.Count) = GetNSRLOrecNo(s)
+        sArr(0, aLn.Count) = s
+        aLn.Add(iLn) : aSnorlLn.Add(iLn)
+    End Sub
+
+    '========================================================================================================
+    Private Sub GetSortData()
+        ' Name and sort date of the person in the buffer; the second date tag only if the first has no date.
+        Dim k As Integer
+        Dim iTag2 As Integer = 0
+        Dim sLevel As String = ""
+        Dim sVal As String = ""
+        For k = 1 To iBuff - 1
+            GedRen.Base.SplitTagMerkmal(sLevel, sVal, sBuff(k), True)
+            If sLevel = "1 NAME" AndAlso sSrtI(1, iCnt) Is Nothing Then
+                BuildName(sVal)
+            ElseIf sLevel = sDateTag1 AndAlso sSrtI(3, iCnt) Is Nothing Then
+                GetDate(k, sLevel)
+            ElseIf sLevel = sDateTag2 AndAlso iTag2 = 0 Then
+                iTag2 = k
+            End If
+        Next
+        If sSrtI(3, iCnt) Is Nothing AndAlso iTag2 > 0 Then GetDate(iTag2, sDateTag2)
+        If sSrtI(3, iCnt) Is Nothing Then sSrtI(3, iCnt) = IIf(boDat9, sDat9, sDat0)
+        If sSrtI(1, iCnt) Is Nothing Then BuildName("")
+    End Sub
+
+    '========================================================================================================
     '--------- Join gedcom lines; result in data row
     Private Function BufferJoin() As String
         'Join Gedcom lines in buffer; result in data row
