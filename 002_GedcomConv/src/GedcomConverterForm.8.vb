@@ -217,8 +217,6 @@ Partial Public Class GedcomConverterForm
                     WriteTss(InsDat(lMb(IIf(sFina.Length > 0, 33, 35)), "ged", "", "", ""))
             End Select
         End If
-        cmdEditGed.Enabled = File.Exists(sGedFiNaO)
-        cmdEditGedN.Enabled = File.Exists(sGedFiNaM)
     End Sub
 
     Private Sub CmdGedLade_Click(sender As Object, e As EventArgs) Handles cmdGedLade.Click
