@@ -308,7 +308,7 @@ Partial Public Class AusVl
     End Sub
 
 
-    Private Sub Aus2Frame(typ As Char, FiNaO As String, FiNaM As String, rows As String, border As String)
+    Private Sub Aus2Frame(typ As Char, FiNaO As String, FiNaM As String, Optional rows As String = "43", Optional border As String = "0")
 
         ' Das 2-Frame wird entweder vom BRF sObjStr - FrameO aus der Gedenkbuchtypenliste genutzt.
         ' Oder direkt für den BRB oder notMenu

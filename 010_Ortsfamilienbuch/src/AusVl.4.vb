@@ -4,30 +4,6 @@ Partial Public Class AusVl
     '----------------------------------------------------------------------------------------
     ' Aufgebaute Seite schreiben
     '----------------------------------------------------------------------------------------
-    Private boVzDeta As Boolean     ' Verzeichnis, Detailed List
-    Private boVzKurz As Boolean
-    Private boDeta2Spa As Boolean   ' Detailied List, two columns
-    Private boKurzVor As Boolean   ' Detailied List, print preview, side by side
-    Private boVzHori As Boolean     ' Verzeichnis, List, horizontal
-    Private boVzLuT As Boolean      ' Verzeichnis, Lines and Titles
-    Private boVzSplit As Boolean    ' Verzeichnis, per Buchstabe gesplittet
-
-    Private sVzOpen() As String
-    Private sVzKopf() As String
-    Private sVzKopfLuT() As String
-    Private sVzSplLast As String
-    Private sLastChar As String
-    Private bVzSplLast As Integer
-    Private bVzTyp As Integer
-    Private boDudenNoDat As Boolean
-
-    Private bSpa As Integer
-    Private sVerzLst(,) As String   ' SortFeld, SubFeld, Ref, Sort, Name
-    Private iAnzV As Integer
-    Private sSortR(,) As String     ' SortFeld, SubFeld, Ref, Sort, Name
-    Private iAnzR As Integer
-    Private sLzT As String
-
     Private Sub Aus_Frame_Menu_EG()
         Dim i1, j, k, l2 As Integer
         Dim s1, s2, s3, sLink As String

@@ -389,7 +389,7 @@ Partial Public Class AusVl
                     Else
                         sD = sSortR(2, i)
                     End If
-                    sSortR(2, i) = AusDatForm(sD, 0, 0, False) & n1
+                    sSortR(2, i) = Ged.AusDatForm(sD, 0, 0, False) & n1
                     ' The formatted date and name is copied into column 3, so the duplicate check
                     ' below keeps one entry per distinct date and name.
                     sSortR(3, i) = sSortR(2, i) ' Datum für splitten
@@ -583,7 +583,7 @@ Partial Public Class AusVl
 
     Private Function AddChanDate()
         ' <b>Letzte Änderung der Daten: / Last change of the date:</b>  &nbsp;<b>date</b><br><br>
-        Return "<b>" & lOu(298) & AusDatForm(sChanDate, bDatFrm, 0, False) & "</b><br><br>"
+        Return "<b>" & lOu(298) & Ged.AusDatForm(sChanDate, bDatFrm, 0, False) & "</b><br><br>"
     End Function
 
     Private Function AddLinCo(b As Byte)

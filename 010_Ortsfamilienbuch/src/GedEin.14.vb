@@ -3,7 +3,6 @@ Imports Ortsfamilienbuch.OFB
 
 Partial Public Class GedEin
 
-    Const sPhN = "€~N€", sPhS = "€~S€", sPhL = "€~L€" 'wird in <LevelTypProc1Conc> wieder auf vbCrLF gesetzt -----
 
     Private Sub GetRecDataNORSL()
 

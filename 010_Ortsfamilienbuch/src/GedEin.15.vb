@@ -398,7 +398,7 @@ Partial Public Class GedEin
     End Sub
 
     Private Function BuildDateGP(ByVal sDat As String, ByVal boDs As Boolean,
-                                ByVal sLvl As String, ByVal iB As Integer, ByVal tz As String) As String
+                                ByVal sLvl As String, ByVal iB As Integer, Optional ByVal tz As String = "") As String
         Dim sD As String
         Dim bDa(3) As Integer
         Dim sDa() As String = {"", "", ""}

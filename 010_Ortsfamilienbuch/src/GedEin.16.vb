@@ -453,7 +453,7 @@ Partial Public Class GedEin
     Return sDat
   End Function
 
-  Private Function GetNRSLarrDat(ByVal s2 As String, ByVal typ As Char, ByVal tit As String) As String
+  Private Function GetNRSLarrDat(ByVal s2 As String, ByVal typ As Char, Optional ByVal tit As String = "") As String
     'Baut aus dem Eintrag zu einer Datenzeile aus Note, Repoitory, Source oder Location
     'die Titelzeile und die Daten zusammen.
     Dim Id As Int32

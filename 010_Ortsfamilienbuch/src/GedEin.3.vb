@@ -28,8 +28,7 @@ Partial Public Class GedEin
     Private oGedW As StreamWriter, iCntGedTmp As Integer
     ' Alle Tags aus EventTag (Einzelwert) und aAttributeTagDef (Einzelwert + Tag;Name, die in einer Kombination auftreten können)
     Private sTagDef(,) As String
-    Private i1ResnEliI, i1ResnEliF, i1ResnEliO, i1ResnEliN, i1ResnEliS, i1ResnEliR,
-        i2ResnEli, iResnEliN As Integer, a1ResnEliLst As ArrayList, boResnEli, boResnNote As Boolean
+    Private i1ResnEliI As Integer
     Private aList2Fam As ArrayList
     ' MaxAnzPers für 1. Durchlauf 
     Private iMaxF1 As Integer
@@ -398,7 +397,7 @@ Partial Public Class GedEin
             If bCharset = 9 Then
                 Select Case MessageBox.Show(InsDat(lMb(13), sOrg, "", "", ""), InsDat(lMb(21), "ged", "", "", ""),
                         MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-                    Case DialogResult.No : boGedErr = True : OFB.WriteTss(lMs(65)) : OFB.Refresh() : Exit Sub
+                    Case System.Windows.Forms.DialogResult.No : boGedErr = True : OFB.WriteTss(lMs(65)) : OFB.Refresh() : Exit Sub
                 End Select
             End If
             ' nötige Konversionen? Weil FileOpen(x,,,EncodingOfFile.Utf8) nur ANSI => UTF8 behandelt: 

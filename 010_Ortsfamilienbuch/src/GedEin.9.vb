@@ -6,7 +6,6 @@ Imports System.IO
 
 Partial Public Class GedEin
 
-  Private Const sPhN As String = "€~N€"
 
   Private iCrop() As Integer
   Private sCropTit As String

@@ -124,7 +124,7 @@ Partial Public Class OfdInOut
         If sVal.Length < sNam.Length Then sVal = sVal.PadRight(sNam.Length)
         If sVal > sNam Then
             Dim ret As DialogResult = MessageBox.Show(OFB.Base.InsDat(OFB.lMs(45), OFB.cmbOfdDatei.Text, sNam, "ofd", ""), OFB.Base.InsDat(OFB.lMb(21), "ofd", "", "", ""), MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            If ret = DialogResult.No Then
+            If ret = System.Windows.Forms.DialogResult.No Then
                 OFB.WriteTss(OFB.lMb(26))   'Abbruch durch Nutzer
                 objReader.Close()
                 ' Declining leaves the defaults loaded rather than a partly read file.

@@ -41,7 +41,7 @@ Partial Public Class SpracheEin
                         Case Else
                             e = sLngImg & "fl_ger_82_18.jpg"
                     End Select
-                    OFB.cmdLang.Image = Image.FromFile(e)
+                    OFB.cmdLang.Image = Image.FromStream(File.OpenRead(e))
                 End If
             Else
                 e = "Keine Sprachdatei im Verzeichnis " & Chr(34) & sLngDir & Chr(34) & " gefunden !    " & vbNewLine

@@ -12,13 +12,15 @@ Namespace My
                                vbCrLf + "Thereafter you may delete folder ""C:\_OfbErr"" including the file." +
                                vbCrLf + vbCrLf + "Wollen Sie OFB beenden ?  /  Exit the OFB ?"
             Dim s2 As String = "C:\_OfbErr\"
+            ' Without a C: drive (Mono on Linux) the log goes to the temp folder.
+            If IO.Path.DirectorySeparatorChar <> "\"c Then s2 = IO.Path.Combine(IO.Path.GetTempPath(), "_OfbErr") & IO.Path.DirectorySeparatorChar
             ' StreamWriter does not create missing folders, so the directory must exist first.
             If Not System.IO.Directory.Exists(s2) Then
                 System.IO.Directory.CreateDirectory(s2)
             End If
             ' Append is False, so each unhandled error overwrites the log and only the latest one
             ' is kept.
-            Dim sw As New IO.StreamWriter("C:\_OfbErr\OfbErr.log", False, System.Text.Encoding.Default)
+            Dim sw As New IO.StreamWriter(s2 & "OfbErr.log", False, System.Text.Encoding.Default)
             sw.WriteLine(Now())
             sw.WriteLine(e.Exception.ToString)
             ' Closing before the dialog flushes the log, so the file is complete while the message

@@ -1,0 +1,379 @@
+' The HTML writing layer of the book: the complete file (G, oGesaFile), the single files
+' (E/V/W, oEinzFile), the buffer of one entry, and the shared pieces of the entries (further
+' designations, partners, references, special groups, media).
+Partial Public Class AusOfb
+
+    Public Enum AuswMode
+        Beruf = 16
+        Bemerk = 17
+        Relig = 21
+        Pate = 24
+    End Enum
+
+    Private iBez(,) As Integer = New Integer(1, 0) {}
+    Private iRecBez(OFB.iMaxBez) As Integer
+
+    Private sbG As StringBuilder
+    Private boBufG As Boolean
+
+    ' Opens file FiNa in the output folder and writes the head up to the style sheet link.
+    ' Typ G opens the complete file, E/V/W the single file; Css "cu" links the book's own sheet,
+    ' "co" the index sheet, "" none.
+    Public Sub Kopf4Zeilen(ByVal Typ As Char, ByVal FiNa As String, Optional ByVal TitZus As String = "",
+                           Optional ByVal Css As String = "cu", Optional ByVal sAdd As String = "")
+        Dim sPath As String = OFB.sAusPath
+        Dim sRel As String = ""
+        If Typ = "E"c OrElse Typ = "W"c Then
+            If OFB.boTypSdEd AndAlso IsNumeric(TitZus) Then
+                sRel = AddSd(CInt(TitZus), False)
+                sPath &= sRel.Replace("/", "\")
+                If Not Directory.Exists(sPath) Then Directory.CreateDirectory(sPath)
+                sRel = "../"
+            End If
+            sRpat = sRel
+        End If
+        Dim sw As New StreamWriter(Path.Combine(sPath, FiNa), False, New UTF8Encoding(False))
+        If Typ = "G"c Then
+            If OFB.oGesaFile IsNot Nothing Then OFB.oGesaFile.Close()
+            OFB.oGesaFile = sw
+        Else
+            If OFB.oEinzFile IsNot Nothing Then OFB.oEinzFile.Close()
+            OFB.oEinzFile = sw
+        End If
+        Dim sTit As String = OFB.sOutTit & If(TitZus.Length > 0 AndAlso Not IsNumeric(TitZus), " - " & TitZus, "")
+        sw.WriteLine("<!DOCTYPE HTML PUBLIC ""-//W3C//DTD HTML 4.01 Transitional//EN"">")
+        sw.WriteLine("<html><head>")
+        sw.WriteLine("<meta http-equiv=""Content-Type"" content=""text/html; charset=utf-8"">")
+        sw.WriteLine("<title>" & sTit & "</title>")
+        If OFB.boNoIndex Then sw.WriteLine("<meta name=""robots"" content=""noindex"">")
+        If OFB.sFavicon IsNot Nothing AndAlso OFB.sFavicon.Length > 0 AndAlso OFB.sFavicon(0).Length > 0 Then sw.WriteLine("<link rel=""icon"" href=""" & sRel & OFB.sFavicon(0) & """>")
+        Select Case Css
+            Case "cu" : sw.WriteLine("<link rel=""stylesheet"" type=""text/css"" href=""" & sRel & OFB.sOfbFNam & If(OFB.boPrnt, "p", "") & ".css"">")
+            Case "co", "cl", "cm"
+                ' Lists and statistics use the sheet of the last BuildModCss (reduced fonts).
+                Dim sCss As String = If(AusCss.sModCss.Length > 0, AusCss.sModCss, OFB.sOfbFNam & If(OFB.boPrnt, "p", "") & ".css")
+                sw.WriteLine("<link rel=""stylesheet"" type=""text/css"" href=""" & sRel & sCss & """>")
+        End Select
+        If sAdd.Length > 1 Then sw.WriteLine(sAdd) ' one letter is a list code of the print version
+    End Sub
+
+    ' One line to the complete file (G), the single file (E, V, W) or both (B).
+    Public Sub Ofb1Aus(ByVal Typ As Char, ByVal s As String)
+        If (Typ = "G"c OrElse Typ = "B"c) AndAlso OFB.boGesDat AndAlso OFB.oGesaFile IsNot Nothing Then
+            If boBufG Then sbG.AppendLine(s) Else OFB.oGesaFile.WriteLine(s)
+        End If
+        If Typ <> "G"c AndAlso OFB.boEinDat AndAlso OFB.oEinzFile IsNot Nothing Then OFB.oEinzFile.WriteLine(s)
+    End Sub
+
+    ' Text without line end to one file of the entry.
+    Private Sub Ofb1AusB(ByVal Typ As Char, ByVal s As String)
+        If Typ = "G"c Then
+            If OFB.boGesDat AndAlso OFB.oGesaFile IsNot Nothing Then
+                If boBufG Then sbG.Append(s) Else OFB.oGesaFile.Write(s)
+            End If
+        ElseIf OFB.boEinDat AndAlso OFB.oEinzFile IsNot Nothing Then
+            OFB.oEinzFile.Write(s)
+        End If
+        If s.Length > 0 Then OFB.boPrt = True
+    End Sub
+
+    ' Text of the entry to both files.
+    Private Sub OfbAus(ByVal s As String)
+        Ofb1AusB("G"c, s) : Ofb1AusB("E"c, s)
+    End Sub
+
+    ' Text with links: in single files below a sub folder the links go one folder up.
+    Private Sub OfbAusRef(ByVal s As String)
+        Ofb1AusB("G"c, s) : Ofb1AusB("E"c, RelLinks(s, "<a href="""))
+    End Sub
+
+    ' Text with images (symbols): the same for the image sources.
+    Private Sub OfbAusImg(ByVal s As String)
+        Ofb1AusB("G"c, s) : Ofb1AusB("E"c, RelLinks(s, "<img src="""))
+    End Sub
+
+    Private Sub OfbAusImgRef(ByVal s As String)
+        Ofb1AusB("G"c, s) : Ofb1AusB("E"c, RelLinks(RelLinks(s, "<img src="""), "<a href="""))
+    End Sub
+
+    Private Function RelLinks(ByVal s As String, ByVal sTag As String) As String
+        If sRpat.Length = 0 OrElse s.IndexOf(sTag) < 0 Then Return s
+        Return s.Replace(sTag & "http", "§§" & "http").Replace(sTag & "#", "§§" & "#").Replace(sTag, sTag & sRpat).Replace("§§", sTag)
+    End Function
+
+    ' The entry of the complete file is collected first and written as a whole.
+    Private Sub BufferOpenG()
+        sbG = New StringBuilder : boBufG = True
+    End Sub
+
+    Private Sub BufferCloseG()
+        If boBufG AndAlso OFB.oGesaFile IsNot Nothing AndAlso OFB.boGesDat Then OFB.oGesaFile.Write(sbG.ToString)
+        boBufG = False : sbG = Nothing
+    End Sub
+
+    ' Navigation line of a single file: previous, index, next.
+    Private Sub NaviZeilenE()
+        Dim i As Integer = OFB.iLfdNr
+        Dim s As String = "<div align=""center"">"
+        If i > 1 Then s &= "<a href=""" & AddSd(i - 1, True) & OFB.sFiNaE & (i - 1) & OFB.sFiEx & """>&lt;&lt;</a>&nbsp;&nbsp;"
+        s &= "<a href=""" & sRpat & OFB.sIdxFiNa & """ target=""" & OFB.sFrameTgt & """>" & OFB.lOu(37) & "</a>"
+        If i < OFB.iAnzP Then s &= "&nbsp;&nbsp;<a href=""" & AddSd(i + 1, True) & OFB.sFiNaE & (i + 1) & OFB.sFiEx & """>&gt;&gt;</a>"
+        Ofb1Aus("E"c, s & "</div>")
+    End Sub
+
+    ' A data field of the entry: label, styled text, addition.
+    Private Sub AusWeiBezStd(ByVal sT As String, ByVal iSc As Integer, ByVal sDat As String, ByVal typ As Integer, ByVal sAdd As String)
+        If sDat Is Nothing OrElse sDat.Length = 0 Then Exit Sub
+        OfbAusRef(sT & OFB.sSc(0, iSc) & sDat & OFB.sSc(1, iSc) & sAdd)
+    End Sub
+
+    ' Relations of person (iBe = iBeI) or family (iBeF) id j+1 into iBez/iRecBez.
+    Private Sub SelectWeiBez(ByVal j As Integer, ByVal iRec As Integer, ByVal iBe(,) As Integer, ByVal bBe(,) As Integer)
+        Dim n As Integer = 0, id As Integer
+        id = If(iBe Is OFB.iBeF, OFB.iDaF(0, j), OFB.iDaI(0, j))
+        For k As Integer = 0 To OFB.iMaxBez : iRecBez(k) = 0 : Next
+        ReDim iBez(1, Math.Max(0, iRec))
+        For r As Integer = 0 To iRec - 1
+            If iBe(0, r) = id Then
+                iBez(0, n) = iBe(1, r) - 1 : iBez(1, n) = r
+                Dim t As Integer = Math.Max(0, Math.Min(OFB.iMaxBez, bBe(0, r)))
+                iRecBez(t) += 1 : n += 1
+            End If
+        Next
+        OFB.iAnzBez = n
+    End Sub
+
+    ' Further designations of the person (event bErT or all, 8) after the dates.
+    Private Sub AusWeiBezI(ByVal bErT As Integer, ByVal sT As String)
+        AusWeiBez(bErT, sT, OFB.sBeI, OFB.bBeI)
+    End Sub
+
+    Private Sub AusWeiBezF(ByVal bErT As Integer, ByVal sT As String)
+        AusWeiBez(bErT, sT, OFB.sBeF, OFB.bBeF)
+    End Sub
+
+    Private Sub AusWeiBez(ByVal bErT As Integer, ByVal sT As String, ByVal sBe(,) As String, ByVal bBe(,) As Integer)
+        For i As Integer = 0 To OFB.iAnzBez - 1
+            Dim r As Integer = iBez(1, i)
+            If bErT < 8 AndAlso bBe(1, r) <> 0 Then Continue For
+            Dim s As String = sBe(1, r) & If(iBez(0, i) > -1, " " & OFB.sDaI(0, iBez(0, i)) & " " & OFB.sDaI(1, iBez(0, i)), "") & sBe(0, r)
+            If s.Trim.Length > 0 Then OfbAusRef(If(OFB.boPrt, ", ", sT) & "<span class=""fn"">" & s & "</span>")
+            If iBez(0, i) > -1 Then AusRefIdP(iBez(0, i), " ", False, False)
+        Next
+    End Sub
+
+    ' Designations given to the person by others (e.g. godparent of ...).
+    Private Sub AusWeiBezVon(ByVal j As Integer, ByVal sT As String)
+        Dim id As Integer = OFB.iDaI(0, j)
+        For r As Integer = 0 To OFB.iRecBeI - 1
+            If OFB.iBeI(1, r) = id AndAlso OFB.iBeI(0, r) > 0 Then
+                Dim p As Integer = OFB.iBeI(0, r) - 1
+                OfbAusRef(If(OFB.boPrt, ", ", sT) & "<span class=""fn"">" & OFB.sBeI(1, r) & OFB.lOu(70) & "</span>" & OFB.sDaI(0, p) & " " & OFB.sDaI(1, p))
+                AusRefIdP(p, " ", False, False)
+            End If
+        Next
+    End Sub
+
+    ' Reference numbers of the entries of person j (links "#i.." and single files).
+    Private Sub AusRefIdP(ByVal j As Integer, ByVal sTz As String, ByVal boPart As Boolean, ByVal boVM_K As Boolean)
+        If j < 0 Then Exit Sub
+        Dim sE As String = "", sG As String = ""
+        GetRefIdPK1(j, boPart, sE, sG)
+        If sG.Length > 0 Then Ofb1AusB("G"c, sTz & sG.TrimStart(","c))
+        If sE.Length > 0 Then Ofb1AusB("E"c, sTz & sE.TrimStart(","c))
+    End Sub
+
+    ' All data of the person are shown when the person has no own entry in the list.
+    Private Function IsAllKomp4(ByVal j As Integer) As Boolean
+        If j < 0 Then Return False
+        For i As Integer = 0 To OFB.iAnzP - 1
+            If CInt(OFB.sSortP(0, i)) = j Then Return False
+        Next
+        Return True
+    End Function
+
+    ' Partners of person j from its families (sDaI 49), sorted by date of marriage:
+    ' (0) family, (1) date, (2) person, (3) partner (-1 unknown).
+    Private Sub SelectPartner(ByVal j As Integer, ByRef sArr(,) As String, ByRef iAnz As Integer, ByVal boAll As Boolean)
+        iAnz = 0
+        If j < 0 OrElse OFB.sDaI(49, j).Length = 0 Then ReDim sArr(3, 0) : Exit Sub
+        Dim f() As String = OFB.sDaI(49, j).Split("¤"c)
+        ReDim sArr(3, f.Length - 1)
+        For Each s As String In f
+            Dim k As Integer = CInt(s)
+            Dim p As Integer = If(OFB.iDaF(1, k) - 1 = j, OFB.iDaF(2, k), OFB.iDaF(1, k)) - 1
+            If p < 0 AndAlso Not (boAll OrElse OFB.boOutPartUnkn) AndAlso OFB.sDaF(17, k).Length = 0 Then Continue For
+            sArr(0, iAnz) = CStr(k) : sArr(1, iAnz) = If(OFB.sDaF(0, k) = "0000.00.00", "9999.99.99", OFB.sDaF(0, k))
+            sArr(2, iAnz) = CStr(j) : sArr(3, iAnz) = CStr(p)
+            iAnz += 1
+        Next
+        If iAnz > 1 Then Base.SortString_1Z(sArr, 0, iAnz - 1, 1, True)
+    End Sub
+
+    ' The partners of a child below the child.
+    Private Sub AusPartnerVonKind(ByVal j As Integer, ByVal sArr(,) As String, ByVal iAnz As Integer)
+        For i As Integer = 0 To iAnz - 1
+            Dim p As Integer = CInt(sArr(3, i)), f As Integer = CInt(sArr(0, i))
+            OfbAus(" " & OFB.sSc(0, 8) & "oo" & OFB.sSc(1, 8) & " ")
+            If p > -1 Then
+                OfbAus(AusNameSex(p, 3, OFB.bNamFrmOt3, False, False, False, False, True, False, OFB.boAltNamInKlam))
+                AusDatumMD(f, False, False, " ", "", ", ")
+                AusRefIdP(p, " ", False, False)
+            Else
+                OfbAus(OFB.lOu(79))
+                AusDatumMD(f, False, False, " ", "", ", ")
+            End If
+        Next
+    End Sub
+
+    ' Special groups of person id (sSgI) or family id (sSgF).
+    Private Sub AusSpGroupI(ByVal id As Integer, ByVal sT As String, ByRef boOut As Boolean, ByVal boKind As Boolean, ByVal boAdd As Boolean)
+        For i As Integer = 0 To OFB.iRecSi - 1
+            If OFB.iSgI(i) = id Then
+                OfbAusRef(If(OFB.boPrt, ", ", sT) & "<span class=""fn"">" & OFB.sSgI(0, i) & OFB.sNamAb & "</span>" & OFB.sSgI(1, i))
+                boOut = True
+            End If
+        Next
+    End Sub
+
+    Private Sub AusSpGroupF(ByVal id As Integer, ByVal sT As String, ByRef boOut As Boolean, ByVal boAdd As Boolean)
+        For i As Integer = 0 To OFB.iRecSf - 1
+            If OFB.iSgF(i) = id Then
+                OfbAusRef(If(OFB.boPrt, ", ", sT) & "<span class=""fn"">" & OFB.sSgF(0, i) & OFB.sNamAb & "</span>" & OFB.sSgF(1, i))
+                boOut = True
+            End If
+        Next
+    End Sub
+
+    ' Media collected for the entry (sMed): pictures and links; "9" for the church book rows.
+    Private Sub AusMedien(ByVal cTyp As Char)
+        If OFB.iRecMed = 0 Then Exit Sub
+        Dim sOpen As String = If(cTyp = "9"c, "<tr><td>&nbsp;</td><td colspan=""7"">", "<tr><td>&nbsp;</td><td colspan=3>")
+        Dim s As String = ""
+        For i As Integer = 0 To OFB.iRecMed - 1
+            Dim fn As String = OFB.sMed(0, i), tit As String = OFB.sMed(1, i)
+            Dim inet As Boolean = fn.StartsWith("http")
+            Dim sP1 As String = "", sP2 As String = "", sFiNa As String = ""
+            AusMedFnCreate(fn, sP1, sP2, sFiNa, inet)
+            If OFB.boMedCopy AndAlso Not inet Then AusMedFileCopy(sFiNa, sP1, inet)
+            Dim sSrc As String = If(inet, fn, sRpat & sP2 & sP1)
+            If OFB.iMed(1, i) = 0 AndAlso Not OFB.boFotLnk Then
+                s &= "<a href=""" & sSrc & """ target=""_blank""><img src=""" & sSrc & """ height=""" & OFB.DfOpt.nudFotoPixel.Value & """ alt=""" & tit & """ title=""" & tit & """></a> "
+            Else
+                s &= If(s.Length > 0, "<br>", "") & "<a href=""" & sSrc & """ target=""_blank"">" & OFB.sSc(0, 38) & If(tit.Length > 0, tit, Path.GetFileName(fn)) & OFB.sSc(1, 38) & "</a> " & OFB.sMed(2, i)
+            End If
+        Next
+        Ofb1AusB("G"c, sOpen & s & "</td></tr>") : Ofb1AusB("E"c, sOpen & s & "</td></tr>")
+        OFB.iRecMed = 0
+    End Sub
+
+    ' Target of a media file: file name sFiNa (source), sPath1 name in the media folder, sPath2
+    ' the media folder relative to the output.
+    Private Sub AusMedFnCreate(ByVal file As String, ByRef sPath1 As String, ByRef sPath2 As String, ByRef sFiNa As String, ByVal boInet As Boolean)
+        sFiNa = file
+        If Not Path.IsPathRooted(file) AndAlso Not boInet AndAlso OFB.sMedPath.Length > 0 Then sFiNa = Path.Combine(OFB.sMedPath, file)
+        sPath1 = Path.GetFileName(file.Replace("\", "/").Replace("/", Path.DirectorySeparatorChar))
+        sPath2 = If(OFB.boMedCopyMed, "med/", "")
+    End Sub
+
+    ' Copies a media file into the output (folder med when chosen), once per run.
+    Private Sub AusMedFileCopy(ByVal sFiNa As String, ByVal sPath1 As String, ByVal boInet As Boolean)
+        If boInet OrElse Not File.Exists(sFiNa) Then Exit Sub
+        Dim sTgt As String = If(OFB.boMedCopyMed, OFB.sMedAusPath, OFB.sAusPath)
+        If Not Directory.Exists(sTgt) Then Directory.CreateDirectory(sTgt)
+        Dim f As String = Path.Combine(sTgt, sPath1)
+        If Not File.Exists(f) Then File.Copy(sFiNa, f, True)
+    End Sub
+
+    ' The data fields of a person (main person 0, child 3, child of a group 4).
+    Private Sub AusPersonDaten(ByVal j As Integer, ByVal typ As Integer)
+        If j < 0 Then Exit Sub
+        If Not OFB.boDaI(5, j) Then Exit Sub
+        Dim sT As String = If(typ = 0, OFB.sTrO, ", ")
+        Dim e As Integer
+        If OFB.boFontDf Then OfbAus(OFB.sSc(0, 17))
+        For i As Integer = 0 To OFB.bAnzOutI - 1
+            Dim s As String = If(OFB.boPrt, ", ", sT)
+            Select Case OFB.bOutI(0, i)
+                Case 2 : If OFB.sDaI(15, j).Length > OFB.bNam2(1) Then OfbAus(s & OFB.sNam(5) & OFB.sSc(0, 27) & OFB.sDaI(15, j).Substring(OFB.bNam2(1)) & OFB.sSc(1, 27) & OFB.sNam2(1))
+                Case 3 : e = If(OFB.boDf(0, 23), 37, 18) : AusWeiBezStd(s & OFB.sNam(9), 28, OFB.sDaI(e, j), 6, "")
+                Case 4 : e = If(OFB.boDf(0, 23), 38, 20) : AusWeiBezStd(s & OFB.sNam(8), 29, OFB.sDaI(e, j), 6, "")
+                Case 5 : AusWeiBezStd(s & OFB.sNam(1), 31, OFB.sDaI(22, j), 6, "")
+                Case 6 : e = If(OFB.boDf(0, 22), 40, 16) : AusWeiBezStd(s & OFB.sNam(2), 31, OFB.sDaI(e, j), 6, "")
+                Case 7 : If OFB.sDaI(23, j).Length > 0 AndAlso Not boSouNam Then OfbAusRef(s & OFB.sNam(10) & OFB.sDaI(23, j) & OFB.sNamSo(0))
+                Case 8 : AusWeiBezStd(s & OFB.sNam(6), 30, OFB.sDaI(21, j), 6, "")
+                Case 9 : If OFB.iRecDg > 0 Then AusDiverse(OFB.iDaI(0, j), s, False)
+                Case 10 : If OFB.iRecSi > 0 Then AusSpGroupI(OFB.iDaI(0, j), s, False, typ > 0, False)
+                Case 11 : AusWeiBezStd(s & OFB.sNam(13), 32, OFB.sDaI(29, j), 6, "")
+                Case 12 : AusWeiBezStd(s & OFB.sNam(14), 32, OFB.sDaI(30, j), 6, "")
+                Case 13 : AusWeiBezStd(s & OFB.sNam(15), 32, OFB.sDaI(31, j), 6, "")
+                Case 14 : If OFB.sDaI(17, j).Length > 0 Then OfbAusRef(s & OFB.sNam(16) & OFB.sDaI(17, j) & OFB.sNamNo(0))
+                Case 15 : If OFB.sDaI(25, j).Length > 0 Then OfbAus(s & OFB.sNam(0) & OFB.sSc(0, 20) & OFB.sDaI(25, j) & OFB.sSc(1, 20))
+            End Select
+        Next
+        If OFB.boDf(0, 26) AndAlso typ = 0 Then AusAdop(j, False, ", ")
+        If OFB.boFontDf Then OfbAus(OFB.sSc(1, 17))
+    End Sub
+
+    ' The church book entry starts with the link back to the index of its first letter.
+    Private Sub AusPersonLinkVon()
+        If boRefDel OrElse Not OFB.boGesDat Then Exit Sub
+        Ofb1AusB("G"c, "<a name=""i" & OFB.iLfdNr & """></a>")
+    End Sub
+
+    ' Sources of the entry that have no own list page are listed below the entry.
+    Private Sub AusSourFuNoEd()
+        Dim s As String = ""
+        For Each id As String In OFB.aSourIdNewEd
+            Dim k As Integer = OFB.aSourId.IndexOf(id)
+            If k > -1 Then s &= "<br>" & OFB.sSc(0, 16) & OFB.sNamSr(0) & id.Trim("@"c) & OFB.sNamSr(1) & OFB.sSc(1, 16) & " " & OFB.sSor(0, k)
+            OFB.aSourIdOutEd.Add(id)
+        Next
+        If s.Length > 0 Then
+            Dim r As String = "<tr><td>&nbsp;</td><td colspan=""" & If(OFB.bTyp = 9, 7, 3) & """><span class=""fuz"">" & s.Substring(4) & "</span></td></tr>"
+            Ofb1Aus("B"c, r)
+        End If
+        OFB.aSourIdNewEd.Clear()
+    End Sub
+
+    ' True when field iDf of child idx may be shown: selected and not suppressed by data protection.
+    Private Function NoDsChild(ByVal idx As Integer, ByVal boSel As Boolean, ByVal iDf As Integer) As Boolean
+        Return boSel AndAlso idx > -1 AndAlso OFB.boDaI(5, idx) AndAlso OFB.bDaI(8, idx) <> 2 AndAlso OFB.bDaI(8, idx) <> 3
+    End Function
+
+    ' Source of the family written as a footnote mark behind the family sign.
+    Private Function PrepSourFam(ByVal j As Integer) As String
+        If OFB.sDaF(12, j).Length = 0 Then Return ""
+        Return OFB.sNam(26) & OFB.sDaF(12, j) & OFB.sNamSo(3)
+    End Function
+
+    ' Children of the couple (mother iMa, father iFe, 1-based numbers) sorted by birth into sSortK.
+    Private Sub SelectKinder29(ByVal iRec As Integer, ByVal iMa As Integer, ByVal iFe As Integer)
+        Dim lst As New List(Of Integer)
+        For p As Integer = 0 To OFB.iRecId - 1
+            If (iFe > 0 AndAlso OFB.iDaI(2, p) = iFe AndAlso (iMa <= 0 OrElse OFB.iDaI(1, p) = iMa)) OrElse
+               (iFe <= 0 AndAlso iMa > 0 AndAlso OFB.iDaI(1, p) = iMa AndAlso OFB.iDaI(2, p) = 0) Then lst.Add(p)
+        Next
+        FillSortK(lst) : OFB.iAnzK = lst.Count
+    End Sub
+
+    ' Children of a record without parents ("I_OFB_" ...): its own children.
+    Private Sub SelectKinder_NoPar(ByVal iRec As Integer)
+        Dim lst As New List(Of Integer)
+        If iRec > -1 AndAlso OFB.sDaI(53, iRec).Length > 0 Then
+            For Each s As String In OFB.sDaI(53, iRec).Split("¤"c) : lst.Add(CInt(s)) : Next
+        End If
+        FillSortK(lst) : iAnzKu = lst.Count
+    End Sub
+
+    Private Sub FillSortK(ByVal lst As List(Of Integer))
+        ReDim OFB.sSortK(2, Math.Max(0, lst.Count - 1))
+        For i As Integer = 0 To lst.Count - 1
+            Dim k As Integer = lst(i)
+            OFB.sSortK(0, i) = CStr(k)
+            OFB.sSortK(1, i) = If(OFB.sDaI(3, k) = "0000.00.00", OFB.sDaI(6, k), OFB.sDaI(3, k))
+            OFB.sSortK(2, i) = CStr(OFB.iDaI(0, k))
+        Next
+        If lst.Count > 1 Then Base.SortStringZbu(OFB.sSortK, 0, lst.Count - 1, 1)
+    End Sub
+End Class

@@ -1,0 +1,178 @@
+' Helpers of the statistics and the writing of its pages: one HTML page and one ";"-separated
+' CSV file per chosen statistic, named after the type (st<type>.htm / .csv).
+Partial Public Class AusStat
+
+    ' Text to the files the statistics and index pages have open (complete and single file).
+    Public Sub OfbAus(ByVal s As String)
+        OFB.AusO.Ofb1Aus("B"c, s)
+    End Sub
+
+    ' The year as text when it may be used: a real year and, unless inexact dates count, an
+    ' exact date (qualifier 0 or 1). "" otherwise.
+    Private Function GetYearValue_Int(ByVal sYear As String, ByVal bQual As Integer, ByVal boInexact As Boolean) As String
+        If sYear Is Nothing OrElse sYear.Length < 4 OrElse sYear = "0000" OrElse Not IsNumeric(sYear) Then Return ""
+        If Not boInexact AndAlso bQual > 1 Then Return ""
+        Return sYear
+    End Function
+
+    Private Function IsDateOk2Use(ByVal sDat As String, ByVal bQual As Integer, ByVal boInexact As Boolean) As Boolean
+        If sDat Is Nothing OrElse sDat.Length < 10 OrElse sDat.StartsWith("0000") Then Return False
+        Return boInexact OrElse bQual <= 1
+    End Function
+
+    ' True when the place belongs to the home places of the statistics (no list: every place).
+    Private Function IsPlaceHeim(ByVal sPlac As String) As Boolean
+        If aHeim.Count = 0 Then Return True
+        If sPlac Is Nothing OrElse sPlac.Length = 0 Then Return False
+        Dim p As String = sPlac.ToLower
+        For Each h As String In aHeim
+            If p.StartsWith(h) Then Return True
+        Next
+        Return False
+    End Function
+
+    ' Clears the sum row with columns 0 to n.
+    Private Sub Prep_SumZei(ByVal n As Integer)
+        ReDim iDatSum(n)
+    End Sub
+
+    ' Texts of the person columns iColI and family columns iColF that start with one of sLst
+    ' ("*" all), lower-cased into aOut; sOut lists them for the page.
+    Private Sub GetTexte_IF_1x(ByVal sLst() As String, ByVal iColI() As Integer, ByVal iColF() As Integer, ByRef aOut As ArrayList, ByRef sOut As String)
+        aOut.Clear()
+        Dim lst As ArrayList = aOut
+        Dim add = Sub(t As String)
+                      If t Is Nothing OrElse t.Length = 0 Then Exit Sub
+                      t = t.ToLower
+                      For Each s As String In sLst
+                          If s.Length > 0 AndAlso (s = "*" OrElse t.StartsWith(s)) AndAlso lst.IndexOf(t) < 0 Then lst.Add(t) : Exit For
+                      Next
+                  End Sub
+        For i As Integer = 0 To OFB.iRecId - 1
+            For Each c As Integer In iColI : add(OFB.sDaI(c, i)) : Next
+        Next
+        For i As Integer = 0 To OFB.iRecFd - 1
+            For Each c As Integer In iColF : add(OFB.sDaF(c, i)) : Next
+        Next
+        aOut.Sort()
+        sOut = String.Join(", ", aOut.ToArray.Select(Function(o) CStr(o)))
+    End Sub
+
+    ' Rows of the birth gap statistic: each entry "period¤count", cTyp names the date kind.
+    Private Sub Convert2KiBuLueck(ByVal cTyp As Char, ByVal sCnt() As String)
+        Dim sKind As String = If(cTyp = "0"c, OFB.lOu(243), If(cTyp = "1"c, OFB.lOu(245), If(cTyp = "2"c, OFB.lOu(246), "")))
+        For i As Integer = 0 To sCnt.Length - 1
+            Dim n As Integer = If(sCnt(i) Is Nothing OrElse sCnt(i).Length = 0, 0, sCnt(i).Split("¤"c).Length)
+            If bo0 OrElse n > 0 Then aDat.Add(AddPeriode(i, True) & "¤" & n & If(sKind.Length > 0, "¤" & sKind, "")) : bo0 = boNoSkip0Int
+        Next
+    End Sub
+
+    ' A given name or surname cut to its first word (given names of type 4/20 without the separator
+    ' parts) and closed with "¤" for counting; "" when nothing is left.
+    Private Function ConvertNames(ByVal sNam As String, ByVal sSex As String, ByVal boVn As Boolean) As String
+        If sNam.Length = 0 Then Return ""
+        Dim s As String = sNam
+        If boVn Then
+            Dim p As Integer = s.IndexOf(" ")
+            If p > 0 Then s = s.Substring(0, p)
+        End If
+        Return s.Trim & "¤"
+    End Function
+
+    ' The name without the words of the list (e.g. "von", "zu").
+    Private Function ConvertNamesB(ByVal sNam As String, ByVal sWrd() As String) As String
+        Dim w As New List(Of String)
+        For Each s As String In sNam.Split(" "c)
+            If s.Length > 0 AndAlso Array.IndexOf(sWrd, s.ToLower) < 0 Then w.Add(s)
+        Next
+        Return String.Join(" ", w)
+    End Function
+
+    ' Frequencies of the "¤"-separated entries: the iTop most frequent as "name (n)", then "¤" and
+    ' the total; boNbr adds the count.
+    Private Function GetHaeufigkeit(ByVal sEnt As String, ByVal iTop As Integer, ByVal boSex As Boolean) As String
+        Dim d As New Dictionary(Of String, Integer)
+        If sEnt IsNot Nothing Then
+            For Each s As String In sEnt.Split("¤"c)
+                If s.Length > 0 Then d(s) = If(d.ContainsKey(s), d(s), 0) + 1
+            Next
+        End If
+        Dim lst = d.OrderByDescending(Function(k) k.Value).ThenBy(Function(k) k.Key).Take(Math.Max(1, iTop))
+        Dim sOut As String = String.Join(", ", lst.Select(Function(k) k.Key & If(boNbr, " (" & k.Value & ")", "")))
+        Return sOut & "¤" & d.Values.Sum()
+    End Function
+
+    Private Function GetHaeufigkeit2(ByVal sEnt As String, ByVal iTop As Integer, ByVal sPre As String) As String
+        Return sPre & GetHaeufigkeit(sEnt, iTop, False)
+    End Function
+
+    ' Frequency table of the list: "name¤count" rows, the iTop most frequent.
+    Private Function GetHaeufigkeitB(ByVal aLst As ArrayList, ByVal iTop As Integer) As String
+        Dim d As New Dictionary(Of String, Integer)
+        For Each o As Object In aLst
+            Dim s As String = CStr(o)
+            d(s) = If(d.ContainsKey(s), d(s), 0) + 1
+        Next
+        Return String.Join(", ", d.OrderByDescending(Function(k) k.Value).ThenBy(Function(k) k.Key).Take(Math.Max(1, iTop)).Select(Function(k) k.Key & " (" & k.Value & ")"))
+    End Function
+
+    Private Function GetTopWerte(ByVal sEnt As String, ByVal iTop As Integer) As String
+        Dim s As String = GetHaeufigkeit(sEnt, iTop, False)
+        Return s.Substring(0, s.LastIndexOf("¤"))
+    End Function
+
+    ' Writes every chosen statistic: HTML page and CSV file.
+    Private Sub AusStaFiles()
+        For Each t As Integer In bSt
+            If t >= OFB.boSta.Length OrElse Not OFB.boSta(t) Then Continue For
+            bStTyp = t
+            OFB.StatWrite(" >>> " & OFB.sParTS(t))
+            iDatSum = Nothing
+            PrepStat()
+            iPrbCnt += 1 : OFB.prbMain.Value = Math.Min(CInt(iPrbCnt), OFB.prbMain.Maximum) : Application.DoEvents()
+            If aDat.Count = 0 AndAlso (sDatB Is Nothing OrElse bStTyp <> 0) Then Continue For
+            WriteStatFiles(t)
+        Next
+    End Sub
+
+    Private Sub WriteStatFiles(ByVal t As Integer)
+        Dim sNam As String = "st" & t.ToString("00")
+        Dim sTit As String = OFB.sParTS(t)
+        Dim rows As New List(Of String())
+        If t = 0 AndAlso sDatB IsNot Nothing Then
+            For i As Integer = 0 To sDatB.Length - 1
+                If sDatB(i) IsNot Nothing AndAlso sDatB(i).Length > 0 Then rows.Add({OFB.sParTSB(Math.Min(i, OFB.sParTSB.Length - 1)), sDatB(i)})
+            Next
+        End If
+        For Each o As Object In aDat : rows.Add(CStr(o).Split("¤"c)) : Next
+        If boSum AndAlso iDatSum IsNot Nothing AndAlso rows.Count > 0 Then
+            rows.Add({OFB.lOu(247)}.Concat(iDatSum.Select(Function(x) CStr(x))).ToArray)
+        End If
+        ' CSV
+        Dim sw As New StreamWriter(Path.Combine(OFB.sCsvPath, sNam & ".csv"), False, New System.Text.UTF8Encoding(True))
+        sw.WriteLine(sTit)
+        For Each r As String() In rows
+            sw.WriteLine(String.Join(cSep, r.Select(Function(x) StripTags(x))))
+        Next
+        sw.Close()
+        ' HTML
+        OFB.AusO.Kopf4Zeilen("G"c, OFB.sOfbFNam & "_" & sNam & OFB.sFiEx, sTit, "co", "")
+        Dim g As Boolean = OFB.boGesDat : OFB.boGesDat = True
+        OFB.AusO.Ofb1Aus("G"c, "</head><body><div align=""center""><h2>" & sTit & "</h2>")
+        OFB.AusO.Ofb1Aus("G"c, "<table class=""st"" " & OFB.sBorder & ">")
+        Dim bAlt As Boolean = False
+        For Each r As String() In rows
+            OFB.AusO.Ofb1Aus("G"c, If(boLinCo AndAlso bAlt, sTrColO, "<tr>") & String.Join("", r.Select(Function(x) "<td>" & x & "</td>")) & "</tr>")
+            bAlt = Not bAlt
+        Next
+        OFB.AusO.Ofb1Aus("G"c, "</table></div>")
+        OFB.AusO.FusszeilenText("G"c)
+        OFB.AusO.Ofb1Aus("G"c, "</body></html>")
+        OFB.oGesaFile.Close() : OFB.oGesaFile = Nothing
+        OFB.boGesDat = g
+    End Sub
+
+    Private Shared Function StripTags(ByVal s As String) As String
+        Return System.Text.RegularExpressions.Regex.Replace(If(s, ""), "<[^>]*>", "").Replace("&nbsp;", " ").Replace(";", ",")
+    End Function
+End Class

@@ -1,0 +1,149 @@
+' Index lists: the sort rows of one list type (sSortR), the detailed list of non-person types
+' and the lists of notes, repositories, places and sources.
+Partial Public Class AusVl
+
+    ' Builds sSortR for list type bVzTyp (0 reference number, 1 record, 2 text, 3 sort text,
+    ' 4-6 sort keys) and from it sVerzLst.
+    Private Sub Prep_sSortR()
+        Dim iMax As Integer = Math.Max(100, 2 * (OFB.iAnzRp + OFB.iAnzRe) + 30)
+        Dim r, id As Integer
+        bIdxR = 6
+        ReDim sSortR(bIdxR, iMax)
+        iAnzR = 0 : iAnzV = 0
+        Select Case bVzTyp
+            Case 0, 1, 2, 12, 13, 14, 24
+                For id = 0 To OFB.iAnzRp - 1
+                    r = OFB.iRefVerzP(1, id)
+                    If bVzTyp = 0 AndAlso OFB.sDaI(19, r) <> "M" Then Continue For
+                    If bVzTyp = 1 AndAlso OFB.sDaI(19, r) <> "F" Then Continue For
+                    If bVzTyp = 24 AndAlso OFB.sDaI(64, r) < OFB.sChanDate Then Continue For
+                    If iAnzR + 2 > iMax Then iMax += OFB.P100 : ReDim Preserve sSortR(bIdxR, iMax)
+                    Dim sN As String = If(bVzTyp = 14 AndAlso OFB.sDaI(2, r).Length > 0, OFB.sDaI(2, r), OFB.sDaI(1, r))
+                    Dim sT As String = sN & ", " & OFB.sDaI(0, r)
+                    sSortR(0, iAnzR) = OFB.iRefVerzP(0, id).ToString.PadLeft(6, "0"c)
+                    sSortR(1, iAnzR) = r.ToString.PadLeft(6, "0"c)
+                    sSortR(2, iAnzR) = sT & LifeTime(r)
+                    sSortR(3, iAnzR) = sT
+                    sSortR(6, iAnzR) = OFB.sDaI(0, r)
+                    iAnzR += 1
+                Next
+            Case 3 : Prep_sSortR_0123_Vnam(0, iMax)
+            Case 22 : Prep_sSortR_0123_Vnam(55, iMax)
+            Case 4, 16 : Prep_sSortR_0123_Nnam(1, iMax)
+            Case 5 : Prep_sSortR_0123_Loc_Occ(20, iMax)
+            Case 6 : Prep_sSortR_0123_Loc_Occ(16, iMax)
+            Case 15 : Prep_sSortR_0123_Loc_Occ(18, iMax)
+            Case 17 : Prep_sSortR_0123_Loc_Occ(24, iMax)
+            Case 21 : Prep_sSortR_0123_Loc_Occ(70, iMax)
+            Case 23 : Prep_sSortR_0123_Loc_Occ(65, iMax)
+            Case 9
+                For Each c As Integer In {4, 7, 10, 13} : Prep_sSortR_0123_Loc_Occ(c, iMax) : Next
+                If OFB.boOrt(7) Then TransEvResiOrt2sSortR("I"c, iMax)
+                If OFB.boOrt(8) Then TransEvResiOrt2sSortR("F"c, iMax)
+                Prep_sSortR_23_Loc()
+            Case 19 : If OFB.boOrt(9) Then TransEvResiOrt2sSortR("A"c, iMax)
+            Case 20 : If OFB.boOrt(10) Then TransEvResiOrt2sSortR("W"c, iMax)
+            Case 7, 8, 10, 18
+                Dim c As Integer = If(bVzTyp = 7 OrElse bVzTyp = 18, 3, 9)
+                If bVzTyp = 10 Then
+                    For id = 0 To OFB.iAnzRe - 1
+                        r = OFB.iRefVerzE(1, id)
+                        If OFB.sDaF(0, r) = "0000.00.00" Then Continue For
+                        If iAnzR + 2 > iMax Then iMax += OFB.E300 : ReDim Preserve sSortR(bIdxR, iMax)
+                        Dim p As Integer = Math.Max(OFB.iDaF(1, r), OFB.iDaF(2, r)) - 1
+                        AddDateRow(OFB.iRefVerzE(0, id), If(p > -1, p, 0), OFB.sDaF(0, r), If(p > -1, " " & OFB.sDaI(1, p) & ", " & OFB.sDaI(0, p), ""))
+                    Next
+                Else
+                    For id = 0 To OFB.iAnzRp - 1
+                        r = OFB.iRefVerzP(1, id)
+                        If OFB.sDaI(c, r) = "0000.00.00" Then Continue For
+                        If iAnzR + 2 > iMax Then iMax += OFB.P100 : ReDim Preserve sSortR(bIdxR, iMax)
+                        Dim d As String = OFB.sDaI(c, r)
+                        If bVzTyp = 18 Then d = "0000" & d.Substring(4)
+                        AddDateRow(OFB.iRefVerzP(0, id), r, d, " " & OFB.sDaI(1, r) & ", " & OFB.sDaI(0, r))
+                    Next
+                End If
+        End Select
+        If iAnzR = 0 Then Exit Sub
+        ReDim Preserve sSortR(bIdxR, Math.Max(iMax, iAnzR))
+        For i As Integer = 0 To iAnzR - 1
+            For k As Integer = 0 To bIdxR
+                If sSortR(k, i) Is Nothing Then sSortR(k, i) = ""
+            Next
+        Next
+        Prep_sVerzLst_Namen()
+    End Sub
+
+    Private Sub AddDateRow(ByVal iNr As Integer, ByVal r As Integer, ByVal sDat As String, ByVal sNam As String)
+        sSortR(0, iAnzR) = iNr.ToString.PadLeft(6, "0"c)
+        sSortR(1, iAnzR) = r.ToString.PadLeft(6, "0"c)
+        sSortR(2, iAnzR) = sDat & If(boVzDatNam, sNam, "")
+        sSortR(3, iAnzR) = sDat
+        iAnzR += 1
+    End Sub
+
+    ' " (* 1850, + 1910)" behind a name of the person lists.
+    Private Function LifeTime(ByVal r As Integer) As String
+        Dim b As String = If(OFB.sDaI(3, r) <> "0000.00.00", OFB.sDaI(3, r), OFB.sDaI(6, r))
+        Dim d As String = If(OFB.sDaI(9, r) <> "0000.00.00", OFB.sDaI(9, r), OFB.sDaI(12, r))
+        If b = "0000.00.00" AndAlso d = "0000.00.00" Then Return ""
+        Return " (" & If(b <> "0000.00.00", "* " & b.Substring(0, 4), "") & If(d <> "0000.00.00", If(b <> "0000.00.00", ", ", "") & "+ " & d.Substring(0, 4), "") & ")"
+    End Function
+
+    ' Detailed list of a non-person type: each entry with the reference numbers of its persons.
+    Private Sub AusVzlFilesDetaList(ByVal boDeta As Boolean)
+        Dim sFiExt As String = OFB.sFiEx & "#mid"" target=""main"
+        Dim k As Integer = 0
+        For i As Integer = 0 To iAnzV - 1
+            If sVerzLst(3, i) <> "" AndAlso boVzSplit AndAlso sVzSplLast >= "A" AndAlso sVzSplLast < "X" Then SplitVzlist("D"c)
+            If sVerzLst(3, i) <> "" AndAlso boVzSplit Then sVzSplLast = sVerzLst(3, i)(0)
+            Dim sRef As String = "", sLast As String = ""
+            Do While k < iAnzR AndAlso sSortR(3, k).ToUpper <> sVerzLst(1, i).ToUpper
+                k += 1
+            Loop
+            Do While k < iAnzR AndAlso sSortR(3, k).ToUpper = sVerzLst(1, i).ToUpper
+                If sSortR(0, k) <> sLast Then
+                    If boRefDel Then
+                        sRef &= sKl(2) & OFB.sPreNr & CInt(sSortR(0, k)) & sKl(3)
+                    Else
+                        sRef &= " <a href=""" & OFB.AusO.AddSd(CInt(sSortR(0, k)), False) & OFB.sFiNaE & CInt(sSortR(0, k)) & sFiExt & sKl(0) & OFB.sPreNr & (CInt(sSortR(0, k)) + OFB.iAdNr) & sKl(1)
+                    End If
+                    sLast = sSortR(0, k)
+                End If
+                k += 1
+            Loop
+            OFB.oGesaFile.WriteLine("<tr><td>" & If(boRefDel, "", "<a name=""i" & (i + 1) & """></a>") & sVerzLst(0, i) & "</td><td>" & sRef & "</td></tr>")
+        Next
+        OFB.oGesaFile.WriteLine("</table></div></body></html>")
+        OFB.oGesaFile.Close()
+    End Sub
+
+    ' Print preview of the surname list: the same as the detailed list.
+    Private Sub AusVzlFilesDetaList_VorAll()
+        AusVzlFilesDetaList(False)
+    End Sub
+
+    ' List page of notes (N), repositories (R), places (L) or sources (S) referenced by the book:
+    ' one anchor per record, id and text.
+    Private Sub AusVzlNSRL(ByVal sXxr(,) As String, ByVal aId As ArrayList, ByVal iAnz As Integer, ByVal cTyp As Char)
+        Dim sLnk As String = Choose(" NRSL".IndexOf(cTyp), OFB.sFiNaNI, OFB.sFiNaRI, OFB.sFiNaSI, OFB.sFiNaLI).ToString
+        Dim sFile As String = sLnk.Substring(0, sLnk.IndexOf("#"))
+        Dim sNr() As String = Choose(" NRSL".IndexOf(cTyp), OFB.sNamNr, OFB.sNamRr, OFB.sNamSr, OFB.sNamLr)
+        Dim iPar As Integer = Choose(" NRSL".IndexOf(cTyp), 19, 20, 21, 22)
+        Dim sTit As String = If(OFB.sParT.Length > iPar, OFB.sParT(iPar), "")
+        OFB.AusO.Kopf4Zeilen("G"c, sFile, sTit, "co", "")
+        OFB.oGesaFile.WriteLine("</head><body><div align=""center""><h2>" & sTit & "</h2></div>")
+        OFB.oGesaFile.WriteLine("<table " & OFB.sBorder & ">")
+        For i As Integer = 0 To iAnz - 1
+            Dim id As String = CStr(aId(i))
+            If aRecNSRLO.Count > 0 AndAlso aRecNSRLO.IndexOf(id) < 0 Then Continue For
+            If sXxr(0, i).Length = 0 Then Continue For
+            OFB.oGesaFile.WriteLine("<tr><td style=""vertical-align:top""><a name=""" & sLnk.Substring(sLnk.IndexOf("#") + 1) & i & """></a>" &
+                                    OFB.sSc(0, 16) & sNr(0) & id.Trim("@"c) & sNr(1) & OFB.sSc(1, 16) & "</td><td>" & sXxr(0, i) & "</td></tr>")
+        Next
+        OFB.oGesaFile.WriteLine("</table>")
+        OFB.AusO.FusszeilenText("G"c)
+        OFB.oGesaFile.WriteLine("</body></html>")
+        OFB.oGesaFile.Close()
+    End Sub
+End Class

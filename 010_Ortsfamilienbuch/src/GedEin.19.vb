@@ -1,0 +1,31 @@
+' List of the persons that data protection hides or shortens (chkDprList, shown by cmdDprList).
+Partial Public Class GedEin
+
+    ''' <summary>
+    ''' Writes sDsFile: one line per person with mark 1 (not written), 2 (no dates), 3 (name only)
+    ''' or 4 (removed), sorted by name: id, surname, given name, birth date, what was done.
+    ''' </summary>
+    Public Sub AusPersonDS()
+        If OFB.sDsFile Is Nothing OrElse OFB.sDsFile.Length = 0 Then Exit Sub
+        Dim lst As New List(Of String)
+        Dim iCnt(4) As Integer
+        For i As Integer = 0 To OFB.iRecId - 1
+            Dim m As Integer = OFB.bDaI(8, i)
+            If m < 1 OrElse m > 4 Then Continue For
+            iCnt(m) += 1
+            lst.Add((OFB.sDaI(1, i) & ", " & OFB.sDaI(0, i)).PadRight(40) & vbTab & OFB.sDaI(26, i) & vbTab &
+                    OFB.sDaI(3, i) & vbTab & OFB.lMs(312 + m))
+        Next
+        lst.Sort(StringComparer.CurrentCultureIgnoreCase)
+        Using sw As New StreamWriter(OFB.sDsFile, False, New UTF8Encoding(True))
+            sw.WriteLine(Base.InsDat(OFB.lMs(312), IO.Path.GetFileName(OFB.sGedFile), Now.ToString("yyyy-MM-dd HH:mm"), "", ""))
+            sw.WriteLine()
+            For Each s As String In lst : sw.WriteLine(s) : Next
+            sw.WriteLine()
+            For m As Integer = 1 To 4
+                sw.WriteLine(OFB.lMs(312 + m) & ": " & iCnt(m))
+            Next
+        End Using
+    End Sub
+
+End Class
