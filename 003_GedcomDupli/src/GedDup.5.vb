@@ -145,7 +145,6 @@ Partial Friend Class GedDup
         End If
         boLoad = True
         CheckDataFile()
-        If tssLabel.Text = "" Then WriteTss(lMs(0))
     End Sub
 
     ''' <summary>
@@ -282,6 +281,10 @@ Partial Friend Class GedDup
     End Sub
 
     Private Sub CmdHilfe_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdHilfe.Click
+        ShowHelp()
+    End Sub
+
+    Public Sub ShowHelp()
         Dim sFile As String = Base.InsDat(lMb(2), "3")
         If File.Exists(sGedIniDir & "\" & sFile) Then
             Process.Start(sGedIniDir & "\" & sFile)

@@ -143,10 +143,26 @@ Partial Friend Class GedDup
     End Sub
 
 #Region "pair list"
+    ''' <summary>
+    ''' Shows pair i, or the next one in the direction of the step that is not done yet (merged,
+    ''' deleted or put on the not-a-duplicate list).
+    ''' </summary>
     Private Sub ShowPair(ByVal i As Integer)
         If iAnzGd = 0 Then Exit Sub
-        iShow = Math.Max(0, Math.Min(iAnzGd - 1, i))
-        WriteOutLst()
+        i = Math.Max(0, Math.Min(iAnzGd - 1, i))
+        Dim iStep As Integer = IIf(i < iShow, -1, 1)
+        For Each iDir As Integer In {iStep, -iStep}
+            Dim j As Integer = i
+            Do While j >= 0 AndAlso j < iAnzGd
+                If boGedDup(j) Then
+                    iShow = j
+                    WriteOutLst()
+                    Exit Sub
+                End If
+                j += iDir
+            Loop
+        Next
+        WriteTss(lMs(166))
     End Sub
 
     Private Sub CmdAddSub_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdAdd1.Click, cmdAdd2.Click, cmdAdd3.Click, cmdAdd4.Click, cmdAdd5.Click,

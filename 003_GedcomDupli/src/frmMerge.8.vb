@@ -580,7 +580,7 @@ Partial Public Class frmMerge
     End Sub
 
     Private Sub CmdHilfe_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdHilfe.Click
-        My.Forms.GedDup.cmdHilfe.PerformClick()
+        My.Forms.GedDup.ShowHelp()
     End Sub
 #End Region
 

@@ -27,7 +27,7 @@ Partial Public Class frmSync
         My.Forms.GedDup.FileBackup(sGedFiNaN)
         My.Forms.GedDup.FileBackup(sGedFiNaN2)
         My.Forms.GedDup.FileBackup(sSyncFile)
-        lblGedNew.Text = lMs(133) & sGedFiNaN & "  /  " & sGedFiNaN2
+        lblGedNew.Text = lMs(133) & Path.GetFileName(sGedFiNaN) & " / " & Path.GetFileName(sGedFiNaN2)
         lblGedNew.ForeColor = SystemColors.ControlText
         tssLabIF.Text = InsDat(lMs(135), aIndiId.Count & "/" & aIndiId2.Count, aFamId.Count & "/" & aFamId2.Count)
         cmdNoDup.Enabled = My.Forms.GedDup.cmdNoDup.Enabled
@@ -668,7 +668,7 @@ Partial Public Class frmSync
     End Sub
 
     Private Sub CmdHilfe_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdHilfe.Click
-        My.Forms.GedDup.cmdHilfe.PerformClick()
+        My.Forms.GedDup.ShowHelp()
     End Sub
 
     Private Sub CmdReturn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdReturn.Click
