@@ -121,8 +121,7 @@ Partial Public Class GedRen
     boInit = True
     cmbSortIndi.SelectedIndex = 0
     cmbSortSequI.SelectedIndex = 0
-    ' Cuts the executable name off, leaving its folder without a trailing backslash. The path must
-    ' contain a backslash, or Substring(0, -1) throws.
+    ' Cuts the executable name off at its last \ or /, leaving its folder without a trailing separator.
     sAppDir = sAppDir.Substring(0, sAppDir.LastIndexOfAny("\/".ToCharArray))
     Dim sArgs() As String = Base.GetCommandLineArgs()
     For i As Integer = 0 To sArgs.Length - 1

@@ -6,7 +6,6 @@ Partial Public Class GedSor
     ''' <summary>Lib</summary>
     Public Shared Base As OFB_Base.OFB_Base
 
-    Private Const iStep As Int32 = 500
 
     'Logdatei
     Public Shared lMs() As String
@@ -260,7 +259,7 @@ Partial Public Class GedSor
         lblSortGedTag1.Visible = (bTagGrp = 2)
     End Sub
 
-    Private Sub CmdSort_Click(sender As Object, e As EventArgs)
+    Private Sub CmdSort_Click(sender As Object, e As EventArgs) Handles cmdSort.Click
         StartSort()
     End Sub
 

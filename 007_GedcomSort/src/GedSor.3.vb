@@ -7,7 +7,6 @@ Partial Public Class GedSor
   Inherits System.Windows.Forms.Form
 
   Private Const sRep As String = "00"
-  Private Const iStep As Integer = 500
 
   Private Sub ReadGedData()
     'Datensaetze uebertragen, Tags entfernen
