@@ -10,15 +10,15 @@ Partial Class frmColorFont
     Friend WithEvents lstNam1 As System.Windows.Forms.ListBox
     Friend WithEvents lstLink1 As System.Windows.Forms.ListBox
     Friend WithEvents lblLink3 As System.Windows.Forms.Label
-    Friend WithEvents lstBrarerixTxt As System.Windows.Forms.ListBox
+    Friend WithEvents lstOfbTxt As System.Windows.Forms.ListBox
     Friend WithEvents lblLink2 As System.Windows.Forms.Label
     Friend WithEvents lblLink1 As System.Windows.Forms.Label
-    Friend WithEvents lblBrarerixUtit As System.Windows.Forms.Label
+    Friend WithEvents lblOfbUtit As System.Windows.Forms.Label
     Friend WithEvents lblMenuA1 As System.Windows.Forms.Label
     Friend WithEvents lblMenu As System.Windows.Forms.Label
     Friend WithEvents lblMenuNam0 As System.Windows.Forms.Label
     Friend WithEvents lblMenuPers As System.Windows.Forms.Label
-    Friend WithEvents lblBrarerixTit As System.Windows.Forms.Label
+    Friend WithEvents lblOfbTit As System.Windows.Forms.Label
     Friend WithEvents cmdSchliessen As System.Windows.Forms.Button
     Friend WithEvents grpColFontDatei As System.Windows.Forms.GroupBox
     Friend WithEvents txtColoFontDatei As System.Windows.Forms.TextBox
