@@ -13,8 +13,6 @@ Partial Public Class GedRed
   Public Const bsDaF As Integer = 14
 
   'Mod Class-Var
-  Public Shared sGedFiNaTmp As String
-  Public Shared sGxpdFiNa   As String
 
   Private Sub GedcomRedu_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     Dim sGedPrel As String = ""
@@ -51,8 +49,8 @@ Partial Public Class GedRed
     boReadGed = False
 
     ' Drops the last path segment, for example C:\Prog\GedRed\bin becomes C:\Prog\GedRed. The path
-    ' must contain a backslash.
-    sAppDir = sAppDir.Substring(0, sAppDir.LastIndexOf("\"))
+    ' must contain a backslash or slash.
+    sAppDir = sAppDir.Substring(0, sAppDir.LastIndexOfAny("\/".ToCharArray))
 
     ' Parameters an Form übergeben: 
     ' path and name of the .grsd-file

@@ -9,8 +9,6 @@ Partial Public Class GedRed
 #End Region
 
 #Region " Var-Višs aus Base-Modul "
-    Public Shared iPaDf() As Integer                        '   Default-Tag (in z-Array) für Ort & Name-Teil der Standard-Einschränkungen
-    Public Shared bIdxDat As Integer                        '  Letzter Index Datensatz-Struktur ist Datensatz
 #End Region
 
 #Region " Controls "

@@ -50,7 +50,6 @@ Partial Public Class GedRed
 
     '--------------------------------- USR-Dir: Eintrag in Regsitry ----------------------------------------
 
-    Dim ProjectAppDir As String     ' gesetzt am Programm-Start von ProgParam()    ' r/w Reg: ...\App Dir
 
     '---------------------------------FileDir ---------------------------------------------
     '                                                                           ' r/w Reg: File-Dir
@@ -59,7 +58,6 @@ Partial Public Class GedRed
     '---------------------------------File-Load -----------------------------------------------------------
     Public Shared sGrsdFileLoaded As String       ' Name des GRSD-Arbeitsfiles geladen zB in GedRed.txtFile
     Dim iAnzDefFiles As Integer ' Anz der .def-File ...
-    Dim boLoad As Boolean            ' Load-End
     Dim boIniUsrDir As Boolean       ' Initialisierung GxpdVerzeichnis (auf UserDir)
 
     '--------------------------------- GED-Parameter, Sprache ---------------------------------------------
@@ -201,7 +199,6 @@ Partial Public Class GedRed
 
     Dim boSuch2 As Boolean
 
-    Dim sDsRuleFile As String
     Public Shared boDsSf56 As Boolean                 ' true bei Ersatz-Option 4 KA-vaterI ...
     Public Shared bDs1Typ As Integer '  Kennung, ob 1 = GEBU, 2 =..TAUF, oder 3 = GETAUF
     Public Shared boDsSp As Boolean  ' Kennung GrsD-Inputdata-Ds-60 (spezielles DS verarbeiten)
@@ -231,7 +228,6 @@ Partial Public Class GedRed
     ''' actual array size are separate values, and these declarations do not keep them in step.
     ''' </summary>
     Dim iBuff As Integer                  ' ## 3.2.0  Zähler #Datensätze im Buffer
-    Dim iMaxBuf As Integer
     Dim sFrst As String
     Dim xRef As String
     Dim boLoadFrm As Boolean
@@ -305,6 +301,5 @@ Partial Public Class GedRed
     Const MskMaxS As Integer = 21 ' current length für StammListe-Namen
 
     Dim sListFile As String
-    Dim boSaveTmpFile As Boolean
     '******************************************************************************************
 End Class
