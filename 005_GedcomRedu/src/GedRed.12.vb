@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Text
-
 Partial Public Class GedRed
 
 #Region "Reduzieren"

@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Text
-
 Partial Public Class GedSor
     Inherits System.Windows.Forms.Form
 

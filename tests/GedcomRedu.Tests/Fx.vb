@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports GedcomRedu
-
 ''' <summary>
 ''' The program's default form instance (the code reads GedRed.x through it), prepared the way
 ''' Load prepares it, without the licence check; and a small GEDCOM with profile and definition.

@@ -1,5 +1,3 @@
-Imports GedcomRedu
-
 ''' <summary>
 ''' One test per job of GedcomRedu, each on the small GEDCOM of Fx: reduce (place selection,
 ''' ancestors with person selection and data protection, elimination with media), definition

@@ -1,5 +1,3 @@
-Imports GedcomRedu
-
 ''' <summary>
 ''' Rules and branches the reduction rests on: formula checks, selection variants, data protection
 ''' suppression, place tidying and the mistakes StartRedu refuses.
