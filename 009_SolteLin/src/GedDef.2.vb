@@ -59,12 +59,11 @@ Partial Public Class GedDef
         sUsrDir &= IIf(File.Exists(sAppDir & "\OFB.exe"), "\OFB", "\GedcomSerPro")
         Dim s() As String = Base.GetCommandLineArgs()
         For i = 0 To s.Length - 1
-            ' Arguments are matched with their closing quote still attached, so a profile name or
-            ' folder is recognised only when it was passed in quotes; unquoted arguments fall
-            ' through to sPathBase.
-            If s(i).EndsWith(".gxpd" & """") OrElse s(i).EndsWith(".glpd" & """") OrElse s(i).EndsWith(".grpd" & """") Then
+            ' Arguments are matched without their quotes (Mono hands them on without), so a profile
+            ' name or a folder ending in "\" is recognised; other arguments fall through to sPathBase.
+            If s(i).Trim(""""c).EndsWith(".gxpd") OrElse s(i).Trim(""""c).EndsWith(".glpd") OrElse s(i).Trim(""""c).EndsWith(".grpd") Then
                 sPara = s(i).Trim(" "c).Trim(""""c)
-            ElseIf s(i).EndsWith("\" & """") Then
+            ElseIf s(i).Trim(""""c).EndsWith("\") Then
                 sPathProg = s(i).Trim(" "c).Trim(""""c).Trim("\"c)
             Else
                 ' All remaining arguments are joined without separators, so the "/o" test below
@@ -203,8 +202,8 @@ Partial Public Class GedDef
 
     Private Sub BuildListFiNa()
         ' The list file is the profile path with ".txt" appended, e.g. "a.gxpd" becomes
-        ' "a.gxpd.txt".
-        sListFile = sGxpdFile & ".txt"
+        ' "a.gxpd.txt"; without a profile there is no list file.
+        sListFile = If(sGxpdFile.Length > 0, sGxpdFile & ".txt", "")
         tabContGed.SelectTab(0)
     End Sub
 
@@ -317,7 +316,7 @@ Partial Public Class GedDef
 
         Dim boErr As Boolean = False
         SelGxpdDatei(boErr)
-        tabContGed.SelectTab(0)
+        BuildListFiNa()
         ' This also runs when the file dialog was cancelled.
         Gxpd.TransMaskGxpdData(MskOld)
 
@@ -443,6 +442,7 @@ Partial Public Class GedDef
                 ' new name stays set, and MskOld is not refreshed.
                 sGxpdFile = fileSave.FileName
                 txtGxpdDatei.Text = Base.BuildShortPath(sGxpdFile, txtGxpdDatei.Width, txtGxpdDatei.Font)
+                BuildListFiNa()
 
                 Gxpd.WriteGxpdData()
 

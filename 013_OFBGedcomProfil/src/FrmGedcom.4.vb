@@ -1,4 +1,4 @@
-Imports OFB = Base
+Imports OFB = OFB_Base.OFB_Base
 Partial Public Class FrmGedcom
     Inherits Form
     ''' <summary>

@@ -28,12 +28,12 @@ Partial Public Class FrmGedcom
 	Private sAppDir As String
 	''' <summary>
 	''' ReadOnly means only this declaration or a constructor of the class can assign it. Any other
-	''' assignment fails to compile, and if no constructor sets it, it stays Nothing.
+	''' assignment fails to compile.
 	''' </summary>
-	Private ReadOnly sUsrDir As String
+	Private ReadOnly sUsrDir As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\OFB"
 	Private ProjectLngDir As String
 	Private ProjectAppDir As String
-	Private ReadOnly sProjEinDir As String
+	Private ReadOnly sProjEinDir As String = "D:\Ofb\1\"
 	Private sBaseDir As String
 	Private sOfbIniDir As String
 	Private sIniFile As String
@@ -42,7 +42,7 @@ Partial Public Class FrmGedcom
 	''' </summary>
 	Private boIniUsrDir As Boolean
 	Private sLngDir As String
-	Private sOgpFile As String
+	Private sOgpFile As String = ""
 	Private sOfbLng() As String
 	Private boLngMsg As Boolean
 	''' <summary>
@@ -62,7 +62,7 @@ Partial Public Class FrmGedcom
 	''' would also name the namespace. ReadOnly fixes which object is referenced after construction,
 	''' but that object's own state can still change.
 	''' </summary>
-	Private ReadOnly Base As OFB_Base.OFB_Base
+	Private ReadOnly Base As New OFB_Base.OFB_Base
 
 	''' <summary>
 	''' Arrays declared without bounds are Nothing until created with ReDim or assigned. UBound or
@@ -73,13 +73,12 @@ Partial Public Class FrmGedcom
 	Private sFevenO() As String            'Feld Familie-Event-Tags   (ohne 'FAMS' und 'FAMC')
 	Private sLevenO() As String
 	''' <summary>
-	''' A ReadOnly Byte that no constructor assigns keeps 0 for the life of the form. A Byte holds 0
-	''' to 255 only.
+	''' Counts of the tag arrays read from the language file (set in Load). A Byte holds 0 to 255 only.
 	''' </summary>
-	Private ReadOnly bIattr As Byte         'OFB-Var Tag-Attribute Individuum
-	Private ReadOnly bIeven As Byte       '     "          "       Events     "
-	Private ReadOnly bFeven As Byte            '     "          "       Events     Familie
-	Private ReadOnly bLeven As Byte
+	Private bIattr As Byte         'OFB-Var Tag-Attribute Individuum
+	Private bIeven As Byte       '     "          "       Events     "
+	Private bFeven As Byte            '     "          "       Events     Familie
+	Private bLeven As Byte
 	Private sIattr() As String            'Feld Individuelle Attribut Tags (gültige ohne IDENT und 'OK')
 	Private sIeven() As String            'Feld Individuelle Event-Tags   (gültige ohne IDENT)
 	Private sFeven() As String            'Feld Familie-Event-Tags   (ohne 'FAMS' und 'FAMC')
@@ -89,9 +88,9 @@ Partial Public Class FrmGedcom
 	''' ReadOnly fixes only the array reference. Its elements can still be replaced, but ReDim on it
 	''' outside a constructor fails to compile, because ReDim assigns a new array.
 	''' </summary>
-	Private ReadOnly sTagSkip() As String
-	Private ReadOnly sEtypeSkip() As String
-	Private ReadOnly sElKiBezO As String 'Optionsbetrag Eltern-/Kind-Beziehung
+	Private ReadOnly sTagSkip() As String = {"1 _UID", "1 ABBR", "1 REPO"}
+	Private ReadOnly sEtypeSkip() As String = {"Bearbeitet"}
+	Private ReadOnly sElKiBezO As String = ";geburt;biologisch;natürlich;leiblich;ehelich;birth;biological;natural;unsicher;unbekannt;?;uncertain;unknown;adoptiert;adopted;pflege;foster;" 'Optionsbetrag Eltern-/Kind-Beziehung
 	''' <summary>
 	''' Added to a Byte, the result is a Byte. 247 + 8 = 255 still fits, while 248 + 8 = 256 raises
 	''' OverflowException when integer overflow checks are on, which is the VB default.
