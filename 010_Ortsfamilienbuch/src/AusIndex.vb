@@ -32,14 +32,14 @@ Public Class AusIndex
         Dim lnk As New List(Of String())   ' {file, text}
 
         ' The book itself
-        If boG AndAlso File.Exists(sDir & OFB.sOfbFiNa) Then lnk.Add({OFB.sOfbFiNa, OFB.lOu(280)})
+        If boG AndAlso File.Exists(sDir & OFB.sOfbFiNa) Then lnk.Add({OFB.sOfbFiNa, OFB.lOu(301)})
         Dim sFirstE As String = OFB.AusO.AddSd(1, False) & OFB.sFiNaE & "1" & OFB.sFiEx
-        If boE AndAlso File.Exists(sDir & sFirstE.Replace("/", "\")) Then lnk.Add({sFirstE, OFB.lOu(281)})
+        If boE AndAlso File.Exists(sDir & sFirstE.Replace("/", "\")) Then lnk.Add({sFirstE, OFB.lOu(302)})
         For Each f As String In Directory.GetFiles(sDir, OFB.sOfbFNam & "_" & sT & "_w*.htm")
-            lnk.Add({Path.GetFileName(f), OFB.lOu(282) & If(Path.GetFileNameWithoutExtension(f).EndsWith("_w"), "", " " & Path.GetFileNameWithoutExtension(f).Substring(Path.GetFileNameWithoutExtension(f).LastIndexOf("_w") + 2))})
+            lnk.Add({Path.GetFileName(f), OFB.lOu(303) & If(Path.GetFileNameWithoutExtension(f).EndsWith("_w"), "", " " & Path.GetFileNameWithoutExtension(f).Substring(Path.GetFileNameWithoutExtension(f).LastIndexOf("_w") + 2))})
         Next
         ' Preface
-        If OFB.sVorwFile IsNot Nothing AndAlso OFB.sVorwFile.Length > 0 AndAlso File.Exists(sDir & OFB.sVorwFile) Then lnk.Add({OFB.sVorwFile, OFB.lOu(283)})
+        If OFB.sVorwFile IsNot Nothing AndAlso OFB.sVorwFile.Length > 0 AndAlso File.Exists(sDir & OFB.sVorwFile) Then lnk.Add({OFB.sVorwFile, OFB.lOu(304)})
         ' Index lists of this type: the frame file "vf" where there is one, else the list "vo".
         Dim done As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
         Dim lists As New List(Of String())
@@ -61,7 +61,7 @@ Public Class AusIndex
         lists.Sort(Function(a, b) String.Compare(a(1), b(1), StringComparison.CurrentCultureIgnoreCase))
         ' Statistics
         Dim stats As New List(Of String())
-        For Each f As String In Directory.GetFiles(sDir, OFB.sOfbFNam & "_st*.htm")
+        For Each f As String In Directory.GetFiles(sDir, "s??_" & OFB.sOfbFNam & OFB.sFiEx)
             stats.Add({Path.GetFileName(f), PageTitle(f)})
         Next
         stats.Sort(Function(a, b) String.Compare(a(1), b(1), StringComparison.CurrentCultureIgnoreCase))
@@ -80,11 +80,11 @@ Public Class AusIndex
             w.WriteLine(CoverLine(OFB.sOutTit, I.nudLin1Pt.Value, I.chkLine1Bld.Checked, I.chkLine1Ita.Checked, "h1"))
             If I.txtLine1Txt.Text.Length > 0 Then w.WriteLine(CoverLine(I.txtLine1Txt.Text, I.nudLin2Pt.Value, I.chkLine2Bld.Checked, I.chkLine2Ita.Checked, "p"))
             If I.txtLine2Txt.Text.Length > 0 Then w.WriteLine(CoverLine(I.txtLine2Txt.Text, I.nudLin3Pt.Value, I.chkLine3Bld.Checked, I.chkLine3Ita.Checked, "p"))
-            If OFB.sAusAutor IsNot Nothing AndAlso OFB.sAusAutor.Length > 0 Then w.WriteLine("<p>" & Base.InsDat(OFB.lOu(284), OFB.sAusAutor, "", "", "") & "</p>")
+            If OFB.sAusAutor IsNot Nothing AndAlso OFB.sAusAutor.Length > 0 Then w.WriteLine("<p>" & Base.InsDat(OFB.lOu(305), OFB.sAusAutor, "", "", "") & "</p>")
             w.WriteLine("<hr width=""60%"">")
-            WriteGroup(w, OFB.lOu(285), lnk)
-            WriteGroup(w, OFB.lOu(286), lists)
-            WriteGroup(w, OFB.lOu(287), stats)
+            WriteGroup(w, OFB.lOu(306), lnk)
+            WriteGroup(w, OFB.lOu(307), lists)
+            WriteGroup(w, OFB.lOu(308), stats)
             w.WriteLine("</div>")
             OFB.AusO.FusszeilenText("G"c)
             w.WriteLine("</body></html>")

@@ -291,6 +291,8 @@ Partial Public Class AusOfb
         If Not OFB.boDaI(5, j) Then Exit Sub
         Dim sT As String = If(typ = 0, OFB.sTrO, ", ")
         Dim e As Integer
+        ' The person of the entry (typ 0) gets the dates of life first.
+        If typ = 0 Then AusDatumBCDB(j, OFB.boDf(0, 13), OFB.DfOpt.chkReliTauf.Checked, True, ", ", OFB.boCdbNl, True)
         If OFB.boFontDf Then OfbAus(OFB.sSc(0, 17))
         For i As Integer = 0 To OFB.bAnzOutI - 1
             Dim s As String = If(OFB.boPrt, ", ", sT)

@@ -76,7 +76,7 @@ Partial Public Class AusOfb
         ' The subtitle names the first person in sort order. sSortP(0, 0) is read without a check,
         ' so at least one person must exist.
         i = OFB.sSortP(0, 0)
-        If OFB.bTyp <= 6 Then OFB.sSubTit = OFB.Base.InsDat(OFB.lOu(OFB.bTyp - 1), IIf(OFB.bo1Elt, OFB.lOu(10), ""), "", "", "") & OFB.sDaI(0, i) & " " & OFB.sDaI(1, i) Else OFB.sSubTit = OFB.lOu(IIf(OFB.boStV, 7, 8)) & OFB.lOu(6) & OFB.Base.InsDat(OFB.lOu(IIf(OFB.bTyp = 7, 3, 5)), IIf(OFB.bo1Elt, OFB.lOu(10), ""), "", "", "") & OFB.sDaI(0, i) & " " & OFB.sDaI(1, i)
+        If OFB.bTyp <= 3 Then OFB.sSubTit = "" Else If OFB.bTyp <= 6 Then OFB.sSubTit = OFB.Base.InsDat(OFB.lOu(OFB.bTyp - 1), IIf(OFB.bo1Elt, OFB.lOu(10), ""), "", "", "") & OFB.sDaI(0, i) & " " & OFB.sDaI(1, i) Else OFB.sSubTit = OFB.lOu(IIf(OFB.boStV, 7, 8)) & OFB.lOu(6) & OFB.Base.InsDat(OFB.lOu(IIf(OFB.bTyp = 7, 3, 5)), IIf(OFB.bo1Elt, OFB.lOu(10), ""), "", "", "") & OFB.sDaI(0, i) & " " & OFB.sDaI(1, i)
         '
         If OFB.boGesDat Then
             If boPrnt Then
@@ -106,7 +106,7 @@ Partial Public Class AusOfb
             '
             If OFB.boGesDat Then
                 ' In print mode the table is split every iTabSplit (1500) entries.
-                If boPrntTabSplit AndAlso OFB.iLfdNr Mod iTabSplit = 0 Then Check_PrntTabSplit()
+                If OFB.boPrntSplit AndAlso boPrnt Then Check_PrntSplit([iF]) Else If boPrntTabSplit AndAlso OFB.iLfdNr Mod iTabSplit = 0 Then Check_PrntTabSplit()
                 ' Anchor "i" plus the running number is the link target for this entry. It is left
                 ' out when references are suppressed.
                 sStrDel = IIf(boRefDel, "", "<a name=""i" & OFB.iLfdNr & """></a>")

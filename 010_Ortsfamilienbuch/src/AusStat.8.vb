@@ -67,23 +67,26 @@ Partial Public Class AusStat
         Next
     End Sub
 
-    ' A given name or surname cut to its first word (given names of type 4/20 without the separator
-    ' parts) and closed with "¤" for counting; "" when nothing is left.
+    ' A given name or surname without the characters and words to skip (txtSkipNameText*), a
+    ' given name cut to its first word, closed with "¤" for counting; "" when nothing is left.
+    ' The given names of the frequency list (type 4) carry the sex letter in front.
     Private Function ConvertNames(ByVal sNam As String, ByVal sSex As String, ByVal boVn As Boolean) As String
-        If sNam.Length = 0 Then Return ""
-        Dim s As String = sNam
+        For Each c As Char In If(boVn, sDelVn1C, sDelNn1C) : sNam = sNam.Replace(c, "") : Next
+        Dim s As String = ConvertNamesB(sNam, If(boVn, sDelVnWrd, sDelNnWrd)).Trim
         If boVn Then
             Dim p As Integer = s.IndexOf(" ")
             If p > 0 Then s = s.Substring(0, p)
         End If
-        Return s.Trim & "¤"
+        If s.Length = 0 Then Return ""
+        If boVn AndAlso bStTyp = 4 Then s = If(sSex, "U").PadRight(1, "U"c).Substring(0, 1) & s
+        Return s & "¤"
     End Function
 
     ' The name without the words of the list (e.g. "von", "zu").
     Private Function ConvertNamesB(ByVal sNam As String, ByVal sWrd() As String) As String
         Dim w As New List(Of String)
         For Each s As String In sNam.Split(" "c)
-            If s.Length > 0 AndAlso Array.IndexOf(sWrd, s.ToLower) < 0 Then w.Add(s)
+            If s.Length > 0 AndAlso Not sWrd.Any(Function(x) String.Equals(x, s, StringComparison.OrdinalIgnoreCase)) Then w.Add(s)
         Next
         Return String.Join(" ", w)
     End Function
@@ -102,8 +105,16 @@ Partial Public Class AusStat
         Return sOut & "¤" & d.Values.Sum()
     End Function
 
+    ' Frequencies per letter of sPre (the sex letters in front of the names): one list each,
+    ' then "¤" and the total.
     Private Function GetHaeufigkeit2(ByVal sEnt As String, ByVal iTop As Integer, ByVal sPre As String) As String
-        Return sPre & GetHaeufigkeit(sEnt, iTop, False)
+        Dim a() As String = If(sEnt, "").Split({"¤"c}, StringSplitOptions.RemoveEmptyEntries)
+        Dim sOut As String = ""
+        For Each c As Char In sPre
+            Dim h As String = GetHaeufigkeit(String.Join("¤", a.Where(Function(x) x(0) = c).Select(Function(x) x.Substring(1))), iTop, False)
+            sOut &= h.Substring(0, h.LastIndexOf("¤")) & "¤"
+        Next
+        Return sOut & a.Length
     End Function
 
     ' Frequency table of the list: "name¤count" rows, the iTop most frequent.
@@ -121,13 +132,16 @@ Partial Public Class AusStat
         Return s.Substring(0, s.LastIndexOf("¤"))
     End Function
 
-    ' Writes every chosen statistic: HTML page and CSV file.
+    ' Writes every chosen statistic: HTML page s<type>_<book>.htm and, when chosen, the CSV file
+    ' st<type>.csv in the CSV folder.
     Private Sub AusStaFiles()
+        boLinCo = OFB.StFrm.chkLinCo.Checked
+        If OFB.StFrm.chkCsv.Checked AndAlso Not Directory.Exists(OFB.sCsvPath) Then Directory.CreateDirectory(OFB.sCsvPath)
         For Each t As Integer In bSt
             If t >= OFB.boSta.Length OrElse Not OFB.boSta(t) Then Continue For
             bStTyp = t
             OFB.StatWrite(" >>> " & OFB.sParTS(t))
-            iDatSum = Nothing
+            iDatSum = Nothing : sTit1 = Nothing
             PrepStat()
             iPrbCnt += 1 : OFB.prbMain.Value = Math.Min(CInt(iPrbCnt), OFB.prbMain.Maximum) : Application.DoEvents()
             If aDat.Count = 0 AndAlso (sDatB Is Nothing OrElse bStTyp <> 0) Then Continue For
@@ -136,29 +150,37 @@ Partial Public Class AusStat
     End Sub
 
     Private Sub WriteStatFiles(ByVal t As Integer)
-        Dim sNam As String = "st" & t.ToString("00")
+        Dim sNam As String = t.ToString("00")
         Dim sTit As String = OFB.sParTS(t)
         Dim rows As New List(Of String())
         If t = 0 AndAlso sDatB IsNot Nothing Then
             For i As Integer = 0 To sDatB.Length - 1
-                If sDatB(i) IsNot Nothing AndAlso sDatB(i).Length > 0 Then rows.Add({OFB.sParTSB(Math.Min(i, OFB.sParTSB.Length - 1)), sDatB(i)})
+                If sDatB(i) IsNot Nothing AndAlso sDatB(i).Length > 0 Then rows.Add({OFB.sParTSB(Math.Min(i, OFB.sParTSB.Length - 1))}.Concat(sDatB(i).Split(OFB.cSstc)).ToArray)
             Next
         End If
+        If sTit1 IsNot Nothing AndAlso sTit1.Length > 0 Then rows.Add({""}.Concat(sTit1).ToArray)
+        If t = 4 Then rows.Add({"", OFB.lOu(226), OFB.lOu(227), OFB.lOu(242)})
+        ' Month statistics: period, sum and the twelve months
+        If (t = 21 OrElse t = 23 OrElse t = 30) AndAlso OFB.sMonat IsNot Nothing Then rows.Add({"", OFB.lOu(215)}.Concat(OFB.sMonat).ToArray)
         For Each o As Object In aDat : rows.Add(CStr(o).Split("¤"c)) : Next
         If boSum AndAlso iDatSum IsNot Nothing AndAlso rows.Count > 0 Then
             rows.Add({OFB.lOu(247)}.Concat(iDatSum.Select(Function(x) CStr(x))).ToArray)
         End If
         ' CSV
-        Dim sw As New StreamWriter(Path.Combine(OFB.sCsvPath, sNam & ".csv"), False, New System.Text.UTF8Encoding(True))
-        sw.WriteLine(sTit)
-        For Each r As String() In rows
-            sw.WriteLine(String.Join(cSep, r.Select(Function(x) StripTags(x))))
-        Next
-        sw.Close()
+        If OFB.StFrm.chkCsv.Checked Then
+            Dim sw As New StreamWriter(Path.Combine(OFB.sCsvPath, "st" & sNam & ".csv"), False, New System.Text.UTF8Encoding(True))
+            sw.WriteLine(sTit)
+            For Each r As String() In rows
+                sw.WriteLine(String.Join(cSep, r.Select(Function(x) StripTags(x))))
+            Next
+            If sAddInfo.Length > 0 Then sw.WriteLine(StripTags(sAddInfo))
+            sw.Close()
+        End If
         ' HTML
-        OFB.AusO.Kopf4Zeilen("G"c, OFB.sOfbFNam & "_" & sNam & OFB.sFiEx, sTit, "co", "")
+        OFB.AusO.Kopf4Zeilen("G"c, "s" & sNam & "_" & OFB.sOfbFNam & OFB.sFiEx, sTit, "co", "")
         Dim g As Boolean = OFB.boGesDat : OFB.boGesDat = True
         OFB.AusO.Ofb1Aus("G"c, "</head><body><div align=""center""><h2>" & sTit & "</h2>")
+        If sAddInfo.Length > 0 Then OFB.AusO.Ofb1Aus("G"c, "<p>" & sAddInfo & "</p>")
         OFB.AusO.Ofb1Aus("G"c, "<table class=""st"" " & OFB.sBorder & ">")
         Dim bAlt As Boolean = False
         For Each r As String() In rows

@@ -129,7 +129,7 @@ Partial Public Class AusVl
         Dim sLnk As String = Choose(" NRSL".IndexOf(cTyp), OFB.sFiNaNI, OFB.sFiNaRI, OFB.sFiNaSI, OFB.sFiNaLI).ToString
         Dim sFile As String = sLnk.Substring(0, sLnk.IndexOf("#"))
         Dim sNr() As String = Choose(" NRSL".IndexOf(cTyp), OFB.sNamNr, OFB.sNamRr, OFB.sNamSr, OFB.sNamLr)
-        Dim iPar As Integer = Choose(" NRSL".IndexOf(cTyp), 19, 20, 21, 22)
+        Dim iPar As Integer = Choose(" NRSL".IndexOf(cTyp), 25, 26, 27, 28)
         Dim sTit As String = If(OFB.sParT.Length > iPar, OFB.sParT(iPar), "")
         OFB.AusO.Kopf4Zeilen("G"c, sFile, sTit, "co", "")
         OFB.oGesaFile.WriteLine("</head><body><div align=""center""><h2>" & sTit & "</h2></div>")

@@ -365,6 +365,7 @@ Partial Public Class AusVl
             ' iAnzV entries used at the end.
             ReDim sVerzLst(3, iAnzR - 1)
 
+            If bVzTyp = 16 AndAlso boPhonLst Then AusPhonNNvzl() ' Liste der phonetischen Nachnamen
             Prep_sSortR_456_Umlaut() ' Umlaute ersetzen
 
             Select Case bVzTyp

@@ -72,28 +72,31 @@ Partial Public Class FrmDatenfelder
         ' Standard sort: surname, given name, date.
         If cmbSrt1.Items.Count > 3 Then cmbSrt1.SelectedIndex = 1 : cmbSrt2.SelectedIndex = 2 : cmbSrt3.SelectedIndex = 3
         nudLzHei.Value = Math.Min(nudLzHei.Maximum, 4)
+        nudStartZiff.Value = 1
         OFB.sWasZeiFile = "" : txtWasZeiDatei.Text = ""
+        OFB.boTypMed = True
+        txtSoDat1.Text = "" : txtSoDat2.Text = "" : txtSoDat3.Text = ""
         OFB.InitSortDatAll()
         CheckSrtSoDat(False)
     End Sub
 
     ''' <summary>
-    ''' The special sort date (chkSoDat) needs a chosen field in cmbSoDat and a "Sonderfeld" entry
-    ''' in one of the sort combos; without them the option is switched off. With bo True the reason
-    ''' is shown in the status line. Returns whether the special date is in use.
+    ''' The special sort field (chkSoDat): a standard field of cmbSoDat or, with "00", the tags of
+    ''' txtSoDat1..3 ("TAG value" of level 1, then up to two level-2 tags), one of the sort places
+    ''' taking "Sonderfeld". Without a field or tag the option is switched off; with bo True the
+    ''' reason is shown. Sets sSrtDef/bAnzSoTag for the reader and the sort keys. Returns whether
+    ''' the special field is in use.
     ''' </summary>
     Public Function CheckSrtSoDat(bo As Boolean) As Boolean
         Dim iSpec As Integer = 4 ' "Sonderfeld" in cmbSrt1..4
-        Dim boUsed As Boolean = False
-        For Each cb As ComboBox In {cmbSrt1, cmbSrt2, cmbSrt3, cmbSrt4}
-            If cb.SelectedIndex = iSpec Then boUsed = True
-        Next
-        If chkSoDat.Checked AndAlso cmbSoDat.SelectedIndex <= 0 Then
+        Dim cbs() As ComboBox = {cmbSrt1, cmbSrt2, cmbSrt3, cmbSrt4}
+        Dim t() As String = {txtSoDat1.Text.Trim, txtSoDat2.Text.Trim, txtSoDat3.Text.Trim}
+        Dim boOwn As Boolean = cmbSoDat.SelectedIndex <= 0
+        If chkSoDat.Checked AndAlso boOwn AndAlso t(0).Length = 0 Then
             chkSoDat.Checked = False
-            If bo Then OFB.WriteTss("!" & OFB.lMs(310))
-        ElseIf chkSoDat.Checked AndAlso Not boUsed Then
-            ' The special date takes the first empty sort place (or the last one).
-            Dim cbs() As ComboBox = {cmbSrt1, cmbSrt2, cmbSrt3, cmbSrt4}
+            If bo Then tssLabel.Text = OFB.lMs(310)
+        ElseIf chkSoDat.Checked AndAlso Array.FindIndex(cbs, Function(c) c.SelectedIndex = iSpec) < 0 Then
+            ' The special field takes the first empty sort place (or the last one).
             Dim cbE As ComboBox = cmbSrt4
             For Each cb As ComboBox In cbs
                 If cb.SelectedIndex <= 0 Then cbE = cb : Exit For
@@ -101,14 +104,20 @@ Partial Public Class FrmDatenfelder
             If cbE.Items.Count > iSpec Then cbE.SelectedIndex = iSpec
         End If
         If Not chkSoDat.Checked Then
-            For Each cb As ComboBox In {cmbSrt1, cmbSrt2, cmbSrt3, cmbSrt4}
+            For Each cb As ComboBox In cbs
                 If cb.SelectedIndex = iSpec Then cb.SelectedIndex = 0
             Next
             chkSoDatAus.Checked = False
         End If
         cmbSoDat.Enabled = chkSoDat.Checked : chkSoDatAus.Enabled = chkSoDat.Checked
-        txtSoDat1.Enabled = chkSoDat.Checked : txtSoDat2.Enabled = chkSoDat.Checked : txtSoDat3.Enabled = chkSoDat.Checked
+        For Each tb As TextBox In {txtSoDat1, txtSoDat2, txtSoDat3} : tb.Enabled = chkSoDat.Checked AndAlso boOwn : Next
         OFB.boSrtSoDat = chkSoDat.Checked
+        OFB.bAnzSoTag = 0
+        For i As Integer = 0 To 2
+            OFB.sSrtDef(i) = If(i = 0, "1 ", "2 ") & t(i).ToUpper
+            If chkSoDat.Checked AndAlso boOwn AndAlso t(i).Length > 0 AndAlso OFB.bAnzSoTag = i Then OFB.bAnzSoTag = i + 1
+        Next
+        CheckSrtAus()
         Return chkSoDat.Checked
     End Function
 

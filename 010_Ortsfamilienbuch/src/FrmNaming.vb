@@ -1372,8 +1372,10 @@ Public Class FrmNaming
                     ' The row is replaced only if it still shows the original held in lblNam3, so
                     ' a row selected in between is not overwritten.
                     If iSel(0) = lblNam3.Text Then
-                        lstNam.Items.Insert(lstNam.SelectedIndices(0), lblNam3.Text & sTrZ & txtNam2.Text)
-                        lstNam.Items.RemoveAt(lstNam.SelectedIndices(0))
+                        ' The row index is kept: not every ListBox moves the selection down on Insert.
+                        Dim k As Integer = lstNam.SelectedIndices(0)
+                        lstNam.Items.Insert(k, lblNam3.Text & sTrZ & txtNam2.Text)
+                        lstNam.Items.RemoveAt(k + 1)
                         txtNam2.Text = ""
                         lblNam3.Text = ""
                     End If

@@ -83,7 +83,7 @@ Public Class FrmSetting
 		Try
 			Dim filOfb As New IO.StreamWriter(OFB.sOfbIniDir & "\OfbSetting.ini", False, System.Text.Encoding.Default)
 			filOfb.WriteLine(OFB.Ofd.PrepSettings())
-			filOfb.Close()
+			filOfb.Close() : OFB.sBaseSetOld = OFB.Ofd.PrepSettings()
 			If boClick Then
 				WriteTss(OFB.Base.InsDat(OFB.lMs(111), "OfbSetting.ini", "", "", ""))
 			End If
@@ -107,7 +107,7 @@ Public Class FrmSetting
 
 		If fileLade.ShowDialog = Windows.Forms.DialogResult.OK Then
 			txtOutLng.Text = IO.Path.GetFileName(fileLade.FileName)
-			OFB.LngR.GetLngData(1)
+			OFB.LngR.GetLngData(1) : OFB.AfterLngLoad()
 		Else
 			WriteTss(OFB.lMb(26))
 		End If

@@ -599,6 +599,7 @@ Partial Public Class GedEin
         Dim r As Integer = OFB.iRecId
         Dim sTag As String = "", att As String = "", s As String
         Dim boName As Boolean = True
+        Dim boDead As Boolean = False
         For k As Integer = 0 To 73
             If k <> 62 OrElse OFB.bDs1Typ = 0 Then OFB.sDaI(k, r) = ""
         Next
@@ -626,8 +627,8 @@ Partial Public Class GedEin
                 Case "1 SEX" : OFB.sDaI(19, r) = If(att.Length > 0, att.Substring(0, 1).ToUpper, "U")
                 Case "1 BIRT" : GetSubLvlEventBCDB(0, sTag, i)
                 Case "1 CHR", sBapm : If OFB.sDaI(6, r) = "0000.00.00" AndAlso OFB.sDaI(7, r) = "" Then GetSubLvlEventBCDB(1, sTag, i) Else SkipSubLvl("2"c, i)
-                Case "1 DEAT" : GetSubLvlEventBCDB(2, sTag, i)
-                Case "1 BURI" : GetSubLvlEventBCDB(3, sTag, i)
+                Case "1 DEAT" : boDead = True : GetSubLvlEventBCDB(2, sTag, i)
+                Case "1 BURI" : boDead = True : GetSubLvlEventBCDB(3, sTag, i)
                 Case "1 CREM" : If OFB.sDaI(12, r) = "0000.00.00" AndAlso OFB.sDaI(13, r) = "" Then GetSubLvlEventBCDB(3, sTag, i) Else SkipSubLvl("2"c, i)
                 Case "1 OCCU"
                     s = "" : GetSubLvlNo("2"c, sTag, att, i, s)
@@ -681,14 +682,11 @@ Partial Public Class GedEin
         End While
         ' Events (29), attributes (30) and LDS ordinances (31) of the person
         OFB.sDaI(29, r) = sEve(0) : OFB.sDaI(30, r) = sEve(1) : OFB.sDaI(31, r) = sEve(2)
-        ' Sortable first dates of the four life events, empty where there is none
-        For k As Integer = 0 To 3
-            Dim d As String = OFB.sDaI(3 + 3 * k, r)
-            OFB.sDaI(33 + k, r) = If(d = "0000.00.00", "", d)
-        Next
         If OFB.sDaI(1, r).Length = 0 AndAlso OFB.sDaI(0, r).Length = 0 Then OFB.sDaI(0, r) = ""
         If OFB.sDaI(19, r) = "" Then OFB.sDaI(19, r) = "U"
-        OFB.boDaI(4, r) = (OFB.sDaI(19, r) = "F")
+        OFB.sDaI(63, r) = OFB.sDaI(19, r)
+        ' boDaI(4): the person is dead (DEAT or BURI present), also without a date
+        OFB.boDaI(4, r) = boDead
         If OFB.bDs1Typ = 0 Then
             For c As Integer = 0 To iFamC - 1
                 OFB.sDaI(62, r) &= "¤" & sFamC(0, c) & ";" & sFamC(1, c) & ";" & sFamC(2, c) & ";" & sFamC(3, c) & ";" & sFamC(4, c) & ";" & sFamC(5, c) & ";" & sFamC(6, c)
@@ -752,7 +750,7 @@ Partial Public Class GedEin
     End Sub
 
     ' BIRT (0), CHR (1), DEAT (2), BURI (3): date, place, cause and age of death and the further
-    ' level-2 data (column 5, 8, 11 or 14).
+    ' level-2 data (column 33, 34, 35 or 36).
     Private Sub GetSubLvlEventBCDB(ByVal typ As Integer, ByVal sLvl As String, ByRef iB As Integer)
         Dim r As Integer = OFB.iRecId
         Dim i2 As Integer = 3 + 3 * typ
@@ -767,7 +765,6 @@ Partial Public Class GedEin
                     If OFB.sDaI(i2 + 1, r) = "" Then
                         If OFB.boPlaces(0) Then Prep_sPlacesI(s2, sLvl, 26)
                         OFB.sDaI(i2 + 1, r) = BuildPlac(s2, "I"c)
-                        OFB.sDaI(41 + typ, r) = OFB.sDaI(i2 + 1, r)
                         GetSubLvlPlac("3"c, s1, iB, sX, 9)
                     Else
                         SkipSubLvl("3"c, iB)
@@ -788,7 +785,8 @@ Partial Public Class GedEin
         If sOut2T(3).Length > 2 Then Complete_sOut2T(3, OFB.sNam(28), OFB.sNamNo(4))
         sOut2T(0) = "" : sOut2T(7) = ""
         Trans2Tag2Dat(sX)
-        OFB.sDaI(i2 + 2, r) &= sX
+        ' Further data of the event (sources, notes, address) follow the date and place (33-36).
+        OFB.sDaI(33 + typ, r) &= sX
     End Sub
 
     ' A residence: place, address and date as one text.
@@ -956,7 +954,9 @@ Partial Public Class GedEin
         sRecNSRLO = ""
         Dim iB As Integer = 0
         GetSubLvlNote("1"c, "0 NOTE", att, iB, "<br>", s, 0, "", "")
-        OFB.sNor(0, idx) = s.Replace(OFB.sSc(0, 14), "").Replace(OFB.sSc(1, 14), "").TrimStart
+        If OFB.sSc(0, 14).Length > 0 Then s = s.Replace(OFB.sSc(0, 14), "")
+        If OFB.sSc(1, 14).Length > 0 Then s = s.Replace(OFB.sSc(1, 14), "")
+        OFB.sNor(0, idx) = s.TrimStart
         If OFB.sNor(0, idx).StartsWith("<br>") Then OFB.sNor(0, idx) = OFB.sNor(0, idx).Substring(4)
         OFB.sNor(1, idx) = sRecNSRLO.TrimStart("¤"c)
     End Sub

@@ -140,7 +140,7 @@ Partial Public Class OFB
     Public Shared boSta(60) As Boolean
     Public Shared boVzl(30) As Boolean
     Public Shared iAnzVl(30) As Integer
-    Public Shared iVzlMax As Integer = 25
+    Public Shared iVzlMax As Integer = 24
     Public Shared iStaMax As Integer = 40
     Public Shared iStaBmax As Integer = 17
     Public Shared cSstr As String = "¤"
@@ -195,7 +195,7 @@ Partial Public Class OFB
     ' Text of the status line as shown (for tests and callers that check the outcome).
     Public Shared Function TssText() As String
         Dim f As OFB = Inst
-        Return If(f.tssLabel.Visible, f.tssLabel.Text, f.tssLabelB.Text).Trim
+        Return (f.tssLabel.Text & f.tssLabelB.Text).Trim ' WriteTss fills only one of them
     End Function
 
 End Class

@@ -10,27 +10,25 @@ Partial Public Class OFB
     Public Sub New()
         Inst = Me
         InitializeComponent()
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
-        InitializeComponentPart5()
         sGenGr = {"geb.gif", "tau.gif", "tod.gif", "beg.gif", "ver.gif", "hei.gif", "sch.gif", "par.gif", "man.gif", "fra.gif", "unb.gif"} : sGenGrS = sGenGr
+        ' Signs in the order of sSignC: birth, baptism, death, burial, marriage, divorce, partnership,
+        ' separation, killed in action, partnership of unknown status.
         sSignG = {"<img src=""geb%1.gif"" alt=""*"">", "<img src=""tau%1.gif"" alt=""~"">", "<img src=""tod%1.gif"" alt=""+"">", "<img src=""beg%1.gif"" alt=""[]"">",
-                  "<img src=""ver%1.gif"" alt=""o"">", "<img src=""hei%1.gif"" alt=""oo"">", "<img src=""sch%1.gif"" alt=""o|o"">", "<img src=""par%1.gif"" alt=""o-o"">",
-                  "<img src=""ver%1.gif"" alt=""o"">", "<img src=""par%1.gif"" alt=""o-o"">"}
+                  "<img src=""hei%1.gif"" alt=""oo"">", "<img src=""sch%1.gif"" alt=""o|o"">", "<img src=""par%1.gif"" alt=""o-o"">", "<img src=""ver%1.gif"" alt=""o/o"">",
+                  "<img src=""tod%1.gif"" alt=""X"">", "<img src=""unb%1.gif"" alt=""o?o"">"}
         sSexG = {"<img src=""man%1.gif"" alt=""m"">", "<img src=""fra%1.gif"" alt=""w"">", "<img src=""unb%1.gif"" alt=""?"">"}
         sProjEinDir = "" : sProjAusDir = "" : sUsrDir = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\OFB"
         Base = New OFB_Base.OFB_Base
         MskMax = 62
         ReDim MskOld(MskMax), MskNew(MskMax), MskResO(MskMax), MskResN(MskMax)
-        ReDim boPlaces(3), bSymbCol(11), boDs1(9), boNORSL_List(4), lOu(300), lMs(310), lFd(80), lMb(100), sParT(30), sParF(30), sParTS(40), sParTSB(20)
+        ReDim boPlaces(3), bSymbCol(11), boDs1(9), boNORSL_List(4), lOu(320), lMs(330), lFd(160), lMb(100), sParT(30), sParF(30), sParTS(40), sParTSB(20)
         ReDim sNamO(36), sNam(36), sNam2(1), bNam2(1), sNamNo(4), sNamSo(4), sParVl(10), sFavicon(0), sMonT(11), sMonO(11), sMon(11)
         ReDim boDf(2, 31), sSc(1, 45), bOutIo(15), bOutFo(6), bOut2To(17), bOutSo(20), bOutI(1, 15), bOutF(1, 6)
         bNam = 37 : aErrTxt = New ArrayList
         For i As Integer = 0 To 45 : sSc(0, i) = "" : sSc(1, i) = "" : Next
         For i As Integer = 0 To 36 : sNamO(i) = "" : sNam(i) = "" : Next
         For i As Integer = 0 To 11 : sMonO(i) = "" : sMonT(i) = "" : sMon(i) = "" : Next
-        sFontGz = New String(0, 3) {{"", "0", "0", "0"}}
+        sFontGz = New String(0, 3) {{"", "0", "0", "0"}} : sSoCoNamO = {""} : sSoCoNam = {""}
         sFavicon(0) = "" : sTrK = sTrK_ : sTrS = sTrS_ : sVoD = ", " : sVoE = " " : sTr1 = " " : sTrM = " " : sTr1S = ", " : sTrE = "; "
         sTrMS = "; " : sTCm = ", " : sC1 = "" : sTrN = "" : sTrO = ", " : sNamAb = ": " : lTc = sTc.Length : sBorder = " border=""0"""
         sFrameTgt = "_top" : sBrwsTab = "" : sDsAno = cDsAno : sDsRuleFile = "" : sDsFile = "" : sLngDir = "" : sAppDir = ""
@@ -51,7 +49,7 @@ Partial Public Class OFB
         Base.DefineDirs_Lng(sAppDir, sUsrDir, ProjectAppDir, ProjectLngDir, sOfbIniDir, sLngDir, boIniUsrDir, sOfbLng, "o"c)
         sIniFile = sOfbIniDir & "\" & sOfdList
         boQuiet = False
-        LngR.GetLngData(0)
+        LngR.GetLngData(0) : AfterLngLoad()
         GetLicenceName()
         sHomeP = Base.Get1LineFile(sLngDir & "Homepage.txt")
         Text = "OFB - " & PgmName & " " & PgmVers & If(sLic(0).Length > 0, "  -  " & sLic(0), "")
@@ -177,6 +175,7 @@ Partial Public Class OFB
 
     ' Writes the project definition and keeps it first in the list.
     Public Sub SaveOfd(ByVal sFile As String)
+        SetTyp()
         Ofd.WriteOfdData(sFile)
         sOfdFileLoaded = sFile : sDefDir = Path.GetDirectoryName(sFile)
         SaveOfdList(sFile)
@@ -192,7 +191,7 @@ Partial Public Class OFB
 
     Private Sub CmdEditOfd_Click(sender As Object, e As EventArgs) Handles cmdEditOfd.Click
         If cmbOfdDatei.Text.Length = 0 OrElse Not File.Exists(cmbOfdDatei.Text) Then WriteTss("!" & lMs(306)) : Exit Sub
-        Base.EditFile(cmbOfdDatei.Text, sGedTxtEdit, lMb(18), lMs(307))
+        Base.EditFile(cmbOfdDatei.Text, sGedTxtEdit, lMb(5), lMb(6))
     End Sub
 
     ' GEDCOM file: chosen and read at once.
@@ -225,20 +224,20 @@ Partial Public Class OFB
     End Function
 
     Private Sub CmdEditGed_Click(sender As Object, e As EventArgs) Handles cmdEditGed.Click
-        Base.EditFile(sGedFile, sGedTxtEdit, lMb(18), lMs(307))
+        Base.EditFile(sGedFile, sGedTxtEdit, lMb(5), lMb(6))
     End Sub
 
     Private Sub CmdEditOgp_Click(sender As Object, e As EventArgs) Handles cmdEditOgp.Click
-        Base.EditFile(sOgpFile, sGedTxtEdit, lMb(18), lMs(307))
+        Base.EditFile(sOgpFile, sGedTxtEdit, lMb(5), lMb(6))
     End Sub
 
     Private Sub CmdEditLog_Click(sender As Object, e As EventArgs) Handles cmdEditLog.Click
-        Base.EditFile(Path.ChangeExtension(sGedFile, ".log"), sLogTxtEdit, lMb(18), lMs(307))
+        Base.EditFile(Path.ChangeExtension(sGedFile, ".log"), sLogTxtEdit, lMb(5), lMb(6))
     End Sub
 
     ' HEAD of the GEDCOM file in the text editor (only the file is opened; the editor shows the top).
     Private Sub CmdEditHead_Click(sender As Object, e As EventArgs) Handles cmdEditHead.Click
-        Base.EditFile(sGedFile, sGedTxtEdit, lMb(18), lMs(307))
+        Base.EditFile(sGedFile, sGedTxtEdit, lMb(5), lMb(6))
     End Sub
 
     Private Sub CmdSet_Click(sender As Object, e As EventArgs) Handles cmdSet.Click
@@ -257,7 +256,7 @@ Partial Public Class OFB
         Catch ex As Exception
             WriteTss("!" & ex.Message)
         End Try
-        LngR.GetLngData(0)
+        LngR.GetLngData(0) : AfterLngLoad()
         NaFrm.Init_sNamO(bTyp)
         WriteTss(lMs(44))
     End Sub
@@ -312,7 +311,7 @@ Partial Public Class OFB
         If sAusPath.Length > 0 AndAlso f.chkSubDirAus.Checked Then sAusPath &= "ofb" & Math.Max(1, bTyp) & "\"
         sMedAusPath = sAusPath & "med\"
         sCssPath = sAusPath
-        sCsvPath = sAusPath
+        sCsvPath = sAusPath & "csv\"
     End Sub
 
     ' File names of the book from the base name (name field or data file).

@@ -137,6 +137,9 @@ Partial Public Class OFB
         sAusAutor = cmbAutor.Text : sAusAutorCode = CodierAutor(sAusAutor, PgmVers)
         sFrameTgt = If(txtTgtFrame.Text.Length > 0, txtTgtFrame.Text, "_top") : sBrwsTab = txtBrwsTab.Text
         iAnzP9 = 0 : iAnzP9K = 0
+        ApplyOutText() : BuildDateTexts() : AusgabeInitNam()
+        boPaErr = PaFrm.CheckFormel()
+        AusgabeInitStyle()
     End Sub
 
     Public Shared boOutDbIdSet As Boolean

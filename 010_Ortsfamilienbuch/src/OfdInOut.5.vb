@@ -20,6 +20,10 @@ Partial Public Class OfdInOut
     Private Shared Function D2(c As ComboBox) As It
         Return New It("d2", c)
     End Function
+    ' A text box that holds exactly one character.
+    Private Shared Function C1(t As TextBox) As It
+        Return New It("c1", t)
+    End Function
     Private Shared Function Sk() As It
         Return New It("s", Nothing)
     End Function
@@ -91,6 +95,7 @@ Partial Public Class OfdInOut
                 Select Case it.K
                     Case "d1" : If c.Length = 1 AndAlso Char.IsDigit(c(0)) Then SetNud(CType(it.C, NumericUpDown), c)
                     Case "d2" : If Integer.TryParse(c, k) Then SetCmb(CType(it.C, ComboBox), k - 10) Else SetCmb(CType(it.C, ComboBox), 0)
+                    Case "c1" : CType(it.C, TextBox).Text = c
                 End Select
             End If
         Next
@@ -117,9 +122,9 @@ Partial Public Class OfdInOut
                     OFB.sOcfFile = sVal : f.txtColFontDatei.Text = sVal
                 Case "OutLng"
                     If sVal.Length > 0 Then OFB.sOfbLng(1) = sVal
-                Case "NamFile" : OFB.sOndFile = sVal
+                Case "NamFile" : OFB.sOndFile = sVal : If sVal.Length > 0 AndAlso IO.File.Exists(sVal) Then OFB.NaFrm.GetNamData() : OFB.ApplyOutText()
                 Case "PrefFile" : OFB.sPrefFile = sVal
-                Case "PhonFile" : OFB.sOpdFile = sVal
+                Case "PhonFile" : OFB.sOpdFile = sVal : OFB.PhFrm.LoadOpd(sVal)
                 Case "GeneralDef1"
                     ParseLine(sVal, f.cmbOfbTyp, f.cmbSex, f.cmbFormDatum, f.cmbFormDelim, f.cmbFormName, f.cmbGenSign, f.cmbFettName,
                               f.cmbNameCapi, f.chkDelLead0, f.chkPrint, f.chkSupEinDatTit, f.chkSupEinDatAut, f.cmbItaName, f.cmbNameFont,
@@ -367,7 +372,7 @@ Partial Public Class OfdInOut
                     Dim R As FrmPrintOpt = OFB.PrFrm
                     ParseLine(sVal, R.chkPrintDelCss, R.chkPrintLinkDel, R.chkPrntSplit, R.chkHrDel, R.chkPrintLfdNr, R.chkPrntTabSplit,
                               R.chkPrtKopfFuss, R.chkPaddg, "¤", R.cmbPrintLink, "¤", New It("v", Nothing), "¤", R.nudSplitPrint, ";",
-                              R.txtSplit1, R.txtSplit2, R.txtSplit3, R.txtSplit4, R.txtSplit5, R.txtSplit6, R.txtSplit7, R.txtSplit8)
+                              C1(R.txtSplit1), C1(R.txtSplit2), C1(R.txtSplit3), C1(R.txtSplit4), C1(R.txtSplit5), C1(R.txtSplit6), C1(R.txtSplit7), C1(R.txtSplit8))
                 Case "PrintFont"
                     Dim R As FrmPrintOpt = OFB.PrFrm
                     Dim g(,) As RadioButton = {{R.rdbBiSf, R.rdbBiGf, R.rdbBiGr}, {R.rdbChSf, R.rdbChGf, R.rdbChGr}, {R.rdbDeSf, R.rdbDeGf, R.rdbDeGr},

@@ -54,7 +54,7 @@ Partial Public Class OfdInOut
         TransOfdData("Cover", "1")
         TransOfdData("StatBase", "")
         TransOfdData("StatDeta", "")
-        TransOfdData("PlacesT3", "0¤13¤0¤0¤65;36;-22;30¤60;30;17;129")
+        TransOfdData("PlacesT3", "00000000¤13¤0¤0¤65;36;-22;30¤60;30;17;129")
         OFB.cmdPersAusw.ForeColor = System.Drawing.SystemColors.ControlText
         OFB.txtDokAktual.Text = "01.01.2021"
         OFB.txtDokAktual2.Text = "30"

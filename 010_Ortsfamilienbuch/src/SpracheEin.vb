@@ -195,50 +195,50 @@ Partial Public Class SpracheEin
             If sName <> "" Then
                 Select Case sName
                     Case "sParT"
-                        String2Arr(sText, sParT, False)
+                        String2Arr(sText, sParT, True)
                     Case "sJaTaEven"
-                        String2Arr(sText, sJaTaEven, False)
+                        String2Arr(sText, sJaTaEven, True)
                     Case "sMonat"
-                        String2Arr(sText, sMonat, False)
+                        String2Arr(sText, sMonat, True)
                     Case "sSignC"
-                        String2Arr(sText, sSignC, False)
+                        String2Arr(sText, sSignC, True)
                     Case "sBaseNam"
-                        String2Arr(sText, sBaseNamO, False)
+                        String2Arr(sText, sBaseNamO, True)
                         If boIn Then
                             sBaseNam = DirectCast(sBaseNamO.Clone, String())
                         End If
                     Case "sBase2Nam"
-                        String2Arr(sText, sBase2NamO, False)
+                        String2Arr(sText, sBase2NamO, True)
                         If boIn Then
                             sBase2Nam = DirectCast(sBase2NamO.Clone, String())
                         End If
                     Case "sIattr"
-                        String2Arr(sText, sIattrO, False)
+                        String2Arr(sText, sIattrO, True)
                         If boIn Then
                             sIattr = DirectCast(sIattrO.Clone, String())
                         End If
                     Case "sIeven"
-                        String2Arr(sText, sIevenO, False)
+                        String2Arr(sText, sIevenO, True)
                         If boIn Then
                             sIeven = DirectCast(sIevenO.Clone, String())
                         End If
                     Case "sFeven"
-                        String2Arr(sText, sFevenO, False)
+                        String2Arr(sText, sFevenO, True)
                         If boIn Then
                             sFeven = DirectCast(sFevenO.Clone, String())
                         End If
                     Case "sLeven"
-                        String2Arr(sText, sLevenO, False)
+                        String2Arr(sText, sLevenO, True)
                         If boIn Then
                             sLeven = DirectCast(sLevenO.Clone, String())
                         End If
                     Case "sMon"
-                        String2Arr(sText, sMonO, False)
+                        String2Arr(sText, sMonO, True)
                         If boIn Then
                             sMon = DirectCast(sMonO.Clone, String())
                         End If
                     Case "sDatV"
-                        String2Arr(sText, sDatVO, False)
+                        String2Arr(sText, sDatVO, True)
                         If boIn Then
                             sDatV = DirectCast(sDatVO.Clone, String())
                         End If
@@ -257,22 +257,22 @@ Partial Public Class SpracheEin
                         End If
                         bExidTypeNam = sExidTypeNam.Length
                     Case "sSourNam"
-                        String2Arr(sText, sSourNamO, False)
+                        String2Arr(sText, sSourNamO, True)
                         If boIn Then
                             sSourNam = DirectCast(sSourNamO.Clone, String())
                         End If
                     Case "sLocNam" ' Platzhalter nur in der ENG-Version !!
-                        String2Arr(sText, sLocNamO, False)
+                        String2Arr(sText, sLocNamO, True)
                         If boIn Then
                             sLocNam = DirectCast(sLocNamO.Clone, String())
                         End If
                     Case "sRepoNam"
-                        String2Arr(sText, sRepoNamO, False)
+                        String2Arr(sText, sRepoNamO, True)
                         If boIn Then
                             sRepoNam = DirectCast(sRepoNamO.Clone, String())
                         End If
                     Case "sObjeNam"
-                        String2Arr(sText, sObjeNamO, False)
+                        String2Arr(sText, sObjeNamO, True)
                         If boIn Then
                             sObjeNam = DirectCast(sObjeNamO.Clone, String())
                         End If
@@ -297,11 +297,11 @@ Partial Public Class SpracheEin
                             End If
                         End If
                     Case "sParTS"
-                        String2Arr(sText, sParTS, False)
+                        String2Arr(sText, sParTS, True)
                     Case "sParTSB"
-                        String2Arr(sText, sParTSB, False)
+                        String2Arr(sText, sParTSB, True)
                     Case "sWoTag"
-                        String2Arr(sText, sWoTag, False)
+                        String2Arr(sText, sWoTag, True)
                     Case Else
                         ' An unknown name only warns; loading carries on with the next line.
                         MessageBox.Show("Array-Wert / Value " & Chr(34) & sName & Chr(34) & " nicht gefunden / Not found",

@@ -1,0 +1,110 @@
+' Entry of the book writing: selection and sort of the persons for the book type, the reference
+' tables of the entries, the entries themselves (types 1-8 by PrepAusPerson4, type 9 by
+' PrepAusPerson9) and the end of the complete file.
+Partial Public Class AusOfb
+
+    Public Sub New()
+        sTr0Td8 = "<tr><td colspan=""8"">"
+        aRecAll = New ArrayList
+    End Sub
+
+    ''' <summary>
+    ''' Writes the entries of the book into the output folder. Returns False when no person is
+    ''' selected (nothing is written then).
+    ''' </summary>
+    Public Function AusOfbStart() As Boolean
+        boPrnt = OFB.boPrnt : boRefDel = OFB.boRefDel
+        boPrntTabSplit = boPrnt AndAlso OFB.PrFrm.chkPrntTabSplit.Checked
+        boPrtKopfFuss = boPrnt AndAlso OFB.PrFrm.chkPrtKopfFuss.Checked
+        boSouNam = OFB.DfOpt.chkSourName.Checked : boSouFam = OFB.DfOpt.chkSourFam.Checked
+        boOutDbId = OFB.DfOpt.chkDbId.Checked : boSupAutor = OFB.chkSupEinDatAut.Checked AndAlso OFB.chkSupEinDatAut.Enabled
+        boInet = OFB.DfOpt.chkInetFiles.Checked
+        cEtyp = "E"c : sRpat = "" : iSplitCnt = 0 : sSplitTit = ""
+        OFB.sLast = "</table>"
+        ' The split letters of the print version, "ZZZZ" closes the list.
+        Dim t() As TextBox = {OFB.PrFrm.txtSplit1, OFB.PrFrm.txtSplit2, OFB.PrFrm.txtSplit3, OFB.PrFrm.txtSplit4,
+                              OFB.PrFrm.txtSplit5, OFB.PrFrm.txtSplit6, OFB.PrFrm.txtSplit7, OFB.PrFrm.txtSplit8}
+        Dim sDef() As String = {"F", "K", "O", "U", "V", "W", "X", "Y"}
+        For i As Integer = 0 To 7 : OFB.sPrntSplit(i) = If(t(i).Text.Trim.Length > 0, t(i).Text.Trim.ToUpper, sDef(i)) : Next
+        OFB.sPrntSplit(Math.Max(0, Math.Min(8, OFB.iPrntSplit - 1))) = "ZZZZ"
+
+        ' Selection and sort
+        OFB.iAnzP = 0
+        Dim sel As New AusSelect
+        sel.SelectOrt()
+        Select Case OFB.bTyp
+            Case 1, 3 : If OFB.iIdxFmax >= 0 Then sel.SelectPerson_13() Else If OFB.bTyp = 1 Then sel.SelectPerson1() Else sel.SelectPerson3()
+            Case 2 : sel.SelectPerson2()
+            Case 4 To 8 : sel.SelectPerson4()
+            Case Else : sel.SelectPerson9()
+        End Select
+        If OFB.iAnzP <= 0 Then Return False
+        BuildRefIdx()
+
+        ' Single files in sub folders: a fixed number of folders or a fixed number of files each.
+        If OFB.boTypSdEd Then
+            If OFB.rdbSdEd.Checked Then
+                OFB.iAnzSdEd = Math.Max(1, CInt(OFB.nudSdEd.Value)) : OFB.siAnzEdInSd = CSng(Math.Ceiling(OFB.iAnzP / OFB.iAnzSdEd))
+            Else
+                OFB.siAnzEdInSd = Math.Max(1, CSng(OFB.nudEdInSd.Value)) : OFB.iAnzSdEd = CInt(Math.Ceiling(OFB.iAnzP / OFB.siAnzEdInSd))
+            End If
+            For i As Integer = 1 To OFB.iAnzSdEd
+                Directory.CreateDirectory(OFB.sAusPath & i.ToString.PadLeft(2, "0"c))
+            Next
+        End If
+
+        OFB.prbMain.Maximum = Math.Max(1, OFB.iAnzP) : OFB.prbMain.Value = 0 : OFB.prbMain.Visible = True
+        If OFB.bTyp = 9 Then
+            PrepAusPerson9()
+            If OFB.boGesDat Then Fusszeilen("G"c)
+        Else
+            PrepAusPerson4()
+            If OFB.boGesDat Then
+                If boPrnt AndAlso OFB.boPrntSplit Then Check_PrntSplit(-1)
+                OFB.oGesaFile.WriteLine(OFB.sLast)
+                FusszeilenText("G"c)
+                Fusszeilen("G"c)
+            End If
+        End If
+        OFB.prbMain.Visible = False
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Reference tables of the written entries: iD2RsP by person id (entry index of its first
+    ''' entry, -1 without one), iSortP29_0 (entry, person id) sorted by id, and for the book types
+    ''' 1-3 the entry numbers and the surname groups of the separator lines.
+    ''' </summary>
+    Private Sub BuildRefIdx()
+        Dim n As Integer = OFB.iAnzP
+        ' Column 6 (the family of a type 2/9 entry) is read for every type; the other types get
+        ' "-9" there, which matches no family.
+        If OFB.sSortP.GetUpperBound(0) < 6 Then
+            Dim s(6, n - 1) As String
+            For e As Integer = 0 To n - 1
+                For c As Integer = 0 To 6 : s(c, e) = If(c <= OFB.sSortP.GetUpperBound(0), OFB.sSortP(c, e), "-9") : Next
+            Next
+            OFB.sSortP = s
+        End If
+        ReDim OFB.iD2RsP(2, OFB.iRecId + 1), OFB.iSortP29_0(1, n - 1)
+        For id As Integer = 0 To OFB.iRecId + 1
+            OFB.iD2RsP(0, id) = -1 : OFB.iD2RsP(1, id) = id : OFB.iD2RsP(2, id) = -1
+        Next
+        For e As Integer = 0 To n - 1
+            Dim r As Integer = CInt(OFB.sSortP(0, e))
+            Dim id As Integer = If(r > -1, OFB.iDaI(0, r), 0)
+            If id > 0 AndAlso OFB.iD2RsP(0, id) = -1 Then OFB.iD2RsP(0, id) = e
+            OFB.iSortP29_0(0, e) = e : OFB.iSortP29_0(1, e) = id
+        Next
+        If n > 1 Then OFB.Base.SortInt_1Z(OFB.iSortP29_0, 0, n - 1, 1, 1)
+        If OFB.bTyp <= 3 Then
+            ' Types 1-3: the entry is named by its running number; the separator line by surname.
+            ReDim OFB.sSortP_N(0, n - 1)
+            For e As Integer = 0 To n - 1
+                OFB.sSortP_N(0, e) = OFB.sSortP(1, e)
+                OFB.sSortP(3, e) = OFB.sPreNr & CStr(e + 1 + OFB.iAdNr)
+            Next
+        End If
+    End Sub
+
+End Class
