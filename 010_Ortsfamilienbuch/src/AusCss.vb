@@ -41,6 +41,9 @@ Public Class AusCss
                 ok = False
             End If
         End If
+        ' The book font (family, size, style, colour) for the column widths of the lists.
+        Dim fo() As String = (Ocf("FontOFB") & ";;;").Split(";"c)
+        OFB.sFont = New String(0, 3) {{fo(0), If(fo(1).Length > 0, fo(1), "10"), fo(2), fo(3)}}
         If OFB.bSymbCol IsNot Nothing AndAlso OFB.bSymbCol.Length >= 4 Then
             Dim k() As String = {"MalCol", "FemCol", "IndCol", "FamCol"}
             For i As Integer = 0 To 3
@@ -106,8 +109,8 @@ Public Class AusCss
         sb.AppendLine(".gpg { " & FontCss("FontVzlGp", nRed, boPrint) & " }")
         sb.AppendLine(".nam { " & FontCss("FontNam", nRed, boPrint) & " }")
         sb.AppendLine("hr { border:0; height:2px; background-color:" & If(boPrint, "#808080", Ocf("SepaBg")) & "; }")
-        ' Small pieces: footnotes, sources, references, empty lines, fixed width, back links.
-        sb.AppendLine(".fn { font-size:80%; vertical-align:super; }")
+        ' Small pieces: field names (fn), superscript marks, sources, references, empty lines, fixed width, back links.
+        sb.AppendLine(".fn { font-style:italic; }")
         sb.AppendLine(".sup { font-size:75%; vertical-align:super; }")
         sb.AppendLine(".ref { font-size:90%; }")
         sb.AppendLine(".sf1 { font-size:90%; font-style:italic; }")

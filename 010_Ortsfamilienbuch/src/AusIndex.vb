@@ -77,8 +77,9 @@ Public Class AusIndex
             If I.rdbIdxLstImg.Checked AndAlso OFB.sLogoFile IsNot Nothing AndAlso OFB.sLogoFile.Length > 0 Then
                 w.WriteLine("<p><img src=""" & Path.GetFileName(OFB.sLogoFile) & """ alt="""" width=""" & I.nudFotoPix.Value.ToString & """></p>")
             End If
-            w.WriteLine(CoverLine(OFB.sOutTit, I.nudLin1Pt.Value, I.chkLine1Bld.Checked, I.chkLine1Ita.Checked, "h1"))
-            If I.txtLine1Txt.Text.Length > 0 Then w.WriteLine(CoverLine(I.txtLine1Txt.Text, I.nudLin2Pt.Value, I.chkLine2Bld.Checked, I.chkLine2Ita.Checked, "p"))
+            ' As in the cover window: free line 1, the book's title, free line 2, each with its size and style.
+            If I.txtLine1Txt.Text.Length > 0 Then w.WriteLine(CoverLine(I.txtLine1Txt.Text, I.nudLin1Pt.Value, I.chkLine1Bld.Checked, I.chkLine1Ita.Checked, "p"))
+            w.WriteLine(CoverLine(OFB.sOutTit, I.nudLin2Pt.Value, I.chkLine2Bld.Checked, I.chkLine2Ita.Checked, "h1"))
             If I.txtLine2Txt.Text.Length > 0 Then w.WriteLine(CoverLine(I.txtLine2Txt.Text, I.nudLin3Pt.Value, I.chkLine3Bld.Checked, I.chkLine3Ita.Checked, "p"))
             If OFB.sAusAutor IsNot Nothing AndAlso OFB.sAusAutor.Length > 0 Then w.WriteLine("<p>" & Base.InsDat(OFB.lOu(305), OFB.sAusAutor, "", "", "") & "</p>")
             w.WriteLine("<hr width=""60%"">")

@@ -124,6 +124,7 @@ Partial Public Class AusOfb
     ' A data field of the entry: label, styled text, addition.
     Private Sub AusWeiBezStd(ByVal sT As String, ByVal iSc As Integer, ByVal sDat As String, ByVal typ As Integer, ByVal sAdd As String)
         If sDat Is Nothing OrElse sDat.Length = 0 Then Exit Sub
+        If sAdd.Length > 0 AndAlso Not sAdd.StartsWith(" ") AndAlso Not sAdd.StartsWith(",") AndAlso Not sAdd.StartsWith("<br>") Then sAdd = " " & sAdd
         OfbAusRef(sT & OFB.sSc(0, iSc) & sDat & OFB.sSc(1, iSc) & sAdd)
     End Sub
 
@@ -346,7 +347,7 @@ Partial Public Class AusOfb
     ' Source of the family written as a footnote mark behind the family sign.
     Private Function PrepSourFam(ByVal j As Integer) As String
         If OFB.sDaF(12, j).Length = 0 Then Return ""
-        Return OFB.sNam(26) & OFB.sDaF(12, j) & OFB.sNamSo(3)
+        Return OFB.sNam(26) & OFB.sDaF(12, j) & OFB.sNamSo(3) & " "
     End Function
 
     ' Children of the couple (mother iMa, father iFe, 1-based numbers) sorted by birth into sSortK.

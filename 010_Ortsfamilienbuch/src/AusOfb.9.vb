@@ -28,8 +28,8 @@ Partial Public Class AusOfb
         For i As Integer = 0 To 7 : OFB.sPrntSplit(i) = If(t(i).Text.Trim.Length > 0, t(i).Text.Trim.ToUpper, sDef(i)) : Next
         OFB.sPrntSplit(Math.Max(0, Math.Min(8, OFB.iPrntSplit - 1))) = "ZZZZ"
 
-        ' Selection and sort
-        OFB.iAnzP = 0
+        ' Selection and sort; the reference lists of the last run are cleared.
+        OFB.iAnzP = 0 : OFB.iAnzPall = 0 : OFB.iRefMaxPall = Math.Max(100, OFB.iRecId) : ReDim OFB.iRefPall(OFB.iRefMaxPall)
         Dim sel As New AusSelect
         sel.SelectOrt()
         Select Case OFB.bTyp
@@ -101,7 +101,9 @@ Partial Public Class AusOfb
             ' Types 1-3: the entry is named by its running number; the separator line by surname.
             ReDim OFB.sSortP_N(0, n - 1)
             For e As Integer = 0 To n - 1
-                OFB.sSortP_N(0, e) = OFB.sSortP(1, e)
+                ' The surname as written (sSortP(1) may hold the sort key, e.g. "MUE_LLER").
+                Dim r As Integer = CInt(OFB.sSortP(0, e))
+                OFB.sSortP_N(0, e) = If(r > -1 AndAlso r <= OFB.sDaI.GetUpperBound(1) AndAlso OFB.sDaI(1, r).Length > 0, OFB.sDaI(1, r), OFB.sSortP(1, e))
                 OFB.sSortP(3, e) = OFB.sPreNr & CStr(e + 1 + OFB.iAdNr)
             Next
         End If

@@ -22,7 +22,8 @@ Partial Public Class AusVl
                     Dim sT As String = sN & ", " & OFB.sDaI(0, r)
                     sSortR(0, iAnzR) = OFB.iRefVerzP(0, id).ToString.PadLeft(6, "0"c)
                     sSortR(1, iAnzR) = r.ToString.PadLeft(6, "0"c)
-                    sSortR(2, iAnzR) = sT & LifeTime(r)
+                    ' "Name, Given ( begin - end )" with 10-character dates, as PrepDate2Person cuts it.
+                    sSortR(2, iAnzR) = sT & PrepPerson(r).Substring((OFB.sDaI(1, r) & ", " & OFB.sDaI(0, r)).Length)
                     sSortR(3, iAnzR) = sT
                     sSortR(6, iAnzR) = OFB.sDaI(0, r)
                     iAnzR += 1
@@ -83,13 +84,6 @@ Partial Public Class AusVl
     End Sub
 
     ' " (* 1850, + 1910)" behind a name of the person lists.
-    Private Function LifeTime(ByVal r As Integer) As String
-        Dim b As String = If(OFB.sDaI(3, r) <> "0000.00.00", OFB.sDaI(3, r), OFB.sDaI(6, r))
-        Dim d As String = If(OFB.sDaI(9, r) <> "0000.00.00", OFB.sDaI(9, r), OFB.sDaI(12, r))
-        If b = "0000.00.00" AndAlso d = "0000.00.00" Then Return ""
-        Return " (" & If(b <> "0000.00.00", "* " & b.Substring(0, 4), "") & If(d <> "0000.00.00", If(b <> "0000.00.00", ", ", "") & "+ " & d.Substring(0, 4), "") & ")"
-    End Function
-
     ' Detailed list of a non-person type: each entry with the reference numbers of its persons.
     Private Sub AusVzlFilesDetaList(ByVal boDeta As Boolean)
         Dim sFiExt As String = OFB.sFiEx & "#mid"" target=""main"
@@ -136,7 +130,7 @@ Partial Public Class AusVl
         OFB.oGesaFile.WriteLine("<table " & OFB.sBorder & ">")
         For i As Integer = 0 To iAnz - 1
             Dim id As String = CStr(aId(i))
-            If aRecNSRLO.Count > 0 AndAlso aRecNSRLO.IndexOf(id) < 0 Then Continue For
+            If aRecNSRLO.Count > 0 AndAlso aRecNSRLO.IndexOf(id.Trim("@"c)) < 0 Then Continue For
             If sXxr(0, i).Length = 0 Then Continue For
             OFB.oGesaFile.WriteLine("<tr><td style=""vertical-align:top""><a name=""" & sLnk.Substring(sLnk.IndexOf("#") + 1) & i & """></a>" &
                                     OFB.sSc(0, 16) & sNr(0) & id.Trim("@"c) & sNr(1) & OFB.sSc(1, 16) & "</td><td>" & sXxr(0, i) & "</td></tr>")

@@ -56,6 +56,46 @@ Public Class FrmDeckblatt
         StartPosition = FormStartPosition.CenterParent
     End Sub
 
+    ' The middle line is the book's title (main window, right part of the title line).
+    Private Sub FrmDeckblatt_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        txtTitel.Text = OFB.Inst.txtNameOfbR.Text
+        RdbIdxLst_CheckedChanged(Nothing, Nothing)
+    End Sub
+
+    ' Standard page: title lines; logo page: the picture and its width.
+    Private Sub RdbIdxLst_CheckedChanged(sender As Object, e As EventArgs) Handles rdbIdxLstStd.CheckedChanged, rdbIdxLstImg.CheckedChanged
+        For Each c As Control In {txtLogo, cmdLogoFile, cmdLoeLogoFile, nudFotoPix} : c.Enabled = rdbIdxLstImg.Checked : Next
+    End Sub
+
+    Private Sub CmdLogoFile_Click(sender As Object, e As EventArgs) Handles cmdLogoFile.Click
+        Using d As New OpenFileDialog With {.Filter = "*.gif;*.jpg;*.jpeg;*.png|*.gif;*.jpg;*.jpeg;*.png|*.*|*.*"}
+            If OFB.sLogoFile.Length > 0 AndAlso Directory.Exists(Path.GetDirectoryName(OFB.sLogoFile)) Then d.InitialDirectory = Path.GetDirectoryName(OFB.sLogoFile)
+            If d.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+            OFB.sLogoFile = d.FileName : txtLogo.Text = d.FileName
+        End Using
+    End Sub
+
+    Private Sub CmdLoeLogoFile_Click(sender As Object, e As EventArgs) Handles cmdLoeLogoFile.Click
+        OFB.sLogoFile = "" : txtLogo.Text = ""
+    End Sub
+
+    Private Sub CmdLoeLin1_Click(sender As Object, e As EventArgs) Handles cmdLoeLin1.Click
+        txtLine1Txt.Text = "" : txtLine2Txt.Text = ""
+    End Sub
+
+    ' Back to the defaults of a new project.
+    Private Sub CmdNeu_Click(sender As Object, e As EventArgs) Handles cmdNeu.Click
+        rdbIdxLstStd.Checked = True : CmdLoeLogoFile_Click(Nothing, Nothing) : CmdLoeLin1_Click(Nothing, Nothing)
+        nudFotoPix.Value = 300 : nudLin1Pt.Value = 16 : nudLin2Pt.Value = 24 : nudLin3Pt.Value = 16
+        For Each c As CheckBox In {chkLine1Bld, chkLine1Ita, chkLine2Ita, chkLine3Bld, chkLine3Ita} : c.Checked = False : Next
+        chkLine2Bld.Checked = True : rdbTit1.Checked = True
+    End Sub
+
+    Private Sub CmdSchliessen_Click(sender As Object, e As EventArgs) Handles cmdSchliessen.Click
+        DialogResult = DialogResult.OK
+        Hide()
+    End Sub
+
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing AndAlso components IsNot Nothing Then components.Dispose()
         MyBase.Dispose(disposing)

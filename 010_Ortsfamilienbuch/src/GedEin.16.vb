@@ -467,13 +467,13 @@ Partial Public Class GedEin
         If -1 < Id AndAlso OFB.sNor(0, Id).Length > 0 Then
           If OFB.boNORSL_List(0) Then
             If OFB.boRefDel Then 'No link encoding
-              sRet = tit & " " & OFB.sSc(0, 16) & OFB.sNamNr(0) &
-                OFB.aNoteId(Id).Trim("@") & OFB.sNamNr(1) & OFB.sSc(1, 16) & " "
+              sRet = tit & " " & RefO(typ) & OFB.sNamNr(0) &
+                OFB.aNoteId(Id).Trim("@") & OFB.sNamNr(1) & RefC(typ) & " "
             Else
               sRet = tit & " <a href=""" & OFB.sFiNaNI & CType(Id, String) & """>" &
-                OFB.sSc(0, 16) & OFB.sNamNr(0) &
+                RefO(typ) & OFB.sNamNr(0) &
                 OFB.aNoteId(Id).Trim("@") &
-                OFB.sNamNr(1) & OFB.sSc(1, 16) & "</a> "
+                OFB.sNamNr(1) & RefC(typ) & "</a> "
             End If
           Else
             sRet = tit & OFB.sNor(0, Id)
@@ -484,13 +484,13 @@ Partial Public Class GedEin
         If -1 < Id AndAlso OFB.sRer(0, Id).Length > 0 Then
           If OFB.boNORSL_List(2) Then
             If OFB.boRefDel Then 'No link encoding
-              sRet = tit & " " & OFB.sSc(0, 16) & OFB.sNamRr(0) &
-                OFB.aRepoId(Id).trim("@") & OFB.sNamRr(1) & OFB.sSc(1, 16) & " "
+              sRet = tit & " " & RefO(typ) & OFB.sNamRr(0) &
+                OFB.aRepoId(Id).trim("@") & OFB.sNamRr(1) & RefC(typ) & " "
             Else
               sRet = tit & " <a href=""" & OFB.sFiNaRI & CType(Id, String) & """>" &
-                OFB.sSc(0, 16) & OFB.sNamRr(0) &
+                RefO(typ) & OFB.sNamRr(0) &
                 OFB.aRepoId(Id).trim("@") &
-                OFB.sNamRr(1) & OFB.sSc(1, 16) & "</a> "
+                OFB.sNamRr(1) & RefC(typ) & "</a> "
             End If
           Else
             sRet = tit & OFB.sRer(0, Id)
@@ -501,13 +501,13 @@ Partial Public Class GedEin
         If -1 < Id AndAlso OFB.sSor(0, Id).Length > 0 Then
           If OFB.boNORSL_List(3) Then
             If OFB.boRefDel Then 'No link encoding
-              sRet = tit & " " & OFB.sSc(0, 16) & OFB.sNamSr(0) &
-                                OFB.aSourId(Id).Trim("@") & OFB.sNamSr(1) & OFB.sSc(1, 16) & " "
+              sRet = tit & " " & RefO(typ) & OFB.sNamSr(0) &
+                                OFB.aSourId(Id).Trim("@") & OFB.sNamSr(1) & RefC(typ) & " "
             Else
               sRet = tit & " <a href=""" & OFB.sFiNaSI & CType(Id, String) & """>" &
-                OFB.sSc(0, 16) & OFB.sNamSr(0) &
+                RefO(typ) & OFB.sNamSr(0) &
                 OFB.aSourId(Id).Trim("@") &
-                OFB.sNamSr(1) & OFB.sSc(1, 16) & "</a> "
+                OFB.sNamSr(1) & RefC(typ) & "</a> "
             End If
           Else
             sRet = tit & OFB.sSor(0, Id)
@@ -518,13 +518,13 @@ Partial Public Class GedEin
         If -1 < Id AndAlso OFB.sLor(0, Id).Length > 0 Then
           If OFB.boNORSL_List(4) Then
             If OFB.boRefDel Then 'No link encoding
-              sRet = tit & " " & OFB.sSc(0, 16) & OFB.sNamLr(0) &
-                OFB.aLocId(Id).Trim("@") & OFB.sNamLr(1) & OFB.sSc(1, 16) & " "
+              sRet = tit & " " & RefO(typ) & OFB.sNamLr(0) &
+                OFB.aLocId(Id).Trim("@") & OFB.sNamLr(1) & RefC(typ) & " "
             Else
               sRet = tit & " <a href=""" & OFB.sFiNaLI & CType(Id, String) & """>" &
-                OFB.sSc(0, 16) & OFB.sNamLr(0) &
+                RefO(typ) & OFB.sNamLr(0) &
                 OFB.aLocId(Id).Trim("@") &
-                OFB.sNamLr(1) & OFB.sSc(1, 16) & "</a> "
+                OFB.sNamLr(1) & RefC(typ) & "</a> "
             End If
           Else
             sRet = tit & OFB.sLor(0, Id) 'Location text
@@ -534,6 +534,20 @@ Partial Public Class GedEin
     ' Removes the gap left by empty parts between commas.
     sRet = sRet.Replace(", ,", ",")
     GetNRSLarrDat = sRet
+  End Function
+
+  ' The reference marks of notes, repositories and sources are superscript when chkNoteSup,
+  ' chkRepoSup or chkSourSup is set (places use the style sSc(19) of their caller).
+  Private Shared Function RefSup(typ As Char) As Boolean
+    Return (typ = "N"c AndAlso OFB.chkNoteSup.Checked) OrElse (typ = "R"c AndAlso OFB.chkRepoSup.Checked) OrElse (typ = "S"c AndAlso OFB.chkSourSup.Checked)
+  End Function
+
+  Private Shared Function RefO(typ As Char) As String
+    Return OFB.sSc(0, 16) & If(RefSup(typ), "<sup>", "")
+  End Function
+
+  Private Shared Function RefC(typ As Char) As String
+    Return If(RefSup(typ), "</sup>", "") & OFB.sSc(1, 16)
   End Function
 
   Public Function NoKomma(ByVal sDat As String, ByVal iSpace As Byte) As Boolean

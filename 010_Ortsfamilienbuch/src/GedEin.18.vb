@@ -101,11 +101,13 @@ Partial Public Class GedEin
         oLogFile.WriteLine(InsDat(lMb(37), sGedFile, File.GetLastWriteTime(sGedFile), "", ""))
         If OFB.sOgpFile.Length > 0 Then oLogFile.WriteLine(InsDat(lMb(37), OFB.sOgpFile, If(File.Exists(OFB.sOgpFile), CStr(File.GetLastWriteTime(OFB.sOgpFile)), ""), "", ""))
         oLogFile.WriteLine("")
+        boDsListPending = False
         Try
             InitGedProfData2()
             ReadGedData()
             If Not OFB.boGedErr Then
                 If OFB.bDs1Typ > 0 Then ModDsDaten()
+                If boDsListPending Then WriteDsList()
             End If
         Finally
             oLogFile.WriteLine("") : oLogFile.WriteLine(Now & ": " & lMs(23) & " INDI: " & OFB.iAnzP.ToString("#,##0") & ", FAM: " & OFB.iAnzF.ToString("#,##0"))
@@ -395,7 +397,9 @@ Partial Public Class GedEin
         If sOut2T(2).Length > 2 Then Complete_sOut2T(2, OFB.sNam(29), OFB.sNamSo(4))
         If sOut2T(3).Length > 2 Then Complete_sOut2T(3, OFB.sNam(28), OFB.sNamNo(4))
         Trans2Tag2Dat(sRest)
-        If sRest.Length > 0 Then OFB.sDaF(i2 + 2, OFB.iRecFd) &= sRest
+        ' Further data of marriage (10) or divorce (11) follow its date and place.
+        If sRest.StartsWith(", ") Then sRest = sRest.Substring(2)
+        If sRest.Length > 0 Then OFB.sDaF(10 + i2 \ 3, OFB.iRecFd) &= sRest
     End Sub
 
     ' Further marriages of the same family (multiple MARR): date and place become extra text.
@@ -410,7 +414,7 @@ Partial Public Class GedEin
                 Case Else : SkipLogFile(s1, iB, sLvl, "")
             End Select
         Loop
-        If sT.Trim.Length > 0 Then OFB.sDaF(2, OFB.iRecFd) &= OFB.sTrE & sT.Trim
+        If sT.Trim.Length > 0 Then OFB.sDaF(10, OFB.iRecFd) &= If(OFB.sDaF(10, OFB.iRecFd).Length > 0, OFB.sTrE, "") & sT.Trim
     End Sub
 
     ' Data protection pass, CHIL of a family: marks the child of a protected family.
@@ -685,6 +689,12 @@ Partial Public Class GedEin
         If OFB.sDaI(1, r).Length = 0 AndAlso OFB.sDaI(0, r).Length = 0 Then OFB.sDaI(0, r) = ""
         If OFB.sDaI(19, r) = "" Then OFB.sDaI(19, r) = "U"
         OFB.sDaI(63, r) = OFB.sDaI(19, r)
+        ' Place of living (37), home place (38), occupation (40) and farm name (71) with their
+        ' comments; without comments the plain field.
+        If OFB.sDaI(37, r) = "" Then OFB.sDaI(37, r) = OFB.sDaI(18, r)
+        If OFB.sDaI(38, r) = "" Then OFB.sDaI(38, r) = OFB.sDaI(20, r)
+        If OFB.sDaI(40, r) = "" Then OFB.sDaI(40, r) = OFB.sDaI(16, r)
+        If OFB.sDaI(71, r) = "" Then OFB.sDaI(71, r) = OFB.sDaI(70, r)
         ' boDaI(4): the person is dead (DEAT or BURI present), also without a date
         OFB.boDaI(4, r) = boDead
         If OFB.bDs1Typ = 0 Then
@@ -786,6 +796,7 @@ Partial Public Class GedEin
         sOut2T(0) = "" : sOut2T(7) = ""
         Trans2Tag2Dat(sX)
         ' Further data of the event (sources, notes, address) follow the date and place (33-36).
+        If sX.StartsWith(", ") Then sX = sX.Substring(2)
         OFB.sDaI(33 + typ, r) &= sX
     End Sub
 
@@ -858,7 +869,7 @@ Partial Public Class GedEin
         Dim iHW(2) As Integer
         Dim sChil As String = ""
         For k As Integer = 0 To 23 : OFB.sDaF(k, r) = "" : Next
-        OFB.sDaF(0, r) = "0000.00.00" : OFB.sDaF(3, r) = "0000.00.00" : OFB.sDaF(10, r) = "0000.00.00" : OFB.sDaF(21, r) = "0000.00.00"
+        OFB.sDaF(0, r) = "0000.00.00" : OFB.sDaF(3, r) = "0000.00.00" : OFB.sDaF(21, r) = "0000.00.00"
         For k As Integer = 0 To 3 : OFB.bDaF(k, r) = 0 : Next
         If OFB.bDs1Typ = 0 Then OFB.bDaF(4, r) = 0 : OFB.boDaF(2, r) = False
         OFB.boDaF(0, r) = False : OFB.boDaF(6, r) = False
@@ -938,7 +949,6 @@ Partial Public Class GedEin
             Next
             OFB.sDaF(9, r) = s
         End If
-        OFB.sDaF(10, r) = OFB.sDaF(0, r)
         OFB.sDaF(20, r) = sRecNSRLO.TrimStart("¤"c)
         If iRecMedX > 0 Then TransObjeMedX2IF("F"c)
         OFB.iRecFd += 1

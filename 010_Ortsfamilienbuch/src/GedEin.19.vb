@@ -6,15 +6,23 @@ Partial Public Class GedEin
     ''' or 4 (removed), sorted by name: id, surname, given name, birth date, what was done.
     ''' </summary>
     Public Sub AusPersonDS()
+        ' Asked for while the protection marks are set; written when the tables are complete.
+        boDsListPending = True
+    End Sub
+
+    Private boDsListPending As Boolean
+
+    Private Sub WriteDsList()
         If OFB.sDsFile Is Nothing OrElse OFB.sDsFile.Length = 0 Then Exit Sub
         Dim lst As New List(Of String)
-        Dim iCnt(4) As Integer
+        Dim iCnt(4) As Integer ' 0: protected by the standard rules, 1-4 marks
         For i As Integer = 0 To OFB.iRecId - 1
+            ' Marks 1-4 of the profile; 9 with boDaI(0): protected by the standard rules (list as 0)
             Dim m As Integer = OFB.bDaI(8, i)
-            If m < 1 OrElse m > 4 Then Continue For
+            If m = 9 AndAlso OFB.boDaI(0, i) Then m = 0 Else If m < 1 OrElse m > 4 Then Continue For
             iCnt(m) += 1
             lst.Add((OFB.sDaI(1, i) & ", " & OFB.sDaI(0, i)).PadRight(40) & vbTab & OFB.sDaI(26, i) & vbTab &
-                    OFB.sDaI(3, i) & vbTab & OFB.lMs(312 + m))
+                    OFB.sDaI(3, i) & vbTab & OFB.lMs(If(m = 0, 322, 312 + m)))
         Next
         lst.Sort(StringComparer.CurrentCultureIgnoreCase)
         Using sw As New StreamWriter(OFB.sDsFile, False, New UTF8Encoding(True))
@@ -22,8 +30,8 @@ Partial Public Class GedEin
             sw.WriteLine()
             For Each s As String In lst : sw.WriteLine(s) : Next
             sw.WriteLine()
-            For m As Integer = 1 To 4
-                sw.WriteLine(OFB.lMs(312 + m) & ": " & iCnt(m))
+            For m As Integer = 0 To 4
+                sw.WriteLine(OFB.lMs(If(m = 0, 322, 312 + m)) & ": " & iCnt(m))
             Next
         End Using
     End Sub

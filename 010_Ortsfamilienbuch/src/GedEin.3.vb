@@ -201,6 +201,12 @@ Partial Public Class GedEin
         If boOrt(8) Then ReDim sEvOrtF(0, iAnzF)
         If boOrt(9) Then ReDim sResiOrtI(0, iAnzP)
         If boOrt(10) Then ReDim sResiOrtF(0, iAnzF)
+        ' Persons and families without such a place hold "" (the selection tests the length).
+        For Each a As String(,) In {sEvOrtI, sEvOrtF, sResiOrtI, sResiOrtF}
+            If a IsNot Nothing Then
+                For j As Integer = 0 To a.GetUpperBound(1) : a(0, j) = "" : Next
+            End If
+        Next
 
         iLogAlt = iLogG
         GetRecDataNORSL()

@@ -92,7 +92,8 @@ Partial Public Class OFB
     Public Shared iRefPall() As Integer
     Public Shared bSoI() As Integer = {0, 1, 2, 3}
     Public Shared iPaDf() As Integer = {10, 0, 1, 3, 6}
-    Public Shared iParO() As Integer = {41, 42, 43, 44}
+    ' sDaI columns of the places of birth, baptism, death, burial, residence (Lebensort) and home town (Heimatort).
+    Public Shared iParO() As Integer = {4, 7, 10, 13, 37, 38}
 
     ' Styles (open/close tag per data field), link labels, names of the indexes
     Public Shared sSc(,) As String

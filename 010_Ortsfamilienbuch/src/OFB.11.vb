@@ -60,7 +60,7 @@ Partial Public Class OFB
             boLoad = True : cmbOfdDatei.SelectedIndex = 0 : boLoad = False
             LoadOfd(CStr(cmbOfdDatei.Items(0)))
         Else
-            Ofd.InitOfdData()
+            WithOptionsKept(AddressOf Ofd.InitOfdData)
         End If
         Ofd.TransMaskOfbData(MskOld)
         WriteTss(lMs(44))
@@ -144,9 +144,11 @@ Partial Public Class OFB
         If Not cmbOfdDatei.Items.Contains(sFile) Then cmbOfdDatei.Items.Insert(0, sFile)
         cmbOfdDatei.SelectedItem = sFile
         boLoad = False
-        Ofd.InitOfdData()
-        boLoad = True : cmbOfdDatei.SelectedItem = sFile : boLoad = False
-        Ofd.ReadOfdData()
+        WithOptionsKept(Sub()
+                            Ofd.InitOfdData()
+                            boLoad = True : cmbOfdDatei.SelectedItem = sFile : boLoad = False
+                            Ofd.ReadOfdData()
+                        End Sub)
         sOfdFileLoaded = sFile
         Ofd.TransMaskOfbData(MskOld)
         cmdBrowser.Enabled = File.Exists(sAusPath & sIdxFiNa)
@@ -160,14 +162,14 @@ Partial Public Class OFB
     End Sub
 
     Private Sub CmdOfdLade_Click(sender As Object, e As EventArgs) Handles cmdOfdLade.Click
-        fileLade.Filter = lFd(0) : fileLade.FileName = "" : fileLade.InitialDirectory = If(sDefDir.Length > 0, sDefDir, sBaseDir)
+        fileLade.Filter = lFd(1) : fileLade.FileName = "" : fileLade.InitialDirectory = If(sDefDir.Length > 0, sDefDir, sBaseDir)
         If fileLade.ShowDialog <> DialogResult.OK Then WriteTss(lMb(26)) : Exit Sub
         LoadOfd(fileLade.FileName)
         SaveOfdList(fileLade.FileName)
     End Sub
 
     Private Sub CmdOfdSpeicher_Click(sender As Object, e As EventArgs) Handles cmdOfdSpeicher.Click
-        fileSave.Filter = lFd(0) : fileSave.InitialDirectory = If(sDefDir.Length > 0, sDefDir, sBaseDir)
+        fileSave.Filter = lFd(1) : fileSave.InitialDirectory = If(sDefDir.Length > 0, sDefDir, sBaseDir)
         fileSave.FileName = If(cmbOfdDatei.Text.Length > 0, Path.GetFileName(cmbOfdDatei.Text), "")
         If fileSave.ShowDialog <> DialogResult.OK Then WriteTss(lMb(26)) : Exit Sub
         SaveOfd(fileSave.FileName)
@@ -186,7 +188,7 @@ Partial Public Class OFB
     ' New project: all options to their defaults.
     Private Sub CmdNeu_Click(sender As Object, e As EventArgs) Handles cmdNeu.Click
         boLoad = True : cmbOfdDatei.SelectedIndex = -1 : cmbOfdDatei.Text = "" : boLoad = False
-        Ofd.InitOfdData()
+        WithOptionsKept(AddressOf Ofd.InitOfdData)
     End Sub
 
     Private Sub CmdEditOfd_Click(sender As Object, e As EventArgs) Handles cmdEditOfd.Click
@@ -378,7 +380,12 @@ Partial Public Class OFB
         If sPrefFile.Length = 0 OrElse Not File.Exists(sPrefFile) Then Exit Sub
         sVorwFile = sOfbFNam & "_vorw" & sFiEx
         If sPrefFile.ToLower.EndsWith(".htm") OrElse sPrefFile.ToLower.EndsWith(".html") Then
-            File.Copy(sPrefFile, sAusPath & sVorwFile, True)
+            ' The book's style sheet is linked in the head of the preface.
+            Dim t As String = File.ReadAllText(sPrefFile)
+            Dim k As Integer = t.IndexOf("</head>", StringComparison.OrdinalIgnoreCase)
+            Dim css As String = "<link rel=""stylesheet"" type=""text/css"" href=""" & sOfbFNam & ".css"">"
+            If boCssVorw AndAlso k > -1 AndAlso t.IndexOf(css, StringComparison.Ordinal) < 0 Then t = t.Insert(k, css & vbCrLf)
+            File.WriteAllText(sAusPath & sVorwFile, t, New System.Text.UTF8Encoding(False))
         Else
             Dim sw As New StreamWriter(sAusPath & sVorwFile, False, New System.Text.UTF8Encoding(False))
             sw.WriteLine("<!DOCTYPE HTML PUBLIC ""-//W3C//DTD HTML 4.01 Transitional//EN"">")

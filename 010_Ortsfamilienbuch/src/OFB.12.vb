@@ -17,8 +17,11 @@ Partial Public Class OFB
         bNamFett = Math.Max(0, cmbFettName.SelectedIndex) : bNamIta = Math.Max(0, cmbItaName.SelectedIndex) : bNamCap = Math.Max(0, cmbNameCapi.SelectedIndex)
         bNameFont = Math.Max(0, cmbNameFont.SelectedIndex) : iNameFont = CInt(nudNameFont.Value) : boNameFont = bNameFont > 0
         boPrnt = chkPrint.Checked : boPrt = False
-        boPrntSplit = PrFrm.chkPrntSplit.Checked : iPrntSplit = If(boPrntSplit, CInt(PrFrm.nudSplitPrint.Value), 1)
+        boPrntSplit = boPrnt AndAlso PrFrm.chkPrntSplit.Checked ' the split belongs to the print version only
+        iPrntSplit = If(boPrntSplit, CInt(PrFrm.nudSplitPrint.Value), 1)
         boPrntFont = PrFrm.chkFont.Checked
+        ' Data fields start on a new line (sVoD) or follow with the separator the labels bring.
+        sVoD = If(D.chkNewLineDf.Checked, "<br>", "") : sVoE = If(D.chkNewLineE.Checked, "<br>", " ")
         boNamNl = D.chkNewLineN.Checked : boGebNl = D.chkNewLineB.Checked : boCdbNl = D.chkNewLineCDB.Checked : boWeiPaNl = D.chkNewLineP.Checked
         boGesDat = D.chkGesamtDat.Checked OrElse boPrnt : boEinDat = Not boPrnt
         boTrennlinie = D.chkTrennLinie.Checked : boDelAmp = D.chkDelAmp.Checked : boRepAmp = D.chkRepAmpArab.Checked : boRepAmpRom = D.chkRepAmpRom.Checked
@@ -31,13 +34,14 @@ Partial Public Class OFB
         boMultSouDes = D.chkMultSouDes.Checked : boMultSouTxt = D.chkMultSouTxt.Checked : boLz3Cmt = D.chkLz3Cmt.Checked
         boSupFamId = D.chkDelFamId.Checked : bDelI = CByte(If(D.chkDelI.Checked, 1, 0)) : bExid = CByte(If(D.rdbExidText.Checked, 0, 1))
         boRufSep = D.chkRufSep.Checked : boAltNamInKlam = D.chkAltName.Checked
-        ' Data fields of person (0), partner (1), child (2) in the order of DfPerson1/2
+        ' Data fields of person (0), partner (1), child (2) in the order of DfPerson1/2, but 22 is the
+        ' occupation comment and 23 the comment on the place of living, as the writer reads them
         Dim p() As CheckBox = {D.chkAdresse, D.chkAusbild, D.chkBeruf, D.chkBuergOrt, D.chkDbId, D.chkDivers, D.chkFamName, D.chkKarteiNr, D.chkKommEhe, D.chkKommPers,
                                D.chkLebensOrt, D.chkQuelleP, D.chkKomEEven, D.chkKomPEven, D.chkReligion, D.chkTodesUrsache, D.chkSpGrpEhe, D.chkSpGrpPers, D.chkStdAtt, D.chkStdEveEhe,
-                               D.chkStdEvePers, D.chkStdLds, D.chkKommLBo, D.chkKommBer, D.chkKommName, D.chkQuelleE, D.chkAdop, D.chkAdresseF, D.chkKommFnam, D.chkHofname, D.chkKommHof}
+                               D.chkStdEvePers, D.chkStdLds, D.chkKommBer, D.chkKommLBo, D.chkKommName, D.chkQuelleE, D.chkAdop, D.chkAdresseF, D.chkKommFnam, D.chkHofname, D.chkKommHof}
         Dim q() As CheckBox = {D.chkPaAdresse, D.chkPaAusbild, D.chkPaBeruf, D.chkPaBuergOrt, Nothing, D.chkPaDivers, D.chkPaFamName, D.chkPaKarteiNr, D.chkPaKommEhe, D.chkPaKommPers,
                                D.chkPaLebensOrt, D.chkPaQuelleP, D.chkPaKomEEven, D.chkPaKomPEven, D.chkPaReligion, D.chkPaTodUrsache, D.chkPaSpGrpEhe, D.chkPaSpGrpPers, D.chkPaStdAtt, D.chkPaStdEveEhe,
-                               D.chkPaStdEvePers, D.chkPaStdLds, D.chkPaKommLBo, D.chkPaKommBer, D.chkPaKommName, D.chkPaQuelleE, D.chkPaAdop, Nothing, D.chkPaKommFnam, D.chkPaHofname, D.chkPaKommHof}
+                               D.chkPaStdEvePers, D.chkPaStdLds, D.chkPaKommBer, D.chkPaKommLBo, D.chkPaKommName, D.chkPaQuelleE, D.chkPaAdop, Nothing, D.chkPaKommFnam, D.chkPaHofname, D.chkPaKommHof}
         For k As Integer = 0 To 30
             boDf(0, k) = p(k).Checked
             boDf(1, k) = If(q(k) Is Nothing OrElse bTyp > 2, boDf(0, k), q(k).Checked)
@@ -46,8 +50,10 @@ Partial Public Class OFB
         boOutDbIdSet = D.chkDbId.Checked
         ' Sort of the data fields
         ReDim bOutI(1, bAnzOutI - 1), bOutF(1, bAnzOutF - 1)
-        For i As Integer = 0 To bAnzOutI - 1 : bOutI(0, i) = bOutIo(i) : bOutI(1, i) = bOutIo(i) : Next
-        For i As Integer = 0 To bAnzOutF - 1 : bOutF(0, i) = bOutFo(i) : bOutF(1, i) = bOutFo(i) : Next
+        ' A field whose box is off in the data field window is left out (boDf index of field 1..15 / 1..6).
+        Dim dfI() As Integer = {29, 7, 10, 3, 1, 2, 11, 14, 5, 17, 18, 20, 21, 9, 0}, dfF() As Integer = {16, 19, 21, 25, 8, 27}
+        For i As Integer = 0 To bAnzOutI - 1 : For k As Integer = 0 To 1 : bOutI(k, i) = If(bOutIo(i) > 0 AndAlso boDf(k, dfI(bOutIo(i) - 1)), bOutIo(i), 0) : Next : Next
+        For i As Integer = 0 To bAnzOutF - 1 : For k As Integer = 0 To 1 : bOutF(k, i) = If(bOutFo(i) > 0 AndAlso boDf(k, dfF(bOutFo(i) - 1)), bOutFo(i), 0) : Next : Next
         ' Children
         boZdKind = D.chkKiZd.Checked : boNnamKind = D.chkKiNnam.Checked : boNnamKindElt = D.chkKiNnamElt.Checked : boSpGpKind = D.chkKiSpGrp.Checked
         boAdoKind = D.chkKiAdop.Checked : boNamZdKind = D.chkKiZn.Checked : boCausKind = D.chkKiTodesUrsache.Checked : boNoteKind = D.chkKiKomm.Checked
@@ -86,7 +92,9 @@ Partial Public Class OFB
         ' Places
         boPlaces(0) = D.chkPlaces.Checked
         Dim o As FrmOrtswahl = OaFrm
-        Dim oc() As CheckBox = {o.chkOrtGeburt, o.chkOrtTauf, o.chkOrtLeben, o.chkOrtHeirat, o.chkOrtSterbe, o.chkOrtBestatt, o.chkOrtBuerger, o.chkOrtEvenI, o.chkOrtEvenF, o.chkOrtResiI, o.chkOrtResiF}
+        ' In the order of AusSelect.SelectOrt: person places 0-5 (columns iParO), marriage/divorce place
+        ' of the family (6), event places of person/family (7/8), residences of person/family (9/10).
+        Dim oc() As CheckBox = {o.chkOrtGeburt, o.chkOrtTauf, o.chkOrtSterbe, o.chkOrtBestatt, o.chkOrtLeben, o.chkOrtBuerger, o.chkOrtHeirat, o.chkOrtEvenI, o.chkOrtEvenF, o.chkOrtResiI, o.chkOrtResiF}
         For i As Integer = 0 To 10 : boOrt(i) = oc(i).Checked : Next
         boSelOrt = o.chkSelOrt.Checked : sOrtFilt = o.txtOrtFilt.Text : boOrtNamInc = o.rdbOrtNamInc.Checked
         ' Sources, notes, repositories, places of the lists
@@ -121,11 +129,16 @@ Partial Public Class OFB
         bChiNr = CByte(Math.Max(0, D.cmbChilSequNr.SelectedIndex)) : cChiNr = If(D.txtChilSequCh.Text.Length > 0, D.txtChilSequCh.Text(0), "."c)
         iAdNr = CInt(D.nudStartZiff.Value) - 1 : sPreNr = D.txtStartZiffPre.Text
         boTypSdEd = chkEdInSd.Checked AndAlso boEinDat : iAnzSdEd = CInt(nudSdEd.Value) : siAnzEdInSd = CSng(nudEdInSd.Value)
-        sVlSepO = If(txtVzTzOrt.Text.Length > 0, txtVzTzOrt.Text, ",") : sVlSepB = If(txtVzTzOcc.Text.Length > 0, txtVzTzOcc.Text, ",")
+        ' Separator of multiple places / occupations in the lists; an empty field gets ",".
+        If txtVzTzOrt.Text.Length = 0 Then txtVzTzOrt.Text = ","
+        If txtVzTzOcc.Text.Length = 0 Then txtVzTzOcc.Text = ","
+        sVlSepO = txtVzTzOrt.Text : sVlSepB = txtVzTzOcc.Text
         boVzPart = chkVzPart.Checked : boVzAktual = chkDokAktual.Checked
         boHomePage = FoFrm.chkHomepage.Checked AndAlso FoFrm.txtHomepage.Text.Length > 0
         sHomePage = If(boHomePage, "<a href=""" & FoFrm.txtHomepage.Text & """ target=""_blank"">", "")
-        boCssVorw = PfFrm.chkInsCss.Checked : boOutVorw = sPrefFile.Length > 0
+        boCssVorw = PfFrm.chkInsCss.Checked : boOutVorw = sPrefFile.Length > 0 AndAlso IO.File.Exists(sPrefFile)
+        ' The preface page of the book: an HTML file as <name>_vorw.htm, a text file under its own name.
+        sVorwFile = If(Not boOutVorw, "", If(sPrefFile.IndexOf(".htm") > 1, sOfbFNam & "_vorw" & sFiEx, IO.Path.GetFileName(sPrefFile)))
         boWasZeiFile = sWasZeiFile.Length > 0 AndAlso IO.File.Exists(sWasZeiFile)
         boZusEliPers = False : boSuch2 = False
         lCrErs = 0 : sCrErs = ""

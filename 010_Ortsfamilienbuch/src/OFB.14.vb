@@ -153,6 +153,7 @@ Partial Public Class OFB
             Sc(9, {"", "<b>", "<u>", "<i>"}(Math.Min(k, 3)), {"", "</b>", "</u>", "</i>"}(Math.Min(k, 3)))
         End If
         Sc(16, "<span class=""ref"">", "</span>")
+        If Inst.chkLocSup.Checked Then Sc(19, "<sup>", "</sup>")
         Sc(13, "<span class=""fn"">", "</span>")
         If DfOpt.chkNoteIta.Checked Then Sc(14, "<i>", "</i>")
         If DfOpt.chkSourIta.Checked Then Sc(15, "<i>", "</i>")
