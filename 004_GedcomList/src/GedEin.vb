@@ -2057,6 +2057,7 @@ Partial Public Class GedEin
                 Case "2 DATE"
                     sDaI(i, iRecId) = sT
                     BuildDateEP(sT, typ)
+                    If Base.IsDateFreitext(sT) Then aDateListTxt.Add((iCntGed - (iBuff - iB)).ToString.PadLeft(7) & ": " & xRef & " -> " & sBuff(iB))
                 Case "2 PLAC"
                     sDaI(1 + i, iRecId) = BuildPlac(sT)
                     GetSubLvlRecNo("3"c, iB, g, False)
@@ -2391,6 +2392,7 @@ Partial Public Class GedEin
                 Case "2 DATE"
                     sDaF(i, iRecFd) = sT
                     BuildDateEP(sT, typ)
+                    If Base.IsDateFreitext(sT) Then aDateListTxt.Add((iCntGed - (iBuff - iB)).ToString.PadLeft(7) & ": " & xRef & " -> " & sBuff(iB))
                 Case "2 PLAC"
                     sDaF(1 + i, iRecFd) = BuildPlac(sT)
                     GetSubLvlRecNo("3"c, iB, g, False)

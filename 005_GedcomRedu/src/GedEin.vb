@@ -24,6 +24,7 @@ Public Class GedEin
     Private sHeimTag As String = ""          ' profile: level-1 tag of the home place (Heimatort)
     Private boHeimPlac As Boolean            ' profile: home place in its "2 PLAC" line
     Private sLivTag As String = "1 RESI"     ' profile: level-1 tag of the living place
+    Private ReadOnly aNoLink As New HashSet(Of String)  ' "child>family" links whose PEDI the parent options leave out
 
 #Region "Profil"
     ''' <summary>
@@ -111,7 +112,7 @@ Public Class GedEin
     Public Function GetGedData() As Boolean
         Dim s0 As String, lin As New List(Of String)
         Dim iCnt As Integer = 0
-        aRec.Clear() : aTyp.Clear()
+        aRec.Clear() : aTyp.Clear() : aNoLink.Clear()
         For Each al As ArrayList In {GedRed.aLoR, GedRed.aNoR, GedRed.aObR, GedRed.aReR, GedRed.aSoR, GedRed.aIndiRec, GedRed.aNoRresn}
             al.Clear()
         Next
@@ -229,7 +230,10 @@ Public Class GedEin
         If sDat = "" Then Return GedRed.sDat0
         Dim boDa As Boolean, bPre As Integer
         Try
-            Return GedRed.Base.Build1DatePre(sDat, boDa, bPre)
+            Dim s As String = GedRed.Base.Build1DatePre(sDat, boDa, bPre, GedRed.chkDateInY.Checked)
+            If s = GedRed.sDat0 Then Return s
+            If s.EndsWith(".00.00") Then Return If(GedRed.chkDateInM.Checked, s.Substring(0, 5) & "07.01", s)
+            Return If(GedRed.chkDateInD.Checked AndAlso s.EndsWith(".00"), s.Substring(0, 8) & "15", s)
         Catch ex As Exception
             Return GedRed.sDat0
         End Try
@@ -265,7 +269,9 @@ Public Class GedEin
                 Case "1 EDUC" : GedRed.sDaI(21, n) = s2
                 Case "1 OCCU" : GedRed.sDaI(22, n) &= If(GedRed.sDaI(22, n) = "", "", "¤") & s2
                 Case "1 _MARNM" : GedRed.sDaI(23, n) = s2
-                Case "1 FAMC" : If GedRed.sDaI(33, n) = "" Then GedRed.sDaI(33, n) = s2
+                Case "1 FAMC"
+                    If GedRed.sDaI(33, n) = "" Then GedRed.sDaI(33, n) = s2
+                    If Not Admit(SubVal(r, i, "PEDI")) Then aNoLink.Add(n & ">" & GedRed.FindIndexOf("F"c, s2))
                 Case "1 FAMS" : GedRed.sDaI(43, n) &= If(GedRed.sDaI(43, n) = "", "", ";") & s2
             End Select
             If s1 = sHeimTag Then GedRed.sDaI(20, n) = If(boHeimPlac, BuildPlac(SubVal(r, i, "PLAC")), s2)
@@ -312,7 +318,9 @@ Public Class GedEin
             If cmb(k).SelectedIndex < 1 OrElse t1(k).Text.Length < 3 Then Continue For
             Dim s As String = ""
             For i As Integer = 1 To r.Length - 1
-                If Not (r(i) = "1 " & t1(k).Text OrElse r(i).StartsWith("1 " & t1(k).Text & " ")) Then Continue For
+                ' chkNoteSel/chkSourSel: a NOTE/SOUR field is searched at every level, under all tags
+                Dim boAll As Boolean = (t1(k).Text = "NOTE" AndAlso GedRed.chkNoteSel.Checked) OrElse (t1(k).Text = "SOUR" AndAlso GedRed.chkSourSel.Checked)
+                If Not (r(i) = "1 " & t1(k).Text OrElse r(i).StartsWith("1 " & t1(k).Text & " ") OrElse boAll AndAlso r(i).Substring(2).StartsWith(t1(k).Text & " ")) Then Continue For
                 If tT(k).Text <> "" AndAlso SubVal(r, i, "TYPE") <> tT(k).Text Then Continue For
                 Dim v As String = If(t2(k).Text = "", GedRed.Base.GetMerkmal(r(i)), SubVal(r, i, t2(k).Text))
                 If t3(k).Text <> "" Then
@@ -365,13 +373,27 @@ Public Class GedEin
                 If p < 0 Then Continue For
                 Dim q As Integer = If(p = h, w, h)
                 If q > -1 Then Add2(GedRed.i_Ehep, p, q)
-                For Each k As String In sKi : Add2(GedRed.iKind, p, CInt(k)) : Add2(GedRed.i_Ehem, CInt(k), p) : Next
+                For Each k As String In sKi
+                    If aNoLink.Contains(k & ">" & f) Then Continue For
+                    Add2(GedRed.iKind, p, CInt(k)) : Add2(GedRed.i_Ehem, CInt(k), p)
+                Next
                 If GedRed.sDaI(40, p) = GedRed.sDat0 AndAlso GedRed.sDaF(0, f) <> "" Then
                     GedRed.sDaI(40, p) = GedRed.sDaF(3, f) : GedRed.sDaI(41, p) = GedRed.sDaF(1, f) : GedRed.sDaI(42, p) = GedRed.sDaF(2, f)
                 End If
             Next
         Next
     End Sub
+
+    ' Parents by FAMC PEDI: birth (or none) always; uncertain with chkElternU, else as the
+    ' further-parents options (chkNebEltern U/A/P/S, panel enabled) admit.
+    Private Function Admit(sPedi As String) As Boolean
+        Dim s As String = ";" & sPedi.ToLower & ";", boN As Boolean = GedRed.pnlNebEltern.Enabled
+        If ";;birth;biological;biologisch;natural;natürlich;geburt;leiblich;ehelich;".Contains(s) Then Return True
+        If ";?;uncertain;unknown;unbekannt;unsicher;challenged;".Contains(s) Then Return GedRed.chkElternU.Checked OrElse boN AndAlso GedRed.chkNebElternU.Checked
+        If ";adopted;adoptiert;".Contains(s) Then Return boN AndAlso GedRed.chkNebElternA.Checked
+        If ";foster;pflege;".Contains(s) Then Return boN AndAlso GedRed.chkNebElternP.Checked
+        Return boN AndAlso GedRed.chkNebElternS.Checked
+    End Function
 
     Private Sub Add2(col As Integer, p As Integer, v As Integer)
         Dim s As String = GedRed.sDaI(col, p)

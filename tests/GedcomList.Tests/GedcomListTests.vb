@@ -74,6 +74,16 @@ Public Class GedcomListTests
     End Sub
 
     <Fact>
+    Public Sub Log_ListsFreeTextDatesWhenChosen()
+        For Each sOpt As String In {"11;100;0;0000;0", "11;101;0;0000;0"}
+            Dim frm As GedList = Setup("Option", sOpt)
+            File.WriteAllLines(Path.Combine(Dir, "test.ged"), Array.ConvertAll(Ged, Function(l) If(l = "2 DATE 1855", "2 DATE (um 1855)", l)))
+            frm.StartList()
+            Assert.Equal(sOpt.EndsWith("1;0;0000;0"), File.ReadAllText(Path.Combine(Dir, "test_lst.log")).Contains(": @I2@ -> 2 DATE (um 1855)"))
+        Next
+    End Sub
+
+    <Fact>
     Public Sub PersonSelection_TextDateRangeAndIncompleteRow()
         ' Surname contains "meier", no partners: only Anna.
         Dim frm As GedList = Setup("SelectOpt", "00000000000000;00;00;5", "SelectLoc", "00000000000¤1¤1", "SelectPersA", "121meier¤100¤100¤100¤100")

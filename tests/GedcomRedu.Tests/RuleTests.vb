@@ -35,6 +35,48 @@ Public Class RuleTests
         Assert.Equal("@I1@", Ids(Fx.Redu(d, "txtAddT1=1;OCCU;;;", "SelectAddA=11bauer¤00¤00¤00", "SelectAddB=000¤000¤000")))   ' additional field
     End Sub
 
+    ' Temp folder whose GEDCOM has the pairs' replacements applied.
+    Private Shared Function DirWith(ParamArray rep() As String) As String
+        Dim d As String = Fx.Dir(), s As String = Fx.Ged
+        For i As Integer = 0 To rep.Length - 1 Step 2 : s = s.Replace(rep(i), rep(i + 1)) : Next
+        File.WriteAllText(Path.Combine(d, "test.ged"), s.Replace("|", vbCrLf) & vbCrLf, New UTF8Encoding(True))
+        Return d
+    End Function
+
+    <Fact>
+    Public Sub Selections_ParentRelationsByPedi()
+        ' Peter's link to his parents carries a PEDI; the ancestors of Lisa reach them only with its option
+        For Each c As String() In {({"uncertain", "18"}), ({"adopted", "15"}), ({"foster", "16"}), ({"sealed", "17"})}
+            Dim d As String = DirWith("1 FAMC @F1@", "1 FAMC @F1@|2 PEDI " & c(0))
+            Dim u As Char() = "00010010000000000000".ToCharArray : u(CInt(c(1))) = "1"c
+            Dim o As String = ";100;00;00;0", sA As String = "SelectPersA=1110lisa*¤1000¤1000¤1000¤1000", sB As String = "SelectPersB=10010¤10010¤10010¤10010"
+            Assert.Equal("@I3@,@I4@,@I5@", Ids(Fx.Redu(d, sA, sB, "SelectOpt=00010010000000000000" & o)))
+            Assert.Equal("@I1@,@I2@,@I3@,@I4@,@I5@", Ids(Fx.Redu(d, sA, sB, "SelectOpt=" & New String(u) & o)))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub DateOptions_CompleteSortDates()
+        Dim d As String = DirWith("2 DATE 1885", "2 DATE MAR 1885", "2 DATE 1900", "2 DATE 190x")
+        Fx.Redu(d, "SelectLoc=10000000000¤1*¤1")
+        Assert.Equal("1855.00.00|1885.03.00", GedRed.sDaI(34, 1) & "|" & GedRed.sDaI(34, 3))
+        Assert.NotEqual("1905.00.00", GedRed.sDaI(34, 5))
+        Fx.Redu(d, "SelectLoc=10000000000¤1*¤1", "Option=000;10100;0;00000;0000000;10;111")
+        Assert.Equal("1855.07.01|1885.03.15|1905.07.01", GedRed.sDaI(34, 1) & "|" & GedRed.sDaI(34, 3) & "|" & GedRed.sDaI(34, 5))
+    End Sub
+
+    <Fact>
+    Public Sub Selections_NoteAndSourAtAllLevels()
+        ' Additional-field search in NOTE / SOUR: level 1 only, or every level with chkNoteSel / chkSourSel
+        Dim d As String = DirWith("2 PLAC Zürich", "2 PLAC Zürich|2 NOTE Hebamme Keller|2 SOUR Kirchenbuch Thun", "1 _DSI DS4", "1 _DSI DS4|1 NOTE Keller Hof|1 SOUR Thun")
+        For Each t As String In {"NOTE;keller", "SOUR;thun"}
+            Dim a As String() = t.Split(";"c), sel As String = If(a(0) = "NOTE", "Option=100;10100;0;00000;0000000;10;000", "Option=010;10100;0;00000;0000000;10;000")
+            Dim o As String() = {"txtAddT1=1;" & a(0) & ";;;", "SelectAddA=11*" & a(1) & "*¤00¤00¤00", "SelectAddB=000¤000¤000"}
+            Assert.Equal("@I6@", Ids(Fx.Redu(d, o)))
+            Assert.Equal("@I4@,@I6@", Ids(Fx.Redu(d, o.Concat({sel}).ToArray)))
+        Next
+    End Sub
+
     <Fact>
     Public Sub DataProtection_SuppressProtectedPersons()
         Dim d As String = Fx.Dir()
