@@ -110,6 +110,7 @@ Partial Public Class AusOfb
             If iRnrP > -1 Then
                 iRecE = sSortF(3, Index)
                 If iRecE > -1 Then
+                    FillRefVerzP(iRecE, 1)   ' partners: odd type, row 1 of boDf in the lists
                     ' Source names are shown only when IsAllKomp4 holds for this partner.
                     boAll = IsAllKomp4(iRecE)
                     OfbAus("<tr><td colspan=2>&nbsp;</td><td>" & Index + 1 & ")</td><td>" & AusNameSex(iRecE, 1, bNamFrm1Z, False, boNamNl, True, False, True, boSouNam AndAlso boDf(0, 11) AndAlso boAll, boAltNamInKlam))

@@ -174,6 +174,43 @@ Partial Public Class AusOfb
 
     End Sub
 
+    ' The places of the person and of its families, each with the chosen map links where the
+    ' GEDCOM gives a GOV id or coordinates (sPlaces: 0 GOV, 1 LATI, 2 LONG).
+    Private Sub AusPlaces3(ByVal iA As Integer)
+        Dim D As FrmDatenfelder = OFB.DfOpt
+        sPlacesPers = ""
+        AddPlaces3(OFB.sPlI(0, iA) & "")
+        For i As Integer = 0 To OFB.iAnzF - 1
+            If OFB.sSortF(0, i) > -1 Then AddPlaces3(OFB.sPlF(0, OFB.sSortF(0, i)) & "")
+        Next
+        If sPlacesPers.Length < 3 Then Exit Sub
+        OfbAus("<tr><td>&nbsp;</td><td colspan=3><span class=""gpn"">" & OFB.sParT(9) & ":</span></td></tr>")
+        For Each sP As String In sPlacesPers.Trim("¤"c).Split("¤"c)
+            Dim k As Integer = OFB.aPlaces.IndexOf(sP), sL As String = ""
+            If k > -1 Then
+                Dim sLa As String = OFB.sPlaces(1, k), sLo As String = OFB.sPlaces(2, k), z As String = CStr(D.nudOptLaLo.Value)
+                If D.chkPlacesGov.Checked AndAlso OFB.sPlaces(0, k) <> "" Then sL &= MapLink("http://www.gov.genealogy.net/item/show/" & OFB.sPlaces(0, k), "compgen_k.png", "GOV")
+                If sLa <> "" Then
+                    Dim la As Double = Val(sLa), lo As Double = Val(sLo)
+                    If D.chkPlacesGoMap.Checked Then sL &= MapLink("https://www.google.com/maps/search/?api=1&query=" & sLa & "," & sLo, "googlemap.png", "Google Map")
+                    If D.chkPlacesOsm.Checked Then sL &= MapLink("https://www.openstreetmap.org/?mlat=" & sLa & "&mlon=" & sLo & "#map=" & z & "/" & sLa & "/" & sLo, "osm.png", "Open Street Map")
+                    If D.chkPlacesWiMap.Checked Then sL &= MapLink("http://wikimapia.org/#z=" & z & "&lat=" & sLa & "&lon=" & sLo, "wikimapia.png", "Wikimapia")
+                    If D.chkPlacesHist.Checked AndAlso la <= Val(D.txtHistLaO.Text) AndAlso la >= Val(D.txtHistLaU.Text) AndAlso lo <= Val(D.txtHistLoO.Text) AndAlso lo >= Val(D.txtHistLoU.Text) Then _
+                        sL &= MapLink("https://gk.historic.place/historische_objekte/l/" & D.cmbOptHist.Text & "/index.html?zoom=" & z & "&lat=" & sLa & "&lon=" & sLo, "histplac.png", "Historic Place")
+                    If D.chkPlacesHistSpec.Checked AndAlso la <= Val(D.txtHistSpLaO.Text) AndAlso la >= Val(D.txtHistSpLaU.Text) AndAlso lo <= Val(D.txtHistSpLoO.Text) AndAlso lo >= Val(D.txtHistSpLoU.Text) Then _
+                        sL &= MapLink("https://www.historic.place/themes/" & D.cmbOptHistSpec.Text & "/index.html?zoom=" & z & "&lat=" & sLa & "&lon=" & sLo, "aquaeduct.png", "Historic Place " & D.cmbOptHistSpec.Text)
+                    If D.chkPlacesUmap.Checked AndAlso D.txtPlacesUmap.Text.Trim <> "" Then _
+                        sL &= MapLink("https://" & D.cmbPlacesUmapSer.Text & "/map/" & D.txtPlacesUmap.Text.Trim & "#" & D.nudPlacesUmap.Value & "/" & sLa & "/" & sLo, "umap.png", "uMap")
+                End If
+            End If
+            OfbAus("<tr><td colspan=2>&nbsp;</td><td colspan=2>" & sP & sL & "</td></tr>")
+        Next
+    End Sub
+
+    Private Function MapLink(ByVal sUrl As String, ByVal sImg As String, ByVal sAlt As String) As String
+        Return " <a href=""" & sUrl.Replace("&", "&amp;") & """ target=""_blank""><img src=""" & sImg & """ alt=""" & sAlt & """ title=""" & sAlt & """ border=""0""></a>"
+    End Function
+
     Public Function AddSd(ByVal i As Integer, Optional ByVal bo As Boolean = True) As String
         Return If(boTypSdEd, (If(bo, sRpat, "")) & Math.Max(1, Math.Min(iAnzSdEd, Math.Round(0.499 + (i / siAnzEdInSd)))).ToString.PadLeft(2, CChar("0")) & "/", "")
     End Function

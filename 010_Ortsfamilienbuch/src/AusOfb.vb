@@ -221,6 +221,8 @@ Partial Public Class AusOfb
             If [iF] = 0 AndAlso OFB.boGeschw Then AusGeschwister4(iA)
             ' 5. Medienfinformationen :
             If OFB.DfOpt.rdbMedLnkEnd.Checked Then AusMedien("O"c)
+            ' 6. Ortschaften (type 3) with their map links
+            If OFB.boPlaces(0) Then AusPlaces3(iA)
 
             BufferCloseG()
             '

@@ -210,11 +210,11 @@ Partial Public Class AusVl
         'eliminieren von ini/PopComma/person/rest. From alt
         'delimit for ',',' all lines
         Dim i As Integer, j As Integer
-        ' Columns 2 and 3 both get the same bOrtKomma limit on comma parts, so the printed text
+        ' Columns 2 and 3 both get the same bOrtKomma limit on comma parts (0: all parts), so the printed text
         ' and the sort key stay alike.
         For i = 0 To iAnzR - 1
             For j = 2 To 3
-                sSortR(j, i) = Base.Reduce2Limit(sSortR(j, i), CByte(bOrtKomma), CChar(","))
+                If bOrtKomma > 0 Then sSortR(j, i) = Base.Reduce2Limit(sSortR(j, i), CByte(bOrtKomma), CChar(","))
             Next j
         Next i
 

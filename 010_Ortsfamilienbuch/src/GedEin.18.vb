@@ -70,6 +70,7 @@ Partial Public Class GedEin
         bOut2T = 17 : ReDim sOut2T(bOut2T)
         ReDim boTransRec(4, 4), sOutL(13), sFpMed(14), sFamC(6, 9), idxFamDat(1), iAdoIdHW(1)
         bOutSD = 9 : bOutSU = 6 : bOutSE = 5
+        iScSour = 15    ' source texts in the style of chkSourIta (sSc 15, as the source titles)
         ReDim sOutSD(bOutSD + 1), sOutSU(bOutSU + 1), sOutSE(bOutSE + 2), bOutSoD(bOutSD), bOutSoU(bOutSU), bOutSoE(bOutSE)
         ReDim sOutEv(15), sOutEvTg(15), sOutFa(15), sOutFaTg(15)
         ReDim sMedX(4, 10), iMedX(4, 10) : iRecMedXmax = 10
@@ -265,15 +266,15 @@ Partial Public Class GedEin
         If ("¤" & s(0, idx) & "¤").IndexOf("¤" & att & "¤") < 0 Then s(0, idx) &= If(s(0, idx).Length > 0, "¤", "") & att
     End Sub
 
-    ' Place of a person (I) or family (F) kept for the map links of the places list.
+    ' Places of a person (I) or family (F), "¤a¤b¤", kept for the map links of the places section.
     Private Sub Prep_sPlacesI(ByVal att As String, ByVal sLvl As String, ByVal iCol As Integer)
         If OFB.sPlI Is Nothing OrElse OFB.iRecId > OFB.sPlI.GetUpperBound(1) Then Exit Sub
-        If OFB.sPlI(0, OFB.iRecId) = "" Then OFB.sPlI(0, OFB.iRecId) = att : OFB.sPlI(1, OFB.iRecId) = sLvl
+        If att <> "" AndAlso ("¤" & OFB.sPlI(0, OFB.iRecId)).IndexOf("¤" & att & "¤") < 0 Then OFB.sPlI(0, OFB.iRecId) = If(OFB.sPlI(0, OFB.iRecId), "¤") & att & "¤"
     End Sub
 
     Private Sub Prep_sPlacesF(ByVal att As String, ByVal sLvl As String, ByVal iCol As Integer)
         If OFB.sPlF Is Nothing OrElse OFB.iRecFd > OFB.sPlF.GetUpperBound(1) Then Exit Sub
-        If OFB.sPlF(0, OFB.iRecFd) = "" Then OFB.sPlF(0, OFB.iRecFd) = att : OFB.sPlF(1, OFB.iRecFd) = sLvl
+        If att <> "" AndAlso ("¤" & OFB.sPlF(0, OFB.iRecFd)).IndexOf("¤" & att & "¤") < 0 Then OFB.sPlF(0, OFB.iRecFd) = If(OFB.sPlF(0, OFB.iRecFd), "¤") & att & "¤"
     End Sub
 
     ' Codes of the naming definition (aSoCoAlt -> aSoCoNeu) replaced by their texts; with boTr the

@@ -43,6 +43,7 @@ Partial Public Class OFB
         For Each c As Control In {nudPerLst, lblPersLst, chkPerDeta, chkPerKomf} : c.Enabled = boPer : Next
         nudDatLst.Enabled = boDat : lblDatLst.Enabled = boDat
         For Each c As Control In {lblOrtLst, chkOnDeta, chkOnKomf, chkOnLut} : c.Enabled = boPl : Next
+        lblOrtPlac.Enabled = chkDokOrtsNam.Checked : nudOrtPlac.Enabled = chkDokOrtsNam.Checked
         For Each c As Control In {lblOccLst, chkOccDeta, chkOccKomf, chkOccLut} : c.Enabled = boOcc : Next
         For Each c As Control In {lblCauLst, chkCauDeta, chkCauKomf, chkCauLut} : c.Enabled = chkDokCoD.Checked : Next
         grpJaTaEvent.Enabled = chkDokJahrTag.Checked : grpJaTaSort.Enabled = chkDokJahrTag.Checked

@@ -177,6 +177,43 @@ Public Class BookTests
         f.cmbOfbTyp.SelectedIndex = 0
     End Sub
 
+    <Fact>
+    Public Sub PlaceIndex_WrittenLikeTheOtherLists()
+        Dim f As OFB = Setup()
+        f.chkDokOrtsNam.Checked = True : f.nudOrtLst.Value = 2
+        Assert.True(f.AusgabeStart())
+        Dim ort As String = Page("vo1_ort.htm")
+        Assert.Contains("Oberdorf", ort)
+        Assert.Contains("Unterdorf", ort)
+        Assert.Contains("Orte</a>", Page("index.htm"))
+    End Sub
+
+    <Fact>
+    Public Sub Places_Type3EntriesCarryTheChosenMapLinks()
+        Dim f As OFB = Setup()
+        Dim g As New List(Of String)(File.ReadAllLines(OfbTests.GedPath()))
+        g.InsertRange(g.IndexOf("2 PLAC Oberdorf") + 1, {"3 MAP", "4 LATI N50.1", "4 LONG E8.6"})
+        File.WriteAllLines(OfbTests.GedPath(), g)
+        OFB.DfOpt.chkGesamtDat.Checked = True : f.cmbOfbTyp.SelectedIndex = 2
+        OFB.DfOpt.chkPlaces.Checked = True : OFB.DfOpt.chkPlacesGoMap.Checked = True : OFB.DfOpt.chkPlacesOsm.Checked = True
+        Assert.True(f.AusgabeStart(), OFB.TssText())
+        Dim book As String = Page("dorf_3.htm")
+        Assert.Contains("<span class=""gpn"">Orte:</span>", book)
+        Assert.Contains("Oberdorf <a href=""https://www.google.com/maps/search/?api=1&amp;query=50.100000,8.600000"" target=""_blank""><img src=""googlemap.png""", book)
+        Assert.Contains("https://www.openstreetmap.org/?mlat=50.100000&amp;mlon=8.600000#map=13/50.100000/8.600000", book)
+        Assert.Contains("<td colspan=2>Unterdorf</td>", book)
+        OFB.DfOpt.chkPlaces.Checked = False : f.cmbOfbTyp.SelectedIndex = 0
+    End Sub
+
+    <Fact>
+    Public Sub SourceTexts_InTheSourceStyle()
+        Dim f As OFB = Setup()
+        OFB.DfOpt.chkGesamtDat.Checked = True : OFB.DfOpt.chkSourIta.Checked = True
+        Assert.True(f.AusgabeStart())
+        Assert.Contains("<span class=""fn"">Quelle:</span><i>Kirchenbuch Oberdorf", Page("dorf_1.htm"))
+        OFB.DfOpt.chkSourIta.Checked = False
+    End Sub
+
     Private Shared Sub AusgabeAndCss(f As OFB)
         f.AusgabeInitOpt()
         OFB.AusC.BuildCss()

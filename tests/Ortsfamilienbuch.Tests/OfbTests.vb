@@ -86,6 +86,18 @@ Public Class OfbTests
     End Sub
 
     <Fact>
+    Public Sub Language_OptionWindowsInEnglishAndBack()
+        Dim f As OFB = Setup()
+        OFB.sOfbIniDir = Dir
+        Click(f, "CmdLang_Click")
+        Assert.Equal("Separate section ""Places"" at the end of each single file", OFB.DfOpt.chkPlaces.Text)
+        Assert.Equal("Place of birth", OFB.OaFrm.chkOrtGeburt.Text)
+        Assert.Equal("Write source texts in italics", OFB.DfOpt.ToolTip1.GetToolTip(OFB.DfOpt.chkSourIta))
+        Click(f, "CmdLang_Click")
+        Assert.Equal("Geburtsort", OFB.OaFrm.chkOrtGeburt.Text)
+    End Sub
+
+    <Fact>
     Public Sub ReadGedcom_WithoutFileStopsWithMessage()
         Dim f As OFB = Setup()
         Assert.False(f.ReadGed())
