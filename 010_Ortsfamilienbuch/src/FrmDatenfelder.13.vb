@@ -112,6 +112,7 @@ Partial Public Class FrmDatenfelder
         cmbSoDat.Enabled = chkSoDat.Checked : chkSoDatAus.Enabled = chkSoDat.Checked
         For Each tb As TextBox In {txtSoDat1, txtSoDat2, txtSoDat3} : tb.Enabled = chkSoDat.Checked AndAlso boOwn : Next
         OFB.boSrtSoDat = chkSoDat.Checked
+        OFB.bSrtStdIdx = If(chkSoDat.Checked AndAlso Not boOwn, CInt(Val(cmbSoDat.Text)), 0)
         OFB.bAnzSoTag = 0
         For i As Integer = 0 To 2
             OFB.sSrtDef(i) = If(i = 0, "1 ", "2 ") & t(i).ToUpper

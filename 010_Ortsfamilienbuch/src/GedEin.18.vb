@@ -619,6 +619,7 @@ Partial Public Class GedEin
         Dim i As Integer = 1
         While i < iBuff
             SplitTagMerkmal(sTag, att, sBuff(i))
+            If OFB.bAnzSoTag > 0 AndAlso (sTag = OFB.sSrtDef(0) OrElse sBuff(i).ToUpper = OFB.sSrtDef(0)) Then GetSubLvlSrtDat("2"c, att, i)
             Select Case sTag
                 Case "1 NAME"
                     If boName Then
@@ -687,6 +688,7 @@ Partial Public Class GedEin
         End While
         ' Events (29), attributes (30) and LDS ordinances (31) of the person
         OFB.sDaI(29, r) = sEve(0) : OFB.sDaI(30, r) = sEve(1) : OFB.sDaI(31, r) = sEve(2)
+        If OFB.bSrtStdIdx > 0 Then OFB.sDaI(32, r) = OFB.sDaI(OFB.bSrtStdIdx, r) ' standard field as special sort field
         If OFB.sDaI(1, r).Length = 0 AndAlso OFB.sDaI(0, r).Length = 0 Then OFB.sDaI(0, r) = ""
         If OFB.sDaI(19, r) = "" Then OFB.sDaI(19, r) = "U"
         OFB.sDaI(63, r) = OFB.sDaI(19, r)

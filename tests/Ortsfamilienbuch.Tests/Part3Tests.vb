@@ -88,6 +88,33 @@ Public Class Part3Tests
         Assert.Contains(4, OFB.bSoI)
     End Sub
 
+    ' The special sort field, a standard field (Kartei-Nr, REFN) or a tag ("_SORT"), put first in
+    ' the sort order, reaches the sort column and changes the order of the book.
+    <Fact>
+    Public Sub DataFields_SpecialSortFieldOrdersTheBook()
+        Dim f As OFB = Setup()
+        Dim g As New List(Of String)(Ged)
+        g.InsertRange(g.IndexOf("1 NAME Johann /Maier/") + 1, {"1 REFN 9", "1 _SORT 9"})
+        g.InsertRange(g.IndexOf("1 NAME Peter /Meier/") + 1, {"1 REFN 1", "1 _SORT 1"})
+        File.WriteAllLines(Path.Combine(Dir, "dorf.ged"), g)
+        OFB.Ofd.TransOfdData("DataFile", Path.Combine(Dir, "dorf.ged"))
+        Directory.CreateDirectory(Path.Combine(Dir, "out"))
+        OFB.Ofd.TransOfdData("OutPath", Path.Combine(Dir, "out"))
+        Dim D As FrmDatenfelder = OFB.DfOpt
+        D.chkGesamtDat.Checked = True
+        Dim first = Function() As String
+                        Assert.True(f.AusgabeStart())
+                        Dim book As String = File.ReadAllText(Path.Combine(Dir, "out", OFB.sOfbFiNa))
+                        Return book.Substring(book.IndexOf("class=""gps"">") + 12, 5)
+                    End Function
+        Assert.Equal("Maier", first())
+        D.cmbSoDat.SelectedIndex = 1 : D.chkSoDat.Checked = True
+        D.cmbSrt4.SelectedIndex = 0 : D.cmbSrt1.SelectedIndex = 4
+        Assert.Equal("Meier", first())
+        D.txtSoDat1.Text = "_SORT" : D.cmbSoDat.SelectedIndex = 0
+        Assert.Equal("Meier", first())
+    End Sub
+
     ' Job 2: statistics as HTML pages and ";"-separated CSV files, linked from the start page.
     <Fact>
     Public Sub Statistics_WriteHtmlPagesAndCsvFiles()
