@@ -155,13 +155,16 @@ Partial Public Class frmMerge
                 aColN.Insert(Math.Min(lBu + 1 + i, aColN.Count), 0)
             Next
         End If
-        RemoveItemBlock(iSub + 1, lSrc, cIF, "2"c)
-        ' a shown family that is the target keeps its list in step with the buffer
-        If cIF = "I"c AndAlso sPtr = GetIdNo(If(lstFamN.Items.Count > 0, CStr(lstFamN.Items(0)), "")) Then
-            For i As Integer = 1 To lstFamN.Items.Count - 1
-                lstFamN.Items(i) = CStr(lstFamN.Items(i)).Replace(" " & sOld, " " & sNew)
-            Next
-        End If
+        ' a partner or child line moved by FamReferenzHwcMove stays in list 2 until the family goes
+        If Not boMoveHWC Then RemoveItemBlock(iSub + 1, lSrc, cIF, "2"c)
+        ' a shown family that is the target keeps its lists in step with the buffer
+        For Each lstF As ListBox In New ListBox() {lstFamN, lstFam2}
+            If cIF = "I"c AndAlso sPtr = GetIdNo(If(lstF.Items.Count > 0, CStr(lstF.Items(0)), "")) Then
+                For i As Integer = 1 To lstF.Items.Count - 1
+                    lstF.Items(i) = CStr(lstF.Items(i)).Replace(" " & sOld, " " & sNew)
+                Next
+            End If
+        Next
         Return False
     End Function
 #End Region
