@@ -573,10 +573,13 @@ Partial Public Class Convert
     End Sub
 
     ''' <summary>
-    ''' Text of NOTE lines and of their CONT/CONC lines; pointers to NOTE records stay.
+    ''' Text of NOTE lines, of a NOTE record's own line, and of their CONT/CONC lines; pointers to NOTE records stay.
     ''' </summary>
     Private Sub ModifyNote()
-        Dim i As Integer = 1
+        Dim sRec As String = aBuff(0).ToString
+        Dim p As Integer = If(sRec Like "0 @*@ NOTE*", sRec.IndexOf(" NOTE"), 0)
+        If p > 0 Then aBuff(0) = "0" & sRec.Substring(p)
+        Dim i As Integer = 0
         Do While i < aBuff.Count
             If aBuff(i).ToString Like "# NOTE*" AndAlso Not aBuff(i).ToString.TrimEnd.EndsWith("@") Then
                 iNote += 1
@@ -589,6 +592,7 @@ Partial Public Class Convert
                 i += 1
             End If
         Loop
+        If p > 0 Then aBuff(0) = sRec.Substring(0, p) & aBuff(0).ToString.Substring(1)
     End Sub
 
     ''' <summary>

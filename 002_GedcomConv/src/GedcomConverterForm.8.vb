@@ -97,7 +97,7 @@ Partial Public Class GedcomConverterForm
             Case 1
                 cmdInfo.Visible = True
                 MessageBox.Show(lMb(44), lMb(18), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                If Base.VerifyRegCount("codec", "mk", {-9, 15, 3}, 6, 30) Then
+                If Base.VerifyRegCount("codec", "mk", {-9, 15, 3}, 20, 30) Then
                     Text &= lMb(60)
                 Else
                     MessageBox.Show(lMb(48), lMb(49) & Messages(1), MessageBoxButtons.OK, MessageBoxIcon.Error)

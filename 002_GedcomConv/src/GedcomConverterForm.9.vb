@@ -88,7 +88,7 @@ Partial Public Class GedcomConverterForm
     Private Sub SplitLines(ByVal sTxt As String, ByVal tbs() As TextBox)
         Dim s() As String = sTxt.Split("#"c)
         For i As Integer = 0 To tbs.Length - 1
-            tbs(i).Text = IIf(i < s.Length, s(i), "")
+            tbs(i).Text = If(i < s.Length, s(i), "")
         Next
     End Sub
 #End Region
