@@ -442,6 +442,7 @@ Partial Public Class Renum
             xRef = GedRen.Base.GetIdNo0(sFrst)
             Select Case cRtyp
                 Case "I"c
+                    aIndiLn.Add(iLn)
                     If GedRen.chkIndi1.Checked AndAlso GedRen.cmbSortSequI.SelectedIndex > 0 Then GetSortData()
                     If GedRen.chkIndi2.Checked Then
                         sRefn(0, iCnt) = xRef
@@ -455,7 +456,7 @@ Partial Public Class Renum
                     sIdI(0, iCnt) = If(GedRen.boIndi, GetIndiNo(s, xRef), xRef)
                     sIdI(2, iCnt) = GetFamNo(s)
                     sIdI(1, iCnt) = GetNSRLOrecNo(s, False)
-                    aIndi.Add(s) : aIndiLn.Add(iLn)
+                    aIndi.Add(s)
                     iCnt += 1
                 Case "F"c
                     s = BufferJoin()

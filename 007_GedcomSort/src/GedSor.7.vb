@@ -76,13 +76,14 @@ Partial Public Class GedSor
         TransMaskGssdData(MskOldS)
         boLoadFrm = False
         boInit = False
+        cmdSort.Enabled = False
         If boReadGed Then
             boReadGed = False
             Build_a1TagsXGn()
         End If
         If tssLabel.Text = "" AndAlso tssLabelB.Text = "" Then WriteTss(lMs(0))
         If boQuiet Then
-            StartSort()
+            If IsGedThere() Then StartSort()
             End
         End If
     End Sub
@@ -574,7 +575,7 @@ Partial Public Class GedSor
     Private Sub GssdSpeicher()
         WriteTss("")
         fileSave.FileName = sGssdFileLoaded
-        fileSave.InitialDirectory = IIf(sGssdFileLoaded.Length > 0, Path.GetDirectoryName(sGssdFileLoaded), sBaseDir)
+        fileSave.InitialDirectory = If(sGssdFileLoaded.Length > 0, Path.GetDirectoryName(sGssdFileLoaded), sBaseDir)
         fileSave.Filter = lFd(1)
         If fileSave.ShowDialog = DialogResult.OK Then
             ' Settings are never saved into the program folder.

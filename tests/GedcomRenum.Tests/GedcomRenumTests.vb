@@ -21,7 +21,7 @@ Public Class GedcomRenumTests
     End Sub
 
     ' The shown form with its German texts, and a settings file naming the GEDCOM, loaded as the load button does.
-    Private Shared Function Setup(sGnsd As String, Optional lines() As String = Nothing) As GedRen
+    Friend Shared Function Setup(sGnsd As String, Optional lines() As String = Nothing) As GedRen
         Dim asm As Assembly = GetType(GedRen).Assembly
         Dim forms As Object = asm.GetType("GedcomRenum.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
         Dim frm As GedRen = CType(forms.GetType().GetProperty("GedRen").GetValue(forms), GedRen)

@@ -28,7 +28,7 @@ Public Class GedcomSortTests
     End Function
 
     ' The shown form with its German texts, and a settings file naming the GEDCOM, loaded as the load button does.
-    Private Shared Function Setup(sGssd As String, Optional lines() As String = Nothing) As GedSor
+    Friend Shared Function Setup(sGssd As String, Optional lines() As String = Nothing) As GedSor
         Dim asm As Assembly = GetType(GedSor).Assembly
         Dim forms As Object = asm.GetType("GedcomSort.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
         Dim frm As GedSor = CType(forms.GetType().GetProperty("GedSor").GetValue(forms), GedSor)
