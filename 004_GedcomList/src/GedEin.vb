@@ -817,6 +817,7 @@ Partial Public Class GedEin
         iRecAssI = 0
         iRecAssF = 0
         i1Elt = 0
+        ReDim iFamPers(iMaxFP)
 
         aInR.Clear()
         aFaR.Clear()

@@ -220,7 +220,7 @@ Partial Public Class GedList
         WriteTss()
         fileLade.Filter = lFd(1)
         fileLade.FileName = ""
-        fileLade.InitialDirectory = IIf(sDatFile.Length > 0, Path.GetDirectoryName(sDatFile), sBaseDir)
+        fileLade.InitialDirectory = If(sDatFile.Length > 0, Path.GetDirectoryName(sDatFile), sBaseDir)
         If fileLade.ShowDialog() = DialogResult.OK Then
             Glxd.TransData("GedFile", fileLade.FileName)
             If File.Exists(sGedFiNaO) Then
@@ -236,7 +236,7 @@ Partial Public Class GedList
         WriteTss()
         fileLade.Filter = lFd(2)
         fileLade.FileName = sGxpdFiNa
-        fileLade.InitialDirectory = IIf(sGxpdFiNa.Length > 0, Path.GetDirectoryName(sGxpdFiNa), sBaseDir)
+        fileLade.InitialDirectory = If(sGxpdFiNa.Length > 0, Path.GetDirectoryName(sGxpdFiNa), sBaseDir)
         If fileLade.ShowDialog() = DialogResult.OK Then
             Glxd.TransData("GxpdFile", fileLade.FileName)
             GxpdLade()
