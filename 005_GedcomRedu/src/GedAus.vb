@@ -2251,15 +2251,15 @@ Public Class GedAus
                                 ' URLs are not copied, and their FILE line is written unchanged.
                                 ' Other files are looked for by name in the source folder first,
                                 ' then at the resolved path. iMedCopy counts only files not
-                                ' already in the target.
+                                ' already in the target; a file that is its own target is not copied.
                                 If Array.IndexOf(New String() {"http", "ftp:"}, s3.Substring(0, 4)) > -1 Then
                                     bFpSel = 4
                                 ElseIf IO.File.Exists(sFiNaMpF) Then
                                     If Not IO.File.Exists(sFiNaMpT) Then iMedCopy += 1
-                                    IO.File.Copy(sFiNaMpF, sFiNaMpT, True)
+                                    If String.Compare(IO.Path.GetFullPath(sFiNaMpF), IO.Path.GetFullPath(sFiNaMpT), True) <> 0 Then IO.File.Copy(sFiNaMpF, sFiNaMpT, True)
                                 ElseIf IO.File.Exists(sFiNa) Then
                                     If Not IO.File.Exists(sFiNaMpT) Then iMedCopy += 1
-                                    IO.File.Copy(sFiNa, sFiNaMpT, True)
+                                    If String.Compare(IO.Path.GetFullPath(sFiNa), IO.Path.GetFullPath(sFiNaMpT), True) <> 0 Then IO.File.Copy(sFiNa, sFiNaMpT, True)
                                 Else
                                     ' The target folder is logged once, together with the first
                                     ' missing file.
