@@ -40,21 +40,23 @@ Public Class AusIndex
         Next
         ' Preface
         If OFB.sVorwFile IsNot Nothing AndAlso OFB.sVorwFile.Length > 0 AndAlso File.Exists(sDir & OFB.sVorwFile) Then lnk.Add({OFB.sVorwFile, OFB.lOu(304)})
-        ' Index lists of this type: the frame file "vf" where there is one, else the list "vo".
+        ' Index lists of this type written by this run (their list "vo" exists): the frame file "vf"
+        ' where there is one, else the list.
         Dim done As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
         Dim lists As New List(Of String())
         For Each f As String In Directory.GetFiles(sDir, "v?" & sT & "_*.htm")
             Dim n As String = Path.GetFileName(f)
             If Not (n.StartsWith("vf") OrElse n.StartsWith("vo")) Then Continue For
             Dim key As String = n.Substring(2)
-            If done.Contains(key) Then Continue For
+            If done.Contains(key) OrElse Not File.Exists(sDir & "vo" & key) Then Continue For
             Dim use As String = If(File.Exists(sDir & "vf" & key), "vf" & key, n)
             done.Add(key)
             lists.Add({use, PageTitle(sDir & "vo" & key)})
         Next
-        ' Note/source/repository/place lists
-        For Each s As String In {OFB.sFiNaNI, OFB.sFiNaRI, OFB.sFiNaSI, OFB.sFiNaLI}
-            If s Is Nothing OrElse s.IndexOf("#"c) < 1 Then Continue For
+        ' Note/repository/source/place lists written by this run (boNORSL_List 0, 2, 3, 4)
+        For k As Integer = 0 To 3
+            Dim s As String = {OFB.sFiNaNI, OFB.sFiNaRI, OFB.sFiNaSI, OFB.sFiNaLI}(k)
+            If s Is Nothing OrElse s.IndexOf("#"c) < 1 OrElse Not OFB.boNORSL_List({0, 2, 3, 4}(k)) Then Continue For
             Dim n As String = s.Substring(0, s.IndexOf("#"c))
             If File.Exists(sDir & n) Then lists.Add({n, PageTitle(sDir & n)})
         Next

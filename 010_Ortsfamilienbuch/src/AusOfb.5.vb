@@ -60,6 +60,7 @@ Partial Public Class AusOfb
       Else
         btx = wtx & IIf(0 < wtx.Length AndAlso 0 < stx.Length, " ", "") & stx
       End If
+      If bErT = 2 Then btx &= AgeTxt(OFB.sDaI(bCol, j), OFB.boDaI(3, j), j)
       If boRt AndAlso (Not OFB.bDaI(8, j) = 2 AndAlso Not OFB.bDaI(8, j) = 3) Then
         If Not (OFB.bDaI(8, j) = 9 AndAlso OFB.boDs1(1) AndAlso OFB.boDaI(2, j)) Then
           btx &= IIf(btx.Length > 0, ", ", "") & OFB.sDaI(21, j)
@@ -167,6 +168,7 @@ Partial Public Class AusOfb
         Else
           wtx = btx & IIf(0 < btx.Length AndAlso 0 < SrcBez.Length, " ", "") & SrcBez
         End If
+        If bErT = 4 Then wtx &= AgeTxt(OFB.sDaF(bCol, j), OFB.boDaF(4, j), OFB.iDaF(1, j) - 1, OFB.iDaF(2, j) - 1)
 
         ztx = trz & OFB.sSign(iSignNr) & fnTx & sFNam & sTd
         If boGf9 Then

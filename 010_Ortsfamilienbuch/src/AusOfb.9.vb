@@ -109,4 +109,13 @@ Partial Public Class AusOfb
         End If
     End Sub
 
+    ' "Berechne Alter bei Tod + Heirat": the age in full years at sDat (death, marriage) from the birth
+    ' date of each person p, "?" for one without it; "" when off, protected or no age is known.
+    Private Function AgeTxt(ByVal sDat As String, ByVal boProt As Boolean, ByVal ParamArray p() As Integer) As String
+        If Not OFB.DfOpt.chkCalcAgeDM.Checked OrElse boProt OrElse sDat = "0000.00.00" Then Return ""
+        Dim a() As String = p.Select(Function(x) If(x < 0 OrElse OFB.sDaI(3, x) = "0000.00.00" OrElse OFB.boDaI(2, x), "?", CStr(OFB.AusS.CalcAge_Yi(OFB.sDaI(3, x), sDat)))).ToArray
+        If a.All(Function(x) x = "?") Then Return ""
+        Return OFB.Base.InsDat(OFB.lOu(If(a.Length = 1, 309, 310)), a(0), a(a.Length - 1), "", "")
+    End Function
+
 End Class

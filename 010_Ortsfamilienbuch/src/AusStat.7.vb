@@ -708,7 +708,7 @@ Partial Public Class AusStat
 
     End Function
 
-    Private Function CalcAge_Yi(ByVal sLow As String, ByVal sHigh As String) As Integer
+    Friend Function CalcAge_Yi(ByVal sLow As String, ByVal sHigh As String) As Integer
 
         Dim l As Long, i As Integer
         Dim saL() As String = New String(2) {}, saH() As String = New String(2) {}

@@ -162,7 +162,8 @@ Partial Public Class AusStat
         If t = 4 Then rows.Add({"", OFB.lOu(226), OFB.lOu(227), OFB.lOu(242)})
         ' Month statistics: period, sum and the twelve months
         If (t = 21 OrElse t = 23 OrElse t = 30) AndAlso OFB.sMonat IsNot Nothing Then rows.Add({"", OFB.lOu(215)}.Concat(OFB.sMonat).ToArray)
-        For Each o As Object In aDat : rows.Add(CStr(o).Split("¤"c)) : Next
+        ' Page 0 has its rows in sDatB; aDat still holds its name list.
+        For Each o As Object In If(t = 0, New ArrayList, aDat) : rows.Add(CStr(o).Split("¤"c)) : Next
         If boSum AndAlso iDatSum IsNot Nothing AndAlso rows.Count > 0 Then
             rows.Add({OFB.lOu(247)}.Concat(iDatSum.Select(Function(x) CStr(x))).ToArray)
         End If

@@ -11,7 +11,7 @@ Partial Public Class AusVl
         ReDim sSortR(bIdxR, iMax)
         iAnzR = 0 : iAnzV = 0
         Select Case bVzTyp
-            Case 0, 1, 2, 12, 13, 14, 24
+            Case 0, 1, 2, 14, 24
                 For id = 0 To OFB.iAnzRp - 1
                     r = OFB.iRefVerzP(1, id)
                     If bVzTyp = 0 AndAlso OFB.sDaI(19, r) <> "M" Then Continue For
@@ -26,6 +26,19 @@ Partial Public Class AusVl
                     sSortR(2, iAnzR) = sT & PrepPerson(r).Substring((OFB.sDaI(1, r) & ", " & OFB.sDaI(0, r)).Length)
                     sSortR(3, iAnzR) = sT
                     sSortR(6, iAnzR) = OFB.sDaI(0, r)
+                    iAnzR += 1
+                Next
+            Case 12, 13
+                ' The couples of the families, sorted by husband (12) or by wife (13).
+                For id = 0 To OFB.iAnzRe - 1
+                    r = OFB.iRefVerzE(1, id)
+                    Dim p1 As Integer = OFB.iDaF(If(bVzTyp = 12, 1, 2), r) - 1, p2 As Integer = OFB.iDaF(If(bVzTyp = 12, 2, 1), r) - 1
+                    If p1 < 0 OrElse p2 < 0 Then Continue For
+                    If iAnzR + 2 > iMax Then iMax += OFB.E300 : ReDim Preserve sSortR(bIdxR, iMax)
+                    sSortR(0, iAnzR) = OFB.iRefVerzE(0, id).ToString.PadLeft(6, "0"c)
+                    sSortR(1, iAnzR) = p1.ToString.PadLeft(6, "0"c)
+                    sSortR(2, iAnzR) = OFB.sDaI(1, p1) & ", " & OFB.sDaI(0, p1) & " " & OFB.sSignC(4) & " " & OFB.sDaI(1, p2) & ", " & OFB.sDaI(0, p2)
+                    sSortR(3, iAnzR) = sSortR(2, iAnzR)
                     iAnzR += 1
                 Next
             Case 3 : Prep_sSortR_0123_Vnam(0, iMax)

@@ -156,7 +156,7 @@ Partial Public Class AusVl
 		OFB.boEinDat = True
 		' Old list, frame and menu files are deleted first, so files from an earlier run with
 		' other settings do not stay in the output folder; "?" matches one character.
-		OFB.Base.DeleteFiles(OFB.sAusPath, "v?" & OFB.bTyp & "_indi.html")
+		OFB.Base.DeleteFiles(OFB.sAusPath, "v?" & OFB.bTyp & "_*" & OFB.sFiEx)
 		OFB.Base.DeleteFiles(OFB.sAusPath, "x?p_ofb" & OFB.bTyp & ".html")
 		OFB.Base.DeleteFiles(OFB.sAusPath, "xo" & OFB.bTyp & "_p????.html")
 		OFB.Base.DeleteFiles(OFB.sAusPath, "???_fra*.htm*")

@@ -67,6 +67,11 @@ Public Class FrmDeckblatt
         For Each c As Control In {txtLogo, cmdLogoFile, cmdLoeLogoFile, nudFotoPix} : c.Enabled = rdbIdxLstImg.Checked : Next
     End Sub
 
+    ' A logo page needs its file: without one the window closes with the standard page.
+    Private Sub FrmDeckblatt_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        If Not Visible AndAlso OFB.sLogoFile.Length = 0 Then rdbIdxLstStd.Checked = True
+    End Sub
+
     Private Sub CmdLogoFile_Click(sender As Object, e As EventArgs) Handles cmdLogoFile.Click
         Using d As New OpenFileDialog With {.Filter = "*.gif;*.jpg;*.jpeg;*.png|*.gif;*.jpg;*.jpeg;*.png|*.*|*.*"}
             If OFB.sLogoFile.Length > 0 AndAlso Directory.Exists(Path.GetDirectoryName(OFB.sLogoFile)) Then d.InitialDirectory = Path.GetDirectoryName(OFB.sLogoFile)

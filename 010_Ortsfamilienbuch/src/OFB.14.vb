@@ -129,8 +129,9 @@ Partial Public Class OFB
             sSign(i) &= " "
         Next
         ' Sex signs
-        If boPrnt AndAlso boPrntFont Then
-            sSex = {P.txtMale.Text, P.txtFema.Text, If(P.txtUnkn.Text.Length > 0, P.txtUnkn.Text, "(%1)")}
+        If boPrnt Then
+            Dim sx As Func(Of RadioButton, TextBox, Integer, String) = Function(r, t, k) If(r.Checked, " " & Inst.sSexG(k).Replace("%1", CStr(bTyp)), If(t.Text.Length > 0, " " & t.Text, ""))
+            sSex = {sx(P.rdbMalGr, P.txtMale, 0), sx(P.rdbFemGr, P.txtFema, 1), If(P.txtUnkn.Text.Length > 0, P.txtUnkn.Text, "(%1)")}
         ElseIf bSexFrm = 1 Then
             sSex = {" " & Inst.sSexG(0).Replace("%1", CStr(bTyp)), " " & Inst.sSexG(1).Replace("%1", CStr(bTyp)), " " & Inst.sSexG(2).Replace("%1", CStr(bTyp))}
         Else

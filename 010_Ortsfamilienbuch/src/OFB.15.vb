@@ -13,9 +13,9 @@ Partial Public Class OFB
     ''' entries, index lists with the start page, statistics. Returns True when the book was written.
     ''' </summary>
     Public Function AusgabeStart() As Boolean
-        AusgabeInitOpt() : AusgabeInitVzl()
         aErrTxt.Clear()
         If sGedFile.Length = 0 OrElse Not File.Exists(sGedFile) Then aErrTxt.Add(lMs(308))
+        If aErrTxt.Count = 0 Then AusgabeInitOpt() : AusgabeInitVzl()
         CheckFolderExistsAus(2)
         If CheckFolderExistsMed(2) = 2 AndAlso aErrTxt.Count = 0 Then aErrTxt.Add(lMs(13))
         If aErrTxt.Count > 0 Then
