@@ -57,8 +57,22 @@ Partial Public Class AusVl
                 Prep_sSortR_23_Loc()
             Case 19 : If OFB.boOrt(9) Then TransEvResiOrt2sSortR("A"c, iMax)
             Case 20 : If OFB.boOrt(10) Then TransEvResiOrt2sSortR("W"c, iMax)
-            Case 7, 8, 10, 18
-                Dim c As Integer = If(bVzTyp = 7 OrElse bVzTyp = 18, 3, 9)
+            Case 18
+                ' Year days: births and deaths of the persons, marriages of the families, as chosen.
+                For id = 0 To OFB.iAnzRp - 1
+                    r = OFB.iRefVerzP(1, id)
+                    If iAnzR + 3 > iMax Then iMax += OFB.P100 : ReDim Preserve sSortR(bIdxR, iMax)
+                    If OFB.chkJaTaBirt.Checked Then AddYearDayRow(OFB.iRefVerzP(0, id), r, OFB.sDaI(3, r), 0, OFB.sDaI(1, r) & ", " & OFB.sDaI(0, r))
+                    If OFB.chkJaTaDeat.Checked Then AddYearDayRow(OFB.iRefVerzP(0, id), r, OFB.sDaI(9, r), 1, OFB.sDaI(1, r) & ", " & OFB.sDaI(0, r))
+                Next
+                For id = 0 To If(OFB.chkJaTaMarr.Checked, OFB.iAnzRe, 0) - 1
+                    r = OFB.iRefVerzE(1, id)
+                    If iAnzR + 2 > iMax Then iMax += OFB.E300 : ReDim Preserve sSortR(bIdxR, iMax)
+                    Dim p1 As Integer = OFB.iDaF(1, r) - 1, p2 As Integer = OFB.iDaF(2, r) - 1
+                    AddYearDayRow(OFB.iRefVerzE(0, id), r, OFB.sDaF(0, r), 2, If(p1 > -1, OFB.sDaI(1, p1) & ", " & OFB.sDaI(0, p1), "") & " " & OFB.sSignC(4) & " " & If(p2 > -1, OFB.sDaI(1, p2) & ", " & OFB.sDaI(0, p2), ""))
+                Next
+            Case 7, 8, 10
+                Dim c As Integer = If(bVzTyp = 7, 3, 9)
                 If bVzTyp = 10 Then
                     For id = 0 To OFB.iAnzRe - 1
                         r = OFB.iRefVerzE(1, id)
@@ -72,9 +86,7 @@ Partial Public Class AusVl
                         r = OFB.iRefVerzP(1, id)
                         If OFB.sDaI(c, r) = "0000.00.00" Then Continue For
                         If iAnzR + 2 > iMax Then iMax += OFB.P100 : ReDim Preserve sSortR(bIdxR, iMax)
-                        Dim d As String = OFB.sDaI(c, r)
-                        If bVzTyp = 18 Then d = "0000" & d.Substring(4)
-                        AddDateRow(OFB.iRefVerzP(0, id), r, d, " " & OFB.sDaI(1, r) & ", " & OFB.sDaI(0, r))
+                        AddDateRow(OFB.iRefVerzP(0, id), r, OFB.sDaI(c, r), " " & OFB.sDaI(1, r) & ", " & OFB.sDaI(0, r))
                     Next
                 End If
         End Select
@@ -85,7 +97,36 @@ Partial Public Class AusVl
                 If sSortR(k, i) Is Nothing Then sSortR(k, i) = ""
             Next
         Next
-        Prep_sVerzLst_Namen()
+        If bVzTyp = 18 Then Prep_sVerzLst_JahrTag() Else Prep_sVerzLst_Namen()
+    End Sub
+
+    ' One year day of a date with month and day; column 3 the sort key month, day, year, event, record.
+    Private Sub AddYearDayRow(ByVal iNr As Integer, ByVal r As Integer, ByVal sDat As String, ByVal e As Integer, ByVal sNam As String)
+        If sDat.Substring(5, 2) = "00" OrElse sDat.EndsWith("00") Then Exit Sub
+        sSortR(0, iAnzR) = iNr.ToString.PadLeft(6, "0"c)
+        sSortR(1, iAnzR) = r.ToString.PadLeft(6, "0"c)
+        sSortR(2, iAnzR) = sDat.Substring(0, 4) & " " & OFB.sJaTaEven(e) & " " & sNam
+        sSortR(3, iAnzR) = sDat.Substring(5) & "." & sDat.Substring(0, 4) & e & sSortR(1, iAnzR)
+        sSortR(4, iAnzR) = If(OFB.cmbJaTaSort.SelectedIndex = 1, CStr(e), sNam.ToUpper)
+        iAnzR += 1
+    End Sub
+
+    ' sVerzLst as AusVzlFilesJahrTag reads it: 0 day, 1 the entry with the reference of its first
+    ' entry, 2 and 4 the keys of cmbJaTaSort (event or surname, then year), 3 the month 1 to 12.
+    Private Sub Prep_sVerzLst_JahrTag()
+        SortString_2Z(sSortR, 0, iAnzR - 1, 3, 0, True)
+        ReDim sVerzLst(4, iAnzR - 1)
+        For i As Integer = 0 To iAnzR - 1
+            If i > 0 AndAlso sSortR(3, i) = sSortR(3, i - 1) Then Continue For
+            Dim n As Integer = CInt(sSortR(0, i))
+            sVerzLst(0, iAnzV) = sSortR(3, i).Substring(3, 2)
+            sVerzLst(1, iAnzV) = sSortR(2, i) & If(boRefDel, sKl(2) & OFB.sPreNr & (n + OFB.iAdNr) & sKl(3), " <a href=""" & OFB.AusO.AddSd(n, False) & OFB.sFiNaE & n & OFB.sFiEx & sKl(0) & OFB.sPreNr & (n + OFB.iAdNr) & sKl(1))
+            sVerzLst(2, iAnzV) = sSortR(4, i)
+            sVerzLst(3, iAnzV) = CInt(sSortR(3, i).Substring(0, 2)).ToString
+            sVerzLst(4, iAnzV) = sSortR(2, i).Substring(0, 4)
+            iAnzV += 1
+        Next
+        ReDim Preserve sVerzLst(4, iAnzV - 1)
     End Sub
 
     Private Sub AddDateRow(ByVal iNr As Integer, ByVal r As Integer, ByVal sDat As String, ByVal sNam As String)
