@@ -420,6 +420,8 @@ Partial Public Class AusOfb
                     Else
                         AusPersonDaten(j, 4)
                     End If
+                    ' Type 2: a child without own entry is listed here; a married one links to its partners' entries.
+                    If bTyp = 2 Then FillRefVerzP(j, 2) : If sDaI(49, j).Length > 0 Then AusRefIdP(j, ", ", True, False)
                 Else
                     AusDatumBCDB(j, boZdKind, False, boPate, ", ", False, False)
                     AusKindOption(j, boCausKind, AuswMode.Pate)

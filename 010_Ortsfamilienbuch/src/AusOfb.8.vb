@@ -318,10 +318,10 @@ Partial Public Class AusOfb
         If OFB.boFontDf Then OfbAus(OFB.sSc(1, 17))
     End Sub
 
-    ' The church book entry starts with the link back to the index of its first letter.
+    ' The church book entry row starts with its number, in the book linked back to the top.
     Private Sub AusPersonLinkVon()
-        If boRefDel OrElse Not OFB.boGesDat Then Exit Sub
-        Ofb1AusB("G"c, "<a name=""i" & OFB.iLfdNr & """></a>")
+        Dim s As String = OFB.sPreNr & (OFB.iLfdNr + OFB.iAdNr)
+        Ofb1AusB("G"c, "<tr><td>" & If(boRefDel, s, "<a href=""#top"">" & s & "</a>") & "</td>") : Ofb1AusB("E"c, "<tr><td>" & s & "</td>")
     End Sub
 
     ' Sources of the entry that have no own list page are listed below the entry.
@@ -350,12 +350,12 @@ Partial Public Class AusOfb
         Return OFB.sNam(26) & OFB.sDaF(12, j) & OFB.sNamSo(3) & " "
     End Function
 
-    ' Children of the couple (mother iMa, father iFe, 1-based numbers) sorted by birth into sSortK.
+    ' Children of the entry's couple sorted by birth into sSortK: father iRec and mother iMa are
+    ' the records of the entry (sSortP columns 0 and 6, -1 none, -2 a single person).
     Private Sub SelectKinder29(ByVal iRec As Integer, ByVal iMa As Integer, ByVal iFe As Integer)
         Dim lst As New List(Of Integer)
         For p As Integer = 0 To OFB.iRecId - 1
-            If (iFe > 0 AndAlso OFB.iDaI(2, p) = iFe AndAlso (iMa <= 0 OrElse OFB.iDaI(1, p) = iMa)) OrElse
-               (iFe <= 0 AndAlso iMa > 0 AndAlso OFB.iDaI(1, p) = iMa AndAlso OFB.iDaI(2, p) = 0) Then lst.Add(p)
+            If iMa > -2 AndAlso OFB.iDaI(2, p) = iRec + 1 AndAlso OFB.iDaI(1, p) = iMa + 1 Then lst.Add(p)
         Next
         FillSortK(lst) : OFB.iAnzK = lst.Count
     End Sub

@@ -97,14 +97,14 @@ Partial Public Class AusOfb
             OFB.iSortP29_0(0, e) = e : OFB.iSortP29_0(1, e) = id
         Next
         If n > 1 Then OFB.Base.SortInt_1Z(OFB.iSortP29_0, 0, n - 1, 1, 1)
-        If OFB.bTyp <= 3 Then
-            ' Types 1-3: the entry is named by its running number; the separator line by surname.
+        If OFB.bTyp <= 8 Then
+            ' Types 1-8: the separator line by surname; types 1-3 name the entry by its running number.
             ReDim OFB.sSortP_N(0, n - 1)
             For e As Integer = 0 To n - 1
                 ' The surname as written (sSortP(1) may hold the sort key, e.g. "MUE_LLER").
                 Dim r As Integer = CInt(OFB.sSortP(0, e))
                 OFB.sSortP_N(0, e) = If(r > -1 AndAlso r <= OFB.sDaI.GetUpperBound(1) AndAlso OFB.sDaI(1, r).Length > 0, OFB.sDaI(1, r), OFB.sSortP(1, e))
-                OFB.sSortP(3, e) = OFB.sPreNr & CStr(e + 1 + OFB.iAdNr)
+                If OFB.bTyp <= 3 Then OFB.sSortP(3, e) = OFB.sPreNr & CStr(e + 1 + OFB.iAdNr)
             Next
         End If
     End Sub

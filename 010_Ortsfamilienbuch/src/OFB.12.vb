@@ -7,7 +7,7 @@ Partial Public Class OFB
         Dim D As FrmDatenfelder = DfOpt
         bTyp = Math.Max(0, cmbOfbTyp.SelectedIndex) + 1
         boTyp48 = bTyp >= 4 AndAlso bTyp <= 8 : boTyp46 = bTyp >= 4 AndAlso bTyp <= 6 : boTyp68 = bTyp >= 6 AndAlso bTyp <= 8
-        boStV = D.rdbStammVat.Checked : boStM = D.rdbStammMut.Checked
+        boStV = D.rdbStammVat.Checked AndAlso bTyp >= 7 AndAlso bTyp <= 8 : boStM = D.rdbStammMut.Checked AndAlso bTyp >= 7 AndAlso bTyp <= 8 ' shown for types 7-8 only
         Build_sAusPath() : BuildPathFiNa() : AusSpecOption()
         ' Names and dates
         bDatFrm = Math.Max(0, cmbFormDatum.SelectedIndex) : cDeliFrm = If(cmbFormDelim.Text.Length > 0, cmbFormDelim.Text(0), "."c)
@@ -151,7 +151,7 @@ Partial Public Class OFB
         sFrameTgt = If(txtTgtFrame.Text.Length > 0, txtTgtFrame.Text, "_top") : sBrwsTab = txtBrwsTab.Text
         iAnzP9 = 0 : iAnzP9K = 0
         ApplyOutText() : BuildDateTexts() : AusgabeInitNam()
-        boPaErr = PaFrm.CheckFormel()
+        boPaErr = PaFrm.CheckFormel() : boTypPa_29Go = (bTyp = 2 OrElse bTyp = 9) AndAlso iIdxFmax >= 0
         AusgabeInitStyle()
     End Sub
 

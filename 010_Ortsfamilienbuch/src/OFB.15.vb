@@ -30,6 +30,9 @@ Partial Public Class OFB
         Try
             If Not Directory.Exists(sAusPath) Then Directory.CreateDirectory(sAusPath)
             If Not ReadGed() Then Return False
+            ' Books of types 4-8 start from the proband chosen in the search window; -1 is a cancel.
+            If boTyp48 Then PsFrm.ShowDialog(Me)
+            If boTyp48 AndAlso iProband < 0 Then WriteTss(lMb(26)) : Return False
             ButtonEnabled(False)
             If CheckTransGrafik() Then WriteTss(lMb(26)) : Return False
             Ofd.TransMaskOfbData(MskResO)

@@ -63,6 +63,11 @@ Partial Public Class OFB
         cmdOrtAusw.ForeColor = If(OaFrm.chkSelOrt.Checked, Color.Red, SystemColors.ControlText)
     End Sub
 
+    ' Person selection: the window colours the button red while a selection is active.
+    Private Sub CmdPersAusw_Click(sender As Object, e As EventArgs) Handles cmdPersAusw.Click
+        PaFrm.ShowDialog(Me)
+    End Sub
+
     ' Copy of the written book to a USB stick (any folder).
     Private Sub CmdUsb_Click(sender As Object, e As EventArgs) Handles cmdUsb.Click
         AusgabeInitOpt()
