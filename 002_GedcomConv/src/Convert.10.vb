@@ -97,7 +97,7 @@ Partial Public Class Convert
         GedcomConverterForm.sTagSrch = F.txtModTextVon.Text.Replace(" ", "").Split(";"c)
         GedcomConverterForm.sTagNoAtt = sEvenTags
         GedcomConverterForm.sTag2TagY = sEvenTags
-        sRefnCreat = IIf(F.cmbRefnCreat.Text.Length >= 6, F.cmbRefnCreat.Text.Substring(0, 6), "1 REFN")
+        sRefnCreat = If(F.cmbRefnCreat.Text.Length >= 6, F.cmbRefnCreat.Text.Substring(0, 6), "1 REFN")
         boGpPlac = (F.chkPlac.Checked AndAlso GedcomConverterForm.bCntO(2) > 0) OrElse (F.chkEliTxtKlam.Checked AndAlso F.txtEliTxtKlam.Text.Length > 0)
 
         ' dates

@@ -98,7 +98,7 @@ Public Class GcxdInOut
         For j As Integer = 0 To aL.Count - 1
             Dim sP() As String = aL(j).ToString.Split({"¤"c}, iDim + 1)
             For i As Integer = 0 To iDim
-                arr(i, j) = IIf(i < sP.Length, sP(i), "")
+                arr(i, j) = If(i < sP.Length, sP(i), "")
             Next
         Next
         Return arr

@@ -317,7 +317,7 @@ Partial Public Class GedSor
         lstDatGrp.Items.Clear()
         For Each s As String In aTag
             i = If(sTl Is Nothing, -1, Array.IndexOf(sTl, s))
-            lstDatGrp.Items.Add(s & IIf(i > -1, " = " & sNam(i), ""))
+            lstDatGrp.Items.Add(s & If(i > -1, " = " & sNam(i), ""))
         Next
     End Sub
 
