@@ -153,6 +153,9 @@ Partial Public Class AusOfb
         Dim iE_RefP() As Integer
         Dim Rnr As Integer
         Dim immS As Integer, iRec As Integer
+        ' Searched as the book's entries sorted by person id (iAnzP rows), which BuildRefIdx builds
+        ' as iSortP29_0; the shared iD2RsP is kept by person id for FindRefIdP.
+        Dim iD2RsP(,) As Integer = iSortP29_0
 
         iAnzERefs = 10
         ReDim iE_RefP(iAnzERefs)

@@ -97,7 +97,7 @@ Partial Public Class OFB
 
     ' Styles (open/close tag per data field), link labels, names of the indexes
     Public Shared sSc(,) As String
-    Public Shared sNamLn() As String = {"", ""}
+    Public Shared sNamLn() As String = {"", "", "%1"}
     Public Shared sNamSr() As String = {"", ""}, sNamRr() As String = {"", ""}, sNamNr() As String = {"", ""}, sNamLr() As String = {"", ""}
     Public Shared sParT() As String, sParTO2() As String, sParF() As String, sParTS() As String, sParTSB() As String, sParVl() As String
     Public Shared sParFF As String = "ff"
