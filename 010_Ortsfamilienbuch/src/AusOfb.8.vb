@@ -175,9 +175,10 @@ Partial Public Class AusOfb
         Next
     End Sub
 
-    ' Reference numbers of the entries of person j (links "#i.." and single files).
+    ' Reference numbers of the entries of person j (links "#i.." and single files); type 9 by AusRefIdP9.
     Private Sub AusRefIdP(ByVal j As Integer, ByVal sTz As String, ByVal boPart As Boolean, ByVal boVM_K As Boolean)
         If j < 0 Then Exit Sub
+        If OFB.bTyp = 9 Then AusRefIdP9(j, False) : Exit Sub
         Dim sE As String = "", sG As String = ""
         GetRefIdPK1(j, boPart, sE, sG)
         If sG.Length > 0 Then Ofb1AusB("G"c, sTz & sG.TrimStart(","c))

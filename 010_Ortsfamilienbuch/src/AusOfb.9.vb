@@ -19,7 +19,7 @@ Partial Public Class AusOfb
         boSouNam = OFB.DfOpt.chkSourName.Checked : boSouFam = OFB.DfOpt.chkSourFam.Checked
         boOutDbId = OFB.DfOpt.chkDbId.Checked : boSupAutor = OFB.chkSupEinDatAut.Checked AndAlso OFB.chkSupEinDatAut.Enabled
         boInet = OFB.DfOpt.chkInetFiles.Checked
-        cEtyp = "E"c : sRpat = "" : iSplitCnt = 0 : sSplitTit = ""
+        cEtyp = "E"c : sRpat = "" : iSplitCnt = 0 : sSplitTit = "" : sSkipRef = ""
         OFB.sLast = "</table>"
         ' The split letters of the print version, "ZZZZ" closes the list.
         Dim t() As TextBox = {OFB.PrFrm.txtSplit1, OFB.PrFrm.txtSplit2, OFB.PrFrm.txtSplit3, OFB.PrFrm.txtSplit4,
@@ -72,8 +72,8 @@ Partial Public Class AusOfb
 
     ''' <summary>
     ''' Reference tables of the written entries: iD2RsP by person id (entry index of its first
-    ''' entry, -1 without one), iSortP29_0 (entry, person id) sorted by id, and for the book types
-    ''' 1-3 the entry numbers and the surname groups of the separator lines.
+    ''' entry, -1 without one; type 9: its own tables below), iSortP29_0 (entry, person id) sorted
+    ''' by id, and for the book types 1-3 the entry numbers and the surname groups of the separator lines.
     ''' </summary>
     Private Sub BuildRefIdx()
         Dim n As Integer = OFB.iAnzP
@@ -106,8 +106,30 @@ Partial Public Class AusOfb
                 OFB.sSortP_N(0, e) = If(r > -1 AndAlso r <= OFB.sDaI.GetUpperBound(1) AndAlso OFB.sDaI(1, r).Length > 0, OFB.sDaI(1, r), OFB.sSortP(1, e))
                 If OFB.bTyp <= 3 Then OFB.sSortP(3, e) = OFB.sPreNr & CStr(e + 1 + OFB.iAdNr)
             Next
+        Else
+            ' Type 9 (AusRefIdF9, AusRefIdP9, AusWeiPartner9): iD2RsP (entry, id) of the two persons
+            ' of each entry (sSortP 0 and 6), iD2RsP_K9 (entry, id) of the children it lists.
+            Dim lP As New List(Of Integer()), lK As New List(Of Integer())
+            For e As Integer = 0 To n - 1
+                Dim r As Integer = CInt(OFB.sSortP(0, e)), m As Integer = CInt(OFB.sSortP(6, e))
+                For Each x As Integer In {r, m}
+                    If x > -1 Then lP.Add({e, OFB.iDaI(0, x)})
+                Next
+                If r > -1 AndAlso OFB.sDaI(26, r).StartsWith("I_OFB_") Then SelectKinder_NoPar(r) : OFB.iAnzK = iAnzKu Else SelectKinder29(r, m, CInt(OFB.sSortP(4, e)))
+                For c As Integer = 0 To OFB.iAnzK - 1 : lK.Add({e, CInt(OFB.sSortK(2, c))}) : Next
+            Next
+            OFB.iD2RsP = RefTab9(lP, OFB.iAnzP9) : OFB.iD2RsP_K9 = RefTab9(lK, OFB.iAnzP9K)
         End If
     End Sub
+
+    ' The (entry, id) pairs as a table sorted by id; n gets their number.
+    Private Function RefTab9(ByVal l As List(Of Integer()), ByRef n As Integer) As Integer(,)
+        n = l.Count
+        Dim t(1, Math.Max(0, n - 1)) As Integer
+        For i As Integer = 0 To n - 1 : t(0, i) = l(i)(0) : t(1, i) = l(i)(1) : Next
+        If n > 1 Then OFB.Base.SortInt_1Z(t, 0, n - 1, 1, True)
+        Return t
+    End Function
 
     ' "Berechne Alter bei Tod + Heirat": the age in full years at sDat (death, marriage) from the birth
     ' date of each person p, "?" for one without it; "" when off, protected or no age is known.
