@@ -688,7 +688,7 @@ Partial Public Class GedcomConverterForm
 
         bRtyp = iCntTxt
 
-        aBuff.Clear()
+        aBuff.Clear() : aEmptyRec.Clear()
 
         Dim sRec As String = _inputFileReader.ReadLine.Trim
         iCntGed = 1

@@ -853,6 +853,7 @@ Partial Public Class GedEin
         ReDim sNoR(0, iMaxNr)
         aSoR.Clear()
         aNoR.Clear()
+        aNoRresn.Clear()
         aAsR.Clear()
 
         boGedErr = False

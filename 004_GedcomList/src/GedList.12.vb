@@ -749,7 +749,7 @@ Partial Public Class GedList
                 If ix > 0 Then
                     If Not IsSelectedA_Defined(ix) Then
                         boErr = True
-                    ElseIf i < 2 AndAlso boZusDate(i) Then
+                    ElseIf i < 2 AndAlso boZusDate(ix - 1) Then
                         boErr = Not If(i = 0, txtVd0, txtVd1).Text Like "####.##.##" OrElse Not If(i = 0, txtBd0, txtBd1).Text Like "####.##.##"
                     Else
                         boErr = cDv(i).SelectedIndex < 1 OrElse tDf(i).Text.Length = 0

@@ -751,8 +751,8 @@ Partial Public Class GedList
       If iI < 4 Then 'Person
         iDafWa = bZaA(iI, 0) 'Feldnummer
         If iDafWa > 0 Then
-          ' Here a per-row flag chooses date mode, not the field number.
-          If Not boZusDate(iI) Then 'Einfaches Suchen mit [=,<>,enth,enth nicht]
+          ' The flag of the chosen definition chooses date mode; only rows 0 and 1 have a date range.
+          If iI > 1 OrElse Not boZusDate(iDafWa - 1) Then 'Einfaches Suchen mit [=,<>,enth,enth nicht]
             sArr = sZaA(iI, 0).ToLower.Split(";")
             iSiz = sArr.GetUpperBound(0)
             For iK = 0 To iRecId - 1

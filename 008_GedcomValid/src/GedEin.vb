@@ -127,6 +127,7 @@ Partial Public Class GedEin
     ' Reset before GetAnzIF adds to them.
     GedVal.iAnzI = 0
     GedVal.iAnzF = 0
+    iSkipDateErr = 0
 
     GedVal.aInR.Clear()
     aDateListTxt.Clear()

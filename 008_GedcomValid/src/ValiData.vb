@@ -540,7 +540,7 @@ Public Class ValiData
 
         Dim sg As String
         Dim sid As String
-        Dim lline As Integer = 0
+        Dim lline As Integer = 1
         Dim sStep3 As String
 
         sStep3 = sLz & GedVal.chkMissRec.Text & ": " & vbCrLf
@@ -549,8 +549,8 @@ Public Class ValiData
         aRecIds.Sort()
 
         GedVal.PrbInit(iCntGedMax, 0)
-        ' Opens the file and returns its first line; later lines come from oFiR, which is
-        ' closed after the loop.
+        ' Opens the file and returns its second line (the first, HEAD, is counted in lline);
+        ' later lines come from oFiR, which is closed after the loop.
         sg = Ged.InitGedRead(sGedFile)
         While sg IsNot Nothing
             sg = sg.Trim

@@ -102,7 +102,7 @@ Partial Public Class OFB
     End Sub
 
     Private Sub CmdEditOcf_Click(sender As Object, e As EventArgs) Handles cmdEditOcf.Click
-        If sOcfFile.Length = 0 OrElse Not File.Exists(sOcfFile) Then WriteTss("!" & Base.InsDat(lMb(33), "ocf", "", "", "")) : Exit Sub
+        If sOcfFile.Length = 0 OrElse Not File.Exists(sOcfFile) Then WriteTss(Base.InsDat(lMb(33), "ocf", "", "", "")) : Exit Sub
         Base.EditFile(sOcfFile, sGedTxtEdit, lMb(5), lMb(6))
     End Sub
 
@@ -130,7 +130,7 @@ Partial Public Class OFB
 
     ' List of the persons that data protection hides (written while reading the GEDCOM file).
     Private Sub CmdDprList_Click(sender As Object, e As EventArgs) Handles cmdDprList.Click
-        If sDsFile.Length = 0 OrElse Not File.Exists(sDsFile) Then WriteTss("!" & Base.InsDat(lMb(33), "txt", "", "", "")) : Exit Sub
+        If sDsFile.Length = 0 OrElse Not File.Exists(sDsFile) Then WriteTss(Base.InsDat(lMb(33), "txt", "", "", "")) : Exit Sub
         Base.EditFile(sDsFile, sLogTxtEdit, lMb(5), lMb(6))
     End Sub
 

@@ -12,7 +12,7 @@ Partial Public Class FrmGedcom
         Base.DefineDirs_Lng(sAppDir, sUsrDir, ProjectAppDir, ProjectLngDir, sOfbIniDir, sLngDir, boIniUsrDir, sOfbLng)
         ' Unknown keys of the language file are reported only in the development environment.
         boLngMsg = sAppDir.StartsWith(ProjectAppDir)
-        sBaseDir = CStr(IIf(boLngMsg OrElse (Directory.Exists(sProjEinDir) AndAlso Directory.Exists(ProjectAppDir)), sProjEinDir, sOfbIniDir))
+        sBaseDir = If(boLngMsg OrElse (Directory.Exists(sProjEinDir) AndAlso Directory.Exists(ProjectAppDir)), sProjEinDir, sOfbIniDir)
         ' [ArraysG] fills the tag arrays up to these sizes (String2Arr without boVari keeps the size).
         ReDim sIattrO(14), sIevenO(17), sFevenO(13), sLevenO(5)
         GetLngData()
@@ -328,7 +328,7 @@ Partial Public Class FrmGedcom
     Private Sub ListOgp()
         Dim sTxt As String
         If sOgpFile.Length = 0 Then
-            WriteTss("!" & Base.InsDat(lMb(33), "ogp", "", "", ""))
+            WriteTss(Base.InsDat(lMb(33), "ogp", "", "", ""))
             Exit Sub
         End If
         _outputWriter = New StreamWriter(sListFile, False, System.Text.Encoding.UTF8)

@@ -84,7 +84,7 @@ Public Class OFBGedcomProfilTests
         ' Without a profile file no list is written.
         SetF(frm, "sOgpFile", "")
         Run(frm, "ListOgp")
-        Assert.Contains("ogp", frm.tssLabel.Text)
+        Assert.Equal(" Keine ogp-Datei gewählt oder Datei nicht vorhanden.", frm.tssLabel.Text)
     End Sub
 
     <Fact>
