@@ -169,7 +169,7 @@ Partial Public Class AusOfb
         For r As Integer = 0 To OFB.iRecBeI - 1
             If OFB.iBeI(1, r) = id AndAlso OFB.iBeI(0, r) > 0 Then
                 Dim p As Integer = OFB.iBeI(0, r) - 1
-                OfbAusRef(If(OFB.boPrt, ", ", sT) & "<span class=""fn"">" & OFB.sBeI(1, r) & OFB.lOu(70) & "</span>" & OFB.sDaI(0, p) & " " & OFB.sDaI(1, p))
+                OfbAusRef(If(OFB.boPrt, ", ", sT) & "<span class=""fn"">" & OFB.sBeI(0, r) & OFB.lOu(70) & "</span>" & OFB.sDaI(0, p) & " " & OFB.sDaI(1, p))
                 AusRefIdP(p, " ", False, False)
             End If
         Next
@@ -195,7 +195,7 @@ Partial Public Class AusOfb
     End Function
 
     ' Partners of person j from its families (sDaI 49), sorted by date of marriage:
-    ' (0) family, (1) date, (2) person, (3) partner (-1 unknown).
+    ' (0) family, (1) date, (2) person, (3) partner (-1 unknown; never for type 9, whose child rows skip it).
     Private Sub SelectPartner(ByVal j As Integer, ByRef sArr(,) As String, ByRef iAnz As Integer, ByVal boAll As Boolean)
         iAnz = 0
         If j < 0 OrElse OFB.sDaI(49, j).Length = 0 Then ReDim sArr(3, 0) : Exit Sub
@@ -204,7 +204,7 @@ Partial Public Class AusOfb
         For Each s As String In f
             Dim k As Integer = CInt(s)
             Dim p As Integer = If(OFB.iDaF(1, k) - 1 = j, OFB.iDaF(2, k), OFB.iDaF(1, k)) - 1
-            If p < 0 AndAlso Not (boAll OrElse OFB.boOutPartUnkn) AndAlso OFB.sDaF(17, k).Length = 0 Then Continue For
+            If p < 0 AndAlso (OFB.bTyp = 9 OrElse Not (boAll OrElse OFB.boOutPartUnkn) AndAlso OFB.sDaF(17, k).Length = 0) Then Continue For
             sArr(0, iAnz) = CStr(k) : sArr(1, iAnz) = If(OFB.sDaF(0, k) = "0000.00.00", "9999.99.99", OFB.sDaF(0, k))
             sArr(2, iAnz) = CStr(j) : sArr(3, iAnz) = CStr(p)
             iAnz += 1

@@ -5,6 +5,9 @@ Partial Public Class AusOfb
 
     Public Sub New()
         sTr0Td8 = "<tr><td colspan=""8"">"
+        ' Cells of the type-9 print version (8 columns): a leading empty cell, then the spanned rest.
+        sTr1Td7 = "<tr><td>&nbsp;</td><td colspan=""7"">" : sTr1Td3 = "<tr><td>&nbsp;</td><td colspan=""3"">" : sTr1Td1 = "<tr><td>&nbsp;</td><td>"
+        sTr2Td2 = "<tr><td>&nbsp;</td><td>&nbsp;</td><td colspan=""2"">" : sTd4 = "<td colspan=""4"">" : sTd3 = "<td colspan=""3"">" : sTd2 = "<td colspan=""2"">" : s1Td = "<td>&nbsp;</td>"
         aRecAll = New ArrayList
     End Sub
 

@@ -3,8 +3,7 @@
 Public Class Type9Tests
     ' Three generations: Georg+Eva (Johann, Maria, single Anna); Johann+Katharina (Georg jr, Barbara);
     ' Peter with Maria and Rosa; Barbara's daughter Lena, father unknown, marries Franz. Anna is Peter's godmother.
-    <Fact>
-    Public Sub Type9_LinksGoToTheEntriesOfParentsPartnersAndChildren()
+    Private Shared Function Setup9(ByRef out As String) As OFB
         Dim f As OFB = OfbTests.Setup()
         ' Name, sex, baptism (C) or birth (B), death, families as spouse, family as child.
         Dim p() As String = {"Georg Müller M C1800 D1870 F1", "Eva Weber F B1804 D1880 F1", "Johann Müller M C1826 - F2 F1",
@@ -28,12 +27,17 @@ Public Class Type9Tests
             g.AddRange(w.Skip(3).Select(Function(c) "1 CHIL @I" & c & "@"))
         Next
         g.Add("0 TRLR") : g.RemoveAll(Function(x) x = "")
-        Dim out As String = Path.Combine(Path.GetDirectoryName(OfbTests.GedPath()), "out")
+        out = Path.Combine(Path.GetDirectoryName(OfbTests.GedPath()), "out")
         Directory.CreateDirectory(out)
         File.WriteAllLines(OfbTests.GedPath(), g)
         OFB.Ofd.TransOfdData("DataFile", OfbTests.GedPath()) : OFB.Ofd.TransOfdData("OutPath", out)
-        ' AusEltern9 writes the parents' line while boEltern is off (chkElternElim on).
-        OFB.DfOpt.chkGesamtDat.Checked = True : OFB.DfOpt.chkElternElim.Checked = True : OFB.DfOpt.chkWeiBez.Checked = True
+        OFB.DfOpt.chkGesamtDat.Checked = True : OFB.DfOpt.chkWeiBez.Checked = True
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub Type9_LinksGoToTheEntriesOfParentsPartnersAndChildren()
+        Dim out As String = Nothing, f As OFB = Setup9(out)
         ' A type-1 book before, in the same run, leaves no entry number whose links type 9 then drops.
         f.cmbOfbTyp.SelectedIndex = 0 : Assert.True(f.AusgabeStart(), OFB.TssText())
         f.cmbOfbTyp.SelectedIndex = 8
@@ -55,6 +59,26 @@ Public Class Type9Tests
             Assert.NotEqual(m.Groups(1).Value, m.Groups(3).Value)
             Assert.Contains("Peter <span", head(m.Groups(3).Value))
         Next
+        OFB.DfOpt.chkWeiBez.Checked = False : f.cmbOfbTyp.SelectedIndex = 0
+    End Sub
+
+    ' Screen and print: Barbara's child row spans birth and death only (her family has no husband) and
+    ' every row opens with <tr>; Anna is named as Peter's godmother with her role; the parents' line
+    ' goes with "Eltern unterdrücken".
+    <Fact>
+    Public Sub Type9_RowsOpenWithTr_GodparentWithRole_ParentsLineByOption()
+        Dim out As String = Nothing, f As OFB = Setup9(out)
+        f.cmbOfbTyp.SelectedIndex = 8
+        For Each p As Boolean In {True, False}
+            f.chkPrint.Checked = p : Assert.True(f.AusgabeStart(), OFB.TssText())
+            Dim b As String = File.ReadAllText(Path.Combine(out, If(p, "dorf_9_w.htm", "dorf_9.htm")))
+            Assert.DoesNotMatch("</t[dr]>(?!\s*(<t[dr]|</t[dr]|</table|<!--|$))", b)
+            Assert.Matches("rowspan=""2""><span[^>]*>Barbara", b)
+            Assert.Contains("Patin: </span>Anna Müller", b)
+            Assert.Contains("<td>Eltern:</td>", b)
+        Next
+        OFB.DfOpt.chkElternElim.Checked = True : Assert.True(f.AusgabeStart(), OFB.TssText())
+        Assert.DoesNotContain("Eltern:", File.ReadAllText(Path.Combine(out, "dorf_9.htm")))
         OFB.DfOpt.chkElternElim.Checked = False : OFB.DfOpt.chkWeiBez.Checked = False : f.cmbOfbTyp.SelectedIndex = 0
     End Sub
 End Class
