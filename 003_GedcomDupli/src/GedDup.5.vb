@@ -241,6 +241,7 @@ Partial Friend Class GedDup
     Private Sub CmdClear2Ged_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdClear2Ged.Click
         txtGed2Datei.Text = ""
         rdbComp1Ged.Checked = True
+        CheckDataFile()
     End Sub
 
     Private Sub CmdFlipGed_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdFlipGed.Click

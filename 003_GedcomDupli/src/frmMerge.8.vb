@@ -157,9 +157,9 @@ Partial Public Class frmMerge
         End If
         ' a partner or child line moved by FamReferenzHwcMove stays in list 2 until the family goes
         If Not boMoveHWC Then RemoveItemBlock(iSub + 1, lSrc, cIF, "2"c)
-        ' a shown family that is the target keeps its lists in step with the buffer
-        For Each lstF As ListBox In New ListBox() {lstFamN, lstFam2}
-            If cIF = "I"c AndAlso sPtr = GetIdNo(If(lstF.Items.Count > 0, CStr(lstF.Items(0)), "")) Then
+        ' a shown record that is the target keeps its lists in step with the buffer
+        For Each lstF As ListBox In If(cIF = "I"c, New ListBox() {lstFamN, lstFam2}, New ListBox() {lstIndiN, lstIndi2})
+            If sPtr = GetIdNo(If(lstF.Items.Count > 0, CStr(lstF.Items(0)), "")) Then
                 For i As Integer = 1 To lstF.Items.Count - 1
                     lstF.Items(i) = CStr(lstF.Items(i)).Replace(" " & sOld, " " & sNew)
                 Next

@@ -36,6 +36,7 @@ Public Class AusIndex
         Dim sFirstE As String = OFB.AusO.AddSd(1, False) & OFB.sFiNaE & "1" & OFB.sFiEx
         If boE AndAlso File.Exists(sDir & sFirstE.Replace("/", "\")) Then lnk.Add({sFirstE, OFB.lOu(302)})
         For Each f As String In Directory.GetFiles(sDir, OFB.sOfbFNam & "_" & sT & "_w*.htm")
+            If Not OFB.boPrnt Then Exit For ' a print version of an earlier run
             lnk.Add({Path.GetFileName(f), OFB.lOu(303) & If(Path.GetFileNameWithoutExtension(f).EndsWith("_w"), "", " " & Path.GetFileNameWithoutExtension(f).Substring(Path.GetFileNameWithoutExtension(f).LastIndexOf("_w") + 2))})
         Next
         ' Preface
@@ -64,6 +65,7 @@ Public Class AusIndex
         ' Statistics
         Dim stats As New List(Of String())
         For Each f As String In Directory.GetFiles(sDir, "s??_" & OFB.sOfbFNam & OFB.sFiEx)
+            If Not OFB.boSta(CInt(Path.GetFileName(f).Substring(1, 2))) Then Continue For ' not chosen or empty in this run
             stats.Add({Path.GetFileName(f), PageTitle(f)})
         Next
         stats.Sort(Function(a, b) String.Compare(a(1), b(1), StringComparison.CurrentCultureIgnoreCase))

@@ -77,9 +77,9 @@ Partial Public Class AusOfb
         If s.Length > 0 Then OFB.boPrt = True
     End Sub
 
-    ' Text of the entry to both files.
+    ' Text of the entry to both files; images (sex signs) of single files below a sub folder go one folder up.
     Private Sub OfbAus(ByVal s As String)
-        Ofb1AusB("G"c, s) : Ofb1AusB("E"c, s)
+        Ofb1AusB("G"c, s) : Ofb1AusB("E"c, RelLinks(s, "<img src="""))
     End Sub
 
     ' Text with links: in single files below a sub folder the links go one folder up.
@@ -121,11 +121,11 @@ Partial Public Class AusOfb
         Ofb1Aus("E"c, s & "</div>")
     End Sub
 
-    ' A data field of the entry: label, styled text, addition.
+    ' A data field of the entry: label (an event sign for the event lines), styled text, addition.
     Private Sub AusWeiBezStd(ByVal sT As String, ByVal iSc As Integer, ByVal sDat As String, ByVal typ As Integer, ByVal sAdd As String)
         If sDat Is Nothing OrElse sDat.Length = 0 Then Exit Sub
         If sAdd.Length > 0 AndAlso Not sAdd.StartsWith(" ") AndAlso Not sAdd.StartsWith(",") AndAlso Not sAdd.StartsWith("<br>") Then sAdd = " " & sAdd
-        OfbAusRef(sT & OFB.sSc(0, iSc) & sDat & OFB.sSc(1, iSc) & sAdd)
+        OfbAusImgRef(sT & OFB.sSc(0, iSc) & sDat & OFB.sSc(1, iSc) & sAdd)
     End Sub
 
     ' Relations of person (iBe = iBeI) or family (iBeF) id j+1 into iBez/iRecBez.

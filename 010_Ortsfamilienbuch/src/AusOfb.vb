@@ -152,7 +152,7 @@ Partial Public Class AusOfb
             If OFB.boEinDat Then
                 Kopfzeilen(cEtyp, OFB.sFiNaE & OFB.iLfdNr & OFB.sFiEx, CStr(OFB.iLfdNr), "cu")
                 OFB.oEinzFile.WriteLine("<table style=""width:100%""" & OFB.sBorder & ">")
-                OFB.oEinzFile.WriteLine(sTabKopfE)
+                OFB.oEinzFile.WriteLine(RelLinks(sTabKopfE, "<img src="""))
             End If
             '
             iA = OFB.sSortP(0, [iF]) : sDum = ""

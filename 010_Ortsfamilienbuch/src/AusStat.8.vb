@@ -196,6 +196,6 @@ Partial Public Class AusStat
     End Sub
 
     Private Shared Function StripTags(ByVal s As String) As String
-        Return System.Text.RegularExpressions.Regex.Replace(If(s, ""), "<[^>]*>", "").Replace("&nbsp;", " ").Replace(";", ",")
+        Return System.Net.WebUtility.HtmlDecode(System.Text.RegularExpressions.Regex.Replace(If(s, ""), "<[^>]*>", "").Replace("&nbsp;", " ")).Replace(";", ",")
     End Function
 End Class

@@ -40,8 +40,9 @@ Partial Public Class OFB
             AusC.BuildCss()
             If boDsRule Then AusRuleDS()
             If Not AusO.AusOfbStart() Then WriteTss("!" & lMs(320)) : Return False
+            Dim boSt As Boolean = AusS.CheckAusStat() ' before the start page, which links the statistics of this run
             AusV.AusVerzeichnis()
-            If AusS.CheckAusStat() Then AusS.AusStatistik()
+            If boSt Then AusS.AusStatistik()
             RestartButEnabled(True)
             boOk = True
             WriteTss(Base.InsDat(lMs(321), iAnzP.ToString("#,##0"), sAusPath & sIdxFiNa, "", ""))
@@ -78,7 +79,7 @@ Partial Public Class OFB
 
     Private Sub CmdBrowser_Click(sender As Object, e As EventArgs) Handles cmdBrowser.Click
         Build_sAusPath() : BuildPathFiNa()
-        If Not File.Exists(sAusPath & sIdxFiNa) Then WriteTss("!" & lMs(280)) : Exit Sub
+        If Not File.Exists(sAusPath & sIdxFiNa) Then WriteTss(lMs(280)) : Exit Sub
         StartDoc(sAusPath & sIdxFiNa)
     End Sub
 

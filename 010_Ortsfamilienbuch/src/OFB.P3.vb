@@ -68,9 +68,10 @@ Partial Public Class OFB
         PaFrm.ShowDialog(Me)
     End Sub
 
-    ' Copy of the written book to a USB stick (any folder).
+    ' Copy of the written book to a USB stick (any folder); without a written book the code's own message.
     Private Sub CmdUsb_Click(sender As Object, e As EventArgs) Handles cmdUsb.Click
         AusgabeInitOpt()
+        If Not File.Exists(sAusPath & sIdxFiNa) Then WriteTss(lMs(280)) : Exit Sub
         UtFrm.ShowDialog(Me)
     End Sub
 End Class

@@ -62,4 +62,17 @@ Public Class Issue20Tests
         Assert.DoesNotContain("@F1@", sGed)
         Assert.Contains("@I4@", File.ReadAllText(GedDup.sLogFile.Replace("_dup.log", "_mer.log")))
     End Sub
+
+    <Fact>
+    Public Sub DeletedFamilysShownPartnerPointsToTheKeptFamily()
+        Dim d As String = ""
+        Dim m As frmMerge = OpenMerge(Ged.Replace("2 DATE 1850|0 @F1@", "2 DATE 1850|1 FAMS @F2@|0 @F2@ FAM|1 MARR|0 @F1@"), d)
+        GedDup.Mopt.chkMoveHW.Checked = True
+        m.rdbBaseFam.Checked = True
+        m.DelFam()
+        GedDup.Mopt.chkMoveHW.Checked = False
+        Dim sGed As String = SaveAndRead(m, d)
+        Assert.Contains("0 @I1@ INDI|1 NAME Johann /Müller/|1 BIRT|2 DATE 1850|1 FAMS @F2@|", sGed)
+        Assert.DoesNotContain("@F1@", sGed)
+    End Sub
 End Class
