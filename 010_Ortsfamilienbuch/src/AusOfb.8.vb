@@ -157,8 +157,9 @@ Partial Public Class AusOfb
         For i As Integer = 0 To OFB.iAnzBez - 1
             Dim r As Integer = iBez(1, i)
             If bErT < 8 AndAlso bBe(1, r) <> 0 Then Continue For
-            Dim s As String = sBe(1, r) & If(iBez(0, i) > -1, " " & OFB.sDaI(0, iBez(0, i)) & " " & OFB.sDaI(1, iBez(0, i)), "") & sBe(0, r)
-            If s.Trim.Length > 0 Then OfbAusRef(If(OFB.boPrt, ", ", sT) & "<span class=""fn"">" & s & "</span>")
+            ' Columns as TransAss2BeziehungI fills them: (0) role and event, (1) note; the person after the role.
+            Dim s As String = If(iBez(0, i) > -1, OFB.sDaI(0, iBez(0, i)) & " " & OFB.sDaI(1, iBez(0, i)), "") & sBe(1, r)
+            If (sBe(0, r) & s).Trim.Length > 0 Then OfbAusRef(If(OFB.boPrt, ", ", sT) & "<span class=""fn"">" & sBe(0, r) & OFB.lOu(70) & "</span>" & s)
             If iBez(0, i) > -1 Then AusRefIdP(iBez(0, i), " ", False, False)
         Next
     End Sub
@@ -340,9 +341,10 @@ Partial Public Class AusOfb
         OFB.aSourIdNewEd.Clear()
     End Sub
 
-    ' True when field iDf of child idx may be shown: selected and not suppressed by data protection.
+    ' True when field iDf of child idx may be shown: selected, not suppressed by data protection and
+    ' holding text (type 3 writes the field even when empty).
     Private Function NoDsChild(ByVal idx As Integer, ByVal boSel As Boolean, ByVal iDf As Integer) As Boolean
-        Return boSel AndAlso idx > -1 AndAlso OFB.boDaI(5, idx) AndAlso OFB.bDaI(8, idx) <> 2 AndAlso OFB.bDaI(8, idx) <> 3
+        Return boSel AndAlso idx > -1 AndAlso OFB.boDaI(5, idx) AndAlso OFB.bDaI(8, idx) <> 2 AndAlso OFB.bDaI(8, idx) <> 3 AndAlso (OFB.bTyp = 3 OrElse OFB.sDaI(iDf, idx).Length > 0)
     End Function
 
     ' Source of the family written as a footnote mark behind the family sign.

@@ -59,7 +59,7 @@ Partial Public Class OFB
         boAdoKind = D.chkKiAdop.Checked : boNamZdKind = D.chkKiZn.Checked : boCausKind = D.chkKiTodesUrsache.Checked : boNoteKind = D.chkKiKomm.Checked
         boOccuKind = D.chkKiOccu.Checked : boReliKind = D.chkKiReli.Checked
         ' Entry structure of the book types
-        boTauBe = D.chkTaufe.Checked : boTauErs = D.chkTaufeErs.Checked
+        boTauBe = D.chkTaufe.Checked : boTauErs = Not D.chkTaufeErs.Checked  ' AusStat fills a missing birth/death from baptism/burial when boTauErs is False
         boPartLnr = D.chkPartnerNr.Checked : boUnvPers = D.chkUnverh.Checked : boEinPers = D.chkEinPers.Checked
         boWeiPart = D.chkWeitPart.Checked : boKindKomp = D.chkKindKomp.Checked : boAusKindAll = D.chkAusKindAll.Checked : boNoChild = D.chkNoChild.Checked
         boEheKind = D.chkPartChil.Checked OrElse D.chkPartChil7.Checked : boPart7 = D.chkPartChil7.Checked : boPartnPlac = D.chkPartChilPlac.Checked
