@@ -129,13 +129,17 @@ Partial Public Class GedRed
 
     Private Sub CmdHilfe_Click(sender As Object, e As EventArgs) Handles cmdHilfe.Click
         Dim sFile As String = Base.InsDat(lMb(2), "5")
-        If File.Exists(sGedIniDir & "\" & sFile) Then
-            Process.Start(sGedIniDir & "\" & sFile)
-        ElseIf File.Exists(sAppDir & "\" & sFile) Then
-            Process.Start(sAppDir & "\" & sFile)
-        Else
-            MessageBox.Show(Base.InsDat(lMb(1), sFile, sGedIniDir), lMb(0), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-        End If
+        Try
+            If File.Exists(sGedIniDir & "\" & sFile) Then
+                Process.Start(sGedIniDir & "\" & sFile)
+            ElseIf File.Exists(sAppDir & "\" & sFile) Then
+                Process.Start(sAppDir & "\" & sFile)
+            Else
+                MessageBox.Show(Base.InsDat(lMb(1), sFile, sGedIniDir), lMb(0), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            End If
+        Catch exc As Exception
+            MessageBox.Show(Base.InsDat(lMb(6), "Help", "Process.Start(" & sFile & ")") & exc.Message, lMb(5), MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub CmdHome_Click(sender As Object, e As EventArgs) Handles cmdHome.Click
@@ -181,7 +185,7 @@ Partial Public Class GedRed
 
     Private Sub CmdObjePathF_Click(sender As Object, e As EventArgs) Handles cmdObjePathF.Click, cmdObjePathT.Click
         Dim t As TextBox = If(sender Is cmdObjePathF, txtObjePathF, txtObjePathT)
-        fbdMedienVerz.SelectedPath = If(t.Text.Length > 0, t.Text, Path.GetDirectoryName(sGedFiNaO & ""))
+        fbdMedienVerz.SelectedPath = If(t.Text.Length > 0, t.Text, If(sGedFiNaO.Length > 0, Path.GetDirectoryName(sGedFiNaO), sBaseDir))
         If fbdMedienVerz.ShowDialog() = DialogResult.OK Then t.Text = fbdMedienVerz.SelectedPath & "\"
     End Sub
 

@@ -449,11 +449,7 @@ Partial Public Class GedSor
         GedFileClose()
         oLogFile.WriteLine(lMs(6) & " " & CStr(iAnzX(3)) & " INDI, " & CStr(iAnzX(4)) & " FAM, " &
                  CStr(iAnzX(0)) & " NOTE, " & CStr(iAnzX(1)) & " OBJE, " & CStr(iAnzX(2)) & " REPO, " & CStr(iAnzX(6)) & " SOUR, " & CStr(iAnzX(7)) & " _LOC ")
-        ' NOTE, OBJE and REPO are summed before their counters are reset to 1, so this order must
-        ' stay.
+        ' NOTE, OBJE and REPO are summed for the pass that sorts them; their counts stay for the next run's log.
         iAnzX(5) = iAnzX(0) + iAnzX(1) + iAnzX(2)
-        iAnzX(0) = 1
-        iAnzX(1) = 1
-        iAnzX(2) = 1
     End Sub
 End Class

@@ -14,7 +14,8 @@ Partial Public Class GedSor
     Dim boReadNextINDIData As Boolean = False, boReadNextFAMData As Boolean = False,
       boReadNextOTHRData As Boolean = False, boReadNextSOURData As Boolean = False, boReadNextLOCData As Boolean = False
     For i = 0 To 7
-      If boStyp(i) AndAlso iAnzX(i) > 0 Then
+      ' Passes 0 to 2 (MULTI, TAGS, FAMS/CHIL) run whenever chosen; 3 to 7 only for records of their type.
+      If boStyp(i) AndAlso (i < 3 OrElse iAnzX(i) > 0) Then
         ' Passes 2 to 7 first run a preparation step.
         If i >= 2 Then ReadGedDataPrepType(i, sTmp)
         GedFileOpen(True)
