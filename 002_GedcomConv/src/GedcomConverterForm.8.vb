@@ -379,13 +379,17 @@ Partial Public Class GedcomConverterForm
 
     Private Sub CmdHilfe_Click(sender As Object, e As EventArgs) Handles cmdHilfe.Click
         Dim sFile As String = InsDat(lMb(2), "2", "", "", "")
-        If File.Exists(sGedIniDir & "\" & sFile) Then
-            Process.Start(sGedIniDir & "\" & sFile)
-        ElseIf File.Exists(sAppDir & "\" & sFile) Then
-            Process.Start(sAppDir & "\" & sFile)
-        Else
-            MessageBox.Show(InsDat(lMb(1), sFile, sGedIniDir, "", ""), lMb(0), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-        End If
+        Try
+            If File.Exists(sGedIniDir & "\" & sFile) Then
+                Process.Start(sGedIniDir & "\" & sFile)
+            ElseIf File.Exists(sAppDir & "\" & sFile) Then
+                Process.Start(sAppDir & "\" & sFile)
+            Else
+                MessageBox.Show(InsDat(lMb(1), sFile, sGedIniDir, "", ""), lMb(0), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            End If
+        Catch exc As Exception
+            MessageBox.Show(InsDat(lMb(6), "Help", "Process.Start(" & sFile & ")", "", "") & exc.Message, lMb(5), MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     ''' <summary>

@@ -287,13 +287,17 @@ Partial Friend Class GedDup
 
     Public Sub ShowHelp()
         Dim sFile As String = Base.InsDat(lMb(2), "3")
-        If File.Exists(sGedIniDir & "\" & sFile) Then
-            Process.Start(sGedIniDir & "\" & sFile)
-        ElseIf File.Exists(sAppDir & "\" & sFile) Then
-            Process.Start(sAppDir & "\" & sFile)
-        Else
-            MessageBox.Show(Base.InsDat(lMb(1), sFile, sGedIniDir), lMb(0), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-        End If
+        Try
+            If File.Exists(sGedIniDir & "\" & sFile) Then
+                Process.Start(sGedIniDir & "\" & sFile)
+            ElseIf File.Exists(sAppDir & "\" & sFile) Then
+                Process.Start(sAppDir & "\" & sFile)
+            Else
+                MessageBox.Show(Base.InsDat(lMb(1), sFile, sGedIniDir), lMb(0), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            End If
+        Catch exc As Exception
+            MessageBox.Show(Base.InsDat(lMb(6), "Help", "Process.Start(" & sFile & ")") & exc.Message, lMb(5), MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub CmdCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdCancel.Click

@@ -383,13 +383,17 @@ Partial Class frmColorFont
         Dim sHelpFile As String = Base.InsDat(lMb(2), 2, "", "", "")
         Dim f1 As String = sAppDir & "\" & sHelpFile
         Dim f2 As String = sOfbIniDir & "\" & sHelpFile
-        If File.Exists(f2) Then
-            Process.Start(f2)
-        ElseIf File.Exists(f1) Then
-            Process.Start(f1)
-        Else
-            MessageBox.Show(Base.InsDat(lMb(1), sHelpFile, sOfbIniDir, "", ""), lMb(0), MessageBoxButtons.OK, MessageBoxIcon.Warning)
-        End If
+        Try
+            If File.Exists(f2) Then
+                Process.Start(f2)
+            ElseIf File.Exists(f1) Then
+                Process.Start(f1)
+            Else
+                MessageBox.Show(Base.InsDat(lMb(1), sHelpFile, sOfbIniDir, "", ""), lMb(0), MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            End If
+        Catch exc As Exception
+            MessageBox.Show(Base.InsDat(lMb(6), "Help", "Process.Start(" & sHelpFile & ")", "", "") & exc.Message, lMb(5), MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub cmdHome_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdHome.Click
