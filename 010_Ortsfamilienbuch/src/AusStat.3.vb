@@ -423,8 +423,9 @@ Partial Public Class AusStat
             For i = 0 To iRecId - 1
                 If sDaI(53, i).Length > 0 Then
                     aDat01 = sDaI(53, i).Split(cSstc)
-                    ' The entries of the person's own field 53 are added on top.
-                    aNamIAn(i) += aDat01.Length
+                    ' Field 53 lists each child of all the person's families once, so it
+                    ' replaces the count above rather than adding to it.
+                    aNamIAn(i) = aDat01.Length
                 End If
             Next i
 

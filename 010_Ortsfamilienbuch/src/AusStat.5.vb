@@ -544,11 +544,11 @@ Partial Public Class AusStat
             iKie = 0
             If bStTyp = 25 Then 'von der Person
                 If OFB.sDaI(53, idxI).Length > 0 Then 'Eltern
-                    ' Entries in field 53 are counted first, then the children of every family
-                    ' listed in field 49.
+                    ' Entries in field 53 (every child once) are counted; the children of the
+                    ' families listed in field 49 only when it is empty.
                     iKie = OFB.sDaI(53, idxI).Split("¤"c).Length
                 End If
-                If OFB.sDaI(49, idxI).Length > 0 Then 'Nachkommen
+                If iKie = 0 AndAlso OFB.sDaI(49, idxI).Length > 0 Then 'Nachkommen
                     asKinder = OFB.sDaI(49, idxI).Split("¤"c)
                     For idx2 = 0 To asKinder.Length - 1
                         ' Entries in field 49 are used as 0-based family indices, without the -1

@@ -163,7 +163,15 @@ Partial Public Class AusStat
         ' Month statistics: period, sum and the twelve months
         If (t = 21 OrElse t = 23 OrElse t = 30) AndAlso OFB.sMonat IsNot Nothing Then rows.Add({"", OFB.lOu(215)}.Concat(OFB.sMonat).ToArray)
         ' Page 0 has its rows in sDatB; aDat still holds its name list.
+        Dim iH As Integer = rows.Count
         For Each o As Object In If(t = 0, New ArrayList, aDat) : rows.Add(CStr(o).Split("¤"c)) : Next
+        ' These builders put their column labels first, without the leading period (and count)
+        ' columns; 3 and 7 have them once for both groups, women then men.
+        If {3, 7, 8, 9, 10, 13, 14, 15, 16, 20, 22, 24, 25, 26, 28, 31}.Contains(t) AndAlso rows.Count > iH + 1 Then
+            Dim h() As String = rows(iH)
+            If t = 3 OrElse t = 7 Then h = h.Select(Function(x) OFB.lOu(226) & "<br>" & x).Concat(h.Select(Function(x) OFB.lOu(227) & "<br>" & x)).ToArray
+            rows(iH) = Enumerable.Repeat("", rows(iH + 1).Length - h.Length).Concat(h).ToArray
+        End If
         If boSum AndAlso iDatSum IsNot Nothing AndAlso rows.Count > 0 Then
             rows.Add({OFB.lOu(247)}.Concat(iDatSum.Select(Function(x) CStr(x))).ToArray)
         End If
@@ -195,7 +203,9 @@ Partial Public Class AusStat
         OFB.boGesDat = g
     End Sub
 
+    ' A line break of the page stays one in the CSV cell, which is then quoted.
     Private Shared Function StripTags(ByVal s As String) As String
-        Return System.Net.WebUtility.HtmlDecode(System.Text.RegularExpressions.Regex.Replace(If(s, ""), "<[^>]*>", "").Replace("&nbsp;", " ")).Replace(";", ",")
+        s = System.Net.WebUtility.HtmlDecode(System.Text.RegularExpressions.Regex.Replace(If(s, "").Replace("<br>", vbLf), "<[^>]*>", "").Replace("&nbsp;", " ")).Replace(";", ",")
+        Return If(s.Contains(vbLf), """" & s.Replace("""", """""") & """", s)
     End Function
 End Class
