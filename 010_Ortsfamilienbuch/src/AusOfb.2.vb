@@ -208,7 +208,7 @@ Partial Public Class AusOfb
                             End If
                         End If
                         If boEinDat Then
-                            oEinzFile.WriteLine(" <a href=""" & sFiNaE & Rnr & sFiEx & """>" & sSc(0, 16) & Base.InsDat(sNamLn(2), sSortP(3, Rnr - 1), "", "", "") & sSc(1, 16) & "</a> ")
+                            oEinzFile.WriteLine(" <a href=""" & AddSd(Rnr) & sFiNaE & Rnr & sFiEx & """>" & sSc(0, 16) & Base.InsDat(sNamLn(2), sSortP(3, Rnr - 1), "", "", "") & sSc(1, 16) & "</a> ")
                         End If
                         immE = Rnr
                     End If
@@ -251,7 +251,7 @@ Partial Public Class AusOfb
                                 End If
                             End If
                             If boEinDat Then
-                                oEinzFile.WriteLine(sTz & " <a href=""" & sFiNaE & Rnr & sFiEx & """>" & sSc(0, 16) & sNamLn(0) & sSortP(3, Rnr - 1) & sNamLn(1) & sSc(1, 16) & "</a> ")
+                                oEinzFile.WriteLine(sTz & " <a href=""" & AddSd(Rnr) & sFiNaE & Rnr & sFiEx & """>" & sSc(0, 16) & sNamLn(0) & sSortP(3, Rnr - 1) & sNamLn(1) & sSc(1, 16) & "</a> ")
                             End If
                         End If
                         immE = Rnr
@@ -483,7 +483,7 @@ Partial Public Class AusOfb
                 Kopfzeilen(cEtyp, sFiNaE & iLfdNr & sFiEx, iLfdNr, "cu")
 
                 oEinzFile.WriteLine("<table style=""width:100%""" & sBorder & ">")
-                oEinzFile.WriteLine(sTabKopfE)
+                oEinzFile.WriteLine(RelLinks(sTabKopfE, "<img src="""))
             End If
 
             ' All output for one person goes between BufferOpenG and BufferCloseG.

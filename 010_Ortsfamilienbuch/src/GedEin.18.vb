@@ -650,7 +650,7 @@ Partial Public Class GedEin
                     If s.Length > 0 Then OFB.sDaI(17, r) &= If(OFB.sDaI(17, r).Length > 0, "<br>", "") & s
                 Case "1 SOUR"
                     s = "" : GetSubLvlSour("2"c, sTag, att, i, ", ", s, 9, "", "")
-                    If s.Length > 0 Then OFB.sDaI(23, r) = AddSourSep(s, OFB.sDaI(23, r).Length > 0).Insert(0, OFB.sDaI(23, r))
+                    If s.Length > 0 Then OFB.sDaI(23, r) = AddSourSep(s.Substring(If(s.StartsWith(", "), 2, 0)), OFB.sDaI(23, r).Length > 0).Insert(0, OFB.sDaI(23, r))
                 Case "1 ADDR"
                     s = "" : GetSubLvlAddr("2"c, sTag, att, i, s)
                     If s.Length > 0 Then OFB.sDaI(25, r) &= If(OFB.sDaI(25, r).Length > 0, ", ", "") & s
@@ -913,7 +913,7 @@ Partial Public Class GedEin
                     If s.Length > 0 Then OFB.sDaF(6, r) &= If(OFB.sDaF(6, r).Length > 0, "<br>", "") & s
                 Case "1 SOUR"
                     s = "" : GetSubLvlSour("2"c, sTag, att, i, ", ", s, 9, "", "")
-                    If s.Length > 0 Then OFB.sDaF(12, r) = AddSourSep(s, OFB.sDaF(12, r).Length > 0).Insert(0, OFB.sDaF(12, r))
+                    If s.Length > 0 Then OFB.sDaF(12, r) = AddSourSep(s.Substring(If(s.StartsWith(", "), 2, 0)), OFB.sDaF(12, r).Length > 0).Insert(0, OFB.sDaF(12, r))
                 Case "1 ADDR"
                     s = "" : GetSubLvlAddr("2"c, sTag, att, i, s)
                     If s.Length > 0 Then OFB.sDaF(18, r) &= If(OFB.sDaF(18, r).Length > 0, ", ", "") & s
@@ -1043,11 +1043,9 @@ Partial Public Class GedEin
             End Select
             i += 1
         End While
-        If OFB.sSor(0, r).Length = 0 Then
-            s = TransSour2Dat("D"c)
-            s = s.Substring(If(s.StartsWith(", "), 2, 0))
-            OFB.sSor(0, r) = s.Substring(If(s.StartsWith("<br>"), 4, 0))
-        End If
+        s = If(OFB.sSor(0, r).Length = 0, TransSour2Dat("D"c), OFB.sSor(0, r))
+        s = s.Substring(If(s.StartsWith(", "), 2, 0))
+        OFB.sSor(0, r) = s.Substring(If(s.StartsWith("<br>"), 4, 0))
         OFB.sSor(1, r) = sRecNSRLO.TrimStart("¤"c)
     End Sub
 End Class
