@@ -58,18 +58,29 @@ Partial Public Class AusStat
         sOut = String.Join(", ", aOut.ToArray.Select(Function(o) CStr(o)))
     End Sub
 
-    ' Rows of the birth gap statistic: each entry "period¤count", cTyp names the date kind.
+    ' Row of the church book gaps of one kind ("0" baptisms, "1" burials, "2" marriages, "X" the
+    ' marked kinds together): per denomination k of sTit1, the spans of at least nudKiBuLueck2 days
+    ' between two neighbouring dates of sCnt(k) ("¤"-separated "yyyy.mm.dd").
     Private Sub Convert2KiBuLueck(ByVal cTyp As Char, ByVal sCnt() As String)
-        Dim sKind As String = If(cTyp = "0"c, OFB.lOu(243), If(cTyp = "1"c, OFB.lOu(245), If(cTyp = "2"c, OFB.lOu(246), "")))
-        For i As Integer = 0 To sCnt.Length - 1
-            Dim n As Integer = If(sCnt(i) Is Nothing OrElse sCnt(i).Length = 0, 0, sCnt(i).Split("¤"c).Length)
-            If bo0 OrElse n > 0 Then aDat.Add(AddPeriode(i, True) & "¤" & n & If(sKind.Length > 0, "¤" & sKind, "")) : bo0 = boNoSkip0Int
+        Dim c() As CheckBox = {OFB.StFrm.chkKiBuLueckBC, OFB.StFrm.chkKiBuLueckDB, OFB.StFrm.chkKiBuLueckM}
+        Dim sRow As String = If(cTyp = "X"c, String.Join(", ", c.Where(Function(x) x.Checked).Select(Function(x) x.Text)), c(AscW(cTyp) - 48).Text)
+        Dim dt = Function(x As String) New Date(CInt(x.Substring(0, 4)), Math.Max(1, CInt(x.Substring(5, 2))), Math.Max(1, CInt(x.Substring(8, 2))))
+        Dim boGap As Boolean = False
+        For Each s As String In sCnt
+            Dim a() As String = If(s, "").Split({"¤"c}, StringSplitOptions.RemoveEmptyEntries), g As New List(Of String)
+            Array.Sort(a)
+            For i As Integer = 1 To a.Length - 1
+                Dim n As Integer = CInt((dt(a(i)) - dt(a(i - 1))).TotalDays)
+                If n >= OFB.StFrm.nudKiBuLueck2.Value Then g.Add(OFB.Ged.AusDatForm(a(i - 1), 0, 0, False) & " - " & OFB.Ged.AusDatForm(a(i), 0, 0, False) & " (" & n & " " & OFB.StFrm.lblKiBuLueck21.Text & ")")
+            Next
+            sRow &= "¤" & String.Join("<br>", g) : boGap = boGap OrElse g.Count > 0
         Next
+        If boGap Then aDat.Add(sRow)
     End Sub
 
     ' A given name or surname without the characters and words to skip (txtSkipNameText*), a
     ' given name cut to its first word, closed with "¤" for counting; "" when nothing is left.
-    ' The given names of the frequency list (type 4) carry the sex letter in front.
+    ' Given names carry the sex letter in front: type 4 reads one character, type 20 a prefix of two.
     Private Function ConvertNames(ByVal sNam As String, ByVal sSex As String, ByVal boVn As Boolean) As String
         For Each c As Char In If(boVn, sDelVn1C, sDelNn1C) : sNam = sNam.Replace(c, "") : Next
         Dim s As String = ConvertNamesB(sNam, If(boVn, sDelVnWrd, sDelNnWrd)).Trim
@@ -78,7 +89,7 @@ Partial Public Class AusStat
             If p > 0 Then s = s.Substring(0, p)
         End If
         If s.Length = 0 Then Return ""
-        If boVn AndAlso bStTyp = 4 Then s = If(sSex, "U").PadRight(1, "U"c).Substring(0, 1) & s
+        If boVn Then s = If(sSex, "U").PadRight(1, "U"c).Substring(0, 1) & If(bStTyp = 20, " ", "") & s
         Return s & "¤"
     End Function
 
