@@ -122,7 +122,9 @@ Partial Public Class AusOfb
     End Sub
 
     ' A data field of the entry: label (an event sign for the event lines), styled text, addition.
+    ' Event lines (typ 8) pass date and place in sAdd, their further data (maybe none) in sDat after it.
     Private Sub AusWeiBezStd(ByVal sT As String, ByVal iSc As Integer, ByVal sDat As String, ByVal typ As Integer, ByVal sAdd As String)
+        If typ = 8 Then OfbAusImgRef(sT & OFB.sSc(0, iSc) & sAdd & sDat & OFB.sSc(1, iSc)) : Exit Sub
         If sDat Is Nothing OrElse sDat.Length = 0 Then Exit Sub
         If sAdd.Length > 0 AndAlso Not sAdd.StartsWith(" ") AndAlso Not sAdd.StartsWith(",") AndAlso Not sAdd.StartsWith("<br>") Then sAdd = " " & sAdd
         OfbAusImgRef(sT & OFB.sSc(0, iSc) & sDat & OFB.sSc(1, iSc) & sAdd)
@@ -144,7 +146,8 @@ Partial Public Class AusOfb
         OFB.iAnzBez = n
     End Sub
 
-    ' Further designations of the person (event bErT or all, 8) after the dates.
+    ' Relations of the person or family after the dates: at an event (bErT 0-5) those of that event,
+    ' at the end (8, 9) those of no event (codes 6-9).
     Private Sub AusWeiBezI(ByVal bErT As Integer, ByVal sT As String)
         AusWeiBez(bErT, sT, OFB.sBeI, OFB.bBeI)
     End Sub
@@ -156,7 +159,7 @@ Partial Public Class AusOfb
     Private Sub AusWeiBez(ByVal bErT As Integer, ByVal sT As String, ByVal sBe(,) As String, ByVal bBe(,) As Integer)
         For i As Integer = 0 To OFB.iAnzBez - 1
             Dim r As Integer = iBez(1, i)
-            If bErT < 8 AndAlso bBe(1, r) <> 0 Then Continue For
+            If If(bErT < 8, bBe(1, r) <> 0 OrElse bBe(0, r) <> bErT, bBe(0, r) < 6) Then Continue For
             ' Columns as TransAss2BeziehungI fills them: (0) role and event, (1) note; the person after the role.
             Dim s As String = If(iBez(0, i) > -1, OFB.sDaI(0, iBez(0, i)) & " " & OFB.sDaI(1, iBez(0, i)), "") & sBe(1, r)
             If (sBe(0, r) & s).Trim.Length > 0 Then OfbAusRef(If(OFB.boPrt, ", ", sT) & "<span class=""fn"">" & sBe(0, r) & OFB.lOu(70) & "</span>" & s)
@@ -295,6 +298,7 @@ Partial Public Class AusOfb
         Dim sT As String = If(typ = 0, OFB.sTrO, ", ")
         Dim e As Integer
         ' The person of the entry (typ 0) gets the dates of life first.
+        If typ = 0 AndAlso OFB.boWeiBez AndAlso OFB.iRecBeI > 0 Then SelectWeiBez(j, OFB.iRecBeI, OFB.iBeI, OFB.bBeI)
         If typ = 0 Then AusDatumBCDB(j, OFB.boDf(0, 13), OFB.DfOpt.chkReliTauf.Checked, True, ", ", OFB.boCdbNl, True)
         If OFB.boFontDf Then OfbAus(OFB.sSc(0, 17))
         For i As Integer = 0 To OFB.bAnzOutI - 1
@@ -317,6 +321,8 @@ Partial Public Class AusOfb
             End Select
         Next
         If OFB.boDf(0, 26) AndAlso typ = 0 Then AusAdop(j, False, ", ")
+        ' Relations of no event at the end, as AusPerson9Daten writes them (the callers selected those of j).
+        If OFB.boWeiBez AndAlso OFB.iRecBeI > 0 Then AusWeiBezI(8, sT)
         If OFB.boFontDf Then OfbAus(OFB.sSc(1, 17))
     End Sub
 

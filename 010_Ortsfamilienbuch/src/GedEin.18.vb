@@ -390,6 +390,7 @@ Partial Public Class GedEin
                     If boSsT(8) Then BuildAge(iB, sLvl, s1) Else SkipSubLvl(Chr(1 + Asc(cLvl)), iB)
                 Case cLvl & " OBJE"
                     Dim m As String = "" : GetSubLvlO_IF(cLvl, s1, s2, iB, m, "F"c)
+                Case cLvl & " ASSO", sTagDef(8, 0) : GetSubLvlAssoF("3"c, s1, s2, iB, 8, boSsT(21), sLvl, typ)
                 Case Else
                     GetSubLvl2Base(sLvl, s1, s2, iB, "F"c, "G"c, 3, OFB.boDaF(2, OFB.iRecFd))
             End Select
@@ -504,9 +505,23 @@ Partial Public Class GedEin
         Next
         For i = 0 To OFB.iAnzP - 1 : GetLastDateI(i) : Next
         If iRecAssI > 0 Then TransAss2BeziehungI()
+        If iRecAssF > 0 Then TransAss2BeziehungF()
         If iRecEvnI > 0 AndAlso iRecBezE > 0 Then TransEvn2BeziehungI()
         If iRecEvnF > 0 AndAlso iRecBezE > 0 Then TransEvn2BeziehungF()
         OFB.StatWrite(InsDat(lMs(305), OFB.iAnzP.ToString("#,##0"), OFB.iAnzF.ToString("#,##0"), "", ""))
+    End Sub
+
+    ' Family ASSO (sAssF/iAssF) into the family relation table, laid out as TransAss2BeziehungI does.
+    Private Sub TransAss2BeziehungF()
+        Dim n As Integer = iRecAssF - 1
+        ReDim OFB.sBeF(2, n), OFB.iBeF(2, n), OFB.bBeF(1, n)
+        For j As Integer = 0 To n
+            Dim i As Integer = aIndiId.IndexOf(sAssF(2, j))
+            OFB.iBeF(0, j) = iAssF(0, j) : OFB.iBeF(1, j) = If(i > -1, OFB.iDaI(0, i), 0)
+            OFB.bBeF(0, j) = iAssF(2, j) : OFB.bBeF(1, j) = If(sAssF(2, j) = "@VOID@", 1, 0)
+            OFB.sBeF(0, j) = sAssF(0, j) & sAssF(1, j) : OFB.sBeF(1, j) = sAssF(3, j) : OFB.sBeF(2, j) = sAssF(4, j)
+        Next
+        OFB.iRecBeF = iRecAssF
     End Sub
 
     Private Shared Sub AddIdx(ByRef s As String, ByVal idx As Integer)
@@ -790,6 +805,7 @@ Partial Public Class GedEin
                 Case "2 ADDR"
                     Dim a As String = "" : GetSubLvlAddr("3"c, s1, s2, iB, a)
                     If a.Length > 0 Then sX &= ", " & a
+                Case "2 ASSO", sTagDef(8, 0) : GetSubLvlAssoI("3"c, s1, s2, iB, 8, boSsT(22), sLvl, typ)
                 Case Else
                     GetSubLvl2Base(sLvl, s1, s2, iB, "I"c, "B"c, 2, OFB.boDaI(0, r))
             End Select
