@@ -121,13 +121,12 @@ Partial Public Class AusOfb
         Ofb1Aus("E"c, s & "</div>")
     End Sub
 
-    ' A data field of the entry: label (an event sign for the event lines), styled text, addition.
+    ' A data field of the entry: label (an event sign for the event lines), styled addition (date, place) and text.
     ' Event lines (typ 8) pass date and place in sAdd, their further data (maybe none) in sDat after it.
     Private Sub AusWeiBezStd(ByVal sT As String, ByVal iSc As Integer, ByVal sDat As String, ByVal typ As Integer, ByVal sAdd As String)
         If typ = 8 Then OfbAusImgRef(sT & OFB.sSc(0, iSc) & sAdd & sDat & OFB.sSc(1, iSc)) : Exit Sub
         If sDat Is Nothing OrElse sDat.Length = 0 Then Exit Sub
-        If sAdd.Length > 0 AndAlso Not sAdd.StartsWith(" ") AndAlso Not sAdd.StartsWith(",") AndAlso Not sAdd.StartsWith("<br>") Then sAdd = " " & sAdd
-        OfbAusImgRef(sT & OFB.sSc(0, iSc) & sDat & OFB.sSc(1, iSc) & sAdd)
+        OfbAusImgRef(sT & OFB.sSc(0, iSc) & sAdd & sDat & OFB.sSc(1, iSc))
     End Sub
 
     ' Relations of person (iBe = iBeI) or family (iBeF) id j+1 into iBez/iRecBez.
