@@ -102,8 +102,8 @@ Partial Public Class Convert
 
         ' dates
         boGermDate = F.chkGermDate.Checked
-        boDateErrOut = Not F.chkNoErrList.Checked
-        boOutErrList = boDateErrOut
+        boDateErrOut = False    ' CheckDate lists each date error once, in its final form
+        boOutErrList = Not F.chkNoErrList.Checked
         GetDateTexte(F.chkGermText.Checked, DateValues, MonthNames, bDatV, bMon, DateValueAlign, DateValueTypes)
         sDatCap = MonthNames
         cSepa = (F.txtDateSepa.Text & "/")(0)
@@ -742,6 +742,7 @@ Partial Public Class Convert
         ' numeric dates like 20.02.2016
         If cDeliFrm <> " "c AndAlso s.IndexOf(cDeliFrm) > -1 AndAlso s Like "*#*" Then
             Dim sNum As String = ConvertDate(sTag, s, s, lin)
+            If F.chkDateYear_YY.Checked AndAlso sNum <> s AndAlso sNum Like "* ##" Then sNum = sNum.Insert(sNum.Length - 2, If(CInt(sNum.Substring(sNum.Length - 2)) >= F.nudDateYear_YY.Value Mod 100, "19", "20"))
             If sNum <> s Then GedcomConverterForm.bCntS(0) += 1
             s = sNum
         End If
