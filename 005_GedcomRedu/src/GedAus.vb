@@ -538,7 +538,7 @@ Public Class GedAus
                     xRef = sBuff(0).Substring(2, i1 - 1)
                 End If
                 ' RemoveResn may set cRtyp to "X". The record then falls into the "X" case below
-                ' and is not written.
+                ' and is not written; RemoveResn advances its INDI/FAM index itself.
                 If GedRed.boResnEli Then
                     If cRtyp = "I"c OrElse cRtyp = "F"c Then ' INDI or FAM
                         RemoveResn()
@@ -875,9 +875,9 @@ Public Class GedAus
             For i As Integer = 0 To GedRed.a1ResnEli.Count - 1
                 If s0.IndexOf(GedRed.a1ResnEli(i)) > -1 Then
                     If cRtyp = "I" Then
-                        GedRed.i1ResnEliI += 1
+                        GedRed.i1ResnEliI += 1 : iRecI += 1
                     Else
-                        GedRed.i1ResnEliF += 1
+                        GedRed.i1ResnEliF += 1 : iRecF += 1
                     End If
                     cRtyp = "X"c
                     Exit Sub
@@ -2246,8 +2246,8 @@ Public Class GedAus
                             sFiNaMpF = sObjePathF & s4
 
                             ' Copy file if selected
+                            bFpSel = bFileTag
                             If GedRed.chkObjeCopy.Checked Then
-                                bFpSel = bFileTag
                                 ' URLs are not copied, and their FILE line is written unchanged.
                                 ' Other files are looked for by name in the source folder first,
                                 ' then at the resolved path. iMedCopy counts only files not
