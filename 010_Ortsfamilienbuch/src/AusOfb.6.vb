@@ -24,7 +24,7 @@ Partial Public Class AusOfb
 
     Dim sPartner(,) As String = New String(3, 0) {}
 
-    ' Nickname markup is used only with child nicknames on and a name format other than 0, 3 or 6.
+    ' Prefix, suffix and title are shown only with child surnames on and a name format other than 0, 3 or 6.
     boNamePrt = OFB.boNnamKind AndAlso OFB.bNamFrm <> 0 AndAlso OFB.bNamFrm <> 3 AndAlso OFB.bNamFrm <> 6
 
     OfbAus("<tr><td>&nbsp;</td><td colspan=3><span class=""gpn"">" & OFB.lOu(77) & "</span></td></tr>")

@@ -179,9 +179,12 @@ Partial Public Class AusOfb
     Private Sub AusPlaces3(ByVal iA As Integer)
         Dim D As FrmDatenfelder = OFB.DfOpt
         sPlacesPers = ""
-        AddPlaces3(OFB.sPlI(0, iA) & "")
+        ' Places that data protection hides in the entry (AusDatumZfI, AusDatumZfF) stay out here too.
+        Dim hid As Func(Of Integer, Boolean, Boolean) = Function(m, b) m = 2 OrElse m = 3 OrElse (m = 9 AndAlso b AndAlso OFB.boDs1(4))
+        If Not hid(OFB.bDaI(8, iA), OFB.boDaI(2, iA) OrElse OFB.boDaI(3, iA)) Then AddPlaces3(OFB.sPlI(0, iA) & "")
         For i As Integer = 0 To OFB.iAnzF - 1
-            If OFB.sSortF(0, i) > -1 Then AddPlaces3(OFB.sPlF(0, OFB.sSortF(0, i)) & "")
+            Dim k As Integer = CInt(OFB.sSortF(0, i))
+            If k > -1 AndAlso Not hid(OFB.bDaF(4, k), OFB.boDaF(2, k)) Then AddPlaces3(OFB.sPlF(0, k) & "")
         Next
         If sPlacesPers.Length < 3 Then Exit Sub
         OfbAus("<tr><td>&nbsp;</td><td colspan=3><span class=""gpn"">" & OFB.sParT(9) & ":</span></td></tr>")

@@ -293,12 +293,14 @@ Partial Public Class AusOfb
     ' The data fields of a person (main person 0, child 3, child of a group 4).
     Private Sub AusPersonDaten(ByVal j As Integer, ByVal typ As Integer)
         If j < 0 Then Exit Sub
-        If Not OFB.boDaI(5, j) Then Exit Sub
         Dim sT As String = If(typ = 0, OFB.sTrO, ", ")
         Dim e As Integer
-        ' The person of the entry (typ 0) gets the dates of life first.
+        ' The person of the entry (typ 0) gets the dates of life first, also under data protection
+        ' (AusDatumZfI shortens them); the data fields follow only without data exclusion.
         If typ = 0 AndAlso OFB.boWeiBez AndAlso OFB.iRecBeI > 0 Then SelectWeiBez(j, OFB.iRecBeI, OFB.iBeI, OFB.bBeI)
         If typ = 0 Then AusDatumBCDB(j, OFB.boDf(0, 13), OFB.DfOpt.chkReliTauf.Checked, True, ", ", OFB.boCdbNl, True)
+        If typ = 0 Then AusKindOption(j, OFB.boDf(0, 15), 24) ' cause of death after the dates, as the callers of typ 3/4 write it
+        If Not OFB.boDaI(5, j) Then Exit Sub
         If OFB.boFontDf Then OfbAus(OFB.sSc(0, 17))
         For i As Integer = 0 To OFB.bAnzOutI - 1
             Dim s As String = If(OFB.boPrt, ", ", sT)

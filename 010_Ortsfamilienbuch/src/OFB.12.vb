@@ -70,7 +70,8 @@ Partial Public Class OFB
             bo1Link = D.chk1Link.Checked : bo1List = D.chk1List.Checked : bo1Elt = D.chk1Elt.Checked
             boEltPartKind = D.chkEltPartKind.Checked : boPartPartKind = D.chkPartPartKind.Checked
         Else
-            boPartner = True : boEltern = If(bTyp = 9, D.chkElternElim.Checked, Not D.chkElternElim.Checked) : boKind4 = True : boGeschw = False
+            boPartner = True : boEltern = If(bTyp = 9, D.chkElternElim.Checked, Not D.chkElternElim.Checked) : boGeschw = False
+            boKind4 = Not (bTyp = 1 AndAlso boNoChild) ' "Unterdrücke alle Kinder" (type 1)
             boPartPart = False : boAllKomp4 = False : boAllKomp4F = False : bo1Link = False : bo1List = False : bo1Elt = False
         End If
         ' Relations and godparents

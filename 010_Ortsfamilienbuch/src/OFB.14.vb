@@ -160,7 +160,7 @@ Partial Public Class OFB
         If DfOpt.chkSourIta.Checked Then Sc(15, "<i>", "</i>")
         If boFontDf Then Sc(17, "<span style=""font-size:" & bFontDfNoSo & "%"">", "</span>")
         If boFontChi Then Sc(43, "<span style=""font-size:" & bFontChi & "%"">", "</span>")
-        Sc(39, "&quot;", "&quot;")
+        Sc(39, "", " ") ' name prefix (NPFX), suffix and title: followed by a space
     End Sub
 
 End Class

@@ -78,10 +78,18 @@ Partial Public Class OfdInOut
                 End If
                 Continue For
             End If
-            ' Fixed width: one character (two for "d2").
+            ' Fixed width: one character (two for "d2"), never past the next separator: a field
+            ' shorter than its list (the defaults "0¤30¤...") leaves the rest empty.
             Dim w As Integer = If(TypeOf o Is It AndAlso CType(o, It).K = "d2", 2, 1)
-            Dim c As String = ""
-            If pos + w <= s.Length Then c = s.Substring(pos, w) : pos += w Else pos = s.Length
+            Dim c As String = "", e2 As Integer = s.Length
+            For k2 As Integer = i + 1 To n - 1
+                If TypeOf items(k2) Is String Then
+                    Dim p As Integer = If(pos < s.Length, s.IndexOf(CStr(items(k2)), pos), -1)
+                    If p >= 0 Then e2 = p
+                    Exit For
+                End If
+            Next
+            If pos + w <= e2 Then c = s.Substring(pos, w) : pos += w Else pos = e2
             If o Is Nothing Then Continue For
             If TypeOf o Is CheckBox Then
                 CType(o, CheckBox).Checked = (c = "1")

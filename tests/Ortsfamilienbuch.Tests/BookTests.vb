@@ -60,7 +60,7 @@ Public Class BookTests
     Public Sub DataProtection_LivingPersonHiddenAndListed()
         Dim f As OFB = Setup()
         OFB.DfOpt.chkGesamtDat.Checked = True
-        f.rdbDs1.Checked = True : f.nudGeburt.Value = 100 : f.chkDprRepDate.Checked = True : f.chkDprList.Checked = True
+        f.rdbDs1.Checked = True : f.nudGeburt.Value = 100 : f.chkDprRepDate.Checked = True : f.chkDprList.Checked = True : f.chkDpr1Vnam.Checked = True
         Assert.True(f.AusgabeStart())
         Assert.DoesNotContain("03.03.2000", Page("dorf_1.htm"))
         Assert.Contains("L. <span style=""font-weight:bold;"">Müller</span>", Page("dorf_1.htm"))
