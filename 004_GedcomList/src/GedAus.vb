@@ -171,7 +171,7 @@ bSoI(0) = iSoO(Math.Max(0, GedList.cmbSrt1.SelectedIndex))          ' Use Index 
 bSoI(1) = iSoO(Math.Max(0, GedList.cmbSrt2.SelectedIndex))
 bSoI(2) = iSoO(Math.Max(0, GedList.cmbSrt3.SelectedIndex))
 bSoI(3) = iSoO(Math.Max(0, GedList.cmbSrt4.SelectedIndex))
-If iP > 1 AndAlso boSrtOut Then SortPerson()
+If iP > 0 AndAlso boSrtOut Then SortPerson()
 '
 End Sub
 '

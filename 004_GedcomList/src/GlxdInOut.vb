@@ -652,7 +652,7 @@ Public Class GlxdInOut
         GedList.cmbSortDate.SelectedIndex = Base.ChkRange(0, 2, Mid(sTxt, 1, 1), "glsd - " & t, lMs(22), lMs(21))
         sTxt = st(5).PadRight(1, "0"c)
         GedList.cmbSortSoFe.SelectedIndex = Base.ChkRange(0, 8, Mid(sTxt, 1, 1), "glsd - " & t, lMs(22), lMs(21))
-        ' Two flags, for ascending and descending; "01" checks only the descending button.
+        ' Two flags: undated persons sort to the start or to the end; "01" checks only the second button.
         sTxt = st(6).PadRight(2, "0"c)         'Datum-Ranking und Sort
         GedList.rdbDatSrt1.Checked = "1" = sTxt(0)      'aufsteigend
         GedList.rdbDatSrt2.Checked = "1" = sTxt(1)      'absteigend

@@ -451,7 +451,24 @@ Public Class ValiData
             ' Must run after CheckMultiRecs, which fills and sorts the tables read here; this
             ' call then empties them.
             Call OutPrepMultiRecs()
+            aMultiRec.Sort()
+            sStep3 = sLz & GedVal.lblMultiRec.Text & ":" & vbCrLf
+            For Each sM As String In aMultiRec
+                WriteLogC(98, sStep3, sM.Substring(6), "", 99)
+                sStep3 = ""
+            Next
+            If iMultiRec > 0 Then aErrMsg.Add("  " & GedVal.lblMultiRec.Text & " - " & iMultiRec)
+        End If
 
+        If boEmptyRec AndAlso kLogO(29) > 0 Then
+            sStep3 = sLz & GedVal.chkEmptyRec.Text & ":" & vbCrLf
+            For i As Integer = 0 To sEmptyRec.Length - 1
+                For Each sE As String In sEmptyRec(i).Split({";"c}, StringSplitOptions.RemoveEmptyEntries)
+                    WriteLogC(98, sStep3, "0 " & sE & " " & sRecN(i), "", 99)
+                    sStep3 = ""
+                Next
+            Next
+            aErrMsg.Add("  " & GedVal.chkEmptyRec.Text & " - " & kLogO(29))
         End If
 
         GedVal.prbMain.Visible = False
