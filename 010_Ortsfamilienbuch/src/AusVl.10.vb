@@ -39,6 +39,8 @@ Partial Public Class AusVl
                     sSortR(1, iAnzR) = p1.ToString.PadLeft(6, "0"c)
                     sSortR(2, iAnzR) = OFB.sDaI(1, p1) & ", " & OFB.sDaI(0, p1) & " " & OFB.sSignC(4) & " " & OFB.sDaI(1, p2) & ", " & OFB.sDaI(0, p2)
                     sSortR(3, iAnzR) = sSortR(2, iAnzR)
+                    ' With chkOrtPart the marriage place follows the couple in the shown text only.
+                    If boVzOrtPart AndAlso OFB.sDaF(1, r).Length > 0 Then sSortR(2, iAnzR) &= " (" & OFB.sDaF(1, r) & ")"
                     iAnzR += 1
                 Next
             Case 3 : Prep_sSortR_0123_Vnam(0, iMax)
@@ -62,8 +64,8 @@ Partial Public Class AusVl
                 For id = 0 To OFB.iAnzRp - 1
                     r = OFB.iRefVerzP(1, id)
                     If iAnzR + 3 > iMax Then iMax += OFB.P100 : ReDim Preserve sSortR(bIdxR, iMax)
-                    If OFB.chkJaTaBirt.Checked Then AddYearDayRow(OFB.iRefVerzP(0, id), r, OFB.sDaI(3, r), 0, OFB.sDaI(1, r) & ", " & OFB.sDaI(0, r))
-                    If OFB.chkJaTaDeat.Checked Then AddYearDayRow(OFB.iRefVerzP(0, id), r, OFB.sDaI(9, r), 1, OFB.sDaI(1, r) & ", " & OFB.sDaI(0, r))
+                    If OFB.chkJaTaBirt.Checked Then AddYearDayRow(OFB.iRefVerzP(0, id), r, OFB.sDaI(3, r), 0, OFB.sDaI(1, r) & ", " & OFB.sDaI(0, r), OFB.iRefVerzP(2, id))
+                    If OFB.chkJaTaDeat.Checked Then AddYearDayRow(OFB.iRefVerzP(0, id), r, OFB.sDaI(9, r), 1, OFB.sDaI(1, r) & ", " & OFB.sDaI(0, r), OFB.iRefVerzP(2, id))
                 Next
                 For id = 0 To If(OFB.chkJaTaMarr.Checked, OFB.iAnzRe, 0) - 1
                     r = OFB.iRefVerzE(1, id)
@@ -100,21 +102,22 @@ Partial Public Class AusVl
         If bVzTyp = 18 Then Prep_sVerzLst_JahrTag() Else Prep_sVerzLst_Namen()
     End Sub
 
-    ' One year day of a date with month and day; column 3 the sort key month, day, year, event, record.
-    Private Sub AddYearDayRow(ByVal iNr As Integer, ByVal r As Integer, ByVal sDat As String, ByVal e As Integer, ByVal sNam As String)
+    ' One year day of a date with month and day; column 3 the sort key month, day, year, event, record;
+    ' column 1 the kind of reference t (0 the person's own entry) before the entry number.
+    Private Sub AddYearDayRow(ByVal iNr As Integer, ByVal r As Integer, ByVal sDat As String, ByVal e As Integer, ByVal sNam As String, Optional ByVal t As Integer = 0)
         If sDat.Substring(5, 2) = "00" OrElse sDat.EndsWith("00") Then Exit Sub
         sSortR(0, iAnzR) = iNr.ToString.PadLeft(6, "0"c)
-        sSortR(1, iAnzR) = r.ToString.PadLeft(6, "0"c)
+        sSortR(1, iAnzR) = t & sSortR(0, iAnzR)
         sSortR(2, iAnzR) = sDat.Substring(0, 4) & " " & OFB.sJaTaEven(e) & " " & sNam
-        sSortR(3, iAnzR) = sDat.Substring(5) & "." & sDat.Substring(0, 4) & e & sSortR(1, iAnzR)
+        sSortR(3, iAnzR) = sDat.Substring(5) & "." & sDat.Substring(0, 4) & e & r.ToString.PadLeft(6, "0"c)
         sSortR(4, iAnzR) = If(OFB.cmbJaTaSort.SelectedIndex = 1, CStr(e), sNam.ToUpper)
         iAnzR += 1
     End Sub
 
-    ' sVerzLst as AusVzlFilesJahrTag reads it: 0 day, 1 the entry with the reference of its first
-    ' entry, 2 and 4 the keys of cmbJaTaSort (event or surname, then year), 3 the month 1 to 12.
+    ' sVerzLst as AusVzlFilesJahrTag reads it: 0 day, 1 the entry with the reference of its own
+    ' entry (else its first), 2 and 4 the keys of cmbJaTaSort (event or surname, then year), 3 the month 1 to 12.
     Private Sub Prep_sVerzLst_JahrTag()
-        SortString_2Z(sSortR, 0, iAnzR - 1, 3, 0, True)
+        SortString_2Z(sSortR, 0, iAnzR - 1, 3, 1, True)
         ReDim sVerzLst(4, iAnzR - 1)
         For i As Integer = 0 To iAnzR - 1
             If i > 0 AndAlso sSortR(3, i) = sSortR(3, i - 1) Then Continue For
@@ -145,25 +148,24 @@ Partial Public Class AusVl
         For i As Integer = 0 To iAnzV - 1
             If sVerzLst(3, i) <> "" AndAlso boVzSplit AndAlso sVzSplLast >= "A" AndAlso sVzSplLast < "X" Then SplitVzlist("D"c)
             If sVerzLst(3, i) <> "" AndAlso boVzSplit Then sVzSplLast = sVerzLst(3, i)(0)
-            Dim sRef As String = "", sLast As String = ""
+            Dim sRef As String = "", nr As New SortedSet(Of Integer)
             Do While k < iAnzR AndAlso sSortR(3, k).ToUpper <> sVerzLst(1, i).ToUpper
                 k += 1
             Loop
+            ' Each entry number once and ascending, as in the standard list (sSortR is not sorted here).
             Do While k < iAnzR AndAlso sSortR(3, k).ToUpper = sVerzLst(1, i).ToUpper
-                If sSortR(0, k) <> sLast Then
-                    If boRefDel Then
-                        sRef &= sKl(2) & OFB.sPreNr & CInt(sSortR(0, k)) & sKl(3)
-                    Else
-                        sRef &= " <a href=""" & OFB.AusO.AddSd(CInt(sSortR(0, k)), False) & OFB.sFiNaE & CInt(sSortR(0, k)) & sFiExt & sKl(0) & OFB.sPreNr & (CInt(sSortR(0, k)) + OFB.iAdNr) & sKl(1)
-                    End If
-                    sLast = sSortR(0, k)
-                End If
+                nr.Add(CInt(sSortR(0, k)))
                 k += 1
             Loop
+            For Each n As Integer In nr
+                If boRefDel Then
+                    sRef &= sKl(2) & OFB.sPreNr & n & sKl(3)
+                Else
+                    sRef &= " <a href=""" & OFB.AusO.AddSd(n, False) & OFB.sFiNaE & n & sFiExt & sKl(0) & OFB.sPreNr & (n + OFB.iAdNr) & sKl(1)
+                End If
+            Next
             OFB.oGesaFile.WriteLine("<tr><td>" & If(boRefDel, "", "<a name=""i" & (i + 1) & """></a>") & sVerzLst(0, i) & "</td><td>" & sRef & "</td></tr>")
         Next
-        OFB.oGesaFile.WriteLine("</table></div></body></html>")
-        OFB.oGesaFile.Close()
     End Sub
 
     ' Print preview of the surname list: the same as the detailed list.
@@ -182,7 +184,9 @@ Partial Public Class AusVl
         OFB.AusO.Kopf4Zeilen("G"c, sFile, sTit, "co", "")
         OFB.oGesaFile.WriteLine("</head><body><div align=""center""><h2>" & sTit & "</h2></div>")
         OFB.oGesaFile.WriteLine("<table " & OFB.sBorder & ">")
-        For i As Integer = 0 To iAnz - 1
+        ' Rows by text or by id (natural order), as chosen for this list; the anchors keep the record index.
+        Dim boTxt As Boolean = CType(Choose(" NRSL".IndexOf(cTyp), OFB.rdbVzSortTxtN, OFB.rdbVzSortTxtR, OFB.rdbVzSortTxtS, OFB.rdbVzSortTxtL), RadioButton).Checked
+        For Each i As Integer In Enumerable.Range(0, iAnz).OrderBy(Function(x) If(boTxt, sXxr(0, x), CStr(aId(x)).Length.ToString("D4") & CStr(aId(x)))).ToList()
             Dim id As String = CStr(aId(i))
             If aRecNSRLO.Count > 0 AndAlso aRecNSRLO.IndexOf(id.Trim("@"c)) < 0 Then Continue For
             If sXxr(0, i).Length = 0 Then Continue For
