@@ -59,6 +59,7 @@ Partial Public Class AusOfb
 
     ' One line to the complete file (G), the single file (E, V, W) or both (B).
     Public Sub Ofb1Aus(ByVal Typ As Char, ByVal s As String)
+        s = RenumSour(s)
         If (Typ = "G"c OrElse Typ = "B"c) AndAlso OFB.boGesDat AndAlso OFB.oGesaFile IsNot Nothing Then
             If boBufG Then sbG.AppendLine(s) Else OFB.oGesaFile.WriteLine(s)
         End If
@@ -67,6 +68,7 @@ Partial Public Class AusOfb
 
     ' Text without line end to one file of the entry.
     Private Sub Ofb1AusB(ByVal Typ As Char, ByVal s As String)
+        s = RenumSour(s)
         If Typ = "G"c Then
             If OFB.boGesDat AndAlso OFB.oGesaFile IsNot Nothing Then
                 If boBufG Then sbG.Append(s) Else OFB.oGesaFile.Write(s)
@@ -76,6 +78,20 @@ Partial Public Class AusOfb
         End If
         If s.Length > 0 Then OFB.boPrt = True
     End Sub
+
+    ' Renumbered sources (chkSourRenum): each id GedEin wrote as sRenS & id & sRenS becomes the prefix and the
+    ' source's number in the order of first use (its place in aSourIdOut).
+    Public Function RenumSour(ByVal s As String) As String
+        Dim i As Integer = s.IndexOf(OFB.sRenS)
+        Do While i > -1
+            Dim n As Integer = s.IndexOf(OFB.sRenS, i + 1) + OFB.sRenS.Length
+            Dim id As String = "@" & s.Substring(i, n - i) & "@"
+            If OFB.aSourIdOut.IndexOf(id) < 0 Then OFB.aSourIdOut.Add(id)
+            s = s.Remove(i, n - i).Insert(i, OFB.sSourPre & (OFB.aSourIdOut.IndexOf(id) + 1))
+            i = s.IndexOf(OFB.sRenS, i)
+        Loop
+        Return s
+    End Function
 
     ' Text of the entry to both files; images (sex signs) of single files below a sub folder go one folder up.
     Private Sub OfbAus(ByVal s As String)

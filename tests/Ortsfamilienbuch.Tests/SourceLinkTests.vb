@@ -28,4 +28,26 @@ Public Class SourceLinkTests
         Assert.Contains("<td><span class=""fn"">Fundstelle:</span>S. 12</td>", File.ReadAllText(Path.Combine(out, "dorf_s.htm")))
         f.chkEdInSd.Checked = False : f.chkDokSour.Checked = False : f.chkDokFuNo.Checked = False : f.cmbOfbTyp.SelectedIndex = 0
     End Sub
+
+    ' "Quellen neu nummerieren": sources numbered in the order of first use, alike in the entry and
+    ' in the source list (sorted by the new numbers), each link landing on its source; no placeholder left.
+    <Fact>
+    Public Sub RenumberedSources_ByFirstUse()
+        Dim f As OFB = OfbTests.Setup()
+        Dim g As New List(Of String)(File.ReadAllLines(OfbTests.GedPath()))
+        g.Insert(g.IndexOf("2 SOUR @S1@"), "2 SOUR @S2@")
+        g.InsertRange(g.Count - 1, {"0 @S2@ SOUR", "1 TITL Taufregister"})
+        File.WriteAllLines(OfbTests.GedPath(), g)
+        Dim out As String = Path.Combine(Path.GetDirectoryName(OfbTests.GedPath()), "out")
+        Directory.CreateDirectory(out)
+        OFB.Ofd.TransOfdData("DataFile", OfbTests.GedPath()) : OFB.Ofd.TransOfdData("OutPath", out)
+        f.chkDokSour.Checked = True : f.chkSourRenum.Checked = True
+        Assert.True(f.AusgabeStart(), OFB.TssText())
+        Dim book As String = File.ReadAllText(Path.Combine(out, "dorf_e1_1.htm")), list As String = File.ReadAllText(Path.Combine(out, "dorf_s.htm"))
+        Assert.Contains("<a href=""dorf_s.htm#s1""><span class=""ref"">1</span></a>", book)
+        Assert.Contains("<a href=""dorf_s.htm#s0""><span class=""ref"">2</span></a>", book)
+        Assert.Contains("<a name=""s1""></a><span class=""ref"">1</span></td><td>Taufregister</td></tr>" & vbLf & "<tr><td style=""vertical-align:top""><a name=""s0""></a><span class=""ref"">2</span></td><td>Kirchenbuch Oberdorf", list.Replace(vbCrLf, vbLf))
+        Assert.DoesNotContain(OFB.sRenS, book & list)
+        f.chkDokSour.Checked = False : f.chkSourRenum.Checked = False
+    End Sub
 End Class
