@@ -23,7 +23,7 @@ Partial Public Class AusVl
                     sSortR(0, iAnzR) = OFB.iRefVerzP(0, id).ToString.PadLeft(6, "0"c)
                     sSortR(1, iAnzR) = r.ToString.PadLeft(6, "0"c)
                     ' "Name, Given ( begin - end )" with 10-character dates, as PrepDate2Person cuts it.
-                    sSortR(2, iAnzR) = sT & PrepPerson(r).Substring((OFB.sDaI(1, r) & ", " & OFB.sDaI(0, r)).Length)
+                    sSortR(2, iAnzR) = sT & If(DsHid(OFB.bDaI(8, r), 0), " ( 0000.00.00 - 0000.00.00 )", PrepPerson(r).Substring((OFB.sDaI(1, r) & ", " & OFB.sDaI(0, r)).Length))
                     sSortR(3, iAnzR) = sT
                     sSortR(6, iAnzR) = OFB.sDaI(0, r)
                     iAnzR += 1
@@ -40,7 +40,7 @@ Partial Public Class AusVl
                     sSortR(2, iAnzR) = OFB.sDaI(1, p1) & ", " & OFB.sDaI(0, p1) & " " & OFB.sSignC(4) & " " & OFB.sDaI(1, p2) & ", " & OFB.sDaI(0, p2)
                     sSortR(3, iAnzR) = sSortR(2, iAnzR)
                     ' With chkOrtPart the marriage place follows the couple in the shown text only.
-                    If boVzOrtPart AndAlso OFB.sDaF(1, r).Length > 0 Then sSortR(2, iAnzR) &= " (" & OFB.sDaF(1, r) & ")"
+                    If boVzOrtPart AndAlso OFB.sDaF(1, r).Length > 0 AndAlso Not DsHid(OFB.bDaF(4, r), 2) Then sSortR(2, iAnzR) &= " (" & OFB.sDaF(1, r) & ")"
                     iAnzR += 1
                 Next
             Case 3 : Prep_sSortR_0123_Vnam(0, iMax)
@@ -78,7 +78,7 @@ Partial Public Class AusVl
                 If bVzTyp = 10 Then
                     For id = 0 To OFB.iAnzRe - 1
                         r = OFB.iRefVerzE(1, id)
-                        If OFB.sDaF(0, r) = "0000.00.00" Then Continue For
+                        If OFB.sDaF(0, r) = "0000.00.00" OrElse DsHid(OFB.bDaF(4, r), 1) Then Continue For
                         If iAnzR + 2 > iMax Then iMax += OFB.E300 : ReDim Preserve sSortR(bIdxR, iMax)
                         Dim p As Integer = Math.Max(OFB.iDaF(1, r), OFB.iDaF(2, r)) - 1
                         AddDateRow(OFB.iRefVerzE(0, id), If(p > -1, p, 0), OFB.sDaF(0, r), If(p > -1, " " & OFB.sDaI(1, p) & ", " & OFB.sDaI(0, p), ""))
@@ -86,7 +86,7 @@ Partial Public Class AusVl
                 Else
                     For id = 0 To OFB.iAnzRp - 1
                         r = OFB.iRefVerzP(1, id)
-                        If OFB.sDaI(c, r) = "0000.00.00" Then Continue For
+                        If OFB.sDaI(c, r) = "0000.00.00" OrElse DsHid(OFB.bDaI(8, r), 1) Then Continue For
                         If iAnzR + 2 > iMax Then iMax += OFB.P100 : ReDim Preserve sSortR(bIdxR, iMax)
                         AddDateRow(OFB.iRefVerzP(0, id), r, OFB.sDaI(c, r), " " & OFB.sDaI(1, r) & ", " & OFB.sDaI(0, r))
                     Next
@@ -105,7 +105,7 @@ Partial Public Class AusVl
     ' One year day of a date with month and day; column 3 the sort key month, day, year, event, record;
     ' column 1 the kind of reference t (0 the person's own entry) before the entry number.
     Private Sub AddYearDayRow(ByVal iNr As Integer, ByVal r As Integer, ByVal sDat As String, ByVal e As Integer, ByVal sNam As String, Optional ByVal t As Integer = 0)
-        If sDat.Substring(5, 2) = "00" OrElse sDat.EndsWith("00") Then Exit Sub
+        If sDat.Substring(5, 2) = "00" OrElse sDat.EndsWith("00") OrElse DsHid(If(e = 2, OFB.bDaF(4, r), OFB.bDaI(8, r)), 1) Then Exit Sub
         sSortR(0, iAnzR) = iNr.ToString.PadLeft(6, "0"c)
         sSortR(1, iAnzR) = t & sSortR(0, iAnzR)
         sSortR(2, iAnzR) = sDat.Substring(0, 4) & " " & OFB.sJaTaEven(e) & " " & sNam
@@ -113,6 +113,13 @@ Partial Public Class AusVl
         sSortR(4, iAnzR) = If(OFB.cmbJaTaSort.SelectedIndex = 1, CStr(e), sNam.ToUpper)
         iAnzR += 1
     End Sub
+
+    ' Data protection as the entries apply it (BuildDateEP, AusDatumZfI) to the mark of a person (bDaI 8)
+    ' or family (bDaF 4): t 0 dates replaced or suppressed, 1 also cut to the year, 2 places.
+    Private Function DsHid(ByVal m As Integer, ByVal t As Integer) As Boolean
+        If m = 3 OrElse (m = 2 AndAlso t > 0) Then Return True
+        Return m = 9 AndAlso If(t = 2, OFB.boDs1(4), OFB.boDs1(0) OrElse OFB.boDs1(3) OrElse (t = 1 AndAlso OFB.boDs1(6)))
+    End Function
 
     ' sVerzLst as AusVzlFilesJahrTag reads it: 0 day, 1 the entry with the reference of its own
     ' entry (else its first), 2 and 4 the keys of cmbJaTaSort (event or surname, then year), 3 the month 1 to 12.

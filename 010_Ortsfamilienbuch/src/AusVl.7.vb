@@ -19,7 +19,7 @@ Partial Public Class AusVl
             bytGellist = iRefVerzP(2, i) Mod 2
             ' Fields below 16 and fields 55 and 65 are always taken. Fields 16, 18, 20, 24 and 70
             ' are taken only when their boDf flag is set.
-            If sDaI(Par, iRefVerzP(1, i)).Length > 0 AndAlso (Par < 16 OrElse (Par = 16 AndAlso boDf(bytGellist, 2)) OrElse (Par = 18 AndAlso boDf(bytGellist, 10)) OrElse (Par = 20 AndAlso boDf(bytGellist, 3)) OrElse
+            If sDaI(Par, iRefVerzP(1, i)).Length > 0 AndAlso If(Par < 16, Not DsHid(bDaI(8, iRefVerzP(1, i)), 2), boDaI(5, iRefVerzP(1, i))) AndAlso (Par < 16 OrElse (Par = 16 AndAlso boDf(bytGellist, 2)) OrElse (Par = 18 AndAlso boDf(bytGellist, 10)) OrElse (Par = 20 AndAlso boDf(bytGellist, 3)) OrElse
                                     (Par = 24 AndAlso boDf(bytGellist, 15)) OrElse (Par = 70 AndAlso boDf(bytGellist, 29)) OrElse Par = 55 OrElse Par = 65) Then
 
                 Select Case Par

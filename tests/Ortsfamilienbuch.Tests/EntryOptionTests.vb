@@ -70,4 +70,18 @@ Public Class EntryOptionTests
         Assert.DoesNotContain("Berger", File.ReadAllText(Path.Combine(Out, "dorf_1.htm")))
         Assert.Contains(File.ReadAllLines(OFB.sDsFile), Function(l) l.StartsWith("Berger, Tom") AndAlso l.Contains(vbTab & "I6" & vbTab))
     End Sub
+
+    ' With data protection the index lists hide what the entries hide: Tom's dates, place and occupation.
+    <Fact>
+    Public Sub DataProtection_ListsHideWhatTheEntriesHide()
+        Dim f As OFB = Setup()
+        f.rdbDs1.Checked = True : f.chkDprRepDate.Checked = True : f.chkDprLoc.Checked = True : f.chkDprSupOption.Checked = True
+        Dim c() As CheckBox = {f.chkDokGeburtDatum, f.chkDokJahrTag, f.chkDokPerson, f.chkDokBeruf, f.chkDokOrtsNam}
+        For Each x As CheckBox In c : x.Checked = True : Next
+        Assert.True(f.AusgabeStart(), OFB.TssText())
+        For Each x As CheckBox In c : x.Checked = False : Next
+        Dim lists As String = String.Concat(Directory.GetFiles(Out, "vo1_*.htm").Select(Function(p) File.ReadAllText(p)))
+        Assert.Contains("Berger, Tom", lists)
+        For Each s As String In {"1998", "Altdorf", "Arzt"} : Assert.DoesNotContain(s, lists) : Next
+    End Sub
 End Class
