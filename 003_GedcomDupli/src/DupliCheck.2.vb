@@ -79,12 +79,12 @@ Partial Public Class DupliCheck
             End If
         Next
 
-        ' sort order: 0 no surname, 1 surname without code, 2 coded surname; then by the code
+        ' sort order: 0 no surname, 1 surname without code or several surnames, 2 coded surname; then by the code
         ReDim sSortN(2, Math.Max(0, GedDup.iRecId - 1))
         ReDim iSortN(1, 2)
         For i = 0 To GedDup.iRecId - 1
             iFile = IIf(GedDup.boComp2Ged AndAlso i >= GedDup.iRecId1, 1, 0)
-            k = IIf(GedDup.sDaI(1, i) = "", 0, IIf(GedDup.boDaI(1, i), 2, 1))
+            k = If(GedDup.sDaI(1, i) = "", 0, If(GedDup.boDaI(1, i) AndAlso GedDup.iDaI(1, i) <= 1, 2, 1))
             iSortN(iFile, k) += 1
             sSortN(0, i) = CStr(i)
             sSortN(1, i) = CStr(k)

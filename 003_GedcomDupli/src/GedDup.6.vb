@@ -51,7 +51,7 @@ Partial Friend Class GedDup
         sLogFile = sName & "_dup.log"
         sLogFileH = sName & "_dup.html"
         sDupFile = sName & "_dupli.html"
-        sTodoFile = sName & "_todo.txt"
+        sTodoFile = sName & "_todo.txt" : aTodo.Clear()
         If Not boDupFile Then DupliFuss()
 
         lstOut.Items.Clear()

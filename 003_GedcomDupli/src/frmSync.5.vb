@@ -269,6 +269,7 @@ Partial Public Class frmSync
                 Loop
             End If
         Next
+        If MissingPtr(aLines, 3 - iFrom) <> "" Then WriteActionMsg(InsDat(lMs(263), MissingPtr(aLines, 3 - iFrom))) : Exit Sub
         If boReplace Then
             If iIns = 0 Then WriteActionMsg(InsDat(lMs(239), CStr(3 - iFrom))) : Exit Sub
             DeleteBlock(lstT, iIns)
@@ -285,6 +286,17 @@ Partial Public Class frmSync
         BufferModify(cIF, 3 - iFrom)
         WriteTss(InsDat(lMs(233), CStr(iFrom), CStr(3 - iFrom)))
     End Sub
+
+    ''' <summary>
+    ''' The first pointer of the lines that file iFile lacks ("" when it has them all).
+    ''' </summary>
+    Private Function MissingPtr(ByVal aLines As ArrayList, ByVal iFile As Integer) As String
+        For Each s As String In aLines
+            Dim sId As String = GetIdNo(s)
+            If sId.Length > 2 AndAlso If(iFile = 1, aAllId, aAllId2).BinarySearch(sId) < 0 Then Return sId
+        Next
+        Return ""
+    End Function
 
     ''' <summary>
     ''' Removes line idx of the list with all its sub-lines.
@@ -356,12 +368,13 @@ Partial Public Class frmSync
         For j As Integer = 1 To lstF.Items.Count - 1
             Dim s As String = CStr(lstF.Items(j))
             If s.StartsWith("1 ") AndAlso (CInt(aCol(j)) = 3 OrElse CInt(aCol(j)) = 6) AndAlso Array.IndexOf(sPtrHWCSC, s.Substring(0, Math.Min(6, s.Length))) < 0 Then
-                lstT.Items.Add(Remove_Hwc_Name(s))
+                Dim aBlk As New ArrayList From {Remove_Hwc_Name(s)}
                 Do While j + 1 < lstF.Items.Count AndAlso CStr(lstF.Items(j + 1))(0) > "1"c
                     j += 1
-                    lstT.Items.Add(Remove_Hwc_Name(CStr(lstF.Items(j))))
+                    aBlk.Add(Remove_Hwc_Name(CStr(lstF.Items(j))))
                 Loop
-                iCnt += 1
+                ' a block with a pointer the other file lacks stays behind
+                If MissingPtr(aBlk, 3 - iFrom) = "" Then lstT.Items.AddRange(aBlk.ToArray) : iCnt += 1
             End If
         Next
         If iCnt > 0 Then BufferModify(cIF, 3 - iFrom)
