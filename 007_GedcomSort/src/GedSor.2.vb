@@ -415,7 +415,7 @@ Partial Public Class GedSor
                 ' The finished record is written before Check1Date and before cRtyp changes, so
                 ' the copy keeps each record's lines in their original order.
                 For i = 0 To iBuff - 1
-                    oFiW.WriteLine(sBuff(i))
+                    If sBuff(i) <> "" Then oFiW.WriteLine(sBuff(i))
                 Next
                 Select Case cRtyp
                     Case "F"c  'Fam

@@ -24,7 +24,7 @@ Partial Public Class GedSor
 
         ' Lines of level 2 and deeper belong to the event; i1 advances here, so the For resumes
         ' after them.
-        While i1 < iBuff - 1 AndAlso "2" <= sBuff(i1 + 1)(0)
+        While i1 < iBuff - 1 AndAlso "2" <= sBuff(i1 + 1)
           i1 += 1
           Call Base.SplitTagMerkmal(sTajT, sTajD, sBuff(i1), True)
           If sTajT = "2 DATE" OrElse sTajT = sSdateTag Then  ' Es muss nämlich beides sein
