@@ -57,6 +57,7 @@ Public Class ResultTests
             f.StartDupli()
             GedDup.Todo.txtTodo.Text = "todo " & sName
             DupliTests.Click(GedDup.Todo, "CmdReturn_Click")
+            GedDup.Todo = New frmTodo
         Next
         Assert.DoesNotContain("todo a", File.ReadAllText(GedDup.sTodoFile))
         Assert.Contains("todo b", File.ReadAllText(GedDup.sTodoFile))
