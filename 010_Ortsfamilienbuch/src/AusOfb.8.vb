@@ -204,9 +204,10 @@ Partial Public Class AusOfb
         If sE.Length > 0 Then Ofb1AusB("E"c, sTz & sE.TrimStart(","c))
     End Sub
 
-    ' All data of the person are shown when the person has no own entry in the list.
+    ' All data of the person are shown when the person has no own entry in the list; in types 4-8
+    ' only with "Personen obiger 8 Gruppen ohne Link komplett" (boAllKomp4).
     Private Function IsAllKomp4(ByVal j As Integer) As Boolean
-        If j < 0 Then Return False
+        If j < 0 OrElse (OFB.boTyp48 AndAlso Not OFB.boAllKomp4) Then Return False
         For i As Integer = 0 To OFB.iAnzP - 1
             If CInt(OFB.sSortP(0, i)) = j Then Return False
         Next

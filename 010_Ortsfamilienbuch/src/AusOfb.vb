@@ -127,12 +127,11 @@ Partial Public Class AusOfb
                         End If
                     Else
                         ' Headers come at reference numbers 1, 2, 4, 8, … because lAltr doubles
-                        ' each time. For example, 1 is band 1, 2–3 are band 2, and 4–7 are band 3.
-                        ' iVerz counts headers written, so it matches the band only if every band
-                        ' has an entry and sSortP(3) ascends. CLng requires a numeric reference.
-                        If CLng(OFB.sSortP(3, [iF])) >= lAltr Then
-                            lAltr = lAltr * 2
-                            iVerz += 1
+                        ' until it passes the number (as AusVl and AusStat): 1 is band 1, 2–3 are
+                        ' band 2, 4–7 band 3, also where a band has no entry (type 5). Only the
+                        ' ancestor types 4, 5, 7 have such numbers; types 6, 8 ("1.1.2") get none.
+                        If OFB.bTyp <> 6 AndAlso OFB.bTyp <> 8 AndAlso CLng(OFB.sSortP(3, [iF])) >= lAltr Then
+                            Do While CLng(OFB.sSortP(3, [iF])) >= lAltr : lAltr = lAltr * 2 : iVerz += 1 : Loop
                             If [iF] > 0 Then OFB.oGesaFile.WriteLine(sTrennG)
                             OFB.oGesaFile.WriteLine("<tr><td colspan=4 class=""gps"">" & OFB.Base.InsDat(OFB.lOu(105), iVerz, "", "", "") & sStrDel & "</td></tr>")
                             OFB.oGesaFile.WriteLine(sTrennG)

@@ -69,6 +69,7 @@ Partial Public Class OFB
             boPartPart = D.chkPartPart.Checked : boAllKomp4 = D.chkAllKomp4.Checked : boAllKomp4F = D.chkAllKomp4F.Checked
             bo1Link = D.chk1Link.Checked : bo1List = D.chk1List.Checked : bo1Elt = D.chk1Elt.Checked
             boEltPartKind = D.chkEltPartKind.Checked : boPartPartKind = D.chkPartPartKind.Checked
+            bNrSchema = Math.Max(0, D.cmbNrSchema.SelectedIndex) : bAnzGenerat = CInt(D.nudAnzGenerat.Value) ' 0 generations: all (SelectPerson4)
         Else
             boPartner = True : boEltern = If(bTyp = 9, D.chkElternElim.Checked, Not D.chkElternElim.Checked) : boGeschw = False
             boKind4 = Not (bTyp = 1 AndAlso boNoChild) ' "Unterdrücke alle Kinder" (type 1)
