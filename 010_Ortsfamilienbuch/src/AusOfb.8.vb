@@ -322,6 +322,7 @@ Partial Public Class AusOfb
         For i As Integer = 0 To OFB.bAnzOutI - 1
             Dim s As String = If(OFB.boPrt, ", ", sT)
             Select Case OFB.bOutI(0, i)
+                Case 1 : e = If(OFB.boDf(0, 30), 71, 70) : AusWeiBezStd(s & OFB.sNam(33), 41, OFB.sDaI(e, j), 6, "")
                 Case 2 : If OFB.sDaI(15, j).Length > OFB.bNam2(1) Then OfbAus(s & OFB.sNam(5) & OFB.sSc(0, 27) & OFB.sDaI(15, j).Substring(OFB.bNam2(1)) & OFB.sSc(1, 27) & OFB.sNam2(1))
                 Case 3 : e = If(OFB.boDf(0, 23), 37, 18) : AusWeiBezStd(s & OFB.sNam(9), 28, OFB.sDaI(e, j), 6, "")
                 Case 4 : e = If(OFB.boDf(0, 23), 38, 20) : AusWeiBezStd(s & OFB.sNam(8), 29, OFB.sDaI(e, j), 6, "")

@@ -123,6 +123,8 @@ Partial Public Class GedEin
     Private Sub ReadOgpFile(ByVal sFile As String)
         For i As Integer = 0 To 20 : OFB.bGedMeth(i) = 0 : OFB.boGedDef(i) = False : Next
         For i As Integer = 0 To 3 : OFB.boAdopDef(i) = False : OFB.boStdDef(i) = True : Next
+        For i As Integer = 0 To 14 : sTagDef(i, 0) = "" : sTagDef(i, 1) = "" : sTagDef(i, 2) = "" : Next
+        For i As Integer = 0 To 7 : OFB.sSpGpNam(i) = "" : OFB.sSpGpI(i, 0) = "" : OFB.sSpGpI(i, 1) = "" : OFB.sSpGpF(i, 0) = "" : OFB.sSpGpF(i, 1) = "" : OFB.bSgI(i, 0) = 0 : OFB.bSgF(i, 0) = 0 : Next
         If sFile.Length = 0 OrElse Not File.Exists(sFile) Then Exit Sub
         Dim s As String = "", u As String = ""
         For Each line As String In File.ReadAllLines(sFile, System.Text.Encoding.UTF8)
@@ -689,12 +691,16 @@ Partial Public Class GedEin
                         s = "" : GetSubLvlStdI("2"c, sTag, att, i, s)
                         If s.Length > 0 Then sEve(g) &= If(sEve(g).Length > 0, OFB.sTrE, "") & s
                     ElseIf sTag = sTagDef(2, 0) AndAlso sTag.Length > 0 Then
-                        AddNo(20, sTag, att, i)
+                        AddDef(20, 2, sTag, att, i)
+                    ElseIf sTag = sTagDef(14, 0) AndAlso sTag.Length > 0 Then
+                        AddDef(70, 14, sTag, att, i)
                     ElseIf sTag = sTagDef(3, 0) AndAlso sTag.Length > 0 Then
                         s = "" : GetSubLvlResi("2"c, sTag, att, i, s)
                         If s.Length > 0 Then OFB.sDaI(18, r) &= If(OFB.sDaI(18, r).Length > 0, ", ", "") & s
                     ElseIf sTag = sTagDef(0, 0) AndAlso sTag.Length > 0 Then
                         OFB.sDaI(15, r) = att : SkipSubLvl("2"c, i)
+                    ElseIf IsSpGrp(sTag, OFB.bSgI, OFB.sSpGpI, 1) Then
+                        GetSubLvlSpGrpI("2"c, sTag, att, 1, i, OFB.bSgI, OFB.sSpGpI, OFB.sSpGpNam, r)
                     Else
                         SkipLogFile(sTag, i, "", "")
                     End If
@@ -724,6 +730,14 @@ Partial Public Class GedEin
         If iRecMedX > 0 Then TransObjeMedX2IF("I"c)
     End Sub
 
+    ' True when sTag is the level-1 tag of a special group of kind grp (bSgI/bSgF, GedEin.2).
+    Private Function IsSpGrp(ByVal sTag As String, ByVal bSg(,) As Integer, ByVal sTdef(,) As String, ByVal grp As Integer) As Boolean
+        For j As Integer = 0 To 7
+            If bSg(j, 0) = grp AndAlso sTdef(j, 0) = sTag Then Return True
+        Next
+        Return False
+    End Function
+
     ' 0 events, 1 attributes, 2 LDS ordinances of the selected person tags; -1 not selected.
     Private Function TagGroupI(ByVal t As String) As Integer
         If aTagI.BinarySearch(t) < 0 AndAlso CheckAdd1Tag("1 " & t, 0) < 0 AndAlso CheckAdd1Tag("1 " & t, 1) < 0 Then Return -1
@@ -744,6 +758,13 @@ Partial Public Class GedEin
     Private Sub AddNo(ByVal k As Integer, ByVal sTag As String, ByVal att As String, ByRef i As Integer)
         Dim s As String = ""
         GetSubLvlNo("2"c, sTag, att, i, s)
+        If s.Length > 0 Then OFB.sDaI(k, OFB.iRecId) &= If(OFB.sDaI(k, OFB.iRecId).Length > 0, ", ", "") & s
+    End Sub
+
+    ' A profile-defined tag sTagDef(d) into column k: with method 2 (tag and 2 PLAC) its place, else as AddNo.
+    Private Sub AddDef(ByVal k As Integer, ByVal d As Integer, ByVal sTag As String, ByVal att As String, ByRef i As Integer)
+        If sTagDef(d, 1) <> "2 PLAC" Then AddNo(k, sTag, att, i) : Exit Sub
+        Dim s As String = "" : GetSubLvlResi("2"c, sTag, att, i, s)
         If s.Length > 0 Then OFB.sDaI(k, OFB.iRecId) &= If(OFB.sDaI(k, OFB.iRecId).Length > 0, ", ", "") & s
     End Sub
 
@@ -876,7 +897,7 @@ Partial Public Class GedEin
         Dim sRest As String = ""
         Trans2Tag2Dat(sRest)
         If sRest.StartsWith(", ") AndAlso att.Length = 0 Then sRest = sRest.Substring(2)
-        dat = If(sNm.Length > 0, "<span class=""fn"">" & sNm & OFB.sNamAb & "</span>", "") & att & sTyp & sRest
+        dat = sNm & att & sTyp & sRest
         If att.Length = 0 AndAlso sTyp.Length = 0 AndAlso sRest.Length = 0 Then dat = ""
     End Sub
 
@@ -939,6 +960,8 @@ Partial Public Class GedEin
                 Case Else
                     If aTagF.BinarySearch(sTag.Substring(2)) >= 0 OrElse CheckAdd1Tag(sTag, 2) >= 0 Then
                         GetSubLvlStdF("2"c, sTag, att, i)
+                    ElseIf IsSpGrp(sTag, OFB.bSgF, OFB.sSpGpF, 4) Then
+                        GetSubLvlSpGrpF("2"c, sTag, att, 4, i, OFB.bSgF, OFB.sSpGpF, OFB.sSpGpNam, r)
                     Else
                         SkipLogFile(sTag, i, "", "")
                     End If
