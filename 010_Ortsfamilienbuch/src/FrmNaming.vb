@@ -940,7 +940,7 @@ Public Class FrmNaming
         sNamO(30) = lOu(119)
         sNamO(31) = lOu(120)         ' "Adoption, Partnerschaft, Pflegschaft"
         sNamO(32) = lOu(26)          ' "Jahresvorgabe für zweideutige Datumsangaben"
-        sNamO(33) = lOu(296)         ' "Datum liegt vor 15.10.1582"
+        sNamO(33) = lOu(296)         ' "Hofname"
         sNamO(34) = lOu(118)         ' 'Kommentar' "zur Ehe"
         sNamO(35) = lOu(117)
         sNamO(36) = lOu(297)
