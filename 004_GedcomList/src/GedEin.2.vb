@@ -29,7 +29,7 @@ Partial Public Class GedEin
             Select Case s1
                 Case "1 NAME"
                     ' The first NAME gives the names; a married name comes from the profile's tag
-                    ' below NAME or from a NAME of that TYPE.
+                    ' below NAME (or at level 1, see below) or from a NAME of that TYPE.
                     Dim sTyp As String = GetTypeText(iB)
                     If sTagDef(6, 1) <> "" AndAlso sTagDef(6, 2) = sTyp Then
                         AddDat(22, sT.Replace("/", "").Trim)
@@ -41,6 +41,7 @@ Partial Public Class GedEin
                         SplitTagMerkmal(s1, sT, sBuff(iB))
                         If s1 = sTagDef(6, 0) Then AddDat(22, sT)
                     Loop
+                Case sTagDef(6, 0) : AddDat(22, sT) : SkipSubLvl("2"c, iB)
                 Case "1 SEX" : sDaI(2, iRecId) = sT
                 Case "1 BIRT" : GetSubLvlBCDB("2"c, 0, iB)
                 Case "1 CHR", "1 BAPM"

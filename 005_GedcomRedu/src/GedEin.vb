@@ -24,6 +24,7 @@ Public Class GedEin
     Private sHeimTag As String = ""          ' profile: level-1 tag of the home place (Heimatort)
     Private boHeimPlac As Boolean            ' profile: home place in its "2 PLAC" line
     Private sLivTag As String = "1 RESI"     ' profile: level-1 tag of the living place
+    Private boLivPlac As Boolean = True      ' profile: living place in its "2 PLAC" line
     Private ReadOnly aNoLink As New HashSet(Of String)  ' "child>family" links whose PEDI the parent options leave out
 
 #Region "Profil"
@@ -39,7 +40,7 @@ Public Class GedEin
         GedRed.sChr(0) = "1 CHR" : GedRed.sChr(1) = "1 BAPM"
         GedRed.sAssoTag = "ASSO" : GedRed.bAssoMeth = 0 : GedRed.sRelaRole = " RELA" : GedRed.boAlia = False
         GedRed.boDsSpDef = False : GedRed.sSkipTransCode = "" : GedRed.boDsSp3 = False
-        sHeimTag = "" : boHeimPlac = False : sLivTag = "1 RESI"
+        sHeimTag = "" : boHeimPlac = False : sLivTag = "1 RESI" : boLivPlac = True
         Dim oFiR As New IO.StreamReader(GedRed.sGxpdFiNa, System.Text.Encoding.UTF8)
         sBuf = oFiR.ReadLine
         If sBuf Is Nothing Then
@@ -54,13 +55,13 @@ Public Class GedEin
                 Dim a() As String = (s2 & ";;;;;").Split(";"c)
                 Select Case s1
                     Case "grpSpezDef" : boSpez = True : sSpez = s2.PadRight(7, "0"c)
-                    Case "grpBueOrtMeth" : bMeth = 1 + s2.IndexOf("1")
+                    Case "grpBueOrtMeth", "grpLebOrtMeth" : bMeth = 1 + s2.IndexOf("1")
                     Case "txtBueOrt"
                         If sSpez(1) = "1"c AndAlso (bMeth = 1 OrElse bMeth = 2) AndAlso a(bMeth - 1) <> "" Then
                             sHeimTag = "1 " & a(bMeth - 1) : boHeimPlac = (bMeth = 2)
                         End If
                     Case "txtLebOrt"
-                        If sSpez(2) = "1"c AndAlso a(1) <> "" Then sLivTag = "1 " & a(1)
+                        If sSpez(2) = "1"c AndAlso (bMeth = 1 OrElse bMeth = 2) AndAlso a(bMeth - 1) <> "" Then sLivTag = "1 " & a(bMeth - 1) : boLivPlac = (bMeth = 2)
                     Case "rdbChr"
                         Select Case s2
                             Case "0" : GedRed.sChr(0) = "1 BAPM" : GedRed.sChr(1) = "1 BAPM"
@@ -275,7 +276,7 @@ Public Class GedEin
                 Case "1 FAMS" : GedRed.sDaI(43, n) &= If(GedRed.sDaI(43, n) = "", "", ";") & s2
             End Select
             If s1 = sHeimTag Then GedRed.sDaI(20, n) = If(boHeimPlac, BuildPlac(SubVal(r, i, "PLAC")), s2)
-            If s1 = sLivTag AndAlso GedRed.sDaI(18, n) = "" Then GedRed.sDaI(18, n) = BuildPlac(SubVal(r, i, "PLAC"))
+            If s1 = sLivTag AndAlso GedRed.sDaI(18, n) = "" Then GedRed.sDaI(18, n) = If(boLivPlac, BuildPlac(SubVal(r, i, "PLAC")), s2)
             If iEv > 0 Then
                 If GedRed.sDaI(iEv, n) = "" Then GedRed.sDaI(iEv, n) = SubVal(r, i, "DATE")
                 If GedRed.sDaI(iEv + 1, n) = "" Then GedRed.sDaI(iEv + 1, n) = BuildPlac(SubVal(r, i, "PLAC"))

@@ -11,4 +11,14 @@ Partial Public Class GedcomListTests
         Assert.StartsWith("""2"";""Müller, Johann""", Csv()(2))
     End Sub
 
+    ' Married-name method 1: the profile's level-1 tag fills the married-name column.
+    <Fact>
+    Public Sub MarriedName_Level1TagIsRead()
+        Dim frm As GedList = Setup("txtOutT1", "04;0;;;;;;90")
+        File.WriteAllLines(Path.Combine(Dir, "test.ged"), Array.ConvertAll(Ged, Function(l) If(l = "1 NAME Johann /Müller/", l & vbCrLf & "1 _EHENAME Ehefoo", l)))
+        File.WriteAllLines(Path.Combine(Dir, "test.gxpd"), {"// GEDCOM-Profil, Version 3.3.1", "grpSpezDef=0001000", "grpMarNamMeth=10000", "txtMarNam=_EHENAME;_MARN;Ehename;FamNam", "rdbChr=2"})
+        frm.StartList()
+        Assert.Contains("""Ehefoo""", Csv()(2))
+    End Sub
+
 End Class
