@@ -140,8 +140,7 @@ Partial Public Class AusOfb
     ' A data field of the entry: label (an event sign for the event lines), styled addition (date, place) and text.
     ' Event lines (typ 8) pass date and place in sAdd, their further data (maybe none) in sDat after it.
     Private Sub AusWeiBezStd(ByVal sT As String, ByVal iSc As Integer, ByVal sDat As String, ByVal typ As Integer, ByVal sAdd As String)
-        If typ = 8 Then OfbAusImgRef(sT & OFB.sSc(0, iSc) & sAdd & sDat & OFB.sSc(1, iSc)) : Exit Sub
-        If sDat Is Nothing OrElse sDat.Length = 0 Then Exit Sub
+        If typ <> 8 AndAlso (sDat Is Nothing OrElse sDat.Length = 0) Then Exit Sub
         OfbAusImgRef(sT & OFB.sSc(0, iSc) & sAdd & sDat & OFB.sSc(1, iSc))
     End Sub
 
