@@ -386,24 +386,24 @@ Partial Public Class frmMerge
         iIns = If(lstN.SelectedIndices.Count > 0, lstN.SelectedIndices(0), lstN.Items.Count - 1)
         If boReplace Then
             If iIns = 0 Then WriteTss(lMs(139)) : Exit Sub
-            iSub = GetSubTags_Pointer_LiBo(iIns, cIF, "N"c)
+            iSub = SubLineCount(lstN, iIns)
             RemoveItemBlock(iSub + 1, iIns, cIF, "N"c)
             iIns -= 1
         Else
-            iIns += GetSubTags_Pointer_LiBo(iIns, cIF, "N"c)
+            iIns += SubLineCount(lstN, iIns)
         End If
         Dim iFirst As Integer = lst2.SelectedIndices(0)
         Dim sFirst As String = CStr(lst2.Items(iFirst))
         If sFirst.Length > 5 AndAlso Array.IndexOf(IIf(boProcI, sPtrI, sPtrF), sFirst.Substring(0, 6)) > -1 Then
             If CheckAndCopy_Pointer(iIns, iFirst, cIF) Then WriteTss(lMs(202)) : Exit Sub
         Else
-            ' a selected level-1 line brings its sub-lines
+            ' a selected line brings its sub-lines
             Dim aLines As New ArrayList
             For Each j As Integer In lst2.SelectedIndices
                 aLines.Add(Remove_Hwc_Name(CStr(lst2.Items(j))))
             Next
             If lst2.SelectedIndices.Count = 1 Then
-                iSub = GetSubTags_Pointer_LiBo(iFirst, cIF, "2"c)
+                iSub = SubLineCount(lst2, iFirst)
                 For k = 1 To iSub
                     aLines.Add(Remove_Hwc_Name(CStr(lst2.Items(iFirst + k))))
                 Next
@@ -421,6 +421,17 @@ Partial Public Class frmMerge
         StateRecChange()
         WriteTss(lMs(140))
     End Sub
+
+    ''' <summary>
+    ''' Counts the sub-lines of line idx: the lines after it deeper than its own level.
+    ''' </summary>
+    Private Function SubLineCount(ByVal lst As ListBox, ByVal idx As Integer) As Integer
+        Dim n As Integer = 0
+        Do While idx + n + 1 < lst.Items.Count AndAlso CStr(lst.Items(idx + n + 1))(0) > CStr(lst.Items(idx))(0)
+            n += 1
+        Loop
+        Return n
+    End Function
 
     ''' <summary>
     ''' Appends (or puts in front, "before") the value of the selected line of list 2 to the selected
@@ -465,7 +476,7 @@ Partial Public Class frmMerge
         If lstN.SelectedIndices.Count = 0 Then WriteTss(lMs(139)) : Exit Sub
         For j As Integer = lstN.SelectedIndices.Count - 1 To 0 Step -1
             iSel = lstN.SelectedIndices(j)
-            If iSel > 0 Then RemoveItemBlock(GetSubTags_Pointer_LiBo(iSel, cIF, "N"c) + 1, iSel, cIF, "N"c)
+            If iSel > 0 Then RemoveItemBlock(SubLineCount(lstN, iSel) + 1, iSel, cIF, "N"c)
         Next
         lstN.ClearSelected()
         BufferModify("N"c, cIF)
