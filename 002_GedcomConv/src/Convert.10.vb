@@ -415,9 +415,11 @@ Partial Public Class Convert
     End Sub
 
     Private Sub DeleteMultSpace()
+        Dim n As Integer
         For i As Integer = 0 To aBuff.Count - 1
-            If aBuff(i).ToString.IndexOf("  ") > -1 Then
-                aBuff(i) = RemMultBlank(aBuff(i).ToString)
+            n = If(aBuff(i).ToString Like "# CONC  *", 7, 0)      'a CONC value's leading blank belongs to its text
+            If aBuff(i).ToString.IndexOf("  ", n) > -1 Then
+                aBuff(i) = aBuff(i).ToString.Substring(0, n) & RemMultBlank(aBuff(i).ToString.Substring(n))
                 GedcomConverterForm.bCntS(72) += 1
             End If
         Next

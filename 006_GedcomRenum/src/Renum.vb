@@ -523,6 +523,7 @@ Partial Public Class Renum
         Dim sLevel As String = ""
         Dim sVal As String = ""
         For k = 1 To iBuff - 1
+            If sBuff(k).Length < 3 Then Continue For
             GedRen.Base.SplitTagMerkmal(sLevel, sVal, sBuff(k), True)
             If sLevel = "1 NAME" AndAlso sSrtI(1, iCnt) Is Nothing Then
                 BuildName(sVal)

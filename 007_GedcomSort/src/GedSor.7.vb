@@ -621,7 +621,7 @@ Partial Public Class GedSor
 
     Private Sub WriteIniFile()
         Dim sDateien As String = ""
-        For i As Integer = 0 To Math.Min(cmbGssdDatei.Items.Count, Math.Max(iAnzDefFiles, 1)) - 1
+        For i As Integer = 0 To If(iAnzDefFiles > 0, Math.Min(cmbGssdDatei.Items.Count, iAnzDefFiles), cmbGssdDatei.Items.Count) - 1
             sDateien &= ";" & CStr(cmbGssdDatei.Items(i))
         Next
         If sDateien.Length > 0 Then
