@@ -171,6 +171,8 @@ Partial Public Class AusStat
         End If
         If sTit1 IsNot Nothing AndAlso sTit1.Length > 0 Then rows.Add({""}.Concat(sTit1).ToArray)
         If t = 4 Then rows.Add({"", OFB.lOu(226), OFB.lOu(227), OFB.lOu(242)})
+        ' Births, deaths, marriages per period: the columns in the order Prep_Bir_Dea_Mar writes them
+        If t = 19 Then rows.Add({"", OFB.sParTSB(5), OFB.sParTSB(6), OFB.sParTSB(11), OFB.lOu(228)})
         ' Month statistics: period, sum and the twelve months
         If (t = 21 OrElse t = 23 OrElse t = 30) AndAlso OFB.sMonat IsNot Nothing Then rows.Add({"", OFB.lOu(215)}.Concat(OFB.sMonat).ToArray)
         ' Page 0 has its rows in sDatB; aDat still holds its name list.

@@ -50,8 +50,8 @@ Partial Public Class AusVl
             Case 6 : Prep_sSortR_0123_Loc_Occ(16, iMax)
             Case 15 : Prep_sSortR_0123_Loc_Occ(18, iMax)
             Case 17 : Prep_sSortR_0123_Loc_Occ(24, iMax)
-            Case 21 : Prep_sSortR_0123_Loc_Occ(70, iMax)
-            Case 23 : Prep_sSortR_0123_Loc_Occ(65, iMax)
+            Case 21 : Prep_sSortR_0123_Loc_Occ(65, iMax)
+            Case 23 : Prep_sSortR_0123_Loc_Occ(70, iMax)
             Case 9
                 For Each c As Integer In {4, 7, 10, 13} : Prep_sSortR_0123_Loc_Occ(c, iMax) : Next
                 If OFB.boOrt(7) Then TransEvResiOrt2sSortR("I"c, iMax)

@@ -482,15 +482,16 @@ Partial Public Class GedEin
     End Sub
 
     ' Cross references after both passes: families of a person (49), children (53), parents'
-    ' families (54), children of a family (F17), relation tables and last living dates.
+    ' families (54), marriage dates of a person (66, for the person selection), children of a family (F17),
+    ' relation tables and last living dates.
     Private Sub CompleteRecs()
         Dim i, j, c As Integer
         For i = 0 To OFB.iAnzP - 1
-            OFB.sDaI(49, i) = "" : OFB.sDaI(53, i) = "" : OFB.sDaI(54, i) = ""
+            OFB.sDaI(49, i) = "" : OFB.sDaI(53, i) = "" : OFB.sDaI(54, i) = "" : OFB.sDaI(66, i) = ""
         Next
         For j = 0 To OFB.iRecFd - 1
             For m As Integer = 1 To 2
-                If OFB.iDaF(m, j) > 0 Then AddIdx(OFB.sDaI(49, OFB.iDaF(m, j) - 1), j)
+                If OFB.iDaF(m, j) > 0 Then AddIdx(OFB.sDaI(49, OFB.iDaF(m, j) - 1), j) : OFB.sDaI(66, OFB.iDaF(m, j) - 1) &= "¤" & OFB.sDaF(0, j)
             Next
             If OFB.sDaF(17, j).Length > 0 Then
                 For Each s As String In OFB.sDaF(17, j).Split("¤"c)

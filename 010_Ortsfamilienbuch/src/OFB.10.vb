@@ -91,7 +91,10 @@ Partial Public Class OFB
     Public Shared iRefVerzP(,), iRefVerzE(,), iVerzA(,) As Integer
     Public Shared iRefPall() As Integer
     Public Shared bSoI() As Integer = {0, 1, 2, 3}
-    Public Shared iPaDf() As Integer = {10, 0, 1, 3, 6}
+    ' Person selection fields (FrmPersAusw, FormData 41-48 in this order) and the sDaI column each reads:
+    ' given name, surname, place of birth, occupation, religion; from bIdxDat on the dates of birth, death, marriage (66).
+    Public Shared iPaDf() As Integer = {10, 0, 1, 4, 16, 21, 3, 9, 66}
+    Public Shared bIdxDat As Integer = 6
     ' sDaI columns of the places of birth, baptism, death, burial, residence (Lebensort) and home town (Heimatort).
     Public Shared iParO() As Integer = {4, 7, 10, 13, 37, 38}
 
@@ -111,7 +114,6 @@ Partial Public Class OFB
     Public Shared idxOutText() As Integer
     Public Shared bOutText, bBaseNam, bRelaNam, bExidTypeNam, bCodeTypeNam, bSoCoNam, bSoCoTag, bDatV As Integer
     Public Shared bIattr, bIeven, bFeven, bLeven, b2Tag, bSrtSo, bAnzOutI, bAnzOutF As Integer
-    Public Shared bIdxDat As Integer = 3
     Public Shared sStdTagSel() As String = {"", "", "", ""}
     Public Shared boStdDef(3) As Boolean
     Public Shared sTrT As String = " = "
