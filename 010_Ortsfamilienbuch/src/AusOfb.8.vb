@@ -214,14 +214,16 @@ Partial Public Class AusOfb
     End Function
 
     ' Partners of person j from its families (sDaI 49), sorted by date of marriage:
-    ' (0) family, (1) date, (2) person, (3) partner (-1 unknown; never for type 9, whose child rows skip it).
-    Private Sub SelectPartner(ByVal j As Integer, ByRef sArr(,) As String, ByRef iAnz As Integer, ByVal boAll As Boolean)
+    ' (0) family, (1) date, (2) person, (3) partner (-1 unknown; never for type 9, whose child rows skip it);
+    ' iFam > -2: only that family (-1: none).
+    Private Sub SelectPartner(ByVal j As Integer, ByRef sArr(,) As String, ByRef iAnz As Integer, ByVal boAll As Boolean, Optional ByVal iFam As Integer = -2)
         iAnz = 0
         If j < 0 OrElse OFB.sDaI(49, j).Length = 0 Then ReDim sArr(3, 0) : Exit Sub
         Dim f() As String = OFB.sDaI(49, j).Split("¤"c)
         ReDim sArr(3, f.Length - 1)
         For Each s As String In f
             Dim k As Integer = CInt(s)
+            If iFam > -2 AndAlso k <> iFam Then Continue For
             Dim p As Integer = If(OFB.iDaF(1, k) - 1 = j, OFB.iDaF(2, k), OFB.iDaF(1, k)) - 1
             If p < 0 AndAlso (OFB.bTyp = 9 OrElse Not (boAll OrElse OFB.boOutPartUnkn) AndAlso OFB.sDaF(17, k).Length = 0) Then Continue For
             sArr(0, iAnz) = CStr(k) : sArr(1, iAnz) = If(OFB.sDaF(0, k) = "0000.00.00", "9999.99.99", OFB.sDaF(0, k))

@@ -43,6 +43,8 @@ Partial Public Class AusOfb
         End Select
         If OFB.iAnzP <= 0 Then Return False
         BuildRefIdx()
+        ' Print pages of an earlier run (unsplit or in other parts) go, as the old lists do, so the start page links only this run's.
+        If boPrnt Then OFB.Base.DeleteFiles(OFB.sAusPath, OFB.sOfbFNam & "_" & OFB.bTyp & "_w*.htm")
 
         ' Single files in sub folders: a fixed number of folders or a fixed number of files each.
         If OFB.boTypSdEd Then

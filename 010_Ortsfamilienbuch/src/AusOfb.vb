@@ -155,6 +155,7 @@ Partial Public Class AusOfb
             End If
             '
             iA = OFB.sSortP(0, [iF]) : sDum = ""
+            If OFB.bTyp = 2 AndAlso iA = -1 Then iA = CInt(OFB.sSortP(6, [iF])) ' type 2 "U" row: the mother of children without father
             ' The suffix is added only when column 4 of the sort table is greater than 1.
             If OFB.bo1List AndAlso 1 < CInt(OFB.sSortP(4, [iF])) Then sDum = OFB.Base.InsDat(OFB.lOu(107), OFB.sSortP(4, [iF]), OFB.sSortP(5, [iF]), "", "")
             ' Holds the current entry's reference while the routines below run.
@@ -185,8 +186,9 @@ Partial Public Class AusOfb
             If OFB.boEltern Then AusEltern4(iA)
             ' 2. Kinder/Familien anzeigen
             OFB.iAnzK = 0 : OFB.iAnzF = 0
-            SelectKind4(iA) ' Kinder heraussuchen
-            If OFB.boPartner AndAlso 0 < OFB.iRecFd Then SelectPartner(iA, OFB.sSortF, OFB.iAnzF, False)
+            ' Type 2 has a row per family (sSortP 4, partner in 6): its children and its marriage only, as type 9.
+            If OFB.bTyp = 2 AndAlso Not OFB.sDaI(26, iA).StartsWith("I_OFB_") Then SelectKinder29(CInt(OFB.sSortP(0, [iF])), CInt(OFB.sSortP(6, [iF])), CInt(OFB.sSortP(4, [iF]))) Else SelectKind4(iA) ' Kinder heraussuchen
+            If OFB.boPartner AndAlso 0 < OFB.iRecFd Then SelectPartner(iA, OFB.sSortF, OFB.iAnzF, False, If(OFB.bTyp = 2, CInt(OFB.sSortP(4, [iF])), -2))
             ' Index Personen mit Kind:
             If 0 < OFB.iAnzK Then
                 For l = 0 To OFB.iAnzK - 1

@@ -122,7 +122,8 @@ Partial Public Class GedEin
     ' The .ogp profile: "Name=value" lines in the order the profile program writes them.
     Private Sub ReadOgpFile(ByVal sFile As String)
         For i As Integer = 0 To 20 : OFB.bGedMeth(i) = 0 : OFB.boGedDef(i) = False : Next
-        For i As Integer = 0 To 3 : OFB.boAdopDef(i) = False : OFB.boStdDef(i) = True : Next
+        For i As Integer = 0 To 3 : OFB.boAdopDef(i) = False : OFB.boStdDef(i) = True : OFB.sStdTagSel(i) = "".PadRight(Choose(i + 1, OFB.bIattr, OFB.bIeven, OFB.bFeven, OFB.bLeven), "1"c) : Next
+        aTagSkip.Clear()
         For i As Integer = 0 To 14 : sTagDef(i, 0) = "" : sTagDef(i, 1) = "" : sTagDef(i, 2) = "" : Next
         For i As Integer = 0 To 7 : OFB.sSpGpNam(i) = "" : OFB.sSpGpI(i, 0) = "" : OFB.sSpGpI(i, 1) = "" : OFB.sSpGpF(i, 0) = "" : OFB.sSpGpF(i, 1) = "" : OFB.bSgI(i, 0) = 0 : OFB.bSgF(i, 0) = 0 : Next
         If sFile.Length = 0 OrElse Not File.Exists(sFile) Then Exit Sub
@@ -638,6 +639,8 @@ Partial Public Class GedEin
         While i < iBuff
             SplitTagMerkmal(sTag, att, sBuff(i))
             If OFB.bAnzSoTag > 0 AndAlso (sTag = OFB.sSrtDef(0) OrElse sBuff(i).ToUpper = OFB.sSrtDef(0)) Then GetSubLvlSrtDat("2"c, att, i)
+            ' A standard tag deselected in the profile (aTagSkip, Fill_aTagSkip) and not chosen for persons is not read.
+            If aTagSkip.IndexOf(sTag) >= 0 AndAlso aTagI.BinarySearch(sTag.Substring(2)) < 0 Then SkipSubLvl("2"c, i) : i += 1 : Continue While
             Select Case sTag
                 Case "1 NAME"
                     If boName Then
