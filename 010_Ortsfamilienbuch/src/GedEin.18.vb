@@ -924,6 +924,8 @@ Partial Public Class GedEin
             ReDim sOutFe(OFB.sTagFe.Length) : For k As Integer = 0 To sOutFe.Length - 1 : sOutFe(k) = "" : Next
         End If
         boTagFe = False
+        ' Typed family events (TransDat2OutEv) collect in sOutEv per family.
+        shOutEv = -1 : For k As Integer = 0 To 15 : sOutEv(k) = "" : sOutEvTg(k) = "" : Next
         Dim i As Integer = 1
         While i < iBuff
             SplitTagMerkmal(sTag, att, sBuff(i))
@@ -982,6 +984,7 @@ Partial Public Class GedEin
                 End If
             Next
         End If
+        If shOutEv >= 0 Then TransOutEv2Dat("F"c)
         ' Family events in the order of bOutFe into column 9
         If boTagFe AndAlso sOutFe IsNot Nothing Then
             s = ""
