@@ -35,7 +35,7 @@ Public Class AusIndex
         If boG AndAlso File.Exists(sDir & OFB.sOfbFiNa) Then lnk.Add({OFB.sOfbFiNa, OFB.lOu(301)})
         Dim sFirstE As String = OFB.AusO.AddSd(1, False) & OFB.sFiNaE & "1" & OFB.sFiEx
         If boE AndAlso File.Exists(sDir & sFirstE.Replace("/", "\")) Then lnk.Add({sFirstE, OFB.lOu(302)})
-        For Each f As String In Directory.GetFiles(sDir, OFB.sOfbFNam & "_" & sT & "_w*.htm")
+        For Each f As String In Directory.GetFiles(sDir, OFB.sOfbFNam & "_" & sT & "_w*.htm").OrderBy(Function(x) x, StringComparer.Ordinal)
             If Not OFB.boPrnt Then Exit For ' a print version of an earlier run
             lnk.Add({Path.GetFileName(f), OFB.lOu(303) & If(Path.GetFileNameWithoutExtension(f).EndsWith("_w"), "", " " & Path.GetFileNameWithoutExtension(f).Substring(Path.GetFileNameWithoutExtension(f).LastIndexOf("_w") + 2))})
         Next

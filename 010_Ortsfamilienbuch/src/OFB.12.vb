@@ -51,7 +51,7 @@ Partial Public Class OFB
         ' Sort of the data fields
         ReDim bOutI(1, bAnzOutI - 1), bOutF(1, bAnzOutF - 1)
         ' A field whose box is off in the data field window is left out (boDf index of field 1..15 / 1..6).
-        Dim dfI() As Integer = {29, 7, 10, 3, 1, 2, 11, 14, 5, 17, 18, 20, 21, 9, 0}, dfF() As Integer = {16, 19, 21, 25, 8, 27}
+        Dim dfI() As Integer = {29, 7, 10, 3, 1, 2, 11, 14, 5, 17, 18, 20, 21, 9, 0}, dfF() As Integer = {16, 21, 19, 25, 8, 27}
         For i As Integer = 0 To bAnzOutI - 1 : For k As Integer = 0 To 1 : bOutI(k, i) = If(bOutIo(i) > 0 AndAlso boDf(k, dfI(bOutIo(i) - 1)), bOutIo(i), 0) : Next : Next
         For i As Integer = 0 To bAnzOutF - 1 : For k As Integer = 0 To 1 : bOutF(k, i) = If(bOutFo(i) > 0 AndAlso boDf(k, dfF(bOutFo(i) - 1)), bOutFo(i), 0) : Next : Next
         ' Children
