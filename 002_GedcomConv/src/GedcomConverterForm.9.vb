@@ -36,7 +36,7 @@ Partial Public Class GedcomConverterForm
         pnlModNrTag.Enabled = chkModNrTag.Checked
     End Sub
 
-    Private Sub TxtEliNameText_TextChanged(sender As Object, e As EventArgs) Handles txtEliNameTextA.TextChanged, txtEliNameTextE.TextChanged
+    Private Sub TxtEliNameText_TextChanged(sender As Object, e As EventArgs) Handles txtEliNameTextA.TextChanged, txtEliNameTextE.TextChanged, chkEliNameText.CheckedChanged
         lblEliNameTextA.ForeColor = IIf(txtEliNameTextA.Text.Length > 0, SystemColors.ControlText, Color.Red)
         lblEliNameTextE.ForeColor = IIf(txtEliNameTextE.Text.Length > 0, SystemColors.ControlText, Color.Red)
     End Sub

@@ -73,7 +73,6 @@ Partial Public Class GedSor
             sGssdFile = CStr(cmbGssdDatei.Items(0))
         End If
         If File.Exists(sGssdFile) Then Add1CmbGssdDatei(sGssdFile)
-        TransMaskGssdData(MskOldS)
         boLoadFrm = False
         boInit = False
         cmdSort.Enabled = False
@@ -81,6 +80,8 @@ Partial Public Class GedSor
             boReadGed = False
             Build_a1TagsXGn()
         End If
+        ' Taken after the GEDCOM's tags are merged, as GssdLade does, so an unchanged form asks for no save.
+        TransMaskGssdData(MskOldS)
         If tssLabel.Text = "" AndAlso tssLabelB.Text = "" Then WriteTss(lMs(0))
         If boQuiet Then
             If IsGedThere() Then StartSort()
