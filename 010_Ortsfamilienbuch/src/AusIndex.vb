@@ -24,7 +24,6 @@ Public Class AusIndex
     ''' book belong to this run (the list and statistics runs pass the values of the book run).
     ''' </summary>
     Public Sub AusVzlIndex(ByVal boG As Boolean, ByVal boE As Boolean)
-        If OFB.SetFrm IsNot Nothing AndAlso OFB.SetFrm.chkNoIndex.Checked Then Exit Sub
         Dim sDir As String = OFB.sAusPath
         If sDir Is Nothing OrElse sDir.Length = 0 OrElse Not Directory.Exists(sDir) Then Exit Sub
         Dim I As FrmDeckblatt = OFB.IdxFrm

@@ -138,9 +138,12 @@ Partial Public Class AusStat
         Return String.Join(", ", d.OrderByDescending(Function(k) k.Value).ThenBy(Function(k) k.Key).Take(Math.Max(1, iTop)).Select(Function(k) k.Key & " (" & k.Value & ")"))
     End Function
 
+    ' The iTop first of the "¤"-separated "keyµname - ( age )µplace" entries in key order, shown
+    ' without the key: "name - ( age ), place", one a line.
     Private Function GetTopWerte(ByVal sEnt As String, ByVal iTop As Integer) As String
-        Dim s As String = GetHaeufigkeit(sEnt, iTop, False)
-        Return s.Substring(0, s.LastIndexOf("¤"))
+        Dim a() As String = If(sEnt, "").Split({"¤"c}, StringSplitOptions.RemoveEmptyEntries)
+        Array.Sort(a, StringComparer.Ordinal)
+        Return String.Join("<br>", a.Take(Math.Max(1, iTop)).Select(Function(x) String.Join(", ", x.Split("µ"c).Skip(1))))
     End Function
 
     ' Writes every chosen statistic: HTML page s<type>_<book>.htm and, when chosen, the CSV file
@@ -177,7 +180,8 @@ Partial Public Class AusStat
         If (t = 21 OrElse t = 23 OrElse t = 30) AndAlso OFB.sMonat IsNot Nothing Then rows.Add({"", OFB.lOu(215)}.Concat(OFB.sMonat).ToArray)
         ' Page 0 has its rows in sDatB; aDat still holds its name list.
         Dim iH As Integer = rows.Count
-        For Each o As Object In If(t = 0, New ArrayList, aDat) : rows.Add(CStr(o).Split("¤"c)) : Next
+        ' Page 9 marks its totals row with a leading "X" (before the overall total).
+        For Each o As Object In If(t = 0, New ArrayList, aDat) : rows.Add(If(t = 9 AndAlso CStr(o).StartsWith("X"), CStr(o).Substring(1), CStr(o)).Split("¤"c)) : Next
         ' These builders put their column labels first, without the leading period (and count)
         ' columns; 3 and 7 have them once for both groups, women then men.
         If {3, 7, 8, 9, 10, 13, 14, 15, 16, 20, 22, 24, 25, 26, 28, 31}.Contains(t) AndAlso rows.Count > iH + 1 Then
