@@ -36,7 +36,7 @@ Partial Public Class GedList
                 Exit Sub
             End If
         End If
-        GedEin.oLogFile.WriteLine(vbNewLine & InsDat(lMs(31), sGedFiNaL, CStr(iAnzI)))
+        GedEin.oLogFile.WriteLine(vbNewLine & If(iAnzI = 0, lMs(30).TrimStart("!"c), InsDat(lMs(31), sGedFiNaL, CStr(iAnzI))))
         GedEin.oLogFile.Close()
         If iAnzI = 0 Then
             WriteTss(lMs(30))

@@ -92,7 +92,7 @@ Public Class GedEin
             If IO.File.Exists(sPgm) Then
                 Dim p As New Process
                 p.StartInfo.FileName = sPgm
-                p.StartInfo.Arguments = """" & GedRed.sGxpdFiNa & """,""" & GedRed.sAppDir & "\"",/o"
+                p.StartInfo.Arguments = """" & GedRed.sGxpdFiNa & """,""" & GedRed.sAppDir & "\\"",/o"
                 p.Start()
                 p.WaitForExit()
             Else

@@ -83,7 +83,7 @@ Partial Public Class GedRed
             dGxpdFileTime = File.GetLastWriteTime(sGxpdFiNa)
             Dim p As New Process
             p.StartInfo.FileName = sPgm
-            p.StartInfo.Arguments = Chr(34) & sGxpdFiNa & Chr(34) & "," & Chr(34) & sAppDir & "\" & Chr(34)
+            p.StartInfo.Arguments = Chr(34) & sGxpdFiNa & Chr(34) & "," & Chr(34) & sAppDir & "\\" & Chr(34)
             p.Start()
             cmdGxpdReload.Enabled = True
         Else
