@@ -97,6 +97,7 @@ Partial Public Class AusOfb
         Next
         For e As Integer = 0 To n - 1
             Dim r As Integer = CInt(OFB.sSortP(0, e))
+            If r < 0 AndAlso OFB.bTyp = 2 Then r = CInt(OFB.sSortP(6, e)) ' type 2 "U" row: the entry of the mother
             Dim id As Integer = If(r > -1, OFB.iDaI(0, r), 0)
             If id > 0 AndAlso OFB.iD2RsP(0, id) = -1 Then OFB.iD2RsP(0, id) = e
             OFB.iSortP29_0(0, e) = e : OFB.iSortP29_0(1, e) = id
