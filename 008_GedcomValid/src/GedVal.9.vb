@@ -614,7 +614,8 @@ Partial Friend Class GedVal
     End Sub
 
     Private Sub CmdHilfe_Click(sender As Object, e As EventArgs) Handles cmdHilfe.Click
-        Dim sFina As String = sAppDir & "\" & lMb(2)
+        Dim sFile As String = Base.InsDat(lMb(2), "4")   ' manual 4 of the tools
+        Dim sFina As String = sAppDir & "\" & sFile
         If IO.File.Exists(sFina) Then
             Try
                 Process.Start(sFina)
@@ -622,7 +623,7 @@ Partial Friend Class GedVal
                 WriteTss("!" & Base.InsDat(lMb(6), "cmdHilfe", "Process.Start", "", "") & ex.Message)
             End Try
         Else
-            WriteTss("!" & Base.InsDat(lMb(1), lMb(2), sAppDir, "", ""))
+            WriteTss("!" & Base.InsDat(lMb(1), sFile, sAppDir, "", ""))
         End If
     End Sub
 
