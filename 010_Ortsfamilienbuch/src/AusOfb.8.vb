@@ -40,7 +40,8 @@ Partial Public Class AusOfb
             If OFB.oEinzFile IsNot Nothing Then OFB.oEinzFile.Close()
             OFB.oEinzFile = sw
         End If
-        Dim sTit As String = OFB.sOutTit & If(TitZus.Length > 0 AndAlso Not IsNumeric(TitZus), " - " & TitZus, "")
+        ' The browser tab shows the text of "Text Browser Reiter" where one is given, else the title line.
+        Dim sTit As String = If(OFB.sBrwsTab <> "", OFB.sBrwsTab, OFB.sOutTit) & If(TitZus.Length > 0 AndAlso Not IsNumeric(TitZus), " - " & TitZus, "")
         sw.WriteLine("<!DOCTYPE HTML PUBLIC ""-//W3C//DTD HTML 4.01 Transitional//EN"">")
         sw.WriteLine("<html><head>")
         sw.WriteLine("<meta http-equiv=""Content-Type"" content=""text/html; charset=utf-8"">")
