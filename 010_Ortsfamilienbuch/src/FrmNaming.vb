@@ -938,7 +938,7 @@ Public Class FrmNaming
         sNamO(28) = lOu(118)         ' "zur Ehe"
         sNamO(29) = lOu(111)
         sNamO(30) = lOu(119)
-        sNamO(31) = lOu(120)         ' "Adoption, Partnerschaft, Pflegschaft"
+        sNamO(31) = lOu(120)         ' "Rufname"
         sNamO(32) = lOu(26)          ' "Jahresvorgabe für zweideutige Datumsangaben"
         sNamO(33) = lOu(296)         ' "Hofname"
         sNamO(34) = lOu(118)         ' 'Kommentar' "zur Ehe"
