@@ -489,7 +489,7 @@ Partial Public Class AusOfb
                         If iAdo(2, iFiRec) > -1 Then
                             ' sEnd is set here only when no second id follows. Otherwise the
                             ' closing text is attached after the second name instead.
-                            If iAdo(1, iFiRec) < 0 Then sEnd = sAdo(3, iFiRec)
+                            If iAdo(1, iFiRec) < 0 Then sEnd = sAdo(3, iAdo(3, iFiRec))
                             ' The "&nbsp;" + lOu(71) connector goes only before the first name of
                             ' a record. After it tr becomes sTrc, so the second name gets sTrc
                             ' alone.
@@ -510,7 +510,7 @@ Partial Public Class AusOfb
                             tr = sTrc
                         End If
                         If iAdo(1, iFiRec) > -1 Then
-                            sEnd = sAdo(3, iFiRec)
+                            sEnd = sAdo(3, iAdo(3, iFiRec))
                             If tr <> sTrc Then tr = tr + "&nbsp;" + lOu(71)
                             OfbAus(tr + sDaI(0, iAdo(1, iFiRec) - 1) + " " + sDaI(1, iAdo(1, iFiRec) - 1) + sEnd)
                             If boTyp48 Then

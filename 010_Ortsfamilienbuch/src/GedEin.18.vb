@@ -512,6 +512,9 @@ Partial Public Class GedEin
         If iRecAssF > 0 Then TransAss2BeziehungF()
         If iRecEvnI > 0 AndAlso iRecBezE > 0 Then TransEvn2BeziehungI()
         If iRecEvnF > 0 AndAlso iRecBezE > 0 Then TransEvn2BeziehungF()
+        ' The writer looks up adoptions and child-parent relations by person (column 0); column 3 keeps the text row.
+        If OFB.iRecAdo > 1 Then Base.SortInt_2Z(OFB.iAdo, 0, OFB.iRecAdo - 1, 0, 3, True)
+        If OFB.iRecKiEl > 1 Then Base.SortInt_2Z(OFB.iKiEl, 0, OFB.iRecKiEl - 1, 0, 3, True)
         OFB.StatWrite(InsDat(lMs(305), OFB.iAnzP.ToString("#,##0"), OFB.iAnzF.ToString("#,##0"), "", ""))
     End Sub
 
@@ -937,6 +940,7 @@ Partial Public Class GedEin
                         If att <> "@VOID@" Then LogWrite(nBuff + i, xRef, "", sBuff(i) & InsDat(lMs(71), att, "", "", ""), "-", True, False)
                     ElseIf sTag = "1 CHIL" Then
                         sChil &= If(sChil.Length > 0, "¤", "") & p
+                        If OFB.boAdopDef(2) OrElse OFB.boAdopDef(3) Then GetSubLvlChilRel(p, i)
                     Else
                         OFB.iDaF(If(sTag = "1 HUSB", 1, 2), r) = p + 1
                     End If
@@ -982,6 +986,13 @@ Partial Public Class GedEin
                 If (OFB.iDaI(1, p) = 0 AndAlso OFB.iDaI(2, p) = 0) OrElse OFB.sDaI(62, p).StartsWith("¤0;" & xRef & ";") Then
                     OFB.iDaI(1, p) = OFB.iDaF(2, r) : OFB.iDaI(2, p) = OFB.iDaF(1, r)
                 End If
+                ' Profile method 1: the child's FAMC relations of this family (sDaI 62) to the child-parent table.
+                If OFB.boAdopDef(1) Then
+                    For Each e As String In OFB.sDaI(62, p).Split("¤"c)
+                        Dim a() As String = e.Split(";"c)
+                        If a.Length > 3 AndAlso a(1) = xRef AndAlso (a(2) & a(3)).Length > 0 Then SetAdoIdHW() : Trans2xKiEl(a(2), a(3), xRef, p)
+                    Next
+                End If
             Next
         End If
         If shOutEv >= 0 Then TransOutEv2Dat("F"c)
@@ -1001,6 +1012,31 @@ Partial Public Class GedEin
         OFB.sDaF(20, r) = sRecNSRLO.TrimStart("¤"c)
         If iRecMedX > 0 Then TransObjeMedX2IF("F"c)
         OFB.iRecFd += 1
+    End Sub
+
+    ' Father and mother of the current family (1-based, -1 none) for BuildAdop and Trans2xKiEl.
+    Private Sub SetAdoIdHW()
+        iAdoIdHW(0) = If(OFB.iDaF(1, OFB.iRecFd) > 0, OFB.iDaF(1, OFB.iRecFd), -1)
+        iAdoIdHW(1) = If(OFB.iDaF(2, OFB.iRecFd) > 0, OFB.iDaF(2, OFB.iRecFd), -1)
+    End Sub
+
+    ' Lines below a family's CHIL (child p): _FREL/_MREL/PEDI (profile method 2) to the child-parent
+    ' table, ADOP (method 3) to the adoption table. iB stays on the CHIL line.
+    Private Sub GetSubLvlChilRel(ByVal p As Integer, ByVal iB As Integer)
+        Dim sTg As String = "", sAt As String = "", sV As String = "", sM As String = ""
+        SetAdoIdHW()
+        Do While iB < iBuff - 1 AndAlso "2"c <= sBuff(iB + 1)(0)
+            iB += 1 : SplitTagMerkmal(sTg, sAt, sBuff(iB))
+            ' As in GetSubLvlFamCds, a text is kept only for a known relation or none.
+            If GetRelChil2HusbWife(sAt.ToLower) = "0"c Then sAt = ""
+            Select Case sTg
+                Case "2 _FREL" : sV = sAt
+                Case "2 _MREL" : sM = sAt
+                Case "2 PEDI" : sV = sAt : sM = sAt
+                Case "2 ADOP" : If OFB.boAdopDef(3) Then BuildAdop(p)
+            End Select
+        Loop
+        If OFB.boAdopDef(2) AndAlso (sV & sM).Length > 0 Then Trans2xKiEl(sV, sM, xRef, p)
     End Sub
 
     ' NOTE record idx: the text into sNor(0), the referenced ids into sNor(1).
