@@ -26,12 +26,7 @@ Public Class Issue25bTests
             For Each c As Integer In fam(k).Skip(2) : g.Add("1 CHIL @I" & c & "@") : Next
         Next
         g.Add("0 TRLR")
-        Out = Path.Combine(Path.GetDirectoryName(OfbTests.GedPath()), "out")
-        Directory.CreateDirectory(Out)
-        File.WriteAllLines(OfbTests.GedPath(), g)
-        OFB.Ofd.TransOfdData("DataFile", OfbTests.GedPath())
-        OFB.Ofd.TransOfdData("OutPath", Out)
-        OFB.DfOpt.chkGesamtDat.Checked = True
+        Out = OfbTests.UseGed(g)
         Return f
     End Function
 

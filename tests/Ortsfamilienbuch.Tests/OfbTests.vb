@@ -43,6 +43,16 @@ Public Class OfbTests
         Return Path.Combine(Dir, "dorf.ged")
     End Function
 
+    ' Writes GEDCOM g as the project's data file, the folder "out" beside it as output folder, with
+    ' complete data; returns that folder.
+    Friend Shared Function UseGed(g As IEnumerable(Of String)) As String
+        Dim sOut As String = Directory.CreateDirectory(Path.Combine(Dir, "out")).FullName
+        File.WriteAllLines(GedPath(), g)
+        OFB.Ofd.TransOfdData("DataFile", GedPath()) : OFB.Ofd.TransOfdData("OutPath", sOut)
+        OFB.DfOpt.chkGesamtDat.Checked = True
+        Return sOut
+    End Function
+
     Friend Shared Sub Click(f As Form, name As String)
         f.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {f, EventArgs.Empty})
     End Sub
