@@ -86,6 +86,8 @@ Partial Public Class GedRed
             p.StartInfo.Arguments = Chr(34) & sGxpdFiNa & Chr(34) & "," & Chr(34) & sAppDir & "\\" & Chr(34)
             p.Start()
             cmdGxpdReload.Enabled = True
+        ElseIf sGxpdFiNa.Length = 0 Then
+            WriteTss(Base.InsDat(lMb(33), "gxpd"))
         Else
             WriteTss(Base.InsDat(lMb(19), sPgm))
         End If

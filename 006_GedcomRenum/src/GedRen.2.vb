@@ -224,7 +224,7 @@ Partial Public Class GedRen
                 MessageBox.Show(Base.InsDat(lMb(1), sHtml, sDirHTML), lMb(0), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
         Catch exc As Exception
-            MessageBox.Show(Base.InsDat(lMb(6), "Help", "Process.Start(" & lMb(2) & ")") & exc.Message, lMb(5), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(Base.InsDat(lMb(6), "Help", "Process.Start(" & sHtml & ")") & exc.Message, lMb(5), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 

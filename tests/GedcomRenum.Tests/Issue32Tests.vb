@@ -1,0 +1,23 @@
+' Issue 32, point 2: when the manual is there but can't be opened (no PDF viewer here), the message names that manual.
+<Collection("GedRen")>
+Public Class Issue32Tests
+    <Fact>
+    Public Sub Help_ManualCannotBeOpened_NamesTheManual()
+        Dim frm As GedRen = GedcomRenumTests.Setup("RenumI=10¤1;1011;1;1¤I¤0")
+        Dim d As String = Path.Combine(Path.GetTempPath(), "gedren-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(d)
+        File.WriteAllText(Path.Combine(d, "BRITETIX-Handbuch-7.pdf"), "%PDF")
+        GedcomRenumTests.SetF(frm, "sGedIniDir", d)
+        Dim sMsg As String = ""
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               For Each o As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType.Name = "MessageBoxForm").ToArray
+                                   t.Stop() : sMsg = CStr(o.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o))
+                                   o.DialogResult = DialogResult.OK
+                               Next
+                           End Sub
+        t.Start()
+        GedcomRenumTests.Run(frm, "CmdHelp_Click", Nothing, EventArgs.Empty)
+        Assert.StartsWith("Fehler in Help beim Aufruf von Process.Start(BRITETIX-Handbuch-7.pdf)", sMsg)
+    End Sub
+End Class
