@@ -183,7 +183,8 @@ Partial Public Class AusStat
         ' Page 9 marks its totals row with a leading "X" (before the overall total).
         For Each o As Object In If(t = 0, New ArrayList, aDat) : rows.Add(If(t = 9 AndAlso CStr(o).StartsWith("X"), CStr(o).Substring(1), CStr(o)).Split("¤"c)) : Next
         ' With births out of wedlock shown, page 19's sums come as births, out of wedlock, deaths, marriages: the columns follow them.
-        If t = 19 AndAlso OFB.StFrm.chkBMDunehe.Checked Then rows = rows.Select(Function(r) If(r.Length = 5, {r(0), r(1), r(4), r(2), r(3)}, r)).ToList
+        ' Without them the page has the three columns of its sums.
+        If t = 19 Then rows = rows.Select(Function(r) If(r.Length = 5, If(OFB.StFrm.chkBMDunehe.Checked, {r(0), r(1), r(4), r(2), r(3)}, r.Take(4).ToArray), r)).ToList
         ' These builders put their column labels first, without the leading period (and count)
         ' columns; 3 and 7 have them once for both groups, women then men.
         If {3, 7, 8, 9, 10, 13, 14, 15, 16, 20, 22, 24, 25, 26, 28, 31}.Contains(t) AndAlso rows.Count > iH + 1 Then

@@ -990,7 +990,7 @@ Partial Public Class GedEin
                 If OFB.boAdopDef(1) Then
                     For Each e As String In OFB.sDaI(62, p).Split("¤"c)
                         Dim a() As String = e.Split(";"c)
-                        If a.Length > 3 AndAlso a(1) = xRef AndAlso (a(2) & a(3)).Length > 0 Then SetAdoIdHW() : Trans2xKiEl(a(2), a(3), xRef, p)
+                        If a.Length > 3 AndAlso a(1) = xRef AndAlso (a(2) & a(3)).Length > 0 Then SetAdoIdHW() : TransKiElRel(a(2), a(3), p)
                     Next
                 End If
             Next
@@ -1020,6 +1020,11 @@ Partial Public Class GedEin
         iAdoIdHW(1) = If(OFB.iDaF(2, OFB.iRecFd) > 0, OFB.iDaF(2, OFB.iRecFd), -1)
     End Sub
 
+    ' Relations that differ per parent go in one row per parent: AusKiElBez names both parents of a row only for one text.
+    Private Sub TransKiElRel(ByVal sV As String, ByVal sM As String, ByVal p As Integer)
+        If sV = "" OrElse sM = "" OrElse sV = sM Then Trans2xKiEl(sV, sM, xRef, p) Else Trans2xKiEl(sV, "", xRef, p) : Trans2xKiEl("", sM, xRef, p)
+    End Sub
+
     ' Lines below a family's CHIL (child p): _FREL/_MREL/PEDI (profile method 2) to the child-parent
     ' table, ADOP (method 3) to the adoption table. iB stays on the CHIL line.
     Private Sub GetSubLvlChilRel(ByVal p As Integer, ByVal iB As Integer)
@@ -1036,7 +1041,7 @@ Partial Public Class GedEin
                 Case "2 ADOP" : If OFB.boAdopDef(3) Then BuildAdop(p)
             End Select
         Loop
-        If OFB.boAdopDef(2) AndAlso (sV & sM).Length > 0 Then Trans2xKiEl(sV, sM, xRef, p)
+        If OFB.boAdopDef(2) AndAlso (sV & sM).Length > 0 Then TransKiElRel(sV, sM, p)
     End Sub
 
     ' NOTE record idx: the text into sNor(0), the referenced ids into sNor(1).

@@ -92,8 +92,8 @@ Public Class Issue25aTests
         Assert.True(f.AusgabeStart(), OFB.TssText())
         S.chkBMD.Checked = False : S.chkCsv.Checked = False
         Dim csv() As String = File.ReadAllLines(Path.Combine(Out, "csv", "st19.csv"))
-        Assert.Equal({"Geburten, Heiraten, Sterbefälle", ";Geburten;Sterbefälle;Heiraten;Uneheliche Geburten"}, csv.Take(2))
-        Assert.Equal({"1800 bis 1819;0;0;2;0", "1860 bis 1879;0;1;1;0"}, {csv(3), csv(6)})
+        Assert.Equal({"Geburten, Heiraten, Sterbefälle", ";Geburten;Sterbefälle;Heiraten"}, csv.Take(2))
+        Assert.Equal({"1800 bis 1819;0;0;2", "1860 bis 1879;0;1;1"}, {csv(3), csv(6)})
         ' Births out of wedlock shown with the sum row: that column stands beside the births, as the sums do.
         S.chkBMD.Checked = True : S.chkCsv.Checked = True : S.chkBMDunehe.Checked = True : S.chkSumZei.Checked = True
         Assert.True(f.AusgabeStart(), OFB.TssText())
