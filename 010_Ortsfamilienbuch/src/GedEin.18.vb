@@ -395,6 +395,8 @@ Partial Public Class GedEin
                     Dim m As String = "" : GetSubLvlO_IF(cLvl, s1, s2, iB, m, "F"c)
                 Case cLvl & " ASSO", sTagDef(8, 0) : GetSubLvlAssoF("3"c, s1, s2, iB, 8, boSsT(21), sLvl, typ)
                 Case Else
+                    ' Profile definition 5, method 3: MARR with the TYPE line marks a non-marital union.
+                    If sBuff(iB) = sTagDef(5, 1) Then bFstat = 2
                     GetSubLvl2Base(sLvl, s1, s2, iB, "F"c, "G"c, 3, OFB.boDaF(2, OFB.iRecFd))
             End Select
         Loop
@@ -919,7 +921,7 @@ Partial Public Class GedEin
         OFB.sDaF(0, r) = "0000.00.00" : OFB.sDaF(3, r) = "0000.00.00" : OFB.sDaF(21, r) = "0000.00.00"
         For k As Integer = 0 To 3 : OFB.bDaF(k, r) = 0 : Next
         If OFB.bDs1Typ = 0 Then OFB.bDaF(4, r) = 0 : OFB.boDaF(2, r) = False
-        OFB.boDaF(0, r) = False : OFB.boDaF(6, r) = False
+        OFB.boDaF(0, r) = False : OFB.boDaF(6, r) = False : bFstat = 0
         OFB.iDaF(0, r) = r + 1 : OFB.iDaF(1, r) = 0 : OFB.iDaF(2, r) = 0
         OFB.sDaF(7, r) = xRef.Trim("@"c)
         sRecNSRLO = "" : iRecMedX = 0 : bo1Mar = False : sBezStd = ""
@@ -952,8 +954,10 @@ Partial Public Class GedEin
                     Else
                         GetSubLvlMD("2"c, sTag, 4, i) : bo1Mar = True
                     End If
-                Case "1 DIV" : OFB.boDaF(6, r) = True : GetSubLvlMD("2"c, sTag, 5, i)
-                Case "1 EVEN", "1 FACT" : GetSubLvlEvenFactF("2"c, sTag, att, i)
+                Case "1 DIV" : GetSubLvlMD("2"c, sTag, 5, i)
+                Case "1 EVEN", "1 FACT"
+                    ' Profile definition 5, method 4: the EVEN + TYPE of its end is the union's end (divorce columns).
+                    If sBuff(i) = sTagDef(5, 0) AndAlso i + 1 < iBuff AndAlso sBuff(i + 1) = sTagDef(5, 2) Then GetSubLvlMD("2"c, sTag, 5, i) Else GetSubLvlEvenFactF("2"c, sTag, att, i)
                 Case "1 NOTE", "1 SNOTE"
                     s = "" : GetSubLvlNote("2"c, sTag, att, i, ", ", s, 9, "", "")
                     If s.StartsWith(", ") Then s = s.Substring(2)
@@ -968,7 +972,12 @@ Partial Public Class GedEin
                 Case "1 ASSO", "1 _ASSO" : GetSubLvlAssoF("2"c, sTag, att, i, 1, boSsT(22), "", 9)
                 Case "1 CHAN", "1 _CREAT", "1 CREA", "1 _UID", "1 RIN", "1 REFN", "1 NCHI", "1 UID" : SkipSubLvl("2"c, i)
                 Case Else
-                    If aTagF.BinarySearch(sTag.Substring(2)) >= 0 OrElse CheckAdd1Tag(sTag, 2) >= 0 Then
+                    If sBuff(i) = sUnknParShip Then
+                        OFB.boDaF(6, r) = True : SkipSubLvl("2"c, i)
+                    ElseIf sBuff(i) = sTagDef(5, 0) OrElse (OFB.bGedMeth(5) = 4 AndAlso sBuff(i) = "1 NO MARR") Then
+                        ' Profile definition 5: methods 1 and 4 mark a non-marital union (bFstat 2), method 2 a marriage (1).
+                        bFstat = If(OFB.bGedMeth(5) = 2, 1, 2) : SkipSubLvl("2"c, i)
+                    ElseIf aTagF.BinarySearch(sTag.Substring(2)) >= 0 OrElse CheckAdd1Tag(sTag, 2) >= 0 Then
                         GetSubLvlStdF("2"c, sTag, att, i)
                     ElseIf IsSpGrp(sTag, OFB.bSgF, OFB.sSpGpF, 4) Then
                         GetSubLvlSpGrpF("2"c, sTag, att, 4, i, OFB.bSgF, OFB.sSpGpF, OFB.sSpGpNam, r)
@@ -978,6 +987,8 @@ Partial Public Class GedEin
             End Select
             i += 1
         End While
+        ' A non-marital union (definition 5; method 2: every family not marked as marriage) shows sign o-o.
+        If bFstat = 2 OrElse (bFstat = 0 AndAlso OFB.bGedMeth(5) = 2) Then OFB.boDaF(0, r) = False
         OFB.sDaF(17, r) = sChil
         ' Children know their parents: iDaI(1) mother, iDaI(2) father (1-based, 0 none).
         If sChil.Length > 0 Then
