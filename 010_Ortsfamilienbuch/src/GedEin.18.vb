@@ -510,6 +510,15 @@ Partial Public Class GedEin
             If OFB.iDaF(2, j) > 0 Then GetLastDateF2I(j, 2)
         Next
         For i = 0 To OFB.iAnzP - 1 : GetLastDateI(i) : Next
+        ' Profile "Nachname des Partners": a wife without a married name takes the surname of the
+        ' husband of her first or (bMarNam 1) last family.
+        For i = 0 To If(boMarNam, OFB.iAnzP - 1, -1)
+            c = -1
+            For Each s As String In If(OFB.sDaI(2, i).Length > 0, "", OFB.sDaI(49, i)).Split("¤"c)
+                If s.Length > 0 AndAlso OFB.iDaF(2, CInt(s)) = i + 1 AndAlso OFB.iDaF(1, CInt(s)) > 0 AndAlso (c < 0 OrElse bMarNam = 1) Then c = OFB.iDaF(1, CInt(s)) - 1
+            Next
+            If c >= 0 Then OFB.sDaI(2, i) = OFB.sDaI(1, c)
+        Next
         If iRecAssI > 0 Then TransAss2BeziehungI()
         If iRecAssF > 0 Then TransAss2BeziehungF()
         If iRecEvnI > 0 AndAlso iRecBezE > 0 Then TransEvn2BeziehungI()
@@ -644,6 +653,7 @@ Partial Public Class GedEin
         While i < iBuff
             SplitTagMerkmal(sTag, att, sBuff(i))
             If OFB.bAnzSoTag > 0 AndAlso (sTag = OFB.sSrtDef(0) OrElse sBuff(i).ToUpper = OFB.sSrtDef(0)) Then GetSubLvlSrtDat("2"c, att, i)
+            If IsMarrName(sTag, i) Then OFB.sDaI(2, r) = CStr(BuildMarrName(If(att.Contains("/"), att.Split("/"c)(1), att))) : SkipSubLvl("2"c, i) : i += 1 : Continue While
             ' A standard tag deselected in the profile (aTagSkip, Fill_aTagSkip) and not chosen for persons is not read.
             If aTagSkip.IndexOf(sTag) >= 0 AndAlso aTagI.BinarySearch(sTag.Substring(2)) < 0 Then SkipSubLvl("2"c, i) : i += 1 : Continue While
             Select Case sTag
@@ -692,6 +702,7 @@ Partial Public Class GedEin
                 Case "1 ADOP" : GetSubLvlAdop("2"c, sTag, i)
                 Case "1 ASSO", "1 _ASSO" : GetSubLvlAssoI("2"c, sTag, att, i, 1, boSsT(21), "", 9)
                 Case "1 EXID" : s = "" : GetSubLvlExid("2"c, sTag, att, i, s, "I"c) : OFB.sDaI(15, r) &= If(OFB.sDaI(15, r).Length > 0 AndAlso s.Length > 0, ", ", "") & s
+                Case sTagDef(6, 0) : GetSubLvlDivers(sTag, i)
                 Case "1 CHAN", "1 _CREAT", "1 CREA", "1 _UID", "1 RIN", "1 UID" : SkipSubLvl("2"c, i)
                 Case Else
                     Dim t As String = sTag.Substring(2)
@@ -777,19 +788,25 @@ Partial Public Class GedEin
         If s.Length > 0 Then OFB.sDaI(k, OFB.iRecId) &= If(OFB.sDaI(k, OFB.iRecId).Length > 0, ", ", "") & s
     End Sub
 
-    ' Sub-lines of the first NAME: call name, name prefix, nickname, married name, name source.
+    ' Sub-lines of the first NAME: call name, name prefix, nickname, married name, name source,
+    ' the profile's additional NAME tags (name addition, column 39).
     Private Sub GetSubLvlName(ByVal cLvl As Char, ByVal sLvl As String, ByRef iB As Integer)
         Dim s1 As String = "", s2 As String = "", s As String
         Dim r As Integer = OFB.iRecId
+        For k As Integer = 0 To bOut2T - 1 : sOut2T(k) = "" : Next
         Do While iB < iBuff - 1 AndAlso cLvl <= sBuff(iB + 1)(0)
             iB += 1
             SplitTagMerkmal(s1, s2, sBuff(iB))
             Select Case s1
-                Case "2 NPFX" : OFB.sDaI(27, r) = s2
+                ' Profile name method 2: the prefix texts leave given name and surname for columns 27 and 56.
+                Case "2 NPFX" : OFB.sDaI(27, r) = s2 : If OFB.bGedMeth(13) = 2 Then OFB.sDaI(0, r) = CutPfx(OFB.sDaI(0, r), s2)
+                Case "2 SPFX" : If OFB.bGedMeth(13) = 2 Then OFB.sDaI(56, r) = s2 : OFB.sDaI(1, r) = CutPfx(OFB.sDaI(1, r), s2)
                 Case "2 NICK" : If s2.Length > 0 Then OFB.sDaI(59, r) = " (" & s2 & ")"
-                Case "2 _MARNM", "2 _MARN" : OFB.sDaI(60, r) = CStr(BuildMarrName(s2.Replace("/", "")))
+                Case "2 _MARNM", "2 _MARN", sTagDef(4, 0) : OFB.sDaI(2, r) = CStr(BuildMarrName(s2.Replace("/", "")))
                 Case "2 _RUFNAME", "2 _RUFN" : OFB.sDaI(55, r) = s2
-                Case "2 GIVN", "2 SURN", "2 NSFX", "2 SPFX", "2 TYPE" : SkipSubLvl("3"c, iB)
+                Case "2 GIVN", "2 SURN", "2 NSFX", "2 TYPE" : SkipSubLvl("3"c, iB)
+                Case OFB.sAdd2(1, 0, 0), OFB.sAdd2(1, 1, 0), OFB.sAdd2(1, 2, 0), OFB.sAdd2(1, 3, 0), OFB.sAdd2(1, 4, 0), OFB.sAdd2(1, 5, 0), OFB.sAdd2(1, 6, 0), OFB.sAdd2(1, 7, 0)
+                    GetSubLvlAdd2(s1, s2, 1, iB)
                 Case "2 SOUR"
                     s = "" : GetSubLvlSour("3"c, s1, s2, iB, ", ", s, 9, "", "")
                     If s.Length > 0 Then OFB.sDaI(23, r) &= s
@@ -805,6 +822,44 @@ Partial Public Class GedEin
                     End If
             End Select
         Loop
+        s = "" : Trans2Tag2Dat(s)
+        If s.Length > 0 Then OFB.sDaI(39, r) &= s.Substring(If(s.StartsWith(", "), 2, 0))
+    End Sub
+
+    ' The name without its leading prefix text.
+    Private Shared Function CutPfx(ByVal sNam As String, ByVal sPfx As String) As String
+        Return If(sPfx.Length > 0 AndAlso sNam.StartsWith(sPfx), sNam.Substring(sPfx.Length).Trim, sNam)
+    End Function
+
+    ' Married name of the profile (definition 4) on a level-1 line: method 1 its tag, method 3
+    ' EVEN/FACT and method 4 a NAME, each with the profile's TYPE line below.
+    Private Function IsMarrName(ByVal sTag As String, ByVal iB As Integer) As Boolean
+        If OFB.bGedMeth(4) = 1 Then Return sTag = sTagDef(4, 0)
+        If Not If(OFB.bGedMeth(4) = 3, sTag = "1 EVEN" OrElse sTag = "1 FACT", OFB.bGedMeth(4) = 4 AndAlso sTag = "1 NAME") Then Return False
+        Do While iB < iBuff - 1 AndAlso "2"c <= sBuff(iB + 1)(0)
+            iB += 1
+            If sBuff(iB) = sTagDef(4, 1) Then Return True
+        Loop
+        Return False
+    End Function
+
+    ' Diverse group of the profile (definition 6): "1 <tag>" with "2 TITL" label and "2 NOTE" text
+    ' for AusDiverse (sDgI/iDgI).
+    Private Sub GetSubLvlDivers(ByVal sLvl As String, ByRef iB As Integer)
+        Dim s1 As String = "", s2 As String = "", sT As String = "", sN As String = ""
+        Do While iB < iBuff - 1 AndAlso "2"c <= sBuff(iB + 1)(0)
+            iB += 1
+            SplitTagMerkmal(s1, s2, sBuff(iB))
+            Select Case s1
+                Case "2 TITL" : sT = s2
+                Case "2 NOTE", "2 SNOTE" : GetSubLvlNote("3"c, s1, s2, iB, ", ", sN, 9, "", "")
+                Case Else : SkipLogFile(s1, iB, sLvl, "")
+            End Select
+        Loop
+        If sT & sN = "" Then Exit Sub
+        If OFB.iRecDg > iMaxDg Then iMaxDg += OFB.E100 : ReDim Preserve OFB.sDgI(1, iMaxDg), OFB.iDgI(iMaxDg)
+        OFB.iDgI(OFB.iRecDg) = OFB.iRecId + 1 : OFB.sDgI(0, OFB.iRecDg) = sT : OFB.sDgI(1, OFB.iRecDg) = sN.Substring(If(sN.StartsWith(", "), 2, 0))
+        OFB.iRecDg += 1
     End Sub
 
     ' BIRT (0), CHR (1), DEAT (2), BURI (3): date, place, cause and age of death and the further
