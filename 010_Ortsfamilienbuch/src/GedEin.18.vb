@@ -654,6 +654,7 @@ Partial Public Class GedEin
             SplitTagMerkmal(sTag, att, sBuff(i))
             If OFB.bAnzSoTag > 0 AndAlso (sTag = OFB.sSrtDef(0) OrElse sBuff(i).ToUpper = OFB.sSrtDef(0)) Then GetSubLvlSrtDat("2"c, att, i)
             If IsMarrName(sTag, i) Then OFB.sDaI(2, r) = CStr(BuildMarrName(If(att.Contains("/"), att.Split("/"c)(1), att))) : SkipSubLvl("2"c, i) : i += 1 : Continue While
+            If AddDefTyp(sTag, att, i) Then i += 1 : Continue While
             ' A standard tag deselected in the profile (aTagSkip, Fill_aTagSkip) and not chosen for persons is not read.
             If aTagSkip.IndexOf(sTag) >= 0 AndAlso aTagI.BinarySearch(sTag.Substring(2)) < 0 Then SkipSubLvl("2"c, i) : i += 1 : Continue While
             Select Case sTag
@@ -678,7 +679,7 @@ Partial Public Class GedEin
                 Case "1 RELI" : AddNo(21, sTag, att, i)
                 Case "1 EDUC" : AddNo(22, sTag, att, i)
                 Case "1 RESI"
-                    s = "" : GetSubLvlResi("2"c, sTag, att, i, s)
+                    s = "" : GetSubLvlResi("2"c, sTag, att, i, s, OFB.bGedMeth(7) = 2)
                     If s.Length > 0 Then OFB.sDaI(18, r) &= If(OFB.sDaI(18, r).Length > 0, ", ", "") & s
                 Case "1 NOTE", "1 SNOTE"
                     s = "" : GetSubLvlNote("2"c, sTag, att, i, ", ", s, 9, "", "")
@@ -787,6 +788,26 @@ Partial Public Class GedEin
         Dim s As String = "" : GetSubLvlResi("2"c, sTag, att, i, s)
         If s.Length > 0 Then OFB.sDaI(k, OFB.iRecId) &= If(OFB.sDaI(k, OFB.iRecId).Length > 0, ", ", "") & s
     End Sub
+
+    ' An EVEN/FACT (call name: its profile tag) that a profile definition marks by its value and 2 PLAC
+    ' (method 3) or by its 2 TYPE (methods 4 and 5, occupation, call name method 3) goes to the column of
+    ' the definition's tag method: home place 20, living place 18, farm name 70, occupation 16, call name 55.
+    Private Function AddDefTyp(ByVal sTag As String, ByVal att As String, ByRef i As Integer) As Boolean
+        Dim typ As String = "", s As String = "", j As Integer = i + 1
+        Do While j < iBuff AndAlso sBuff(j)(0) > "1"c AndAlso Not sBuff(j).StartsWith("2 TYPE ") : j += 1 : Loop
+        If j < iBuff AndAlso sBuff(j).StartsWith("2 TYPE ") Then typ = sBuff(j).Substring(7).Trim
+        Dim d() As Integer = {2, 3, 14, 9, 11}, k() As Integer = {20, 18, 70, 16, 55}
+        For n As Integer = 0 To 4
+            If sTagDef(d(n), 2).Length > 0 AndAlso If(sTagDef(d(n), 1) = "2 PLAC", att, typ) = sTagDef(d(n), 2) AndAlso
+               If(n = 4, sTag = sTagDef(11, 0), sTag = "1 EVEN" OrElse sTag = "1 FACT") Then
+                If n = 4 Then OFB.sDaI(55, OFB.iRecId) = att.Replace("/", "").Trim : SkipSubLvl("2"c, i) : Return True
+                GetSubLvlResi("2"c, sTag, If(sTagDef(d(n), 1) = "2 PLAC", "", att), i, s)
+                If s.Length > 0 Then OFB.sDaI(k(n), OFB.iRecId) &= If(OFB.sDaI(k(n), OFB.iRecId).Length > 0, ", ", "") & s
+                Return True
+            End If
+        Next
+        Return False
+    End Function
 
     ' Sub-lines of the first NAME: call name, name prefix, nickname, married name, name source,
     ' the profile's additional NAME tags (name addition, column 39).
@@ -904,8 +925,8 @@ Partial Public Class GedEin
         OFB.sDaI(33 + typ, r) &= sX
     End Sub
 
-    ' A residence: place, address and date as one text.
-    Private Sub GetSubLvlResi(ByVal cLvl As Char, ByVal sLvl As String, ByVal att As String, ByRef iB As Integer, ByRef dat As String)
+    ' A residence: place, address and date as one text; with boAdr (address method 2) the address goes to column 25.
+    Private Sub GetSubLvlResi(ByVal cLvl As Char, ByVal sLvl As String, ByVal att As String, ByRef iB As Integer, ByRef dat As String, Optional ByVal boAdr As Boolean = False)
         Dim s1 As String = "", s2 As String = "", sD As String = "", sP As String = att, sA As String = ""
         Do While iB < iBuff - 1 AndAlso cLvl <= sBuff(iB + 1)(0)
             iB += 1
@@ -916,10 +937,15 @@ Partial Public Class GedEin
                     sP &= If(sP.Length > 0, ", ", "") & p
                     SkipSubLvl(Chr(1 + Asc(cLvl)), iB)
                 Case cLvl & " ADDR" : GetSubLvlAddr(Chr(1 + Asc(cLvl)), s1, s2, iB, sA)
+                Case cLvl & " PHON", cLvl & " EMAIL", cLvl & " FAX", cLvl & " WWW", cLvl & " URL"
+                    Dim x As String = "" : GetSubLvlAddrPEFW(cLvl, s1, s2, iB, x)
+                    If x.Length > 0 Then sA &= If(sA.Length > 0, ", ", "") & x
                 Case cLvl & " DATE" : sD = BuildDateGP(s2, OFB.boDaI(0, OFB.iRecId), sLvl, iB, " ")
+                Case cLvl & " TYPE" : If sLvl <> "1 EVEN" AndAlso sLvl <> "1 FACT" Then SkipLogFile(s1, iB, sLvl, "")
                 Case Else : SkipLogFile(s1, iB, sLvl, "")
             End Select
         Loop
+        If boAdr AndAlso sA.Length > 0 Then OFB.sDaI(25, OFB.iRecId) &= If(OFB.sDaI(25, OFB.iRecId).Length > 0, ", ", "") & sA : sA = ""
         dat = sP & If(sA.Length > 0, If(sP.Length > 0, ", ", "") & sA, "") & If(boDateY(3), sD, "")
     End Sub
 
