@@ -857,9 +857,14 @@ Partial Public Class GedEin
     Private Function IsMarrName(ByVal sTag As String, ByVal iB As Integer) As Boolean
         If OFB.bGedMeth(4) = 1 Then Return sTag = sTagDef(4, 0)
         If Not If(OFB.bGedMeth(4) = 3, sTag = "1 EVEN" OrElse sTag = "1 FACT", OFB.bGedMeth(4) = 4 AndAlso sTag = "1 NAME") Then Return False
+        Return HasSubLine(iB, sTagDef(4, 1))
+    End Function
+
+    ' Whether the line s stands among the level-2 lines below line iB.
+    Private Function HasSubLine(ByVal iB As Integer, ByVal s As String) As Boolean
         Do While iB < iBuff - 1 AndAlso "2"c <= sBuff(iB + 1)(0)
             iB += 1
-            If sBuff(iB) = sTagDef(4, 1) Then Return True
+            If sBuff(iB) = s Then Return True
         Loop
         Return False
     End Function
@@ -1038,7 +1043,7 @@ Partial Public Class GedEin
                 Case "1 DIV" : GetSubLvlMD("2"c, sTag, 5, i)
                 Case "1 EVEN", "1 FACT"
                     ' Profile definition 5, method 4: the EVEN + TYPE of its end is the union's end (divorce columns).
-                    If sBuff(i) = sTagDef(5, 0) AndAlso i + 1 < iBuff AndAlso sBuff(i + 1) = sTagDef(5, 2) Then GetSubLvlMD("2"c, sTag, 5, i) Else GetSubLvlEvenFactF("2"c, sTag, att, i)
+                    If sBuff(i) = sTagDef(5, 0) AndAlso HasSubLine(i, sTagDef(5, 2)) Then GetSubLvlMD("2"c, sTag, 5, i) Else GetSubLvlEvenFactF("2"c, sTag, att, i)
                 Case "1 NOTE", "1 SNOTE"
                     s = "" : GetSubLvlNote("2"c, sTag, att, i, ", ", s, 9, "", "")
                     If s.StartsWith(", ") Then s = s.Substring(2)

@@ -28,7 +28,7 @@ Public Class Issue30aTests
     End Sub
 
     ' 2: each method marks a non-marital union (o-o, date and place kept); method 2's marker is a marriage;
-    ' method 4 reads 1 NO MARR and the EVEN + TYPE of its end (o/o).
+    ' method 4 reads 1 NO MARR and the EVEN + TYPE of its end (o/o), TYPE anywhere below EVEN.
     <Fact>
     Public Sub NonMaritalUnion_EachMethodShowsItsSign()
         For Each c As String() In {({"1000", "1 MARR|2 DATE 1904|2 PLAC Oberdorf|1 _STAT PARTNER"}), ({"0100", "1 MARR|2 DATE 1904|2 PLAC Oberdorf"}),
@@ -37,6 +37,6 @@ Public Class Issue30aTests
         Next
         Assert.Contains("alt=""oo""> 1904 Oberdorf", Book("0100", "", "1 MARR|2 DATE 1904|2 PLAC Oberdorf|1 _STAT MARRIED"))
         Assert.Contains("alt=""o-o"">  (nicht verheiratet)<br><img src=""ver1.gif"" alt=""o/o""> 1912 Altdorf",
-                        Book("0001", "", "1 NO MARR|1 EVEN|2 TYPE SEPARATION|2 DATE 1912|2 PLAC Altdorf"))
+                        Book("0001", "", "1 NO MARR|1 EVEN|2 DATE 1912|2 TYPE SEPARATION|2 PLAC Altdorf"))
     End Sub
 End Class
