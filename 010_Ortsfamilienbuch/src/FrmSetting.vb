@@ -107,7 +107,7 @@ Public Class FrmSetting
 
 		If fileLade.ShowDialog = Windows.Forms.DialogResult.OK Then
 			txtOutLng.Text = IO.Path.GetFileName(fileLade.FileName)
-			OFB.LngR.GetLngData(1) : OFB.AfterLngLoad()
+			OFB.sOfbLng(1) = txtOutLng.Text : OFB.LngR.GetLngData(1) : OFB.AfterLngLoad()
 		Else
 			WriteTss(OFB.lMb(26))
 		End If

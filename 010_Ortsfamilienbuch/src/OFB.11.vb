@@ -259,7 +259,7 @@ Partial Public Class OFB
             WriteTss("!" & ex.Message)
         End Try
         LngR.GetLngData(0) : AfterLngLoad()
-        NaFrm.Init_sNamO(bTyp)
+        If sOndFile.Length = 0 Then NaFrm.TransAllOrig2Arr() Else NaFrm.Init_sNamO(bTyp)
         WriteTss(lMs(44))
     End Sub
 
