@@ -930,7 +930,7 @@ Partial Public Class GedEin
         OFB.sDaI(33 + typ, r) &= sX
     End Sub
 
-    ' A residence: place, address and date as one text; with boAdr (address method 2) the address goes to column 25.
+    ' A residence: place, address and date as one text; with boAdr (address method 2) the address goes to column 25 (its date stays only with a place).
     Private Sub GetSubLvlResi(ByVal cLvl As Char, ByVal sLvl As String, ByVal att As String, ByRef iB As Integer, ByRef dat As String, Optional ByVal boAdr As Boolean = False)
         Dim s1 As String = "", s2 As String = "", sD As String = "", sP As String = att, sA As String = ""
         Do While iB < iBuff - 1 AndAlso cLvl <= sBuff(iB + 1)(0)
@@ -950,7 +950,7 @@ Partial Public Class GedEin
                 Case Else : SkipLogFile(s1, iB, sLvl, "")
             End Select
         Loop
-        If boAdr AndAlso sA.Length > 0 Then OFB.sDaI(25, OFB.iRecId) &= If(OFB.sDaI(25, OFB.iRecId).Length > 0, ", ", "") & sA : sA = ""
+        If boAdr AndAlso sA.Length > 0 Then OFB.sDaI(25, OFB.iRecId) &= If(OFB.sDaI(25, OFB.iRecId).Length > 0, ", ", "") & sA : sA = "" : sD = If(sP.Length > 0, sD, "")
         dat = sP & If(sA.Length > 0, If(sP.Length > 0, ", ", "") & sA, "") & If(boDateY(3), sD, "")
     End Sub
 
