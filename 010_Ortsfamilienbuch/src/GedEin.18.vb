@@ -511,11 +511,13 @@ Partial Public Class GedEin
         Next
         For i = 0 To OFB.iAnzP - 1 : GetLastDateI(i) : Next
         ' Profile "Nachname des Partners": a wife without a married name takes the surname of the
-        ' husband of her first or (bMarNam 1) last family.
+        ' husband of her first or (bMarNam 1) last family by date of marriage (none: last), as SelectPartner orders them.
         For i = 0 To If(boMarNam, OFB.iAnzP - 1, -1)
             c = -1
+            Dim d As String = ""
             For Each s As String In If(OFB.sDaI(2, i).Length > 0, "", OFB.sDaI(49, i)).Split("¤"c)
-                If s.Length > 0 AndAlso OFB.iDaF(2, CInt(s)) = i + 1 AndAlso OFB.iDaF(1, CInt(s)) > 0 AndAlso (c < 0 OrElse bMarNam = 1) Then c = OFB.iDaF(1, CInt(s)) - 1
+                Dim k As String = If(s.Length = 0 OrElse OFB.sDaF(0, CInt(s)) = "0000.00.00", "9999.99.99", OFB.sDaF(0, CInt(s)))
+                If s.Length > 0 AndAlso OFB.iDaF(2, CInt(s)) = i + 1 AndAlso OFB.iDaF(1, CInt(s)) > 0 AndAlso (c < 0 OrElse If(bMarNam = 1, k >= d, k < d)) Then c = OFB.iDaF(1, CInt(s)) - 1 : d = k
             Next
             If c >= 0 Then OFB.sDaI(2, i) = OFB.sDaI(1, c)
         Next
