@@ -77,6 +77,8 @@ Partial Public Class GedEin
         Loop
 
         CombineBCDB()
+        ' Profile (chkHeirNamMis): without a married name the surname.
+        If boMaNaDef(4) AndAlso sDaI(22, iRecId) = "" Then sDaI(22, iRecId) = sDaI(1, iRecId)
         ' The list shows "Surname, Given names".
         sDaI(27, iRecId) = sDaI(1, iRecId) & IIf(sDaI(1, iRecId) <> "" AndAlso sDaI(0, iRecId) <> "", sTc, "") & sDaI(0, iRecId)
         For i = 0 To 3 : sZusIF(i, iRecId) = sZusF(i) : Next
@@ -87,17 +89,18 @@ Partial Public Class GedEin
     End Sub
 
     ''' <summary>
-    ''' Level-1 lines not handled by name: occupation, living place and citizenship place as the
-    ''' profile defines them, all other events and facts for the event places.
+    ''' Level-1 lines not handled by name: occupation, living place, citizenship place and married name
+    ''' (EVEN/FACT methods) as the profile defines them, all other events and facts for the event places.
     ''' </summary>
     Private Sub GetPlacDefI(ByVal s1 As String, ByVal sT As String, ByRef iB As Int32)
         Dim sTyp As String = IIf(s1 = "1 EVEN" OrElse s1 = "1 FACT", GetTypeText(iB), "")
         Dim boUsed As Boolean = False
-        ' Rows of sTagDef: 0 occupation -> 16, 3 living place -> 18, 2 citizenship place -> 20.
-        For Each r As Int32 In {0, 3, 2}
-            Dim col As Int32 = {16, 0, 20, 18}(r)
-            If (sTagDef(r, 0) <> "" AndAlso s1 = sTagDef(r, 0)) OrElse (r = 0 AndAlso bGedMeth(0) = 0 AndAlso s1 = "1 OCCU") OrElse (sTagDef(r, 0) = "" AndAlso sTagDef(r, 2) <> "" AndAlso sTyp = sTagDef(r, 2)) OrElse
-               (r = 3 AndAlso bGedMeth(3) = 6 AndAlso s1 = "1 RESI") Then
+        ' Rows of sTagDef: 0 occupation -> 16, 3 living place -> 18, 2 citizenship place -> 20, 6 married name -> 22.
+        ' Place method 3 marks the EVEN/FACT by its value (sTagDef(r, 2)) and has the place in its PLAC.
+        For Each r As Int32 In {0, 3, 2, 6}
+            Dim col As Int32 = {16, 0, 20, 18, 0, 0, 22}(r)
+            If (sTagDef(r, 0) <> "" AndAlso s1 = sTagDef(r, 0)) OrElse (r = 0 AndAlso (bGedMeth(0) = 0 OrElse bGedMeth(0) = 2) AndAlso s1 = "1 OCCU") OrElse (sTagDef(r, 0) = "" AndAlso sTagDef(r, 2) <> "" AndAlso sTyp = sTagDef(r, 2)) OrElse
+               (r = 3 AndAlso bGedMeth(3) = 6 AndAlso s1 = "1 RESI") OrElse (sTagDef(r, 1) = "2 PLAC" AndAlso sT <> "" AndAlso sT = sTagDef(r, 2) AndAlso (s1 = "1 EVEN" OrElse s1 = "1 FACT")) Then
                 boUsed = True
                 ' The value itself, or its level-2 PLAC where the method asks for a place.
                 If sTagDef(r, 1) <> "2 PLAC" AndAlso sT <> "" AndAlso sTyp = "" Then AddDat(col, sT)

@@ -21,10 +21,12 @@ Public Class GedEin
 
     Private ReadOnly aRec As New List(Of String())
     Private ReadOnly aTyp As New List(Of Char)
-    Private sHeimTag As String = ""          ' profile: level-1 tag of the home place (Heimatort)
+    Private sHeimTag As String = ""          ' profile: level-1 tag of the home place (Heimatort), methods 3-5 the EVEN/FACT value or TYPE
     Private boHeimPlac As Boolean            ' profile: home place in its "2 PLAC" line
     Private sLivTag As String = "1 RESI"     ' profile: level-1 tag of the living place
     Private boLivPlac As Boolean = True      ' profile: living place in its "2 PLAC" line
+    Private bHeimMeth, bLivMeth As Integer   ' profile: method (grpBueOrtMeth, grpLebOrtMeth) of sHeimTag, sLivTag; 0 the tag
+    Private sElKi() As String = {"", "", "", ""} ' profile: further PEDI terms adopted, birth, uncertain, foster (txtElKiBez)
     Private ReadOnly aNoLink As New HashSet(Of String)  ' "child>family" links whose PEDI the parent options leave out
 
 #Region "Profil"
@@ -40,7 +42,7 @@ Public Class GedEin
         GedRed.sChr(0) = "1 CHR" : GedRed.sChr(1) = "1 BAPM"
         GedRed.sAssoTag = "ASSO" : GedRed.bAssoMeth = 0 : GedRed.sRelaRole = " RELA" : GedRed.boAlia = False
         GedRed.boDsSpDef = False : GedRed.sSkipTransCode = "" : GedRed.boDsSp3 = False
-        sHeimTag = "" : boHeimPlac = False : sLivTag = "1 RESI" : boLivPlac = True
+        sHeimTag = "" : boHeimPlac = False : sLivTag = "1 RESI" : boLivPlac = True : bHeimMeth = 0 : bLivMeth = 0 : sElKi = New String() {"", "", "", ""}
         Dim oFiR As New IO.StreamReader(GedRed.sGxpdFiNa, System.Text.Encoding.UTF8)
         sBuf = oFiR.ReadLine
         If sBuf Is Nothing Then
@@ -57,17 +59,18 @@ Public Class GedEin
                     Case "grpSpezDef" : boSpez = True : sSpez = s2.PadRight(7, "0"c)
                     Case "grpBueOrtMeth", "grpLebOrtMeth" : bMeth = 1 + s2.IndexOf("1")
                     Case "txtBueOrt"
-                        If sSpez(1) = "1"c AndAlso (bMeth = 1 OrElse bMeth = 2) AndAlso a(bMeth - 1) <> "" Then
-                            sHeimTag = "1 " & a(bMeth - 1) : boHeimPlac = (bMeth = 2)
+                        If sSpez(1) = "1"c AndAlso bMeth > 0 AndAlso bMeth < 6 AndAlso a(bMeth - 1) <> "" Then
+                            sHeimTag = If(bMeth < 3, "1 ", "") & a(bMeth - 1) : boHeimPlac = (bMeth <> 1 AndAlso bMeth <> 4) : bHeimMeth = bMeth
                         End If
                     Case "txtLebOrt"
-                        If sSpez(2) = "1"c AndAlso (bMeth = 1 OrElse bMeth = 2) AndAlso a(bMeth - 1) <> "" Then sLivTag = "1 " & a(bMeth - 1) : boLivPlac = (bMeth = 2)
+                        If sSpez(2) = "1"c AndAlso bMeth > 0 AndAlso bMeth < 6 AndAlso a(bMeth - 1) <> "" Then sLivTag = If(bMeth < 3, "1 ", "") & a(bMeth - 1) : boLivPlac = (bMeth <> 1 AndAlso bMeth <> 4) : bLivMeth = bMeth
                     Case "rdbChr"
                         Select Case s2
                             Case "0" : GedRed.sChr(0) = "1 BAPM" : GedRed.sChr(1) = "1 BAPM"
                             Case "1" : GedRed.sChr(0) = "1 CHR" : GedRed.sChr(1) = "1 CHR"
                         End Select
                     Case "grpRelaMeth" : sRelaMeth = s2.PadRight(4, "0"c)
+                    Case "txtElKiBez" : If sSpez(6) = "1"c Then sElKi = (s2.ToLower & "¤¤¤").Split("¤"c)
                     Case "txtRela"
                         If sSpez(0) = "1"c Then
                             GedRed.boAlia = sRelaMeth(3) = "1"c
@@ -205,7 +208,7 @@ Public Class GedEin
         For i As Integer = 1 To r.Length - 1
             Dim t As String = r(i).Substring(2)
             If (t.StartsWith(sTag & " @") OrElse (sTag = "NOTE" AndAlso t.StartsWith("SNOTE @")) OrElse
-                (sTag = "ASSO" AndAlso GedRed.boAlia AndAlso r(i).StartsWith("1 ALIA @"))) AndAlso t.EndsWith("@") Then
+                (sTag = "ASSO" AndAlso (GedRed.boAlia AndAlso r(i).StartsWith("1 ALIA @") OrElse t.StartsWith(GedRed.sAssoTag & " @")))) AndAlso t.EndsWith("@") Then
                 s &= ";" & GedRed.Base.GetIdNo(t)
             End If
         Next
@@ -220,6 +223,12 @@ Public Class GedEin
             If r(j).Substring(2).StartsWith(sTag & " ") AndAlso r(j)(0) = ChrW(AscW(c) + 1) Then Return GedRed.Base.GetMerkmal(r(j))
         Next
         Return ""
+    End Function
+
+    ' Line i holds a place definition: its level-1 tag (method 0-2), or an EVEN/FACT marked by its value (3) or TYPE (4, 5).
+    Private Function IsDef(r() As String, i As Integer, s1 As String, s2 As String, sDef As String, m As Integer) As Boolean
+        If m < 3 Then Return s1 = sDef
+        Return (s1 = "1 EVEN" OrElse s1 = "1 FACT") AndAlso If(m = 3, s2, SubVal(r, i, "TYPE")) = sDef
     End Function
 
     Private Function Year(sDat As String) As Integer
@@ -275,8 +284,8 @@ Public Class GedEin
                     If Not Admit(SubVal(r, i, "PEDI")) Then aNoLink.Add(n & ">" & GedRed.FindIndexOf("F"c, s2))
                 Case "1 FAMS" : GedRed.sDaI(43, n) &= If(GedRed.sDaI(43, n) = "", "", ";") & s2
             End Select
-            If s1 = sHeimTag Then GedRed.sDaI(20, n) = If(boHeimPlac, BuildPlac(SubVal(r, i, "PLAC")), s2)
-            If s1 = sLivTag AndAlso GedRed.sDaI(18, n) = "" Then GedRed.sDaI(18, n) = If(boLivPlac, BuildPlac(SubVal(r, i, "PLAC")), s2)
+            If IsDef(r, i, s1, s2, sHeimTag, bHeimMeth) Then GedRed.sDaI(20, n) = If(boHeimPlac, BuildPlac(SubVal(r, i, "PLAC")), s2)
+            If IsDef(r, i, s1, s2, sLivTag, bLivMeth) AndAlso GedRed.sDaI(18, n) = "" Then GedRed.sDaI(18, n) = If(boLivPlac, BuildPlac(SubVal(r, i, "PLAC")), s2)
             If iEv > 0 Then
                 If GedRed.sDaI(iEv, n) = "" Then GedRed.sDaI(iEv, n) = SubVal(r, i, "DATE")
                 If GedRed.sDaI(iEv + 1, n) = "" Then GedRed.sDaI(iEv + 1, n) = BuildPlac(SubVal(r, i, "PLAC"))
@@ -385,14 +394,14 @@ Public Class GedEin
         Next
     End Sub
 
-    ' Parents by FAMC PEDI: birth (or none) always; uncertain with chkElternU, else as the
+    ' Parents by FAMC PEDI (each group with the profile's further terms): birth (or none) always; uncertain with chkElternU, else as the
     ' further-parents options (chkNebEltern U/A/P/S, panel enabled) admit.
     Private Function Admit(sPedi As String) As Boolean
         Dim s As String = ";" & sPedi.ToLower & ";", boN As Boolean = GedRed.pnlNebEltern.Enabled
-        If ";;birth;biological;biologisch;natural;natürlich;geburt;leiblich;ehelich;".Contains(s) Then Return True
-        If ";?;uncertain;unknown;unbekannt;unsicher;challenged;".Contains(s) Then Return GedRed.chkElternU.Checked OrElse boN AndAlso GedRed.chkNebElternU.Checked
-        If ";adopted;adoptiert;".Contains(s) Then Return boN AndAlso GedRed.chkNebElternA.Checked
-        If ";foster;pflege;".Contains(s) Then Return boN AndAlso GedRed.chkNebElternP.Checked
+        If (";;birth;biological;biologisch;natural;natürlich;geburt;leiblich;ehelich;" & sElKi(1) & ";").Contains(s) Then Return True
+        If (";?;uncertain;unknown;unbekannt;unsicher;challenged;" & sElKi(2) & ";").Contains(s) Then Return GedRed.chkElternU.Checked OrElse boN AndAlso GedRed.chkNebElternU.Checked
+        If (";adopted;adoptiert;" & sElKi(0) & ";").Contains(s) Then Return boN AndAlso GedRed.chkNebElternA.Checked
+        If (";foster;pflege;" & sElKi(3) & ";").Contains(s) Then Return boN AndAlso GedRed.chkNebElternP.Checked
         Return boN AndAlso GedRed.chkNebElternS.Checked
     End Function
 
