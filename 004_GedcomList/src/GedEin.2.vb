@@ -108,7 +108,8 @@ Partial Public Class GedEin
                     iB += 1
                     Dim s2 As String = "", sT2 As String = ""
                     SplitTagMerkmal(s2, sT2, sBuff(iB))
-                    If s2 = "2 PLAC" Then
+                    ' Married name method 3 and occupation method 1 have it in the EVEN value, not in its PLAC.
+                    If s2 = "2 PLAC" AndAlso Not ((r = 6 AndAlso bGedMeth(6) = 3) OrElse (r = 0 AndAlso bGedMeth(0) = 1)) Then
                         AddDat(col, BuildPlac(sT2, IIf(s1 = "1 RESI", "A"c, "I"c)))
                     ElseIf sTyp <> "" AndAlso s2 <> "2 TYPE" AndAlso sTagDef(r, 1) <> "2 PLAC" AndAlso sT <> "" Then
                         AddDat(col, sT) : sT = ""

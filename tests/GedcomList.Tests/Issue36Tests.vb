@@ -1,0 +1,13 @@
+' Issue 36: married name and occupation given as EVEN value + TYPE ("Merkmal 1") leave out the event's place.
+Partial Public Class GedcomListTests
+
+    <Fact>
+    Public Sub Issue36_EvenValueMethods_WithoutPlace()
+        Dim frm As GedList = Setup("txtOutT1", "04;0;;;;;;90")
+        Profile("1 NAME Johann /Müller/", "1 EVEN Huber-Keller|2 TYPE Ehename|2 DATE 1880|2 PLAC Bern|1 EVEN Schmied|2 TYPE Beruf|2 PLAC Thun",
+                "grpSpezDef=0001100", "grpMarNamMeth=00100", "txtMarNam=_EHENAME;_MARN;Ehename;FamNam", "grpOccuMeth1=100", "txtOccu1=Beruf;Beruf")
+        frm.StartList()
+        Assert.StartsWith("""2"";""Müller, Johann"";""I1"";""Huber-Keller"";""Bern, Schweiz"";""Schmied"";", Csv()(2))
+    End Sub
+
+End Class
