@@ -912,7 +912,7 @@ Partial Public Class GedEin
                     End If
                 Case "2 CAUS" : If typ = 2 Then OFB.sDaI(24, r) &= If(OFB.sDaI(24, r).Length > 0, ", ", "") & s2
                     SkipSubLvl("3"c, iB)
-                Case "2 AGE" : If typ = 2 Then OFB.sDaI(39, r) = "(" & s2 & ")"
+                Case "2 AGE" : If typ = 2 Then OFB.sDaI(39, r) &= If(OFB.sDaI(39, r).Length > 0, ", ", "") & "(" & s2 & ")"
                     SkipSubLvl("3"c, iB)
                 Case "2 OBJE" : Dim m As String = "" : GetSubLvlO_IF("2"c, s1, s2, iB, m, "I"c)
                 Case "2 ADDR"
@@ -1075,8 +1075,8 @@ Partial Public Class GedEin
             End Select
             i += 1
         End While
-        ' A non-marital union (definition 5; method 2: every family not marked as marriage) shows sign o-o.
-        If bFstat = 2 OrElse (bFstat = 0 AndAlso OFB.bGedMeth(5) = 2) Then OFB.boDaF(0, r) = False
+        ' A non-marital union (definition 5; method 2: every family not marked as marriage) shows sign o-o, a marked one oo.
+        If bFstat = 2 OrElse (bFstat = 0 AndAlso OFB.bGedMeth(5) = 2) Then OFB.boDaF(0, r) = False Else If bFstat = 1 Then OFB.boDaF(0, r) = True
         OFB.sDaF(17, r) = sChil
         ' Children know their parents: iDaI(1) mother, iDaI(2) father (1-based, 0 none).
         If sChil.Length > 0 Then

@@ -140,6 +140,7 @@ Partial Public Class GedEin
         Dim iCnt1, iLogAlt As Integer
         iMaxBuf = 30
         If sBuff.Length <> iMaxBuf Then ReDim sBuff(iMaxBuf)
+        aLogDate.Clear()
 
         GetDateTexte(True, sDatVG, sMonG, bDatVG, bMonG, iDatV2And, iDatV2To, True)
         ' Ged-Header einlesen: nur um BOM und bCharset 
@@ -236,7 +237,7 @@ Partial Public Class GedEin
 
         oLogFile.WriteLine(lMb(31) & iCntGed.ToString("#,##0"))
         oLogFile.WriteLine(lMb(32) & iLogG.ToString("#,##0") & IIf(aLogDate.Count > 0,
-                           InsDat(lMs(29), aLogDate.Count, ">" & thisYear, "", ""), ""))
+                           ", " & InsDat(lMs(29), aLogDate.Count, ">" & thisYear, "", ""), ""))
         If boObjeErr AndAlso boMedAus Then oLogFile.WriteLine(InsDat(lMs(177), sMedPath, "", "", ""))
         CheckSex()
         If boGedErr Then Exit Sub
