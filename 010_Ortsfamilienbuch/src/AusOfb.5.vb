@@ -420,8 +420,9 @@ Partial Public Class AusOfb
                  OFB.iKiEl(2, iLfdKE) = OFB.iDaI(2, idP) AndAlso
                  OFB.sKiEl(2, OFB.iKiEl(3, iLfdKE)) = OFB.sKiEl(3, OFB.iKiEl(3, iLfdKE))
           If KeKo OrElse (OFB.iKiEl(1, iLfdKE) < 0 AndAlso OFB.iKiEl(2, iLfdKE) < 0) Then
-            ' A leading ", " in the note is cut by OFB.lTc characters.
-            OfbAus(tr & BuildKiElNam(OFB.sKiEl(2, OFB.iKiEl(3, iLfdKE))) & OFB.lOu(283) & OFB.sKiEl(0, OFB.iKiEl(3, iLfdKE)).Substring(IIf(OFB.sKiEl(0, OFB.iKiEl(3, iLfdKE)).StartsWith(", "), OFB.lTc, 0)))
+            ' The word alone; a note follows after ", " (a leading ", " in the note is cut by OFB.lTc characters).
+            Dim sNo As String = OFB.sKiEl(0, OFB.iKiEl(3, iLfdKE))
+            OfbAus(tr & BuildKiElNam(OFB.sKiEl(2, OFB.iKiEl(3, iLfdKE))).TrimEnd & If(sNo.Length > 0, ", " & sNo.Substring(If(sNo.StartsWith(", "), OFB.lTc, 0)), ""))
           Else
             If OFB.sKiEl(2, OFB.iKiEl(3, iLfdKE)) = OFB.sKiEl(3, OFB.iKiEl(3, iLfdKE)) AndAlso
                OFB.sKiEl(2, OFB.iKiEl(3, iLfdKE)) <> "" Then

@@ -341,7 +341,7 @@ Partial Public Class AusOfb
                 Case 15 : If OFB.sDaI(25, j).Length > 0 Then OfbAus(s & OFB.sNam(0) & OFB.sSc(0, 20) & OFB.sDaI(25, j) & OFB.sSc(1, 20))
             End Select
         Next
-        If OFB.boDf(0, 26) AndAlso typ = 0 Then AusAdop(j, False, ", ")
+        If If(typ = 0, OFB.boDf(0, 26), OFB.boAdoKind) Then AusAdop(j, typ > 0, ", ") ' children as the other child branches
         ' Relations of no event at the end, as AusPerson9Daten writes them (the callers selected those of j).
         If OFB.boWeiBez AndAlso OFB.iRecBeI > 0 Then AusWeiBezI(8, sT)
         If OFB.boFontDf Then OfbAus(OFB.sSc(1, 17))

@@ -71,7 +71,7 @@ Partial Public Class OFB
             boEltPartKind = D.chkEltPartKind.Checked : boPartPartKind = D.chkPartPartKind.Checked
             bNrSchema = Math.Max(0, D.cmbNrSchema.SelectedIndex) : bAnzGenerat = CInt(D.nudAnzGenerat.Value) ' 0 generations: all (SelectPerson4)
         Else
-            boPartner = True : boEltern = If(bTyp = 9, D.chkElternElim.Checked, Not D.chkElternElim.Checked) : boGeschw = False
+            boPartner = True : boEltern = If(bTyp = 9, D.chkElternElim.Checked, bTyp <> 2 OrElse Not D.chkElternElim.Checked) : boGeschw = False
             boKind4 = Not (bTyp = 1 AndAlso boNoChild) ' "Unterdrücke alle Kinder" (type 1)
             boPartPart = False : boAllKomp4 = False : boAllKomp4F = False : bo1Link = False : bo1List = False : bo1Elt = False
         End If
