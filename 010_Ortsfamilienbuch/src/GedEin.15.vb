@@ -398,14 +398,15 @@ Partial Public Class GedEin
     End Sub
 
     Private Function BuildDateGP(ByVal sDat As String, ByVal boDs As Boolean,
-                                ByVal sLvl As String, ByVal iB As Integer, Optional ByVal tz As String = "") As String
+                                ByVal sLvl As String, ByVal iB As Integer, Optional ByVal tz As String = "", Optional ByVal boY As Boolean = False) As String
         Dim sD As String
         Dim bDa(3) As Integer
         Dim sDa() As String = {"", "", ""}
         Dim S1, s2 As String
         Dim boDa As Boolean
         Dim iDsJd As Integer = CInt(IIf(cRtyp = "F"c, OFB.bDaF(4, OFB.iRecFd), IIf(cRtyp = "I"c, OFB.bDaI(8, OFB.iRecId), False)))
-        Dim bU As Boolean = (iDsJd = 2 OrElse (iDsJd = 9 AndAlso boDs AndAlso OFB.boDs1(6)))
+        ' boY: the year only ("Datumformat - nur Jahreszahl" of the data field), as the year-only protection does.
+        Dim bU As Boolean = boY OrElse (iDsJd = 2 OrElse (iDsJd = 9 AndAlso boDs AndAlso OFB.boDs1(6)))
         Dim bMo As Boolean = (iDsJd = 3 OrElse (iDsJd = 9 AndAlso boDs AndAlso OFB.boDs1(3)))
         Dim bStd As Boolean = (iDsJd = 9 AndAlso boDs AndAlso OFB.boDs1(0))
         If sDat.Length = 0 Then

@@ -314,7 +314,7 @@ Partial Public Class GedEin
     GetConcCont = sDat
   End Function
 
-  Private Sub GetSubLvlNo(ByVal cLvl As Char, ByVal sLvl As String, ByVal att As String, ByRef iB As Int32, ByRef dat As String)
+  Private Sub GetSubLvlNo(ByVal cLvl As Char, ByVal sLvl As String, ByVal att As String, ByRef iB As Int32, ByRef dat As String, Optional ByRef sVal As String = "", Optional ByVal boY As Boolean = False)
     'Ursprüngliche Werte der Datenposten einlesen
     'Data element with several fixed sub elements:
     Dim cLvl1 As Char = Chr(1 + Asc(cLvl))
@@ -334,7 +334,7 @@ Partial Public Class GedEin
       Select Case Tag
         Case "2 DATE"
           sTyp = IIf(sRes.Length = 0, "", ", ")
-          sDat = BuildDateGP(sRes, False, sLvl, iB, sTyp) 'neutrale Verarbeitung (tot <999 ...)
+          sDat = BuildDateGP(sRes, False, sLvl, iB, sTyp, boY) 'neutrale Verarbeitung (tot <999 ...), boY: nur Jahreszahl
           GetSubLvlDate("3"c, Tag, sDat, iB)
         Case "2 NOTE", "2 SNOTE" 'Note
           sTyp = ""
@@ -357,8 +357,9 @@ Partial Public Class GedEin
       If i2 >= 0 Then aAtt(i1) = CType(aNamAllEve(i2), String)
     Next
 
-    ' With an empty att, only the date, note and source text remain.
-    sTyp = Join(aAtt, ",").Replace(",", ", ") & sDat & sNor
+    ' With an empty att, only the date, note and source text remain. sVal: the bare value.
+    sVal = Join(aAtt, ",").Replace(",", ", ")
+    sTyp = sVal & sDat & sNor
     If sTyp.Length > 0 Then dat &= IIf(dat.Length = 0, "", ", ") & sTyp
   End Sub
 

@@ -675,14 +675,10 @@ Partial Public Class GedEin
                 Case "1 DEAT" : boDead = True : GetSubLvlEventBCDB(2, sTag, i)
                 Case "1 BURI" : boDead = True : GetSubLvlEventBCDB(3, sTag, i)
                 Case "1 CREM" : If OFB.sDaI(12, r) = "0000.00.00" AndAlso OFB.sDaI(13, r) = "" Then GetSubLvlEventBCDB(3, sTag, i) Else SkipSubLvl("2"c, i)
-                Case "1 OCCU"
-                    s = "" : GetSubLvlNo("2"c, sTag, att, i, s)
-                    If s.Length > 0 Then OFB.sDaI(16, r) &= If(OFB.sDaI(16, r).Length > 0, ", ", "") & s : OFB.sDaI(32, r) = If(OFB.sDaI(32, r) = "", att, OFB.sDaI(32, r))
+                Case "1 OCCU" : AddNo(16, sTag, att, i) : OFB.sDaI(32, r) = If(OFB.sDaI(32, r) = "", att, OFB.sDaI(32, r))
                 Case "1 RELI" : AddNo(21, sTag, att, i)
                 Case "1 EDUC" : AddNo(22, sTag, att, i)
-                Case "1 RESI"
-                    s = "" : GetSubLvlResi("2"c, sTag, att, i, s, OFB.bGedMeth(7) = 2)
-                    If s.Length > 0 Then OFB.sDaI(18, r) &= If(OFB.sDaI(18, r).Length > 0, ", ", "") & s
+                Case "1 RESI" : AddResi(18, sTag, att, i, OFB.bGedMeth(7) = 2)
                 Case "1 NOTE", "1 SNOTE"
                     s = "" : GetSubLvlNote("2"c, sTag, att, i, ", ", s, 9, "", "")
                     If s.StartsWith(", ") Then s = s.Substring(2)
@@ -718,8 +714,7 @@ Partial Public Class GedEin
                     ElseIf sTag = sTagDef(14, 0) AndAlso sTag.Length > 0 Then
                         AddDef(70, 14, sTag, att, i)
                     ElseIf sTag = sTagDef(3, 0) AndAlso sTag.Length > 0 Then
-                        s = "" : GetSubLvlResi("2"c, sTag, att, i, s)
-                        If s.Length > 0 Then OFB.sDaI(18, r) &= If(OFB.sDaI(18, r).Length > 0, ", ", "") & s
+                        AddResi(18, sTag, att, i)
                     ElseIf sTag = sTagDef(0, 0) AndAlso sTag.Length > 0 Then
                         OFB.sDaI(15, r) = att : SkipSubLvl("2"c, i)
                     ElseIf IsSpGrp(sTag, OFB.bSgI, OFB.sSpGpI, 1) Then
@@ -736,12 +731,6 @@ Partial Public Class GedEin
         If OFB.sDaI(1, r).Length = 0 AndAlso OFB.sDaI(0, r).Length = 0 Then OFB.sDaI(0, r) = ""
         If OFB.sDaI(19, r) = "" Then OFB.sDaI(19, r) = "U"
         OFB.sDaI(63, r) = OFB.sDaI(19, r)
-        ' Place of living (37), home place (38), occupation (40) and farm name (71) with their
-        ' comments; without comments the plain field.
-        If OFB.sDaI(37, r) = "" Then OFB.sDaI(37, r) = OFB.sDaI(18, r)
-        If OFB.sDaI(38, r) = "" Then OFB.sDaI(38, r) = OFB.sDaI(20, r)
-        If OFB.sDaI(40, r) = "" Then OFB.sDaI(40, r) = OFB.sDaI(16, r)
-        If OFB.sDaI(71, r) = "" Then OFB.sDaI(71, r) = OFB.sDaI(70, r)
         ' boDaI(4): the person is dead (DEAT or BURI present), also without a date
         OFB.boDaI(4, r) = boDead
         If OFB.bDs1Typ = 0 Then
@@ -777,25 +766,45 @@ Partial Public Class GedEin
         Return False
     End Function
 
-    ' A data field with date, note and source (GetSubLvlNo) appended to column k.
+    ' A data field with date, note and source (GetSubLvlNo) into column k (AddCol).
     Private Sub AddNo(ByVal k As Integer, ByVal sTag As String, ByVal att As String, ByRef i As Integer)
-        Dim s As String = ""
-        GetSubLvlNo("2"c, sTag, att, i, s)
-        If s.Length > 0 Then OFB.sDaI(k, OFB.iRecId) &= If(OFB.sDaI(k, OFB.iRecId).Length > 0, ", ", "") & s
+        Dim s As String = "", v As String = ""
+        GetSubLvlNo("2"c, sTag, att, i, s, v, DateY(k))
+        AddCol(k, v, s)
     End Sub
+
+    ' A place with address and date (GetSubLvlResi) into column k (AddCol).
+    Private Sub AddResi(ByVal k As Integer, ByVal sTag As String, ByVal att As String, ByRef i As Integer, Optional ByVal boAdr As Boolean = False)
+        Dim s As String = "", v As String = ""
+        GetSubLvlResi("2"c, sTag, att, i, s, boAdr, v, DateY(k))
+        AddCol(k, v, s)
+    End Sub
+
+    ' The bare value v to column k; the text s with date, notes and sources to the column of the data fields
+    ' "Zusatz Beruf/Bürg+Lebensort/Hofname" (16: 40, 18: 37, 20: 38, 70: 71). Religion 21 and education 22 hold s.
+    Private Sub AddCol(ByVal k As Integer, ByVal v As String, ByVal s As String)
+        Dim r As Integer = OFB.iRecId, z As Integer = Array.IndexOf({16, 18, 20, 70}, k)
+        If z >= 0 AndAlso v.Length > 0 Then OFB.sDaI(k, r) &= If(OFB.sDaI(k, r).Length > 0, ", ", "") & v
+        If z >= 0 Then k = {40, 37, 38, 71}(z)
+        If s.Length > 0 Then OFB.sDaI(k, r) &= If(OFB.sDaI(k, r).Length > 0, ", ", "") & s
+    End Sub
+
+    ' "Datumformat - nur Jahreszahl" of column k: boDateY 0 education 22, 1 occupation 16, 2 religion 21, 3 living place 18.
+    Private Function DateY(ByVal k As Integer) As Boolean
+        Dim y As Integer = Array.IndexOf({22, 16, 21, 18}, k)
+        Return y >= 0 AndAlso boDateY(y)
+    End Function
 
     ' A profile-defined tag sTagDef(d) into column k: with method 2 (tag and 2 PLAC) its place, else as AddNo.
     Private Sub AddDef(ByVal k As Integer, ByVal d As Integer, ByVal sTag As String, ByVal att As String, ByRef i As Integer)
-        If sTagDef(d, 1) <> "2 PLAC" Then AddNo(k, sTag, att, i) : Exit Sub
-        Dim s As String = "" : GetSubLvlResi("2"c, sTag, att, i, s)
-        If s.Length > 0 Then OFB.sDaI(k, OFB.iRecId) &= If(OFB.sDaI(k, OFB.iRecId).Length > 0, ", ", "") & s
+        If sTagDef(d, 1) <> "2 PLAC" Then AddNo(k, sTag, att, i) Else AddResi(k, sTag, att, i)
     End Sub
 
     ' An EVEN/FACT (call name: its profile tag) that a profile definition marks by its value and 2 PLAC
     ' (method 3) or by its 2 TYPE (methods 4 and 5, occupation, call name method 3) goes to the column of
     ' the definition's tag method: home place 20, living place 18, farm name 70, occupation 16, call name 55.
     Private Function AddDefTyp(ByVal sTag As String, ByVal att As String, ByRef i As Integer) As Boolean
-        Dim typ As String = "", s As String = "", j As Integer = i + 1
+        Dim typ As String = "", j As Integer = i + 1
         Do While j < iBuff AndAlso sBuff(j)(0) > "1"c AndAlso Not sBuff(j).StartsWith("2 TYPE ") : j += 1 : Loop
         If j < iBuff AndAlso sBuff(j).StartsWith("2 TYPE ") Then typ = sBuff(j).Substring(7).Trim
         Dim d() As Integer = {2, 3, 14, 9, 11}, k() As Integer = {20, 18, 70, 16, 55}
@@ -803,8 +812,7 @@ Partial Public Class GedEin
             If sTagDef(d(n), 2).Length > 0 AndAlso If(sTagDef(d(n), 1) = "2 PLAC", att, typ) = sTagDef(d(n), 2) AndAlso
                If(n = 4, sTag = sTagDef(11, 0), sTag = "1 EVEN" OrElse sTag = "1 FACT") Then
                 If n = 4 Then OFB.sDaI(55, OFB.iRecId) = att.Replace("/", "").Trim : SkipSubLvl("2"c, i) : Return True
-                GetSubLvlResi("2"c, sTag, If(sTagDef(d(n), 1) = "2 PLAC", "", att), i, s)
-                If s.Length > 0 Then OFB.sDaI(k(n), OFB.iRecId) &= If(OFB.sDaI(k(n), OFB.iRecId).Length > 0, ", ", "") & s
+                AddResi(k(n), sTag, If(sTagDef(d(n), 1) = "2 PLAC", "", att), i)
                 Return True
             End If
         Next
@@ -932,8 +940,9 @@ Partial Public Class GedEin
         OFB.sDaI(33 + typ, r) &= sX
     End Sub
 
-    ' A residence: place, address and date as one text; with boAdr (address method 2) the address goes to column 25 (its date stays only with a place).
-    Private Sub GetSubLvlResi(ByVal cLvl As Char, ByVal sLvl As String, ByVal att As String, ByRef iB As Integer, ByRef dat As String, Optional ByVal boAdr As Boolean = False)
+    ' A residence: place, address and date as one text, sVal without the date (boY: its year only); with boAdr (address
+    ' method 2) the address goes to column 25 (its date stays only with a place).
+    Private Sub GetSubLvlResi(ByVal cLvl As Char, ByVal sLvl As String, ByVal att As String, ByRef iB As Integer, ByRef dat As String, Optional ByVal boAdr As Boolean = False, Optional ByRef sVal As String = "", Optional ByVal boY As Boolean = False)
         Dim s1 As String = "", s2 As String = "", sD As String = "", sP As String = att, sA As String = ""
         Do While iB < iBuff - 1 AndAlso cLvl <= sBuff(iB + 1)(0)
             iB += 1
@@ -947,13 +956,14 @@ Partial Public Class GedEin
                 Case cLvl & " PHON", cLvl & " EMAIL", cLvl & " FAX", cLvl & " WWW", cLvl & " URL"
                     Dim x As String = "" : GetSubLvlAddrPEFW(cLvl, s1, s2, iB, x)
                     If x.Length > 0 Then sA &= If(sA.Length > 0, ", ", "") & x
-                Case cLvl & " DATE" : sD = BuildDateGP(s2, OFB.boDaI(0, OFB.iRecId), sLvl, iB, " ")
+                Case cLvl & " DATE" : sD = BuildDateGP(s2, OFB.boDaI(0, OFB.iRecId), sLvl, iB, " ", boY)
                 Case cLvl & " TYPE" : If sLvl <> "1 EVEN" AndAlso sLvl <> "1 FACT" Then SkipLogFile(s1, iB, sLvl, "")
                 Case Else : SkipLogFile(s1, iB, sLvl, "")
             End Select
         Loop
         If boAdr AndAlso sA.Length > 0 Then OFB.sDaI(25, OFB.iRecId) &= If(OFB.sDaI(25, OFB.iRecId).Length > 0, ", ", "") & sA : sA = "" : sD = If(sP.Length > 0, sD, "")
-        dat = sP & If(sA.Length > 0, If(sP.Length > 0, ", ", "") & sA, "") & If(boDateY(3), sD, "")
+        sVal = sP & If(sA.Length > 0, If(sP.Length > 0, ", ", "") & sA, "")
+        dat = sVal & sD
     End Sub
 
     ' A selected person event or attribute: label, value, type, date, place, notes, sources.
