@@ -108,9 +108,11 @@ Partial Public Class GedEin
                     iB += 1
                     Dim s2 As String = "", sT2 As String = ""
                     SplitTagMerkmal(s2, sT2, sBuff(iB))
-                    ' Married name method 3 and occupation method 1 have it in the EVEN value, not in its PLAC.
-                    If s2 = "2 PLAC" AndAlso Not ((r = 6 AndAlso bGedMeth(6) = 3) OrElse (r = 0 AndAlso bGedMeth(0) = 1)) Then
-                        AddDat(col, BuildPlac(sT2, IIf(s1 = "1 RESI", "A"c, "I"c)))
+                    ' Married name method 3 and the occupation by value (methods 0, 1, 4) have it in the value;
+                    ' their PLAC is an event place only.
+                    If s2 = "2 PLAC" Then
+                        sT2 = BuildPlac(sT2, IIf(s1 = "1 RESI", "A"c, "I"c))
+                        If Not ((r = 6 AndAlso bGedMeth(6) = 3) OrElse (r = 0 AndAlso bGedMeth(0) <> 2 AndAlso bGedMeth(0) <> 3)) Then AddDat(col, sT2)
                     ElseIf sTyp <> "" AndAlso s2 <> "2 TYPE" AndAlso sTagDef(r, 1) <> "2 PLAC" AndAlso sT <> "" Then
                         AddDat(col, sT) : sT = ""
                     End If
