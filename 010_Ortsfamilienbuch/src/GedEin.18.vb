@@ -854,7 +854,7 @@ Partial Public Class GedEin
             End Select
         Loop
         s = "" : Trans2Tag2Dat(s)
-        If s.Length > 0 Then OFB.sDaI(39, r) &= s.Substring(If(s.StartsWith(", "), 2, 0))
+        If s.Length > 0 Then OFB.sDaI(39, r) &= If(OFB.sDaI(39, r).Length > 0, ", ", "") & s.Substring(If(s.StartsWith(", "), 2, 0))
     End Sub
 
     ' The name without its leading prefix text.

@@ -1,0 +1,21 @@
+' Issue 35 (3) re-checked: a NAME line after the DEAT line with AGE joins the age and the name
+' addition with a separator.
+<Collection("OFB")>
+Public Class Recheck35aTests
+    <Fact>
+    Public Sub NameAfterDeathWithAge_AdditionJoinedWithSeparator()
+        Dim f As OFB = OfbTests.Setup()
+        Dim p As String = Path.Combine(Path.GetDirectoryName(OfbTests.GedPath()), "dorf.ogp")
+        File.WriteAllLines(p, {"// OFB GEDCOM profile, Version 8.1.5", "Tag2AddName=_AKA;genannt", "grpStdDef=1110"})
+        OFB.Ofd.TransOfdData("GedProfFile", p)
+        Dim out As String = OfbTests.UseGed({"0 HEAD", "1 CHAR UTF-8", "0 @I1@ INDI", "1 SEX M", "1 DEAT", "2 DATE 1870", "2 AGE 70y",
+            "1 NAME Hans /Kunz/", "2 _AKA Pitt", "1 FAMS @F1@", "0 @I2@ INDI", "1 NAME Eva /Berg/", "1 SEX F", "1 FAMS @F1@",
+            "0 @F1@ FAM", "1 HUSB @I1@", "1 WIFE @I2@", "1 MARR", "2 DATE 1825", "0 TRLR"})
+        Dim zn As Boolean = OFB.DfOpt.chkKommName.Checked
+        OFB.DfOpt.chkKommName.Checked = True
+        f.cmbOfbTyp.SelectedIndex = 0
+        Assert.True(f.AusgabeStart(), OFB.TssText())
+        OFB.DfOpt.chkKommName.Checked = zn
+        Assert.Contains("(70y), <span class=""fn"">genannt:</span>Pitt", File.ReadAllText(Path.Combine(out, "dorf_1.htm")))
+    End Sub
+End Class
