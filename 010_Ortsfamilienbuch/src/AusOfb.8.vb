@@ -238,7 +238,7 @@ Partial Public Class AusOfb
     Private Sub AusPartnerVonKind(ByVal j As Integer, ByVal sArr(,) As String, ByVal iAnz As Integer)
         For i As Integer = 0 To iAnz - 1
             Dim p As Integer = CInt(sArr(3, i)), f As Integer = CInt(sArr(0, i))
-            OfbAus(" " & OFB.sSc(0, 8) & "oo" & OFB.sSc(1, 8) & " ")
+            OfbAus(" ")
             If p > -1 Then
                 OfbAus(AusNameSex(p, 3, OFB.bNamFrmOt3, False, False, False, False, True, False, OFB.boAltNamInKlam))
                 AusDatumMD(f, False, False, " ", "", ", ")
