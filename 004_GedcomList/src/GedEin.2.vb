@@ -99,20 +99,23 @@ Partial Public Class GedEin
         ' Place method 3 marks the EVEN/FACT by its value (sTagDef(r, 2)) and has the place in its PLAC.
         For Each r As Int32 In {0, 3, 2, 6}
             Dim col As Int32 = {16, 0, 20, 18, 0, 0, 22}(r)
-            If (sTagDef(r, 0) <> "" AndAlso s1 = sTagDef(r, 0)) OrElse (r = 0 AndAlso (bGedMeth(0) = 0 OrElse bGedMeth(0) = 2) AndAlso s1 = "1 OCCU") OrElse (sTagDef(r, 0) = "" AndAlso sTagDef(r, 2) <> "" AndAlso sTyp = sTagDef(r, 2)) OrElse
+            If (sTagDef(r, 0) <> "" AndAlso s1 = sTagDef(r, 0)) OrElse (r = 0 AndAlso (bGedMeth(0) = 0 OrElse bGedMeth(0) = 2) AndAlso s1 = "1 OCCU") OrElse (sTagDef(r, 0) = "" AndAlso sTagDef(r, 2) <> "" AndAlso sTagDef(r, 1) <> "2 PLAC" AndAlso sTyp = sTagDef(r, 2)) OrElse
                (r = 3 AndAlso bGedMeth(3) = 6 AndAlso s1 = "1 RESI") OrElse (sTagDef(r, 1) = "2 PLAC" AndAlso sT <> "" AndAlso sT = sTagDef(r, 2) AndAlso (s1 = "1 EVEN" OrElse s1 = "1 FACT")) Then
                 boUsed = True
-                ' The value itself, or its level-2 PLAC where the method asks for a place.
+                ' The value itself, or its level-2 PLAC where the method asks for a place (TYPE + PLAC: home and
+                ' living place method 5, married name method 4, occupation method 3: the PLAC only).
+                If ((r = 2 OrElse r = 3) AndAlso bGedMeth(r) = 5) OrElse (r = 6 AndAlso bGedMeth(6) = 4) OrElse (r = 0 AndAlso bGedMeth(0) = 3) Then sT = ""
                 If sTagDef(r, 1) <> "2 PLAC" AndAlso sT <> "" AndAlso sTyp = "" Then AddDat(col, sT)
                 Do While iB < iBuff - 1 AndAlso "2"c <= sBuff(iB + 1).Chars(0)
                     iB += 1
                     Dim s2 As String = "", sT2 As String = ""
                     SplitTagMerkmal(s2, sT2, sBuff(iB))
-                    ' Married name method 3 and the occupation by value (methods 0, 1, 4) have it in the value;
-                    ' their PLAC is an event place only.
+                    ' Married name method 3, the occupation by value (methods 0, 1, 4) and the home and living
+                    ' place by value (methods 1, 4) have it in the value; their PLAC is an event place only.
                     If s2 = "2 PLAC" Then
                         sT2 = BuildPlac(sT2, IIf(s1 = "1 RESI", "A"c, "I"c))
-                        If Not ((r = 6 AndAlso bGedMeth(6) = 3) OrElse (r = 0 AndAlso bGedMeth(0) <> 2 AndAlso bGedMeth(0) <> 3)) Then AddDat(col, sT2)
+                        If Not ((r = 6 AndAlso bGedMeth(6) = 3) OrElse (r = 0 AndAlso bGedMeth(0) <> 2 AndAlso bGedMeth(0) <> 3) OrElse
+                                ((r = 2 OrElse r = 3) AndAlso (bGedMeth(r) = 1 OrElse bGedMeth(r) = 4))) Then AddDat(col, sT2)
                     ElseIf sTyp <> "" AndAlso s2 <> "2 TYPE" AndAlso sTagDef(r, 1) <> "2 PLAC" AndAlso sT <> "" Then
                         AddDat(col, sT) : sT = ""
                     End If
