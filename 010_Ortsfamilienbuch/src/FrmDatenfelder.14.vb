@@ -310,8 +310,9 @@ Partial Public Class FrmDatenfelder
     Private Function DatGrpArr(ByRef n As Integer, ByRef sNam() As String) As Integer()
         sNam = Nothing
         Select Case cmbDatGrp.SelectedIndex
-            Case 0 : n = OFB.bAnzOutI : Return OFB.bOutIo
-            Case 1 : n = OFB.bAnzOutF : Return OFB.bOutFo
+            Case 0 : n = OFB.bAnzOutI : sNam = {chkHofname, chkKarteiNr, chkLebensOrt, chkBuergOrt, chkAusbild, chkBeruf, chkQuelleP, chkReligion, chkDivers,
+                chkSpGrpPers, chkStdAtt, chkStdEvePers, chkStdLds, chkKommPers, chkAdresse}.Select(Function(c) c.Text).ToArray : Return OFB.bOutIo ' fields 1-15 as dfI (OFB.12.vb)
+            Case 1 : n = OFB.bAnzOutF : sNam = {chkSpGrpEhe, chkStdLds, chkStdEveEhe, chkQuelleE, chkKommEhe, chkAdresseF}.Select(Function(c) c.Text).ToArray : Return OFB.bOutFo ' as dfF
             Case 2 : n = OFB.bIattr : sNam = OFB.sIattr : Return OFB.bOutIao
             Case 3 : n = OFB.bIeven : sNam = OFB.sIeven : Return OFB.bOutIeo
             Case 4 : n = OFB.bFeven : sNam = OFB.sFeven : Return OFB.bOutFeo
@@ -324,7 +325,7 @@ Partial Public Class FrmDatenfelder
         Dim n As Integer, sNam() As String = Nothing
         Dim a() As Integer = DatGrpArr(n, sNam)
         Dim k As Integer = lstDatGrp.SelectedIndex
-        lstDatGrp.Items.Clear()
+        lstDatGrp.Items.Clear() : grpDatGrp.Text = cmbDatGrp.Text
         If a Is Nothing Then Exit Sub
         For i As Integer = 0 To Math.Min(n, a.Length) - 1
             Dim s As String = CStr(a(i))

@@ -45,6 +45,14 @@ Partial Public Class OFB
             f.cmbOfbTyp.Items.Clear()
             For i As Integer = 81 To 89 : f.cmbOfbTyp.Items.Add(If(lFd(i), CStr(i - 80))) : Next
             f.cmbOfbTyp.SelectedIndex = Math.Min(k, 8)
+            ' Choice lists of the main window from lFd 160 on, in this order, the chosen entry kept
+            Dim n As Integer = 160
+            For Each c As ComboBox In {f.cmbSex, f.cmbGenSign, f.cmbFormDatum, f.cmbFettName, f.cmbItaName, f.cmbNameCapi, f.cmbNameFont, f.cmbJaTaSort, f.cmbPhonNN, f.cmbPersAll}
+                Dim j As Integer = c.SelectedIndex, m As Integer = c.Items.Count
+                c.Items.Clear()
+                For i As Integer = 0 To m - 1 : c.Items.Add(If(lFd(n + i), CStr(i + 1))) : Next
+                c.SelectedIndex = j : n += m
+            Next
         End If
         If PaFrm IsNot Nothing Then PaFrm.FillLists()
         ' Groups of the naming window
