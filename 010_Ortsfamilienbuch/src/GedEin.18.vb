@@ -940,10 +940,10 @@ Partial Public Class GedEin
         OFB.sDaI(33 + typ, r) &= sX
     End Sub
 
-    ' A residence: place, address and date as one text, sVal without the date (boY: its year only); with boAdr (address
-    ' method 2) the address goes to column 25 (its date stays only with a place).
+    ' A residence: place, address, date, notes and sources as one text, sVal without date, notes and sources (boY: the
+    ' year of the date only); with boAdr (address method 2) the address goes to column 25 (its date and notes stay only with a place).
     Private Sub GetSubLvlResi(ByVal cLvl As Char, ByVal sLvl As String, ByVal att As String, ByRef iB As Integer, ByRef dat As String, Optional ByVal boAdr As Boolean = False, Optional ByRef sVal As String = "", Optional ByVal boY As Boolean = False)
-        Dim s1 As String = "", s2 As String = "", sD As String = "", sP As String = att, sA As String = ""
+        Dim s1 As String = "", s2 As String = "", sD As String = "", sP As String = att, sA As String = "", sN As String = ""
         Do While iB < iBuff - 1 AndAlso cLvl <= sBuff(iB + 1)(0)
             iB += 1
             SplitTagMerkmal(s1, s2, sBuff(iB))
@@ -958,9 +958,14 @@ Partial Public Class GedEin
                     If x.Length > 0 Then sA &= If(sA.Length > 0, ", ", "") & x
                 Case cLvl & " DATE" : sD = BuildDateGP(s2, OFB.boDaI(0, OFB.iRecId), sLvl, iB, " ", boY)
                 Case cLvl & " TYPE" : If sLvl <> "1 EVEN" AndAlso sLvl <> "1 FACT" Then SkipLogFile(s1, iB, sLvl, "")
+                Case cLvl & " NOTE", cLvl & " SNOTE" ' notes and sources as GetSubLvlNo reads them
+                    Dim x As String = "" : GetSubLvlNote(Chr(1 + Asc(cLvl)), s1, s2, iB, ", ", x, 9, OFB.sNam(28), OFB.sNamNo(4)) : If boSsT(9) Then sN &= x
+                Case cLvl & " SOUR"
+                    Dim x As String = "" : GetSubLvlSour(Chr(1 + Asc(cLvl)), s1, s2, iB, ", ", x, 9, OFB.sNam(29), OFB.sNamSo(4)) : If boSsT(10) Then sN &= x
                 Case Else : SkipLogFile(s1, iB, sLvl, "")
             End Select
         Loop
+        sD &= sN
         If boAdr AndAlso sA.Length > 0 Then OFB.sDaI(25, OFB.iRecId) &= If(OFB.sDaI(25, OFB.iRecId).Length > 0, ", ", "") & sA : sA = "" : sD = If(sP.Length > 0, sD, "")
         sVal = sP & If(sA.Length > 0, If(sP.Length > 0, ", ", "") & sA, "")
         dat = sVal & sD
