@@ -650,7 +650,8 @@ Partial Public Class GedEin
         OFB.sDaI(26, r) = xRef.Trim("@"c)
         sRecNSRLO = "" : iRecMedX = 0
         Dim sEve(2) As String : sEve(0) = "" : sEve(1) = "" : sEve(2) = ""
-        If OFB.bDs1Typ = 0 Then Init_sFamC()
+        ' sFamC takes this pass's FAMC rows (with data protection they are in sDaI 62 already) and the ADOP rows (GetSubLvlAdop).
+        Init_sFamC()
         Dim i As Integer = 1
         While i < iBuff
             SplitTagMerkmal(sTag, att, sBuff(i))
@@ -733,11 +734,9 @@ Partial Public Class GedEin
         OFB.sDaI(63, r) = OFB.sDaI(19, r)
         ' boDaI(4): the person is dead (DEAT or BURI present), also without a date
         OFB.boDaI(4, r) = boDead
-        If OFB.bDs1Typ = 0 Then
-            For c As Integer = 0 To iFamC - 1
-                OFB.sDaI(62, r) &= "¤" & sFamC(0, c) & ";" & sFamC(1, c) & ";" & sFamC(2, c) & ";" & sFamC(3, c) & ";" & sFamC(4, c) & ";" & sFamC(5, c) & ";" & sFamC(6, c)
-            Next
-        End If
+        For c As Integer = 0 To iFamC - 1
+            OFB.sDaI(62, r) &= "¤" & sFamC(0, c) & ";" & sFamC(1, c) & ";" & sFamC(2, c) & ";" & sFamC(3, c) & ";" & sFamC(4, c) & ";" & sFamC(5, c) & ";" & sFamC(6, c)
+        Next
         OFB.sDaI(61, r) = sRecNSRLO.TrimStart("¤"c)
         If iRecMedX > 0 Then TransObjeMedX2IF("I"c)
     End Sub
@@ -1090,6 +1089,15 @@ Partial Public Class GedEin
             End Select
             i += 1
         End While
+        ' Standard method: an INDI ADOP naming this family (GetSubLvlAdop: sAdo 1) is by its ADOP value (sAdo 2:
+        ' HUSB, WIFE, else both) an adoption by these parents, set as in BuildAdop.
+        SetAdoIdHW()
+        For k As Integer = 0 To OFB.iRecAdo - 1
+            If OFB.sAdo(1, k) = xRef AndAlso OFB.sAdo(4, k) = "A" Then
+                If OFB.sAdo(2, k) <> "WIFE" Then OFB.iAdo(2, k) = iAdoIdHW(0)
+                If OFB.sAdo(2, k) <> "HUSB" Then OFB.iAdo(1, k) = iAdoIdHW(1)
+            End If
+        Next
         ' A non-marital union (definition 5; method 2: every family not marked as marriage) shows sign o-o, a marked one oo.
         If bFstat = 2 OrElse (bFstat = 0 AndAlso OFB.bGedMeth(5) = 2) Then OFB.boDaF(0, r) = False Else If bFstat = 1 Then OFB.boDaF(0, r) = True
         OFB.sDaF(17, r) = sChil
@@ -1135,7 +1143,15 @@ Partial Public Class GedEin
     End Sub
 
     ' Relations that differ per parent go in one row per parent: AusKiElBez names both parents of a row only for one text.
+    ' A parent the child already has a row with in this family (the other profile method; the family's rows are the
+    ' last ones) is not indexed again, as CheckAdoA keeps an adoption from being indexed twice.
     Private Sub TransKiElRel(ByVal sV As String, ByVal sM As String, ByVal p As Integer)
+        For k As Integer = OFB.iRecKiEl - 1 To 0 Step -1
+            If OFB.sKiEl(1, k) <> xRef Then Exit For
+            If OFB.iKiEl(0, k) = p AndAlso OFB.sKiEl(3, k) <> "" Then sV = ""
+            If OFB.iKiEl(0, k) = p AndAlso OFB.sKiEl(2, k) <> "" Then sM = ""
+        Next
+        If sV & sM = "" Then Exit Sub
         If sV = "" OrElse sM = "" OrElse sV = sM Then Trans2xKiEl(sV, sM, xRef, p) Else Trans2xKiEl(sV, "", xRef, p) : Trans2xKiEl("", sM, xRef, p)
     End Sub
 

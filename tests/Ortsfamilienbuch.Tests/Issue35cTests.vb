@@ -31,7 +31,7 @@ Public Class Issue35cTests
     Public Sub ChildWithoutEntry_Complete_RelationAndAdoption()
         Dim out As String = "", f As OFB = Setup(out)
         Assert.Contains("1830, <span class=""fn"">adopted</span>  (diese Person) und <span class=""fn"">birth</span> Eva Berg", Book(f, out, 1))
-        Assert.Contains("<span class=""fn"">Adoption:</span>1835", Book(f, out, 2))
+        Assert.Contains("<span class=""fn"">Adoption:</span>&nbsp;adoptiert von Hans Kunz", Book(f, out, 2))
     End Sub
 
     ' Both own parents with one word and no note: the word alone.
