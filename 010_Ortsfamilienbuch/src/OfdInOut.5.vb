@@ -129,7 +129,8 @@ Partial Public Class OfdInOut
                 Case "ColFont", "ColPal"
                     OFB.sOcfFile = sVal : f.txtColFontDatei.Text = sVal
                 Case "OutLng"
-                    If sVal.Length > 0 Then OFB.sOfbLng(1) = sVal
+                    ' The output texts of that language, as the settings window loads them (a names file read later overrides)
+                    If sVal.Length > 0 Then OFB.sOfbLng(1) = sVal : OFB.LngR.GetLngData(1) : OFB.AfterLngLoad() : OFB.NaFrm.TransAllOrig2Arr()
                 Case "NamFile" : OFB.sOndFile = sVal : If sVal.Length > 0 AndAlso IO.File.Exists(sVal) Then OFB.NaFrm.GetNamData() : OFB.ApplyOutText()
                 Case "PrefFile" : OFB.sPrefFile = sVal
                 Case "PhonFile" : OFB.sOpdFile = sVal : OFB.PhFrm.LoadOpd(sVal)
