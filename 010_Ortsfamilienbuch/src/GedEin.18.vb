@@ -1146,6 +1146,8 @@ Partial Public Class GedEin
     ' A parent the child already has a row with in this family (the other profile method; the family's rows are the
     ' last ones) is not indexed again, as CheckAdoA keeps an adoption from being indexed twice.
     Private Sub TransKiElRel(ByVal sV As String, ByVal sM As String, ByVal p As Integer)
+        ' A family with one parent gives no text for the missing one: AusKiElBez names the parent of each text.
+        If iAdoIdHW(0) < 0 Xor iAdoIdHW(1) < 0 Then If iAdoIdHW(0) < 0 Then sV = "" Else sM = ""
         For k As Integer = OFB.iRecKiEl - 1 To 0 Step -1
             If OFB.sKiEl(1, k) <> xRef Then Exit For
             If OFB.iKiEl(0, k) = p AndAlso OFB.sKiEl(3, k) <> "" Then sV = ""

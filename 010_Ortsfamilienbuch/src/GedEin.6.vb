@@ -153,8 +153,8 @@ Partial Public Class GedEin
                 End If
             Next
 
-            ' Compacts the flag arrays in place from the lowest removed index. iO never passes iN,
-            ' so no entry is overwritten before it is read.
+            ' Compacts the flag arrays and the FAMC rows (sDaI 62, kept by PrepRecIndiData) in place from the
+            ' lowest removed index. iO never passes iN, so no entry is overwritten before it is read.
             If iX > -1 Then
                 iO = iX
                 For [iN] = iX + 1 To OFB.iRecId - 1
@@ -163,6 +163,7 @@ Partial Public Class GedEin
                     OFB.boDaI(0, iO) = OFB.boDaI(0, [iN])
                     OFB.boDaI(2, iO) = OFB.boDaI(2, [iN])
                     OFB.boDaI(3, iO) = OFB.boDaI(3, [iN])
+                    OFB.sDaI(62, iO) = OFB.sDaI(62, [iN])
                     iO += 1
                 Next
                 For i = [iN] To OFB.iRecId - 1
