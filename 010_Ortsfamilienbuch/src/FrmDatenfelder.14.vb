@@ -32,12 +32,7 @@ Partial Public Class FrmDatenfelder
         grpSrtVorNach.Enabled = t >= 4 AndAlso t <= 6
         chkPlaces.Enabled = t = 3
         ' Data groups of the sort tab
-        If cmbDatGrp.Items.Count = 0 Then
-            For Each i As Integer In {13, 14, 142, 143, 144, 159, 151} : cmbDatGrp.Items.Add(If(OFB.lFd(i), CStr(i))) : Next
-            cmbDatGrp.SelectedIndex = 0
-        Else
-            ShowDatGrp()
-        End If
+        If cmbDatGrp.Items.Count = 0 Then FillDatGrp() Else ShowDatGrp()
         SetDeps()
         CheckClose()
         tssLabel.Text = ""
@@ -306,6 +301,14 @@ Partial Public Class FrmDatenfelder
     End Sub
 
     '---------------------------------------------------------------- order inside the data groups
+    ' The data groups of the sort tab in the program language, the chosen one kept.
+    Public Sub FillDatGrp()
+        Dim d As Integer = Math.Max(0, cmbDatGrp.SelectedIndex)
+        cmbDatGrp.Items.Clear()
+        For Each i As Integer In {13, 14, 142, 143, 144, 159, 151} : cmbDatGrp.Items.Add(If(OFB.lFd(i), CStr(i))) : Next
+        cmbDatGrp.SelectedIndex = d
+    End Sub
+
     ' Order arrays of the groups of cmbDatGrp and the names of their entries.
     Private Function DatGrpArr(ByRef n As Integer, ByRef sNam() As String) As Integer()
         sNam = Nothing

@@ -63,12 +63,7 @@ Partial Public Class OFB
             NaFrm.cmbDatGrp.SelectedIndex = Math.Min(g, 17)
         End If
         ' Data groups of the data field window's sort tab
-        If DfOpt IsNot Nothing Then
-            Dim d As Integer = Math.Max(0, DfOpt.cmbDatGrp.SelectedIndex)
-            DfOpt.cmbDatGrp.Items.Clear()
-            For Each i As Integer In {13, 14, 142, 143, 144, 159, 151} : DfOpt.cmbDatGrp.Items.Add(If(lFd(i), CStr(i))) : Next
-            DfOpt.cmbDatGrp.SelectedIndex = d
-        End If
+        If DfOpt IsNot Nothing Then DfOpt.FillDatGrp()
         BuildDateTexts()
     End Sub
 
