@@ -234,11 +234,11 @@ Partial Public Class AusOfb
         If iAnz > 1 Then Base.SortString_1Z(sArr, 0, iAnz - 1, 1, True)
     End Sub
 
-    ' The partners of a child below the child.
+    ' The partners of a child below the child; types 7 and 8 have no link number before them, so a separator sets them apart.
     Private Sub AusPartnerVonKind(ByVal j As Integer, ByVal sArr(,) As String, ByVal iAnz As Integer)
         For i As Integer = 0 To iAnz - 1
             Dim p As Integer = CInt(sArr(3, i)), f As Integer = CInt(sArr(0, i))
-            OfbAus(" ")
+            OfbAus(If(OFB.bTyp >= 7, ", ", " "))
             If p > -1 Then
                 OfbAus(AusNameSex(p, 3, OFB.bNamFrmOt3, False, False, False, False, True, False, OFB.boAltNamInKlam))
                 AusDatumMD(f, False, False, " ", "", ", ")

@@ -1,5 +1,6 @@
 ' Issue 35 (3) re-checked: a NAME line after the DEAT line with AGE joins the age and the name
-' addition with a separator; a child's partner line shows the family's sign once.
+' addition with a separator; a child's partner line shows the family's sign once,
+' set apart from the child's data also in type 7, where no link number stands before it.
 <Collection("OFB")>
 Public Class Recheck35aTests
     <Fact>
@@ -22,11 +23,17 @@ Public Class Recheck35aTests
     Public Sub ChildPartnerLine_SignOnce()
         Dim f As OFB = OfbTests.Setup()
         Dim out As String = OfbTests.UseGed({"0 HEAD", "1 CHAR UTF-8", "0 @I1@ INDI", "1 NAME Hans /Kunz/", "1 SEX M", "1 FAMS @F1@",
-            "0 @I4@ INDI", "1 NAME Lisa /Kunz/", "1 SEX F", "1 BIRT", "2 DATE 1832", "1 FAMC @F1@", "1 FAMS @F2@",
-            "0 @I5@ INDI", "1 NAME Karl /Stein/", "1 SEX M", "1 FAMS @F2@", "0 @F1@ FAM", "1 HUSB @I1@", "1 CHIL @I4@",
+            "0 @I3@ INDI", "1 NAME Otto /Kunz/", "1 SEX M", "1 FAMC @F1@",
+            "0 @I4@ INDI", "1 NAME Lisa /Kunz/", "1 SEX F", "1 BIRT", "2 DATE 1832", "2 PLAC Oberdorf", "1 FAMC @F1@", "1 FAMS @F2@",
+            "0 @I5@ INDI", "1 NAME Karl /Stein/", "1 SEX M", "1 FAMS @F2@", "0 @F1@ FAM", "1 HUSB @I1@", "1 CHIL @I3@", "1 CHIL @I4@",
             "0 @F2@ FAM", "1 HUSB @I5@", "1 WIFE @I4@", "1 MARR", "2 DATE 1855", "0 TRLR"})
         f.cmbOfbTyp.SelectedIndex = 0
         Assert.True(f.AusgabeStart(), OFB.TssText())
         Assert.Contains("</a>  Karl <span style=""font-weight:bold;"">Stein</span> <img src=""hei1.gif"" alt=""oo""> 1855", File.ReadAllText(Path.Combine(out, "dorf_1.htm")))
+        ' Type 7 (father line from Otto): Lisa has no entry and no link number, the partner is set apart.
+        f.cmbOfbTyp.SelectedIndex = 6 : Issue19Tests.Proband("otto", "kunz")
+        Assert.True(f.AusgabeStart(), OFB.TssText())
+        Assert.Contains(" 1832 Oberdorf, Karl <span style=""font-weight:bold;"">Stein</span> <img src=""hei7.gif"" alt=""oo""> 1855", File.ReadAllText(Path.Combine(out, "dorf_7.htm")))
+        f.cmbOfbTyp.SelectedIndex = 0
     End Sub
 End Class
