@@ -482,7 +482,7 @@ Partial Public Class OFB
             s = lMb(53)
         End If
         If bo2 AndAlso typ = 2 Then
-            aErrTxt.Add(lMs(185) & s)
+            aErrTxt.Add(lMs(185) & s.TrimStart("!"c))
         End If
         If sAusVerz.Length > 0 Then
             If sAusVerz.IndexOf("\Programme") > -1 OrElse sAusVerz.IndexOf("\Program Files") > -1 OrElse

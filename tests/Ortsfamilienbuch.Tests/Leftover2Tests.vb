@@ -1,0 +1,23 @@
+' Leftovers of the language switch: the main window's "opening bracket" labels follow the language file
+' ([FormText] lblEliTxtKlamPO/CD); the error box shows no "!" marker of a message.
+<Collection("OFB")>
+Public Class Leftover2Tests
+    <Fact>
+    Public Sub LangButton_BracketLabelsInEnglishAndBack()
+        Dim f As OFB = OfbTests.Setup()
+        OFB.sOfbIniDir = Path.GetDirectoryName(OfbTests.GedPath())
+        OfbTests.Click(f, "CmdLang_Click")
+        Assert.Equal({"Opening bracket" & vbNewLine & "([{< allowed", "Opening bracket" & vbNewLine & "([{< allowed"}, {f.lblEliTxtKlamPO.Text, f.lblEliTxtKlamCD.Text})
+        OfbTests.Click(f, "CmdLang_Click")
+        Assert.Equal("Öffnende Klammer" & vbNewLine & "([{< erlaubt", f.lblEliTxtKlamPO.Text)
+    End Sub
+
+    <Fact>
+    Public Sub NoOutputFolder_ErrorTextWithoutMarker()
+        Dim f As OFB = OfbTests.Setup()
+        OfbTests.UseGed({"0 HEAD", "1 CHAR UTF-8", "0 @I1@ INDI", "1 NAME Hans /Kunz/", "1 SEX M", "0 TRLR"})
+        OFB.Ofd.TransOfdData("OutPath", "")
+        Assert.False(f.AusgabeStart())
+        Assert.Equal("Ausgabeverzeichnis: Kein Ausgabeverzeichnis gewählt.", CStr(OFB.aErrTxt(0)))
+    End Sub
+End Class
