@@ -234,11 +234,14 @@ Partial Public Class AusOfb
         If iAnz > 1 Then Base.SortString_1Z(sArr, 0, iAnz - 1, 1, True)
     End Sub
 
-    ' The partners of a child below the child; types 7 and 8 have no link number before them, so a separator sets them apart.
+    ' The partners of a child below the child; where no link number (of the child or the partner before) stands
+    ' before a partner, as always in types 7 and 8, a separator sets it apart.
     Private Sub AusPartnerVonKind(ByVal j As Integer, ByVal sArr(,) As String, ByVal iAnz As Integer)
+        Dim sE As String = "", sG As String = ""
+        If OFB.bTyp = 1 Then GetRefIdPK1(j, Not OFB.boPartLnr, sE, sG)
         For i As Integer = 0 To iAnz - 1
             Dim p As Integer = CInt(sArr(3, i)), f As Integer = CInt(sArr(0, i))
-            OfbAus(If(OFB.bTyp >= 7, ", ", " "))
+            OfbAus(If((sE & sG).Length > 0, " ", ", "))
             If p > -1 Then
                 OfbAus(AusNameSex(p, 3, OFB.bNamFrmOt3, False, False, False, False, True, False, OFB.boAltNamInKlam))
                 AusDatumMD(f, False, False, " ", "", ", ")
@@ -247,6 +250,7 @@ Partial Public Class AusOfb
                 OfbAus(OFB.lOu(79))
                 AusDatumMD(f, False, False, " ", "", ", ")
             End If
+            If OFB.bTyp = 1 AndAlso p > -1 Then GetRefIdPK1(p, False, sE, sG) Else sE = "" : sG = ""
         Next
     End Sub
 

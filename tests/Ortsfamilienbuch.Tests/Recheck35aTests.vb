@@ -36,4 +36,19 @@ Public Class Recheck35aTests
         Assert.Contains(" 1832 Oberdorf, Karl <span style=""font-weight:bold;"">Stein</span> <img src=""hei7.gif"" alt=""oo""> 1855", File.ReadAllText(Path.Combine(out, "dorf_7.htm")))
         f.cmbOfbTyp.SelectedIndex = 0
     End Sub
+    ' Type 1: a child (Rosa) without an entry of its own, and a partner after an unknown one, have no link number before them.
+    <Fact>
+    Public Sub ChildPartnerLine_Type1WithoutLinkNumberSetApart()
+        Dim f As OFB = OfbTests.Setup()
+        Dim out As String = OfbTests.UseGed({"0 HEAD", "1 CHAR UTF-8", "0 @I1@ INDI", "1 NAME Hans /Kunz/", "1 SEX M", "1 FAMS @F1@",
+            "0 @I3@ INDI", "1 NAME Rosa /Kunz/", "1 SEX F", "1 BIRT", "2 DATE 1859", "2 PLAC Oberdorf", "1 FAMC @F1@", "1 FAMS @F2@",
+            "0 @I4@ INDI", "1 NAME Lisa /Kunz/", "1 SEX F", "1 FAMC @F1@", "1 FAMS @F3@", "1 FAMS @F4@", "0 @I5@ INDI", "1 NAME Karl /Stein/",
+            "1 SEX M", "1 FAMS @F4@", "0 @F1@ FAM", "1 HUSB @I1@", "1 CHIL @I3@", "1 CHIL @I4@", "0 @F2@ FAM", "1 WIFE @I3@", "1 MARR", "2 DATE 1880",
+            "0 @F3@ FAM", "1 WIFE @I4@", "1 MARR", "2 DATE 1850", "0 @F4@ FAM", "1 HUSB @I5@", "1 WIFE @I4@", "1 MARR", "2 DATE 1855", "0 TRLR"})
+        f.cmbOfbTyp.SelectedIndex = 0
+        Assert.True(f.AusgabeStart(), OFB.TssText())
+        Dim b As String = File.ReadAllText(Path.Combine(out, "dorf_1.htm"))
+        Assert.Contains(" 1859 Oberdorf, N.N. <img src=""hei1.gif"" alt=""oo""> 1880<", b)
+        Assert.Matches("</a>  N\.N\. <img src=""hei1.gif"" alt=""oo""> 1850, Karl <span style=""font-weight:bold;"">Stein</span> <img", b)
+    End Sub
 End Class
