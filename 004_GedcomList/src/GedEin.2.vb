@@ -41,7 +41,7 @@ Partial Public Class GedEin
                         SplitTagMerkmal(s1, sT, sBuff(iB))
                         If s1 = sTagDef(6, 0) Then AddDat(22, sT)
                     Loop
-                Case sTagDef(6, 0) : AddDat(22, sT) : SkipSubLvl("2"c, iB)
+                Case sTagDef(6, 0) : AddDat(22, sT) : GetSubLvlFact("2"c, iB, "I"c)
                 Case "1 SEX" : sDaI(2, iRecId) = sT
                 Case "1 BIRT" : GetSubLvlBCDB("2"c, 0, iB)
                 Case "1 CHR", "1 BAPM"
