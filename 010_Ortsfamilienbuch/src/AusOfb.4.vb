@@ -484,8 +484,8 @@ Partial Public Class AusOfb
                     Dim boEl As Boolean = iAdo(1, iFiRec) >= 0 AndAlso iAdo(2, iFiRec) >= 0 AndAlso _
                         iAdo(1, iFiRec) = iDaI(1, idP) AndAlso iAdo(2, iFiRec) = iDaI(2, idP)
                     If boEl OrElse (iAdo(1, iFiRec) < 0 AndAlso iAdo(2, iFiRec) < 0) Then
-                        ' A record without text adds nothing after an earlier record (tr ", " or sTrc).
-                        If sAdo(0, iAdo(3, iFiRec)).Length > 0 OrElse (tr <> ", " AndAlso tr <> sTrc) Then OfbAus(tr + sAdo(0, iAdo(3, iFiRec)).Substring(CInt(IIf(sAdo(0, iAdo(3, iFiRec)).StartsWith(", "), lTc, 0))))
+                        ' A record without text adds nothing, not even the label before the first record.
+                        If sAdo(0, iAdo(3, iFiRec)).Length > 0 Then OfbAus(tr + sAdo(0, iAdo(3, iFiRec)).Substring(CInt(IIf(sAdo(0, iAdo(3, iFiRec)).StartsWith(", "), lTc, 0))))
                     Else
                         If iAdo(2, iFiRec) > -1 Then
                             ' sEnd is set here only when no second id follows. Otherwise the
@@ -524,8 +524,8 @@ Partial Public Class AusOfb
                         If sAdo(0, iAdo(3, iFiRec)).Length > 0 Then OfbAus(sAdo(0, iAdo(3, iFiRec)))
                     End If
                     ' Only a text-only record leaves tr different from sTrc. In that case the next
-                    ' record starts with ", ".
-                    If tr <> sTrc Then tr = ", "
+                    ' record starts with ", ", after a record without text tr (the label) stays.
+                    If tr <> sTrc AndAlso sAdo(0, iAdo(3, iFiRec)).Length > 0 Then tr = ", "
                     iFiRec += 1                                                     'Nächster oder Rücksprung
                     If iFiRec >= iRecAdo Then Exit Do
                 Loop

@@ -421,8 +421,9 @@ Partial Public Class AusOfb
                  OFB.sKiEl(2, OFB.iKiEl(3, iLfdKE)) = OFB.sKiEl(3, OFB.iKiEl(3, iLfdKE))
           If KeKo OrElse (OFB.iKiEl(1, iLfdKE) < 0 AndAlso OFB.iKiEl(2, iLfdKE) < 0) Then
             ' The word alone; a note follows after ", " (a leading ", " in the note is cut by OFB.lTc characters).
+            ' After a row with names it follows after ", ", not after sCon (no name follows the word).
             Dim sNo As String = OFB.sKiEl(0, OFB.iKiEl(3, iLfdKE))
-            OfbAus(tr & BuildKiElNam(OFB.sKiEl(2, OFB.iKiEl(3, iLfdKE))).TrimEnd & If(sNo.Length > 0, ", " & sNo.Substring(If(sNo.StartsWith(", "), OFB.lTc, 0)), ""))
+            OfbAus(If(tr = sCon, ", ", tr) & BuildKiElNam(OFB.sKiEl(2, OFB.iKiEl(3, iLfdKE))).TrimEnd & If(sNo.Length > 0, ", " & sNo.Substring(If(sNo.StartsWith(", "), OFB.lTc, 0)), ""))
           Else
             If OFB.sKiEl(2, OFB.iKiEl(3, iLfdKE)) = OFB.sKiEl(3, OFB.iKiEl(3, iLfdKE)) AndAlso
                OFB.sKiEl(2, OFB.iKiEl(3, iLfdKE)) <> "" Then
@@ -477,15 +478,20 @@ Partial Public Class AusOfb
                 sBez = BuildKiElNam(OFB.sKiEl(2, OFB.iKiEl(3, iLfdKE)))
                 sBez0 = OFB.sKiEl(2, OFB.iKiEl(3, iLfdKE))
               End If
-              OfbAus(tr & sBez & OFB.sDaI(0, OFB.iKiEl(1, iLfdKE) - 1) & " " & OFB.sDaI(1, OFB.iKiEl(1, iLfdKE) - 1))
-              Select Case OFB.bTyp
-                Case 4 To 8
-                  AusRefIdP4(OFB.iKiEl(1, iLfdKE) - 1, 1, "")
-                Case 9
-                  AusRefIdP9(OFB.iKiEl(1, iLfdKE) - 1, False)
-                Case Else
-                  AusRefIdP(OFB.iKiEl(1, iLfdKE) - 1, " ", True, False)
-              End Select
+              ' As for the father: the mother who is the person being written is lOu(284).
+              If OFB.iKiEl(1, iLfdKE) = OFB.sSortP(0, OFB.iLfdNr - 1) + 1 Then
+                OfbAus(tr & sBez & " " & OFB.lOu(284))
+              Else
+                OfbAus(tr & sBez & OFB.sDaI(0, OFB.iKiEl(1, iLfdKE) - 1) & " " & OFB.sDaI(1, OFB.iKiEl(1, iLfdKE) - 1))
+                Select Case OFB.bTyp
+                  Case 4 To 8
+                    AusRefIdP4(OFB.iKiEl(1, iLfdKE) - 1, 1, "")
+                  Case 9
+                    AusRefIdP9(OFB.iKiEl(1, iLfdKE) - 1, False)
+                  Case Else
+                    AusRefIdP(OFB.iKiEl(1, iLfdKE) - 1, " ", True, False)
+                End Select
+              End If
               tr = sCon
             End If
             If OFB.sKiEl(0, OFB.iKiEl(3, iLfdKE)).Length > 0 Then OfbAus(OFB.sKiEl(0, OFB.iKiEl(3, iLfdKE)))
