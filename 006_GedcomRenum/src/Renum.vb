@@ -455,14 +455,14 @@ Partial Public Class Renum
                     s = BufferJoin()
                     sIdI(0, iCnt) = If(GedRen.boIndi, GetIndiNo(s, xRef), xRef)
                     sIdI(2, iCnt) = GetFamNo(s)
-                    sIdI(1, iCnt) = GetNSRLOrecNo(s, False)
+                    sIdI(1, iCnt) = GetNSRLOrecNo(s, False, Not GedRen.boIndi)
                     aIndi.Add(s)
                     iCnt += 1
                 Case "F"c
                     s = BufferJoin()
                     k = aFam.Count
                     sIdF(0, k) = If(GedRen.boIndi, GetIndiNo(s), "")
-                    sIdF(1, k) = GetNSRLOrecNo(s, False)
+                    sIdF(1, k) = GetNSRLOrecNo(s, False, Not GedRen.boIndi)
                     aFam.Add(s) : aFamLn.Add(iLn)
                 Case "N"c : AddNSRLOrec(sNor, aNorLn, iLn)
                 Case "S"c : AddNSRLOrec(sSor, aSorLn, iLn)
@@ -486,7 +486,7 @@ Partial Public Class Renum
                     s = BufferJoin()
                     k = a_Usr.Count
                     sIdU(0, k) = If(GedRen.boIndi, GetIndiNo(s), "")
-                    sIdU(1, k) = GetNSRLOrecNo(s, False)
+                    sIdU(1, k) = GetNSRLOrecNo(s, False, Not GedRen.boIndi)
                     a_Usr.Add(s) : a_UsrLn.Add(iLn)
                 Case "T"c
                     aTrlr.Add(BufferJoin())
@@ -658,7 +658,8 @@ Partial Public Class Renum
                     If GedRen.aOthrId.BinarySearch(s3) < 0 Then
                         s3 = s3.Replace("_OR", "") ' avoid _OR_OR_OR ....
                         sTxt = sTxt.Replace(s3, ModOrphanRefId(s3)) '
-                        aIdOrphan.Add(s3)                    'If orphaned record id
+                        ' With persons renumbered, GetIndiNo has already counted this reference.
+                        If Not GedRen.boIndi Then aIdOrphan.Add(s3) 'If orphaned record id
                     End If
                     GetFamNo &= "¤" & s3
                     s1 = s1.Substring(i + 1)
@@ -671,7 +672,7 @@ Partial Public Class Renum
     End Function
 
     '========================================================================================================
-    Private Function GetNSRLOrecNo(ByRef sTxt As String, Optional ByVal boLin0 As Boolean = True) As String
+    Private Function GetNSRLOrecNo(ByRef sTxt As String, Optional ByVal boLin0 As Boolean = True, Optional ByVal boCntOrph As Boolean = True) As String
         '"NSRLO": erste Zeile von Sätzen vom Typ NOTE, SOUR, REPO, _LOC, OBJE
         ' oder: "ANZU": 1.Zeile, wenn kein Schlüsselsatz vorhanden ist
 
@@ -716,7 +717,7 @@ Partial Public Class Renum
                         If GedRen.aOthrId.BinarySearch(s3) < 0 Then
                             s3 = s3.Replace("_OR", "") ' avoid _OR_OR_OR ....
                             sTxt = sTxt.Replace(s3, ModOrphanRefId(s3)) '
-                            aIdOrphan.Add(s3)                    'If orphaned record id
+                            If boCntOrph Then aIdOrphan.Add(s3) 'If orphaned record id
                         End If
                         GetNSRLOrecNo &= "¤" & s3
                         s1 = s1.Substring(i + 1)
