@@ -478,8 +478,8 @@ Partial Public Class AusOfb
                 sBez = BuildKiElNam(OFB.sKiEl(2, OFB.iKiEl(3, iLfdKE)))
                 sBez0 = OFB.sKiEl(2, OFB.iKiEl(3, iLfdKE))
               End If
-              ' As for the father: the mother who is the person being written is lOu(284).
-              If OFB.iKiEl(1, iLfdKE) = OFB.sSortP(0, OFB.iLfdNr - 1) + 1 Then
+              ' As for the father: the mother who is the person being written is lOu(284) (type 2 "U" row: she is sSortP(6)).
+              If OFB.iKiEl(1, iLfdKE) = CInt(If(OFB.bTyp = 2 AndAlso OFB.sSortP(0, OFB.iLfdNr - 1) = "-1", OFB.sSortP(6, OFB.iLfdNr - 1), OFB.sSortP(0, OFB.iLfdNr - 1))) + 1 Then
                 OfbAus(tr & sBez & " " & OFB.lOu(284))
               Else
                 OfbAus(tr & sBez & OFB.sDaI(0, OFB.iKiEl(1, iLfdKE) - 1) & " " & OFB.sDaI(1, OFB.iKiEl(1, iLfdKE) - 1))

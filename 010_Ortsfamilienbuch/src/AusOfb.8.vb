@@ -235,10 +235,12 @@ Partial Public Class AusOfb
     End Sub
 
     ' The partners of a child below the child; where no link number (of the child or the partner before) stands
-    ' before a partner, as always in types 7 and 8, a separator sets it apart.
+    ' before a partner, a separator sets it apart.
     Private Sub AusPartnerVonKind(ByVal j As Integer, ByVal sArr(,) As String, ByVal iAnz As Integer)
         Dim sE As String = "", sG As String = ""
         If OFB.bTyp = 1 Then GetRefIdPK1(j, Not OFB.boPartLnr, sE, sG)
+        ' Types 7 and 8: a child with an entry of its own has its link number (AusRefIdP4) before the partners.
+        If OFB.bTyp >= 7 AndAlso OFB.Base.FindLowest(OFB.iSortP29_0, 0, OFB.iAnzP - 1, OFB.iDaI(0, j), 1) > -1 Then sE = " "
         For i As Integer = 0 To iAnz - 1
             Dim p As Integer = CInt(sArr(3, i)), f As Integer = CInt(sArr(0, i))
             OfbAus(If((sE & sG).Length > 0, " ", ", "))
