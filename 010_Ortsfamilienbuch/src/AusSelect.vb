@@ -561,7 +561,7 @@ Public Class AusSelect
                             iFam = CInt(arrFms(m))
                             If iFam > -1 Then
                                 iPart = iDaF(2, iFam) - 1
-                                If Array.IndexOf(iRefRec, iPart) < 0 Then iRefRec(iAnzP) = iPart : iAnzP += 1
+                                If iPart > -1 AndAlso Array.IndexOf(iRefRec, iPart) < 0 Then iRefRec(iAnzP) = iPart : iAnzP += 1
                                 boOk = False
                             End If
                         Next
