@@ -60,9 +60,9 @@ Partial Public Class OfbStart
     End Sub
 
     '-----------------------------------------------------------------------------------------------
+    Private sLaufzeit As String = ""   ' licence runtime GetLizenz found ("" = none); LoadLngFile re-appends it to the title
     Private Sub GetLizenz()
         Dim sLzGr() As String = {""}
-        Dim sLaufzeit As String = ""
 
         Base.GetLizenzGruppe("o", sLzGr)
         sLaufzeit = Base.ChkLizenzDataN(sOfbIniDir, sAppDir, "o", sLzGr)

@@ -235,6 +235,7 @@ Partial Public Class OfbStart
         End If
         ' This runs even when the language is unchanged, so the texts are reloaded every time.
         GetLngData()
+        Me.Text &= "  -  " & If(sLaufzeit = "", lMb(65), sLaufzeit)   ' frmName reset the title: add the licence status again, in the new language
     End Sub
 
     Private Sub cmdUsb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUsb.Click
