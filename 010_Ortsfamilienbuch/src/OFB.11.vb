@@ -258,8 +258,12 @@ Partial Public Class OFB
         Catch ex As Exception
             WriteTss("!" & ex.Message)
         End Try
+        Dim sOld() As String = {lFd(3), lOu(38)} ' a project's defaults still in the old language follow the switch
         LngR.GetLngData(0) : AfterLngLoad()
         If sOndFile.Length = 0 Then NaFrm.TransAllOrig2Arr() Else NaFrm.Init_sNamO(bTyp)
+        If txtNameOfbR.Text = sOld(0) Then txtNameOfbR.Text = lFd(3)
+        If cmbAutor.Text = sOld(0) Then cmbAutor.Text = lFd(3)
+        If sFoot = sOld(1) Then sFoot = lOu(38) : FoFrm.txtIn1.Text = sFoot
         WriteTss(lMs(44))
     End Sub
 
