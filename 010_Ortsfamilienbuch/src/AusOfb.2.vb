@@ -101,8 +101,8 @@ Partial Public Class AusOfb
     Private Sub AusPartner4()
 
         Dim iRnrP As Integer, iRecE As Integer, Index As Integer
-
-        OfbAus("<tr><td>&nbsp;</td><td colspan=3><span class=""gpn"">" & lOu(102) & "</span></td></tr>")
+        ' The heading comes with the first known partner, so a family without one writes no empty heading.
+        Dim sHead As String = "<tr><td>&nbsp;</td><td colspan=3><span class=""gpn"">" & lOu(102) & "</span></td></tr>"
 
         For Index = 0 To iAnzF - 1
             iRnrP = sSortF(0, Index)
@@ -110,6 +110,7 @@ Partial Public Class AusOfb
             If iRnrP > -1 Then
                 iRecE = sSortF(3, Index)
                 If iRecE > -1 Then
+                    If sHead.Length > 0 Then OfbAus(sHead) : sHead = ""
                     FillRefVerzP(iRecE, 1)   ' partners: odd type, row 1 of boDf in the lists
                     ' Source names are shown only when IsAllKomp4 holds for this partner.
                     boAll = IsAllKomp4(iRecE)
