@@ -364,7 +364,7 @@ Partial Public Class AusOfb
         Dim s As String = ""
         For Each id As String In OFB.aSourIdNewEd
             Dim k As Integer = OFB.aSourId.IndexOf(id)
-            If k > -1 Then s &= "<br>" & OFB.sSc(0, 16) & OFB.sNamSr(0) & id.Trim("@"c) & OFB.sNamSr(1) & OFB.sSc(1, 16) & " " & OFB.sSor(0, k)
+            If k > -1 Then s &= "<br>" & OFB.sSc(0, 16) & OFB.sNamSr(0) & OFB.IdLbl(id) & OFB.sNamSr(1) & OFB.sSc(1, 16) & " " & OFB.sSor(0, k)
             OFB.aSourIdOutEd.Add(id)
         Next
         If s.Length > 0 Then

@@ -198,7 +198,7 @@ Partial Public Class AusVl
             If aRecNSRLO.Count > 0 AndAlso aRecNSRLO.IndexOf(id.Trim("@"c)) < 0 Then Continue For
             If sXxr(0, i).Length = 0 Then Continue For
             OFB.oGesaFile.WriteLine("<tr><td style=""vertical-align:top""><a name=""" & sLnk.Substring(sLnk.IndexOf("#") + 1) & i & """></a>" &
-                                    OFB.sSc(0, 16) & sNr(0) & OFB.AusO.RenumSour(id.Trim("@"c)) & sNr(1) & OFB.sSc(1, 16) & "</td><td>" & sXxr(0, i) & "</td></tr>")
+                                    OFB.sSc(0, 16) & sNr(0) & OFB.AusO.RenumSour(OFB.IdLbl(id)) & sNr(1) & OFB.sSc(1, 16) & "</td><td>" & sXxr(0, i) & "</td></tr>")
         Next
         OFB.oGesaFile.WriteLine("</table>")
         OFB.AusO.FusszeilenText("G"c)

@@ -503,11 +503,11 @@ Partial Public Class GedEin
           If OFB.boNORSL_List(3) Then
             If OFB.boRefDel Then 'No link encoding
               sRet = tit & " " & RefO(typ) & OFB.sNamSr(0) &
-                                OFB.aSourId(Id).Trim("@") & OFB.sNamSr(1) & RefC(typ) & " "
+                                OFB.IdLbl(OFB.aSourId(Id)) & OFB.sNamSr(1) & RefC(typ) & " "
             Else
               sRet = tit & " <a href=""" & OFB.sFiNaSI & CType(Id, String) & """>" &
                 RefO(typ) & OFB.sNamSr(0) &
-                OFB.aSourId(Id).Trim("@") &
+                OFB.IdLbl(OFB.aSourId(Id)) &
                 OFB.sNamSr(1) & RefC(typ) & "</a> "
             End If
           Else

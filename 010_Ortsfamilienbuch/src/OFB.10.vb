@@ -101,6 +101,10 @@ Partial Public Class OFB
     ' Styles (open/close tag per data field), link labels, names of the indexes
     Public Shared sSc(,) As String
     Public Shared sNamLn() As String = {"", "", "%1"}
+    ' Label of a record id: a citation with its own details (GedEin's "@SU_X<n>_S1@") shows its source's id "S1".
+    Public Shared Function IdLbl(id As String) As String
+        id = id.Trim("@"c) : Return If(id.StartsWith("SU_X"), id.Substring(id.IndexOf("_"c, 4) + 1), id)
+    End Function
     Public Shared sNamSr() As String = {"", ""}, sNamRr() As String = {"", ""}, sNamNr() As String = {"", ""}, sNamLr() As String = {"", ""}
     Public Shared sParT() As String, sParTO2() As String, sParF() As String, sParTS() As String, sParTSB() As String, sParVl() As String
     Public Shared sParFF As String = "ff"
