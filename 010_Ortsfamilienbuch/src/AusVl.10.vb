@@ -193,7 +193,7 @@ Partial Public Class AusVl
         OFB.oGesaFile.WriteLine("<table " & OFB.sBorder & ">")
         ' Rows by text or by id (natural order), as chosen for this list; the anchors keep the record index.
         Dim boTxt As Boolean = CType(Choose(" NRSL".IndexOf(cTyp), OFB.rdbVzSortTxtN, OFB.rdbVzSortTxtR, OFB.rdbVzSortTxtS, OFB.rdbVzSortTxtL), RadioButton).Checked
-        For Each i As Integer In Enumerable.Range(0, iAnz).OrderBy(Function(x) If(boTxt, sXxr(0, x), OFB.AusO.RenumSour(CStr(aId(x))).Length.ToString("D4") & OFB.AusO.RenumSour(CStr(aId(x))))).ToList()
+        For Each i As Integer In Enumerable.Range(0, iAnz).OrderBy(Function(x) If(boTxt, sXxr(0, x), OFB.AusO.RenumSour(OFB.IdLbl(CStr(aId(x)))).Length.ToString("D4") & OFB.AusO.RenumSour(OFB.IdLbl(CStr(aId(x)))))).ToList()
             Dim id As String = CStr(aId(i))
             If aRecNSRLO.Count > 0 AndAlso aRecNSRLO.IndexOf(id.Trim("@"c)) < 0 Then Continue For
             If sXxr(0, i).Length = 0 Then Continue For
