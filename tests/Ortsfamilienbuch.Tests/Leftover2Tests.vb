@@ -1,5 +1,6 @@
-' Leftovers of the language switch: the main window's "opening bracket" labels follow the language file
-' ([FormText] lblEliTxtKlamPO/CD); the error box shows no "!" marker of a message.
+' Leftovers of the language switch: the main window's "opening bracket" labels and the "Trennung + Auswahl" texts
+' (surname list label, additional selection frame) follow the language file ([FormText]); the error box shows no "!"
+' marker of a message.
 <Collection("OFB")>
 Public Class Leftover2Tests
     <Fact>
@@ -8,8 +9,12 @@ Public Class Leftover2Tests
         OFB.sOfbIniDir = Path.GetDirectoryName(OfbTests.GedPath())
         OfbTests.Click(f, "CmdLang_Click")
         Assert.Equal({"Opening bracket" & vbNewLine & "([{< allowed", "Opening bracket" & vbNewLine & "([{< allowed"}, {f.lblEliTxtKlamPO.Text, f.lblEliTxtKlamCD.Text})
+        Assert.Equal({"Name list e.g. ""NN;N.N"" - separate several by "";""" & vbNewLine & "use ""_"" for a missing surname", "Additional selection"},
+            {f.lblNachName.Text, f.grpAddSelect.Text})
         OfbTests.Click(f, "CmdLang_Click")
         Assert.Equal("Öffnende Klammer" & vbNewLine & "([{< erlaubt", f.lblEliTxtKlamPO.Text)
+        Assert.Equal({"Namenliste Bsp: ""NN;N.N"" - mehrere durch "";"" trennen" & vbNewLine & "für fehlenden Nachnamen ""_"" verwenden", "Zusatzauswahl"},
+            {f.lblNachName.Text, f.grpAddSelect.Text})
     End Sub
 
     <Fact>
