@@ -19,6 +19,20 @@ Public Class GedcomRenumTests
     Shared Sub SetF(o As Object, name As String, v As Object)
         o.GetType().GetField(name, Flags).SetValue(o, v)
     End Sub
+    ' Runs handler name of frm and answers the message box it shows with answer; returns the box's text.
+    Friend Shared Function RunBox(frm As GedRen, name As String, answer As DialogResult) As String
+        Dim sMsg As String = ""
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               For Each o As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType.Name = "MessageBoxForm").ToArray
+                                   t.Stop() : sMsg = CStr(o.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o))
+                                   o.DialogResult = answer
+                               Next
+                           End Sub
+        t.Start()
+        Run(frm, name, Nothing, EventArgs.Empty)
+        Return sMsg
+    End Function
 
     ' The shown form with its German texts, and a settings file naming the GEDCOM, loaded as the load button does.
     Friend Shared Function Setup(sGnsd As String, Optional lines() As String = Nothing) As GedRen

@@ -8,16 +8,7 @@ Public Class Issue32Tests
         Directory.CreateDirectory(d)
         File.WriteAllText(Path.Combine(d, "BRITETIX-Handbuch-7.pdf"), "%PDF")
         GedcomRenumTests.SetF(frm, "sGedIniDir", d)
-        Dim sMsg As String = ""
-        Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick, Sub()
-                               For Each o As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType.Name = "MessageBoxForm").ToArray
-                                   t.Stop() : sMsg = CStr(o.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o))
-                                   o.DialogResult = DialogResult.OK
-                               Next
-                           End Sub
-        t.Start()
-        GedcomRenumTests.Run(frm, "CmdHelp_Click", Nothing, EventArgs.Empty)
+        Dim sMsg As String = GedcomRenumTests.RunBox(frm, "CmdHelp_Click", DialogResult.OK)
         Assert.StartsWith("Fehler in Help beim Aufruf von Process.Start(BRITETIX-Handbuch-7.pdf)", sMsg)
     End Sub
 End Class

@@ -8,16 +8,7 @@ Public Class SweepTests
         Dim frm As GedRen = GedcomRenumTests.Setup("RenumI=10¤1;1011;1;1¤I¤0" & vbLf & "RenumFNSRL=010010¤1;1;1;1;1;1¤N;S;R;L;F;O",
             {"0 HEAD", "1 CHAR UTF-8", "0 @I7@ INDI", "1 NAME Jörg /Müller/", "1 FAMS @F1@", "0 @I3@ INDI", "1 NAME Lütz /Weiß/", "1 FAMC @F9@", "1 BIRT", "2 SOUR @S9@",
              "0 @F1@ FAM", "1 HUSB @I7@", "0 @S1@ SOUR", "1 TITL Kirchenbuch", "0 TRLR"})
-        Dim sMsg As String = ""
-        Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick, Sub()
-                               For Each o As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType.Name = "MessageBoxForm").ToArray
-                                   t.Stop() : sMsg = CStr(o.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o))
-                                   o.DialogResult = DialogResult.Yes
-                               Next
-                           End Sub
-        t.Start()
-        GedcomRenumTests.Run(frm, "CmdRenum_Click", Nothing, EventArgs.Empty)
+        Dim sMsg As String = GedcomRenumTests.RunBox(frm, "CmdRenum_Click", DialogResult.Yes)
         Assert.StartsWith("2 Verweise auf nicht vorhandene Datensätze", sMsg)
         Assert.Contains("2 SOUR @S9_OR@", File.ReadAllLines(GedRen.sGedFiNaM))
         Assert.Contains("2 Verweise auf nicht vorhandene Datensätze:", File.ReadAllText(GedRen.sLogFile))
