@@ -122,13 +122,14 @@ Partial Public Class FrmDatenfelder
         SetDeps()
     End Sub
 
-    ' An option that is switched off by another one is no longer chosen.
+    ' An option that is switched off by another one is no longer chosen; not while another window
+    ' holds this one (Enabled False on the form).
     Private Sub Dep_EnabledChanged(sender As Object, e As EventArgs) Handles chkAdop.EnabledChanged, chkAllKomp4.EnabledChanged,
         chkDelAmp.EnabledChanged, chkEltPartKind.EnabledChanged, chkEltern.EnabledChanged, chkElternPartn4.EnabledChanged, chkKiAdop.EnabledChanged,
         chkPaAdop.EnabledChanged, chkPartChil7.EnabledChanged, chkPartPart.EnabledChanged, chkPartPartKind.EnabledChanged,
         chkRepAmpArab.EnabledChanged, chkRepAmpRom.EnabledChanged, chkStammPartChil.EnabledChanged
         Dim c As CheckBox = CType(sender, CheckBox)
-        If Not c.Enabled AndAlso Not boNoDeps Then c.Checked = False
+        If Not c.Enabled AndAlso Enabled AndAlso Not boNoDeps Then c.Checked = False
     End Sub
 
     ' The font size of data fields, notes and sources applies only when it differs from 100 %.

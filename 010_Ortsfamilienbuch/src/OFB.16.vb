@@ -64,11 +64,12 @@ Partial Public Class OFB
         NudLst_ValueChanged(Nothing, Nothing)
     End Sub
 
-    ' An option that cannot be used is also switched off.
+    ' An option that cannot be used is also switched off; not while another window holds the
+    ' main form (Enabled False on the form), which the following handlers also leave alone.
     Private Sub ChkDisabled_EnabledChanged(sender As Object, e As EventArgs) Handles chkDokFuNo.EnabledChanged, chkDokFuNoEd.EnabledChanged,
             chkNnKurz.EnabledChanged, chkPerKurz.EnabledChanged, chkSepVn.EnabledChanged, chkSepNn.EnabledChanged
         Dim c As CheckBox = CType(sender, CheckBox)
-        If Not c.Enabled AndAlso Not boOptKeep Then c.Checked = False
+        If Not c.Enabled AndAlso Enabled AndAlso Not boOptKeep Then c.Checked = False
     End Sub
 
     ' All lists on, or all off when all are on.
@@ -106,11 +107,12 @@ Partial Public Class OFB
     End Sub
 
     Private Sub PnlHori_EnabledChanged(sender As Object, e As EventArgs) Handles pnlHori.EnabledChanged
-        NudLst_ValueChanged(Nothing, Nothing)
+        If Enabled Then NudLst_ValueChanged(Nothing, Nothing)
     End Sub
 
     ' The number of columns follows its label.
     Private Sub LblLst_EnabledChanged(sender As Object, e As EventArgs) Handles lblOrtLst.EnabledChanged, lblOccLst.EnabledChanged, lblCauLst.EnabledChanged
+        If Not Enabled Then Exit Sub
         nudOrtLst.Enabled = lblOrtLst.Enabled : nudOccLst.Enabled = lblOccLst.Enabled : nudCauLst.Enabled = lblCauLst.Enabled
     End Sub
 
