@@ -426,9 +426,9 @@ Partial Public Class GedEin
         GetSourRecData()
         ' Datei einlesen: 2. Durchgang Bestimmung. Es werden ermittelt: Rectyp 
         OFB.prbMain.Value = 0
-        ' Example: "C:\Data\Ahnen.GED" becomes "c:\data\ahnen_tmp.ged"; the whole path is
-        ' lower-cased.
-        sTmpGedFile = sGedFile.ToLower.Replace(".ged", "_tmp.ged")
+        ' Example: "C:\Data\Ahnen.GED" becomes "C:\Data\ahnen_tmp.ged"; the file name is
+        ' lower-cased, the folder stays as it is (it may be case-sensitive).
+        sTmpGedFile = Path.Combine(Path.GetDirectoryName(sGedFile), Path.GetFileName(sGedFile).ToLower.Replace(".ged", "_tmp.ged"))
 
         ' Reader and writer get the same UTF-8 flag, so the temp file keeps the encoding chosen
         ' from the header.
