@@ -401,6 +401,8 @@ Partial Public Class AusOfb
         Dim typ As Integer
 
         typ = gp
+        ' Complete data, or a child's additions, write the person's citations: their records go into the lists (SelectRecNSRL).
+        If boAll OrElse (gp = 2 AndAlso boZdKind) Then aRefAllDatP.Add(j)
         Select Case typ
             Case 0, 1      'own fsa children
                 If boAll Then
