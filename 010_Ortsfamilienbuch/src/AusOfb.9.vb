@@ -32,7 +32,7 @@ Partial Public Class AusOfb
         OFB.sPrntSplit(Math.Max(0, Math.Min(8, OFB.iPrntSplit - 1))) = "ZZZZ"
 
         ' Selection and sort; the reference lists of the last run are cleared.
-        OFB.iAnzP = 0 : OFB.iAnzPall = 0 : OFB.iRefMaxPall = Math.Max(100, OFB.iRecId) : ReDim OFB.iRefPall(OFB.iRefMaxPall) : OFB.aSourIdOut.Clear() : OFB.aRefAllDatP.Clear()
+        OFB.iAnzP = 0 : OFB.iAnzPall = 0 : OFB.iRefMaxPall = Math.Max(100, OFB.iRecId) : ReDim OFB.iRefPall(OFB.iRefMaxPall) : OFB.aSourIdOut.Clear() : OFB.aRefAllDatP.Clear() : OFB.aRefAllDatF.Clear()
         Dim sel As New AusSelect
         sel.SelectOrt()
         Select Case OFB.bTyp

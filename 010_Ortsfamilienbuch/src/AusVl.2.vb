@@ -163,8 +163,8 @@ Partial Public Class AusVl
         If aRefAllDatF.Count > 0 Then
             For i = 0 To aRefAllDatF.Count - 1
                 j = CInt(aRefAllDatF(i))
-                If sDaI(61, j) <> "" Then
-                    sAct = sDaI(61, j).Split("¤")
+                If sDaF(20, j) <> "" Then
+                    sAct = sDaF(20, j).Split("¤")
                     aNeu.AddRange(sAct)
                 End If
             Next i
