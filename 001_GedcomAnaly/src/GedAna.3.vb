@@ -34,10 +34,10 @@ Partial Public Class GedAna
         ' quoted folder, then /q. Anything else is collected in sCmd.
         For i = 0 To sArgs.Length - 1
             If sArgs(i).ToLower.EndsWith(".ged" & Chr(34)) OrElse sArgs(i).ToLower.EndsWith(".ged") OrElse sArgs(i).ToLower.EndsWith(".gasd" & Chr(34)) Then
-                ' The data file path is lowercased, so the later EndsWith(".gasd") tests match
-                ' regardless of the case typed. A .gasd path without a closing quote character is
+                ' The path keeps its case (case-sensitive file systems); the later EndsWith tests
+                ' compare it lowercased. A .gasd path without a closing quote character is
                 ' not caught here and falls through to sCmd.
-                sGasdA = sArgs(i).Trim(" ").Trim(Chr(34)).ToLower
+                sGasdA = sArgs(i).Trim(" ").Trim(Chr(34))
             ElseIf sArgs(i).EndsWith("\" & Chr(34)) Then
                 ' Only a folder written in quotes with a trailing backslash is taken. The
                 ' backslash is trimmed so that later concatenations like sAppDir & "\..." give a
@@ -83,16 +83,16 @@ Partial Public Class GedAna
             TransIniData(sLine)
         End If
         '
-        If sGasdA.EndsWith(".gasd") AndAlso File.Exists(sGasdA) Then sGasd = sGasdA
+        If sGasdA.ToLower.EndsWith(".gasd") AndAlso File.Exists(sGasdA) Then sGasd = sGasdA
         ' If the argument is not an existing .gasd file, the first entry of the mask file list is
         ' used. With an empty list, sGasd stays "".
-        If Not sGasd.EndsWith(".gasd") OrElse Not File.Exists(sGasd) Then
+        If Not sGasd.ToLower.EndsWith(".gasd") OrElse Not File.Exists(sGasd) Then
             If cmbGasdDatei.Items.Count > 0 Then sGasd = cmbGasdDatei.Items(0)
         End If
         ' An empty or missing path fails File.Exists, so nothing is added.
         If File.Exists(sGasd) Then Add1CmbGasdDatei(sGasd)
         ' A .ged named on the command line replaces the GED file of the loaded .gasd.
-        If sGasdA.EndsWith(".ged") AndAlso File.Exists(sGasdA) Then TransData("GedFile", sGasdA)
+        If sGasdA.ToLower.EndsWith(".ged") AndAlso File.Exists(sGasdA) Then TransData("GedFile", sGasdA)
         TransMaskGasdData(MskOld)
         '
         If tssLabel.Visible AndAlso tssLabel.Text = "" OrElse tssLabelB.Visible AndAlso tssLabelB.Text = "" Then WriteTss(lMs(0))

@@ -210,11 +210,11 @@ Public Class GedAus
         iAnzR = 0
         iAnzS = 0
         GedRed.boObje = GedRed.chkObje.Checked
-        sObjePathF = GedRed.txtObjePathF.Text.ToLower
+        sObjePathF = GedRed.txtObjePathF.Text
         If GedRed.boGdz Then
-            sObjePathT = IO.Path.GetDirectoryName(GedRed.sDatFile).ToLower
+            sObjePathT = IO.Path.GetDirectoryName(GedRed.sDatFile)
         Else
-            sObjePathT = IO.Path.GetDirectoryName(GedRed.sGedFiNaO).ToLower
+            sObjePathT = IO.Path.GetDirectoryName(GedRed.sGedFiNaO)
         End If
         ' Without a source folder, media are looked up in the output folder. The trailing
         ' backslash lets file names be appended directly.
@@ -265,7 +265,7 @@ Public Class GedAus
             ' Unlike the other branches, no backslash is appended here. GedAusObje appends file
             ' names directly to sObjePathT, so the text box value needs its own trailing
             ' backslash.
-            sObjePathT = GedRed.txtObjePathT.Text.ToLower
+            sObjePathT = GedRed.txtObjePathT.Text
         End If
 
         ' bFileTag decides how GedAusObje rewrites FILE lines. 1 writes only the file name; 2 and

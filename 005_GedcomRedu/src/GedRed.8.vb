@@ -47,7 +47,7 @@ Partial Public Class GedRed
         Dim i, j, k As Integer
         Dim sDir As String = ""
         ' The folder of the output file is the one removed here.
-        Dim sdirG As String = Path.GetDirectoryName(sGedFiNaM).ToLower
+        Dim sdirG As String = Path.GetDirectoryName(sGedFiNaM)
 
         If rdbObjeT0.Checked AndAlso Directory.Exists(sdirG) Then
             WriteTss()

@@ -270,8 +270,8 @@ C:          If I <= J Then
 
                         ' Only .ged files at the top level of the archive count; ones in
                         ' subfolders are ignored.
-                        For Each sGedStr In My.Computer.FileSystem.GetFiles(sTmpGedFolder, FileIO.SearchOption.SearchTopLevelOnly, "*.ged")
-                            If sGedStr.Length > 0 Then GedColl.Add(sGedStr)
+                        For Each sGedStr In My.Computer.FileSystem.GetFiles(sTmpGedFolder, FileIO.SearchOption.SearchTopLevelOnly, "*.*")
+                            If sGedStr.ToLower.EndsWith(".ged") Then GedColl.Add(sGedStr)
                         Next
 
                         ' Exactly one .ged is accepted. Zero or several give code 0 with the
@@ -327,8 +327,8 @@ C:          If I <= J Then
             If File.Exists(sDatFileM) Then File.Delete(sDatFileM)
 
             GedColl.Clear()
-            For Each sGedStr In My.Computer.FileSystem.GetFiles(sTmpGedFolder, FileIO.SearchOption.SearchTopLevelOnly, "*.ged")
-                If sGedStr.Length > 0 Then GedColl.Add(sGedStr)
+            For Each sGedStr In My.Computer.FileSystem.GetFiles(sTmpGedFolder, FileIO.SearchOption.SearchTopLevelOnly, "*.*")
+                If sGedStr.ToLower.EndsWith(".ged") Then GedColl.Add(sGedStr)
             Next
             ' Filecount counts top-level files only, although CreateFromDirectory also packs
             ' subfolders.
