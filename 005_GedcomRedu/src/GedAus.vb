@@ -2256,10 +2256,10 @@ Public Class GedAus
                                     bFpSel = 4
                                 ElseIf IO.File.Exists(sFiNaMpF) Then
                                     If Not IO.File.Exists(sFiNaMpT) Then iMedCopy += 1
-                                    If String.Compare(IO.Path.GetFullPath(sFiNaMpF), IO.Path.GetFullPath(sFiNaMpT), True) <> 0 Then IO.File.Copy(sFiNaMpF, sFiNaMpT, True)
+                                    If String.Compare(IO.Path.GetFullPath(sFiNaMpF), IO.Path.GetFullPath(sFiNaMpT), IO.Path.DirectorySeparatorChar = "\"c) <> 0 Then IO.File.Copy(sFiNaMpF, sFiNaMpT, True)
                                 ElseIf IO.File.Exists(sFiNa) Then
                                     If Not IO.File.Exists(sFiNaMpT) Then iMedCopy += 1
-                                    If String.Compare(IO.Path.GetFullPath(sFiNa), IO.Path.GetFullPath(sFiNaMpT), True) <> 0 Then IO.File.Copy(sFiNa, sFiNaMpT, True)
+                                    If String.Compare(IO.Path.GetFullPath(sFiNa), IO.Path.GetFullPath(sFiNaMpT), IO.Path.DirectorySeparatorChar = "\"c) <> 0 Then IO.File.Copy(sFiNa, sFiNaMpT, True)
                                 Else
                                     ' The target folder is logged once, together with the first
                                     ' missing file.
