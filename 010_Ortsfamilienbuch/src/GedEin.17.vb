@@ -364,8 +364,8 @@ Partial Public Class GedEin
         boInet = IsObjeInet(fn, frm = "URL")
         ' A value of 9 means the type is taken from boFot: 0 for a picture, 1 otherwise.
         If bTypX = 9 Then bTypX = IIf(boFot, 0, 1)
-        ' Local paths are lowercased, while URLs keep their case.
-        If boInet Then fn = fn.Replace("\", "/") Else fn = fn.Replace("/", "\").ToLower
+        ' Local paths and URLs keep their case: the name links to and copies the file (case-sensitive file system).
+        If boInet Then fn = fn.Replace("\", "/") Else fn = fn.Replace("/", "\")
 
         Select Case typ
             Case "I"

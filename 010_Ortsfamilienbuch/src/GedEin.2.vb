@@ -114,6 +114,7 @@ Partial Public Class GedEin
         ReDim sAssI(4, iMaxAssI), iAssI(2, iMaxAssI), sAssF(4, iMaxAssF), iAssF(2, iMaxAssF)
         ReDim OFB.sMeI(4, iMaxMeI), OFB.iMeI(3, iMaxMeI), OFB.sMeF(4, iMaxMeF), OFB.iMeF(3, iMaxMeF), OFB.sMeS(4, iMaxMeS), OFB.iMeS(3, iMaxMeS), OFB.sMeL(4, iMaxMeL), OFB.iMeL(3, iMaxMeL)
         ReDim OFB.sMeImbI(iMaxMeImbI), OFB.iMeImbI(iMaxMeImbI), OFB.sMeImbF(iMaxMeImbF), OFB.iMeImbF(iMaxMeImbF)
+        ReDim OFB.sMed(4, OFB.iMaxMed), OFB.iMed(3, OFB.iMaxMed) : OFB.iRecMed = 0 ' the entry's media, grown by SelectMedien*
         ReDim sMedBuf(1, iMaxMedBuf)
         ReDim OFB.sDgI(1, iMaxDg), OFB.iDgI(iMaxDg)
         ReDim OFB.sAdo(4, iMaxAdo), OFB.iAdo(4, iMaxAdo), OFB.sKiEl(3, iMaxKiEl), OFB.iKiEl(3, iMaxKiEl)
