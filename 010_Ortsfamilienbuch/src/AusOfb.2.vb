@@ -141,6 +141,7 @@ Partial Public Class AusOfb
         If boDaI(5, j) AndAlso boMedAus Then
             If iRecMeImbI > 0 Then SelectMedienImbI(iDaI(0, j), 0)
             If iRecMeI > 0 Then SelectMedienI(iDaI(0, j), 0)
+            If DfOpt.rdbMedLnkIF.Checked Then AusMedien("O"c)
         End If
     End Sub
 

@@ -60,7 +60,7 @@ Partial Public Class AusOfb
 
     ' One line to the complete file (G), the single file (E, V, W) or both (B).
     Public Sub Ofb1Aus(ByVal Typ As Char, ByVal s As String)
-        s = RenumSour(s)
+        s = RenumSour(s) : If OFB.boFuNoEdList Then SourNewEd(s)
         If (Typ = "G"c OrElse Typ = "B"c) AndAlso OFB.boGesDat AndAlso OFB.oGesaFile IsNot Nothing Then
             If boBufG Then sbG.AppendLine(s) Else OFB.oGesaFile.WriteLine(s)
         End If
@@ -69,7 +69,7 @@ Partial Public Class AusOfb
 
     ' Text without line end to one file of the entry.
     Private Sub Ofb1AusB(ByVal Typ As Char, ByVal s As String)
-        s = RenumSour(s)
+        s = RenumSour(s) : If OFB.boFuNoEdList Then SourNewEd(s)
         If Typ = "G"c Then
             If OFB.boGesDat AndAlso OFB.oGesaFile IsNot Nothing Then
                 If boBufG Then sbG.Append(s) Else OFB.oGesaFile.Write(s)
@@ -93,6 +93,18 @@ Partial Public Class AusOfb
         Loop
         Return s
     End Function
+
+    ' Sources linked in the text of the entry (GedEin's link to sFiNaSI and the source's place in aSourId) are
+    ' noted once for the footnote row below the entry (AusSourFuNoEd).
+    Private Sub SourNewEd(ByVal s As String)
+        Dim i As Integer = s.IndexOf(OFB.sFiNaSI)
+        Do While i > -1
+            i += OFB.sFiNaSI.Length
+            Dim id As String = CStr(OFB.aSourId(CInt(s.Substring(i, s.IndexOf(""""c, i) - i))))
+            If Not OFB.aSourIdNewEd.Contains(id) AndAlso Not OFB.aSourIdOutEd.Contains(id) Then OFB.aSourIdNewEd.Add(id)
+            i = s.IndexOf(OFB.sFiNaSI, i)
+        Loop
+    End Sub
 
     ' Text of the entry to both files; images (sex signs) of single files below a sub folder go one folder up.
     Private Sub OfbAus(ByVal s As String)
@@ -359,7 +371,7 @@ Partial Public Class AusOfb
         Ofb1AusB("G"c, "<tr><td>" & If(boRefDel, s, "<a href=""#top"">" & s & "</a>") & "</td>") : Ofb1AusB("E"c, "<tr><td>" & s & "</td>")
     End Sub
 
-    ' Sources of the entry that have no own list page are listed below the entry.
+    ' Sources of the entry that have no own list page are listed below the entry in its single file.
     Private Sub AusSourFuNoEd()
         Dim s As String = ""
         For Each id As String In OFB.aSourIdNewEd
@@ -369,7 +381,7 @@ Partial Public Class AusOfb
         Next
         If s.Length > 0 Then
             Dim r As String = "<tr><td>&nbsp;</td><td colspan=""" & If(OFB.bTyp = 9, 7, 3) & """><span class=""fuz"">" & s.Substring(4) & "</span></td></tr>"
-            Ofb1Aus("B"c, r)
+            Ofb1Aus("E"c, r)
         End If
         OFB.aSourIdNewEd.Clear()
     End Sub

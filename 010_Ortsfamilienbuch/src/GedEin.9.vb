@@ -214,7 +214,7 @@ Private Sub GetSubLvlObje(ByVal cLvl As Char, ByVal sLvl As String, ByRef iB As 
 
       Case cLvl & " TITL", sSub & " TITL"
         If boMedAus Then
-          objTitle = sObTgNam(4) & inf0
+          objTitle = inf0
         End If
 
 
