@@ -100,8 +100,11 @@ Partial Public Class AusOfb
         Dim i As Integer = s.IndexOf(OFB.sFiNaSI)
         Do While i > -1
             i += OFB.sFiNaSI.Length
-            Dim id As String = CStr(OFB.aSourId(CInt(s.Substring(i, s.IndexOf(""""c, i) - i))))
-            If Not OFB.aSourIdNewEd.Contains(id) AndAlso Not OFB.aSourIdOutEd.Contains(id) Then OFB.aSourIdNewEd.Add(id)
+            Dim e As Integer = s.IndexOf(""""c, i), n As Integer ' text that only looks like a link (a note) is no source
+            If e > i AndAlso Integer.TryParse(s.Substring(i, e - i), n) AndAlso n >= 0 AndAlso n < OFB.aSourId.Count Then
+                Dim id As String = CStr(OFB.aSourId(n))
+                If Not OFB.aSourIdNewEd.Contains(id) AndAlso Not OFB.aSourIdOutEd.Contains(id) Then OFB.aSourIdNewEd.Add(id)
+            End If
             i = s.IndexOf(OFB.sFiNaSI, i)
         Loop
     End Sub
