@@ -125,6 +125,7 @@ Partial Public Class AusOfb
                         If iRecMeImbI > 0 Then SelectMedienImbI(iDaI(0, iRnrP), 1)
                         If iRecMeI > 0 Then SelectMedienI(iDaI(0, iRecE), 1)
                     End If
+                    If DfOpt.rdbMedLnkIF.Checked Then AusMedien("O"c) ' after the closed partner row
                 End If
             End If
         Next

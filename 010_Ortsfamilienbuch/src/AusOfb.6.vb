@@ -526,8 +526,7 @@ Partial Public Class AusOfb
             ' iLfdNr is 1-based.
             If OFB.sSortP(3, OFB.iLfdNr - 1) Mod 2 = 0 Then SelectMedienF(OFB.iDaF(0, j))
           ElseIf OFB.bTyp <> 2 OrElse (OFB.bTyp = 2 AndAlso bCatO = 0) Then
-            SelectMedienF(OFB.iDaF(0, j))
-            If OFB.DfOpt.rdbMedLnkIF.Checked Then AusMedien("O"c)
+            SelectMedienF(OFB.iDaF(0, j)) ' written by AusPartner4 after the partner row
           End If
         End If
       End If

@@ -301,14 +301,14 @@ Partial Public Class AusOfb
             Dim sP1 As String = "", sP2 As String = "", sFiNa As String = ""
             AusMedFnCreate(fn, sP1, sP2, sFiNa, inet)
             If OFB.boMedCopy AndAlso Not inet Then AusMedFileCopy(sFiNa, sP1, inet)
-            Dim sSrc As String = If(inet, fn, sRpat & sP2 & sP1)
+            Dim sSrc As String = If(inet, fn, sP2 & sP1)
             If OFB.iMed(1, i) = 0 AndAlso Not OFB.boFotLnk Then
                 s &= "<a href=""" & sSrc & """ target=""_blank""><img src=""" & sSrc & """ height=""" & OFB.DfOpt.nudFotoPixel.Value & """ alt=""" & tit & """ title=""" & tit & """></a> "
             Else
                 s &= If(s.Length > 0, "<br>", "") & "<a href=""" & sSrc & """ target=""_blank"">" & OFB.sSc(0, 38) & If(tit.Length > 0, tit, Path.GetFileName(fn)) & OFB.sSc(1, 38) & "</a> " & OFB.sMed(2, i)
             End If
         Next
-        Ofb1AusB("G"c, sOpen & s & "</td></tr>") : Ofb1AusB("E"c, sOpen & s & "</td></tr>")
+        OfbAusImgRef(sOpen & s & "</td></tr>") ' single files below a sub folder go one folder up
         OFB.iRecMed = 0
     End Sub
 

@@ -221,7 +221,7 @@ Private Sub GetSubLvlObje(ByVal cLvl As Char, ByVal sLvl As String, ByRef iB As 
       Case cLvl & " NOTE", cLvl & " SNOTE"
         info = ""
         ' Record type 3 for sources, 4 for notes, 9 for every other type.
-        GetSubLvlNote(sSub, src0, inf0, iB, ", ", info, CInt(IIf(typ = "S", 3, IIf(typ = "L", 4, 9))), sObTgNam(3))
+        GetSubLvlNote(sSub, src0, inf0, iB, ", ", info, CInt(IIf(typ = "S", 3, IIf(typ = "L", 4, 9))), sObTgNam(2))
         If boSsT(33) Then
           oti0 &= info.Replace(", ,", ",")
         End If
