@@ -440,7 +440,6 @@ Partial Public Class AusOfb
                 If iRecMeImbF > 0 Then SelectMedienImbF(iDaF(0, j))                  ' F14
                 If iRecMeF > 0 Then
                     SelectMedienF(iDaF(0, j))
-                    If DfOpt.rdbMedLnkIF.Checked Then AusMedien("O"c)
                 End If
             End If
             ' The row is closed only if some item was written.
@@ -451,6 +450,7 @@ Partial Public Class AusOfb
                     OfbAus("</td></tr>")
                 End If
             End If
+            If boMedAus AndAlso iRecMeF > 0 AndAlso DfOpt.rdbMedLnkIF.Checked Then AusMedien("O"c) ' after the closed row
         End If
     End Sub
 

@@ -907,7 +907,6 @@ Partial Class FrmDatenfelder
         'cmdMedienVerz
         '
         Me.cmdMedienVerz.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.cmdMedienVerz.Enabled = False
         Me.cmdMedienVerz.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.cmdMedienVerz.Image = My.Resources.Resources.open
         Me.cmdMedienVerz.Location = New System.Drawing.Point(469, 3)
