@@ -125,7 +125,7 @@ Partial Public Class AusOfb
                         If iRecMeImbI > 0 Then SelectMedienImbI(iDaI(0, iRnrP), 1)
                         If iRecMeI > 0 Then SelectMedienI(iDaI(0, iRecE), 1)
                     End If
-                    If DfOpt.rdbMedLnkIF.Checked Then AusMedien("O"c) ' after the closed partner row
+                    AusMedien("O"c, False) ' after the closed partner row
                 End If
             End If
         Next
@@ -142,7 +142,7 @@ Partial Public Class AusOfb
         If boDaI(5, j) AndAlso boMedAus Then
             If iRecMeImbI > 0 Then SelectMedienImbI(iDaI(0, j), 0)
             If iRecMeI > 0 Then SelectMedienI(iDaI(0, j), 0)
-            If DfOpt.rdbMedLnkIF.Checked Then AusMedien("O"c)
+            AusMedien("O"c, False)
         End If
     End Sub
 

@@ -450,7 +450,7 @@ Partial Public Class AusOfb
                     OfbAus("</td></tr>")
                 End If
             End If
-            If boMedAus AndAlso iRecMeF > 0 AndAlso DfOpt.rdbMedLnkIF.Checked Then AusMedien("O"c) ' after the closed row
+            If boMedAus AndAlso iRecMeF > 0 Then AusMedien("O"c, False) ' after the closed row
         End If
     End Sub
 

@@ -228,8 +228,8 @@ Partial Public Class AusOfb
       End If
     Next
 
-    If OFB.DfOpt.rdbMedLnkIF.Checked AndAlso OFB.iRecMed > 0 Then
-      AusMedien("O"c)
+    If OFB.iRecMed > 0 Then
+      AusMedien("O"c, False)
     End If
 
   End Sub

@@ -291,11 +291,16 @@ Partial Public Class AusOfb
     End Sub
 
     ' Media collected for the entry (sMed): pictures and links; "9" for the church book rows.
-    Private Sub AusMedien(ByVal cTyp As Char)
+    Private Sub AusMedien(ByVal cTyp As Char, Optional ByVal boEnd As Boolean = True)
         If OFB.iRecMed = 0 Then Exit Sub
         Dim sOpen As String = If(cTyp = "9"c, "<tr><td>&nbsp;</td><td colspan=""7"">", "<tr><td>&nbsp;</td><td colspan=3>")
-        Dim s As String = ""
+        Dim s As String = "", k As Integer = 0
         For i As Integer = 0 To OFB.iRecMed - 1
+            ' Before the end only the media placed there: pictures by the photo radios, links by the link radios; the rest stays.
+            If Not boEnd AndAlso If(OFB.iMed(1, i) = 0 AndAlso Not OFB.boFotLnk, OFB.DfOpt.rdbMedPicEnd, OFB.DfOpt.rdbMedLnkEnd).Checked Then
+                For c As Integer = 0 To 4 : OFB.sMed(c, k) = OFB.sMed(c, i) : Next : For c As Integer = 0 To 3 : OFB.iMed(c, k) = OFB.iMed(c, i) : Next
+                k += 1 : Continue For
+            End If
             Dim fn As String = OFB.sMed(0, i), tit As String = OFB.sMed(1, i)
             Dim inet As Boolean = fn.StartsWith("http")
             Dim sP1 As String = "", sP2 As String = "", sFiNa As String = ""
@@ -308,8 +313,8 @@ Partial Public Class AusOfb
                 s &= If(s.Length > 0, "<br>", "") & "<a href=""" & sSrc & """ target=""_blank"">" & OFB.sSc(0, 38) & If(tit.Length > 0, tit, Path.GetFileName(fn)) & OFB.sSc(1, 38) & "</a> " & OFB.sMed(2, i)
             End If
         Next
-        OfbAusImgRef(sOpen & s & "</td></tr>") ' single files below a sub folder go one folder up
-        OFB.iRecMed = 0
+        If s.Length > 0 Then OfbAusImgRef(sOpen & s & "</td></tr>") ' single files below a sub folder go one folder up
+        OFB.iRecMed = k
     End Sub
 
     ' Target of a media file: file name sFiNa (source), sPath1 name in the media folder, sPath2

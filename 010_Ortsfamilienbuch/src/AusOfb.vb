@@ -221,7 +221,7 @@ Partial Public Class AusOfb
             ' 4. Geschwisterdaten anzeigen
             If [iF] = 0 AndAlso OFB.boGeschw Then AusGeschwister4(iA)
             ' 5. Medienfinformationen :
-            If OFB.DfOpt.rdbMedLnkEnd.Checked Then AusMedien("O"c)
+            AusMedien("O"c) ' what the radios place at the end
             ' 6. Ortschaften (type 3) with their map links
             If OFB.boPlaces(0) Then AusPlaces3(iA)
 

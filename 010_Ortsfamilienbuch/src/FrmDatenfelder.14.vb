@@ -97,7 +97,7 @@ Partial Public Class FrmDatenfelder
         Dim boM As Boolean = chkPeMediaAndere.Checked OrElse chkPaMediaAndere.Checked OrElse chkChMediaAndere.Checked
         grpMedienFoto.Enabled = boF : grpMedienFotoNam.Enabled = boF OrElse boM
         grpMedienFotoDef.Enabled = boF AndAlso Not rdbFotoLink.Checked : pnlMedPic.Enabled = boF AndAlso Not rdbFotoLink.Checked
-        pnlMedLnk.Enabled = boM : grpMedienKopie.Enabled = boF OrElse boM : pnlMedienVerz.Enabled = boF OrElse boM
+        pnlMedLnk.Enabled = boM : grpMedienKopie.Enabled = boF OrElse boM : pnlMedienVerz.Enabled = boF OrElse boM : grpMedienAus.Enabled = boF OrElse boM
         chkMedLnkEve.Enabled = boM AndAlso rdbMedLnkIF.Checked
         pnlFotoIF.Enabled = rdbMedPicIF.Checked
     End Sub
