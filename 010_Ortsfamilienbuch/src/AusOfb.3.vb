@@ -450,7 +450,7 @@ Partial Public Class AusOfb
                     OfbAus("</td></tr>")
                 End If
             End If
-            If boMedAus AndAlso iRecMeF > 0 Then AusMedien("O"c, False) ' after the closed row
+            If boMedAus Then AusMedien("O"c, False) ' after the closed row, also the persons' media
         End If
     End Sub
 
