@@ -178,7 +178,7 @@ Partial Public Class AusVl
 		End If
 		ConvertVornamen_sDaI()
 		If boNoWord Then
-			If OFB.boKomf2 Then
+			If OFB.boKomf2 AndAlso OFB.boVzl(2) Then
 				OFB.AusO.Kopf4Zeilen("G"c, "vf" & OFB.bTyp & "_" & OFB.sParFF & OFB.sFiEx, "", "", "")
 				Aus4Frame(OFB.sParFF, 2)
 			End If
