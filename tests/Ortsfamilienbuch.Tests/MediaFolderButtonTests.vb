@@ -1,4 +1,4 @@
-' The media folder button of the data-field window can be clicked once photos or other media are chosen.
+' The media folder button and the placement group of the data-field window can be used once photos or other media are chosen.
 <Collection("OFB")>
 Public Class MediaFolderButtonTests
 
@@ -11,6 +11,7 @@ Public Class MediaFolderButtonTests
         D0.chkPeFoto.Checked = True
         Try
             Assert.True(D0.cmdMedienVerz.Enabled)
+            Assert.True(D0.grpMedienAus.Enabled)
         Finally
             D0.chkPeFoto.Checked = False
         End Try
