@@ -144,11 +144,13 @@ Public Class GedAus
             GedEin.oLogFile.WriteLine(vbCrLf & Now() & ": " & GedRed.lMb(114))
             ' File.Copy without overwrite throws if a file of that name already exists in
             ' sObjePathT.
-            IO.File.Copy(GedRed.sGedFiNaM, sObjePathT & IO.Path.GetFileName(GedRed.sGedFiNaO))
-            ' Deletes the media source folder with everything in it, so that Rename can give the
-            ' target folder its name; Rename fails while sObjePathF exists.
-            If IO.Directory.Exists(sObjePathF) Then IO.Directory.Delete(sObjePathF, True)
-            Rename(sObjePathT, sObjePathF)
+            ' Only copied media replace the unpacked folder, which CreateGedGdz packs; Rename fails
+            ' while that folder exists.
+            If GedRed.boObje AndAlso GedRed.chkObjeCopy.Checked Then
+                IO.File.Copy(GedRed.sGedFiNaM, sObjePathT & IO.Path.GetFileName(GedRed.sGedFiNaO))
+                If IO.Directory.Exists(IO.Path.GetDirectoryName(GedRed.sGedFiNaO)) Then IO.Directory.Delete(IO.Path.GetDirectoryName(GedRed.sGedFiNaO), True)
+                Rename(sObjePathT, IO.Path.GetDirectoryName(GedRed.sGedFiNaO))
+            End If
             Dim s3() As String = New String() {GedRed.lMb(109), GedRed.lMb(111), GedRed.lMb(112), GedRed.lMb(110)}
             Dim sE As String = GedRed.Base.CreateGedGdz(GedRed.sDatFile, GedRed.sGedFiNaO, GedRed.sGedFiNaM, "_red", s3)
             GedEin.oLogFile.WriteLine(sE)
@@ -216,9 +218,9 @@ Public Class GedAus
         Else
             sObjePathT = IO.Path.GetDirectoryName(GedRed.sGedFiNaO)
         End If
-        ' Without a source folder, media are looked up in the output folder. The trailing
-        ' backslash lets file names be appended directly.
-        If sObjePathF.Length = 0 Then sObjePathF = sObjePathT
+        ' Without a source folder, media are looked up in the GEDCOM's folder (for a .gdz the
+        ' unpacked one). The trailing backslash lets file names be appended directly.
+        If sObjePathF.Length = 0 Then sObjePathF = IO.Path.GetDirectoryName(GedRed.sGedFiNaO)
         If sObjePathF.Length > 0 AndAlso Not sObjePathF.EndsWith("\") Then sObjePathF &= "\"
         For i = 0 To 14 : sFpMed(i) = Nothing : Next
         aLvl1Skip = GetNotSelectedItems(GedRed.clbLvl1Tag)
@@ -2256,10 +2258,10 @@ Public Class GedAus
                                     bFpSel = 4
                                 ElseIf IO.File.Exists(sFiNaMpF) Then
                                     If Not IO.File.Exists(sFiNaMpT) Then iMedCopy += 1
-                                    If String.Compare(IO.Path.GetFullPath(sFiNaMpF), IO.Path.GetFullPath(sFiNaMpT), IO.Path.DirectorySeparatorChar = "\"c) <> 0 Then IO.File.Copy(sFiNaMpF, sFiNaMpT, True)
+                                    If Not IsSameFile(sFiNaMpF, sFiNaMpT) Then IO.File.Copy(sFiNaMpF, sFiNaMpT, True)
                                 ElseIf IO.File.Exists(sFiNa) Then
                                     If Not IO.File.Exists(sFiNaMpT) Then iMedCopy += 1
-                                    If String.Compare(IO.Path.GetFullPath(sFiNa), IO.Path.GetFullPath(sFiNaMpT), IO.Path.DirectorySeparatorChar = "\"c) <> 0 Then IO.File.Copy(sFiNa, sFiNaMpT, True)
+                                    If Not IsSameFile(sFiNa, sFiNaMpT) Then IO.File.Copy(sFiNa, sFiNaMpT, True)
                                 Else
                                     ' The target folder is logged once, together with the first
                                     ' missing file.
@@ -2291,6 +2293,18 @@ Public Class GedAus
             SkipSubLvl(Chr(1 + Asc(cSLvl)), iB)
         End If
     End Sub
+
+    ''' <summary>
+    ''' True when the target sT opens and holds the content of sF, as when it is sF itself: under
+    ''' MONO_IOMAP a target differing only in case can open as the source (File.Exists does not see it).
+    ''' </summary>
+    Private Shared Function IsSameFile(sF As String, sT As String) As Boolean
+        Try
+            Return IO.File.ReadAllBytes(sF).SequenceEqual(IO.File.ReadAllBytes(sT))
+        Catch ex As IO.IOException
+            Return False
+        End Try
+    End Function
 
     ''' <summary>
     ''' Only the first five lines after the record line are searched; returns "" if no NAME is found

@@ -13,6 +13,7 @@ Partial Public Class GedRed
         PrepSelParam()
         If Not IsReady4Select() Then Exit Sub
         sGedFiNaM = GetFiNaM()
+        Directory.CreateDirectory(Path.GetDirectoryName(sGedFiNaM))
         cmdEditLog.Enabled = False : cmdEditList.Enabled = False
         BlockButtons(True)
         GedEin.sLogFile = sGedFiNaL.Replace("_red.txt", "_red.log")

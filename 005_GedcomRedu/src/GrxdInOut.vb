@@ -652,7 +652,7 @@ Public Class GrxdInOut
                 GedRed.Prepare_Ged_Gdz()
                 GedRed.sGedFiNaM = GedRed.GetFiNaM()
                 GedRed.tabContRed.SelectTab(0)
-                GedRed.SetGedFileColor(u, "T"c)
+                GedRed.SetGedFileColor(If(GedRed.sGedFiNaO = "", u, GedRed.sGedFiNaO), "T"c)
                 '
             Case "PrivProtect"
                 ' Eleven extra separators guarantee that indata(8) exists.

@@ -1,0 +1,29 @@
+﻿''' <summary>
+''' Issue 45: media to "\gdz" with no gdz folder yet; a .gdz (holding X.GED) as input.
+''' </summary>
+<Collection("GedRed")>
+Public Class Issue45Tests
+
+    <Fact>
+    Public Sub MediaToGdz_NoGdzFolderYet_WritesIntoNewFolder()
+        Dim d As String = Fx.Dir()
+        File.WriteAllText(Path.Combine(d, "foto.jpg"), "x")
+        Fx.Redu(d, "SelectOpt=00000100000000000000;100;00;00;0", "ObjeOpt=1000100010;;")
+        For Each s As String In {"test_red.ged", "test_red.log", "foto.jpg"}
+            Assert.True(File.Exists(Path.Combine(d, "gdz", s)), s)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub GdzInput_HoldingUpperCaseGed_IsReducedAndRepacked()
+        Dim d As String = Fx.Dir()
+        Directory.CreateDirectory(Path.Combine(d, "z")) : File.Copy(Path.Combine(d, "test.ged"), Path.Combine(d, "z", "X.GED"))
+        File.WriteAllText(Path.Combine(d, "z", "foto.jpg"), "x")
+        Compression.ZipFile.CreateFromDirectory(Path.Combine(d, "z"), Path.Combine(d, "test.gdz"))
+        Assert.Contains("0 @I1@ INDI", Fx.Redu(d, "GedFile=" & Path.Combine(d, "test.gdz"), "SelectOpt=00000100000000000000;100;00;00;0", "ObjeOpt=1000100010;;"))
+        Assert.True(File.Exists(Path.Combine(d, "test.ged")) AndAlso File.Exists(Path.Combine(d, "test.gdz")))
+        Using z = Compression.ZipFile.OpenRead(Path.Combine(d, "test_red.gdz"))
+            Assert.Equal({"X.GED", "foto.jpg"}, z.Entries.Select(Function(e) e.FullName).OrderBy(Function(n) n, StringComparer.Ordinal).ToArray)
+        End Using
+    End Sub
+End Class
