@@ -308,7 +308,7 @@ Partial Public Class AusOfb
             If OFB.boMedCopy AndAlso Not inet Then AusMedFileCopy(sFiNa, sP1, inet)
             Dim sSrc As String = If(inet, fn, sP2 & sP1)
             If OFB.iMed(1, i) = 0 AndAlso Not OFB.boFotLnk Then
-                s &= "<a href=""" & sSrc & """ target=""_blank""><img src=""" & sSrc & """ height=""" & OFB.DfOpt.nudFotoPixel.Value & """ alt=""" & tit & """ title=""" & tit & """></a> " & If(OFB.sMed(2, i).Length > 0, OFB.sMed(2, i) & " ", "")
+                s &= "<a href=""" & sSrc & """ target=""_blank""><img src=""" & sSrc & """ height=""" & OFB.DfOpt.nudFotoPixel.Value & """ alt=""" & tit.Replace("""", "&quot;") & """ title=""" & tit.Replace("""", "&quot;") & """></a> " & If(OFB.sMed(2, i).Length > 0, OFB.sMed(2, i) & " ", "")
             Else
                 s &= If(s.Length > 0, "<br>", "") & "<a href=""" & sSrc & """ target=""_blank"">" & OFB.sSc(0, 38) & If(tit.Length > 0, tit, Path.GetFileName(fn)) & OFB.sSc(1, 38) & "</a> " & OFB.sMed(2, i)
             End If

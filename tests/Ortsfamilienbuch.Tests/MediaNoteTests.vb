@@ -1,4 +1,4 @@
-' The note of a picture shown as picture ("Foto zeigen") stands beside it, labelled as in link mode, the picture once; alt/title plain.
+' The note of a picture shown as picture ("Foto zeigen") stands beside it, labelled as in link mode, the picture once; alt/title plain, a quote in the title kept inside them.
 <Collection("OFB")>
 Public Class MediaNoteTests
     <Fact>
@@ -9,5 +9,12 @@ Public Class MediaNoteTests
             Assert.Contains("alt=""Maria"" title=""Maria""></a> , <span class=""fn"">Bemerkung:</span>Aufgenommen in Ulm 1890", e)
             Assert.Equal(1, RegularExpressions.Regex.Matches(e, "<img src=""med/Maria.png""").Count)
         Next
+    End Sub
+
+    <Fact>
+    Public Sub PictureTitle_WithQuote_StaysInAttribute()
+        Dim e As String = File.ReadAllText(Path.Combine(MediaEntryTests.PictureBook("1 OCCU Bauer",
+            {"1 OBJE", "2 FILE Maria.png", "2 FORM png", "2 TITL Maria ""Mia"""}, 1), "dorf_e1_1.htm"))
+        Assert.Contains("alt=""Maria &quot;Mia&quot;"" title=""Maria &quot;Mia&quot;""></a>", e)
     End Sub
 End Class
