@@ -83,6 +83,7 @@ Public Class GedAus
     Private boOutRecUnkown As Boolean
     Private sObjePathF As String ' Objekt Pfad der Quelle
     Private sObjePathT As String ' Objekt Pfad des Ziels
+    Private aMedCopy As New ArrayList ' media in the target, packed into a .gdz
     Private sFilePath As String
     Private bFileTag As Byte
     Private sFpMed(14) As String ' Array für FilePath der SourceMedia-Files
@@ -142,14 +143,13 @@ Public Class GedAus
         GedRed.Refresh()
         If GedRed.boGdz Then
             GedEin.oLogFile.WriteLine(vbCrLf & Now() & ": " & GedRed.lMb(114))
-            ' File.Copy without overwrite throws if a file of that name already exists in
-            ' sObjePathT.
-            ' Only copied media replace the unpacked folder, which CreateGedGdz packs; Rename fails
-            ' while that folder exists.
+            ' Copied media replace the unpacked folder, which CreateGedGdz packs; the target
+            ' folder stays as it is.
             If GedRed.boObje AndAlso GedRed.chkObjeCopy.Checked Then
-                IO.File.Copy(GedRed.sGedFiNaM, sObjePathT & IO.Path.GetFileName(GedRed.sGedFiNaO))
-                If IO.Directory.Exists(IO.Path.GetDirectoryName(GedRed.sGedFiNaO)) Then IO.Directory.Delete(IO.Path.GetDirectoryName(GedRed.sGedFiNaO), True)
-                Rename(sObjePathT, IO.Path.GetDirectoryName(GedRed.sGedFiNaO))
+                IO.Directory.Delete(IO.Path.GetDirectoryName(GedRed.sGedFiNaO), True)
+                IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(GedRed.sGedFiNaO))
+                For Each s As String In aMedCopy : IO.File.Copy(s, IO.Path.GetDirectoryName(GedRed.sGedFiNaO) & "\" & IO.Path.GetFileName(s), True) : Next
+                IO.File.Copy(GedRed.sGedFiNaM, GedRed.sGedFiNaO)
             End If
             Dim s3() As String = New String() {GedRed.lMb(109), GedRed.lMb(111), GedRed.lMb(112), GedRed.lMb(110)}
             Dim sE As String = GedRed.Base.CreateGedGdz(GedRed.sDatFile, GedRed.sGedFiNaO, GedRed.sGedFiNaM, "_red", s3)
@@ -196,6 +196,7 @@ Public Class GedAus
         oLogG = 0
         yLogG = 0
         iMedCopy = 0
+        aMedCopy.Clear()
         iAnzA = 0
         iRecI = 0
         iRecF = 0
@@ -2259,9 +2260,11 @@ Public Class GedAus
                                 ElseIf IO.File.Exists(sFiNaMpF) Then
                                     If Not IO.File.Exists(sFiNaMpT) Then iMedCopy += 1
                                     If Not IsSameFile(sFiNaMpF, sFiNaMpT) Then IO.File.Copy(sFiNaMpF, sFiNaMpT, True)
+                                    aMedCopy.Add(sFiNaMpT)
                                 ElseIf IO.File.Exists(sFiNa) Then
                                     If Not IO.File.Exists(sFiNaMpT) Then iMedCopy += 1
                                     If Not IsSameFile(sFiNa, sFiNaMpT) Then IO.File.Copy(sFiNa, sFiNaMpT, True)
+                                    aMedCopy.Add(sFiNaMpT)
                                 Else
                                     ' The target folder is logged once, together with the first
                                     ' missing file.
