@@ -1,4 +1,4 @@
-﻿''' <summary>
+''' <summary>
 ''' Issue 45: media to "\gdz" with no gdz folder yet; a .gdz (holding X.GED) as input; media of a .gdz run copied into an existing folder
 ''' of the user: the folder keeps its files, the new archive holds the reduced GEDCOM and the copied media.
 ''' </summary>
