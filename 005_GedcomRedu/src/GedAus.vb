@@ -245,18 +245,18 @@ Public Class GedAus
         aLvl1Skip.AddRange(GedRed.Base.ConvAL2SA(aAllSkip))
         aLvl2Skip.AddRange(GedRed.Base.ConvAL2SA(aAllSkip))
 
-        ' sFpMed(n) becomes the folder n levels above sObjePathF, each with a trailing backslash,
-        ' for at most 15 levels. "c:\a\b\" gives sFpMed(0) = "c:\a\b\", (1) = "c:\a\" and (2) =
-        ' "c:\". GedAusObje uses these to resolve leading "..\" parts.
+        ' sFpMed(n) becomes the folder n levels above sObjePathF, each with its trailing "\" (or
+        ' "/" of a Mono path), for at most 15 levels. "c:\a\b\" gives sFpMed(0) = "c:\a\b\",
+        ' (1) = "c:\a\" and (2) = "c:\". GedAusObje uses these to resolve leading "..\" parts.
         Dim sPf As String = sObjePathF
-        Dim iUnt As Integer = sPf.LastIndexOf("\")
+        Dim iUnt As Integer = sPf.LastIndexOfAny({"\"c, "/"c})
         j = -1
         Do
             j += 1
             sPf = sPf.Substring(0, iUnt + 1)
             sFpMed(j) = sPf
             sPf = sPf.Substring(0, iUnt)
-            iUnt = sPf.LastIndexOf("\")
+            iUnt = sPf.LastIndexOfAny({"\"c, "/"c})
         Loop While iUnt >= 0 AndAlso j < 14
         If GedRed.rdbObjeT0.Checked Then
             sObjePathT &= GedRed.rdbObjeT0.Text & "\"
@@ -290,7 +290,7 @@ Public Class GedAus
         ' The target folder is emptied or created only when media files are copied.
         If GedRed.boObje AndAlso GedRed.chkObjeCopy.Checked Then
             If IO.Directory.Exists(sObjePathT) Then
-                If GedRed.chkObjeDel.Checked Then GedRed.Base.DeleteFiles(sObjePathT, "*.*")
+                If GedRed.chkObjeDel.Checked AndAlso (GedRed.boGdz OrElse Not GedRed.rdbObjeT0.Checked) Then GedRed.Base.DeleteFiles(sObjePathT, "*.*")
             Else
                 IO.Directory.CreateDirectory(sObjePathT)
             End If
@@ -2240,7 +2240,7 @@ Public Class GedAus
                                     i2 += 1
                                 Loop
                                 If i2 > 0 Then sFiNa = sFpMed(i2) & sFiNa
-                                If sFiNa.IndexOf(":\") < 0 Then sFiNa = sFpMed(0) & sFiNa
+                                If Not IO.Path.IsPathRooted(sFiNa) Then sFiNa = sFpMed(0) & sFiNa
                             ElseIf sFiNa.IndexOf(":\") < 0 Then
                                 sFiNa = sObjePathF & sFiNa
                             End If

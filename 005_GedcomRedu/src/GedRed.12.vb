@@ -9,11 +9,14 @@ Partial Public Class GedRed
     ''' </summary>
     Public Sub StartRedu()
         WriteTss("")
+        If boGdz Then Prepare_Ged_Gdz()
         boAllPers = False
         PrepSelParam()
         If Not IsReady4Select() Then Exit Sub
         sGedFiNaM = GetFiNaM()
         Directory.CreateDirectory(Path.GetDirectoryName(sGedFiNaM))
+        ' Media to "\gdz" share the folder with this run's log and lists: emptied before they open.
+        If Not boGdz AndAlso chkObje.Checked AndAlso chkObjeCopy.Checked AndAlso rdbObjeT0.Checked AndAlso chkObjeDel.Checked Then Base.DeleteFiles(Path.GetDirectoryName(sGedFiNaM), "*.*")
         cmdEditLog.Enabled = False : cmdEditList.Enabled = False
         BlockButtons(True)
         GedEin.sLogFile = sGedFiNaL.Replace("_red.txt", "_red.log")

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Issue 45: media to "\gdz" with no gdz folder yet; a .gdz (holding X.GED) as input; media of a .gdz run copied into an existing folder
 ''' of the user: the folder keeps its files, the new archive holds the reduced GEDCOM and the copied media.
+''' Re-check: a second start on a .gdz in one window reads it again; a "..\" FILE line is found on Mono; media to "\gdz" with deleting keep the run's log.
 ''' </summary>
 <Collection("GedRed")>
 Public Class Issue45Tests
@@ -40,5 +41,37 @@ Public Class Issue45Tests
         Using z = Compression.ZipFile.OpenRead(Path.Combine(d, "test_red.gdz"))
             Assert.Equal({"foto.jpg", "test.ged"}, z.Entries.Select(Function(e) e.FullName).OrderBy(Function(n) n, StringComparer.Ordinal).ToArray)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub GdzInput_SecondStartInSameWindow_ReadsTheArchiveAgain()
+        Dim d As String = Fx.Dir()
+        Directory.CreateDirectory(Path.Combine(d, "z")) : File.Copy(Path.Combine(d, "test.ged"), Path.Combine(d, "z", "test.ged"))
+        Compression.ZipFile.CreateFromDirectory(Path.Combine(d, "z"), Path.Combine(d, "test.gdz"))
+        Dim f As GedRed = Fx.Form()
+        GedRed.Grxd.ReadGrsdData(Fx.Grsd(d, "GedFile=" & Path.Combine(d, "test.gdz"), "SelectLoc=10000000000¤1Bern*¤1"))
+        f.StartRedu()
+        Fx.C(Of TextBox)(f, "txtOrtFilt").Text = "*"
+        f.StartRedu()
+        Assert.Contains("0 @I6@ INDI", File.ReadAllText(GedRed.sGedFiNaM))
+    End Sub
+
+    <Fact>
+    Public Sub MediaCopy_FileLineUpOneFolder_IsCopied()
+        Dim d As String = Fx.Dir()
+        Directory.CreateDirectory(Path.Combine(d, "X")) : File.WriteAllText(Path.Combine(d, "X", "foto.jpg"), "x")
+        Directory.CreateDirectory(Path.Combine(d, "G")) : File.Move(Path.Combine(d, "test.ged"), Path.Combine(d, "G", "test.ged"))
+        File.WriteAllText(Path.Combine(d, "G", "test.ged"), File.ReadAllText(Path.Combine(d, "G", "test.ged")).Replace("1 FILE foto.jpg", "1 FILE ..\X\foto.jpg"))
+        Fx.Redu(d, "GedFile=" & Path.Combine(d, "G", "test.ged"), "SelectOpt=00000100000000000000;100;00;00;0", "ObjeOpt=1000100000;;")
+        Assert.True(File.Exists(Path.Combine(d, "G", "media", "foto.jpg")))
+    End Sub
+
+    <Fact>
+    Public Sub MediaToGdz_DeleteFilesInTarget_KeepsTheRunsLog()
+        Dim d As String = Fx.Dir()
+        File.WriteAllText(Path.Combine(d, "foto.jpg"), "x")
+        Directory.CreateDirectory(Path.Combine(d, "gdz")) : File.WriteAllText(Path.Combine(d, "gdz", "alt.jpg"), "x")
+        Fx.Redu(d, "SelectOpt=00000100000000000000;100;00;00;0", "ObjeOpt=1000100011;;")
+        Assert.Equal({"foto.jpg", "test_red.ged", "test_red.log", "test_red.txt"}, Directory.GetFiles(Path.Combine(d, "gdz")).Select(Function(s) Path.GetFileName(s)).OrderBy(Function(n) n, StringComparer.Ordinal).ToArray)
     End Sub
 End Class

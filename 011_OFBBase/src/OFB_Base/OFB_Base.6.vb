@@ -259,11 +259,9 @@ C:          If I <= J Then
                     Dim sGedStr As String
                     GedColl.Clear()
                     ' ZipFile.ExtractToDirectory throws when a file it would write already exists,
-                    ' so an existing folder is emptied before unpacking.
-                    If Directory.Exists(sTmpGedFolder) Then
-                        DeleteFiles(sTmpGedFolder, "*.*")
-                    Else : Directory.CreateDirectory(sTmpGedFolder)
-                    End If
+                    ' so an existing folder is removed with its sub folders before unpacking.
+                    If Directory.Exists(sTmpGedFolder) Then Directory.Delete(sTmpGedFolder, True)
+                    Directory.CreateDirectory(sTmpGedFolder)
 
                     Try
                         System.IO.Compression.ZipFile.ExtractToDirectory(sDatFile, sTmpGedFolder)
