@@ -16,40 +16,35 @@ Public Class Issue45Tests
         Next
     End Sub
 
-    <Fact>
-    Public Sub GdzInput_HoldingUpperCaseGed_IsReducedAndRepacked()
-        Dim d As String = Fx.Dir()
-        Directory.CreateDirectory(Path.Combine(d, "z")) : File.Copy(Path.Combine(d, "test.ged"), Path.Combine(d, "z", "X.GED"))
-        File.WriteAllText(Path.Combine(d, "z", "foto.jpg"), "x")
+    ' A .gdz beside test.ged holding it as sGed, with foto.jpg when boFoto.
+    Private Function Gdz(d As String, sGed As String, boFoto As Boolean) As String
+        Directory.CreateDirectory(Path.Combine(d, "z")) : File.Copy(Path.Combine(d, "test.ged"), Path.Combine(d, "z", sGed))
+        If boFoto Then File.WriteAllText(Path.Combine(d, "z", "foto.jpg"), "x")
         Compression.ZipFile.CreateFromDirectory(Path.Combine(d, "z"), Path.Combine(d, "test.gdz"))
-        Assert.Contains("0 @I1@ INDI", Fx.Redu(d, "GedFile=" & Path.Combine(d, "test.gdz"), "SelectOpt=00000100000000000000;100;00;00;0", "ObjeOpt=1000100010;;"))
+        Return "GedFile=" & Path.Combine(d, "test.gdz")
+    End Function
+
+    <Fact>
+    Public Sub GdzInput_HoldingUpperCaseGed_IsReducedAndRepacked_MediaFolderKept()
+        Dim d As String = Fx.Dir(), t As String = Path.Combine(d, "Eigen")
+        Directory.CreateDirectory(t) : File.WriteAllText(Path.Combine(t, "Notiz.txt"), "meine")
+        Dim f As GedRed = Fx.Form()
+        GedRed.Grxd.ReadGrsdData(Fx.Grsd(d, Gdz(d, "X.GED", True), "SelectOpt=00000100000000000000;100;00;00;0", "ObjeOpt=1001100000;;" & t & "/"))
+        Assert.True(Fx.C(Of Button)(f, "cmdStart").Enabled)
+        f.StartRedu()
+        Assert.Contains("0 @I1@ INDI", File.ReadAllText(GedRed.sGedFiNaM))
         Assert.True(File.Exists(Path.Combine(d, "test.ged")) AndAlso File.Exists(Path.Combine(d, "test.gdz")))
+        Assert.Equal({"Notiz.txt", "foto.jpg"}, Directory.GetFiles(t).Select(Function(s) Path.GetFileName(s)).OrderBy(Function(n) n, StringComparer.Ordinal).ToArray)
         Using z = Compression.ZipFile.OpenRead(Path.Combine(d, "test_red.gdz"))
             Assert.Equal({"X.GED", "foto.jpg"}, z.Entries.Select(Function(e) e.FullName).OrderBy(Function(n) n, StringComparer.Ordinal).ToArray)
         End Using
     End Sub
 
     <Fact>
-    Public Sub GdzInput_MediaToExistingFolder_KeepsFolder()
-        Dim d As String = Fx.Dir(), t As String = Path.Combine(d, "Eigen")
-        Directory.CreateDirectory(t) : File.WriteAllText(Path.Combine(t, "Notiz.txt"), "meine")
-        Directory.CreateDirectory(Path.Combine(d, "z")) : File.Copy(Path.Combine(d, "test.ged"), Path.Combine(d, "z", "test.ged"))
-        File.WriteAllText(Path.Combine(d, "z", "foto.jpg"), "x")
-        Compression.ZipFile.CreateFromDirectory(Path.Combine(d, "z"), Path.Combine(d, "test.gdz"))
-        Fx.Redu(d, "GedFile=" & Path.Combine(d, "test.gdz"), "SelectOpt=00000100000000000000;100;00;00;0", "ObjeOpt=1001100000;;" & t & "/")
-        Assert.Equal({"Notiz.txt", "foto.jpg"}, Directory.GetFiles(t).Select(Function(s) Path.GetFileName(s)).OrderBy(Function(n) n, StringComparer.Ordinal).ToArray)
-        Using z = Compression.ZipFile.OpenRead(Path.Combine(d, "test_red.gdz"))
-            Assert.Equal({"foto.jpg", "test.ged"}, z.Entries.Select(Function(e) e.FullName).OrderBy(Function(n) n, StringComparer.Ordinal).ToArray)
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub GdzInput_SecondStartInSameWindow_ReadsTheArchiveAgain()
         Dim d As String = Fx.Dir()
-        Directory.CreateDirectory(Path.Combine(d, "z")) : File.Copy(Path.Combine(d, "test.ged"), Path.Combine(d, "z", "test.ged"))
-        Compression.ZipFile.CreateFromDirectory(Path.Combine(d, "z"), Path.Combine(d, "test.gdz"))
         Dim f As GedRed = Fx.Form()
-        GedRed.Grxd.ReadGrsdData(Fx.Grsd(d, "GedFile=" & Path.Combine(d, "test.gdz"), "SelectLoc=10000000000¤1Bern*¤1"))
+        GedRed.Grxd.ReadGrsdData(Fx.Grsd(d, Gdz(d, "test.ged", False), "SelectLoc=10000000000¤1Bern*¤1"))
         f.StartRedu()
         Fx.C(Of TextBox)(f, "txtOrtFilt").Text = "*"
         f.StartRedu()
