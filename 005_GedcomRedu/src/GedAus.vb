@@ -2303,7 +2303,7 @@ Public Class GedAus
     ''' </summary>
     Private Shared Function IsSameFile(sF As String, sT As String) As Boolean
         Try
-            Return IO.File.ReadAllBytes(sF).SequenceEqual(IO.File.ReadAllBytes(sT))
+            Return IO.File.ReadAllBytes(sT).SequenceEqual(IO.File.ReadAllBytes(sF))
         Catch ex As IO.IOException
             Return False
         End Try
