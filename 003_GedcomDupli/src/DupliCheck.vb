@@ -173,9 +173,9 @@ Partial Public Class DupliCheck
                                                  IIf(GedDup.sDaI(0, ki) = "", "?", GedDup.sDaI(0, ki)),
                                                  GedDup.sDaI(2, ki)) &
                               GedDup.Base.InsDat(GedDup.lMs(56),
-                                                 IIf(GedDup.sDaI(3, ki) = "", "?", GedDup.sDaI(3, ki)),
+                                                 IIf(GedDup.sDaI(3, ki) = "", "?", Mid(GedDup.sDaI(3, ki), 1, GedDup.nudOutPlac.Value)),
                                                  GedDup.sDaI(6, ki),
-                                                 IIf(GedDup.sDaI(7, ki) = "", "?", GedDup.sDaI(7, ki)), ""), "")
+                                                 IIf(GedDup.sDaI(7, ki) = "", "?", Mid(GedDup.sDaI(7, ki), 1, GedDup.nudOutPlac.Value)), ""), "")
 
                     If GedDup.boUidOnly Then sUid = " {" & GedDup.sDaI(16, kj) & "}"
 
@@ -184,9 +184,9 @@ Partial Public Class DupliCheck
                                                      IIf(GedDup.sDaI(0, kj) = "", "?", GedDup.sDaI(0, kj)),
                                                      GedDup.sDaI(2, kj)) &
                               GedDup.Base.InsDat(GedDup.lMs(56),
-                                                 IIf(GedDup.sDaI(3, kj) = "", "?", GedDup.sDaI(3, kj)),
+                                                 IIf(GedDup.sDaI(3, kj) = "", "?", Mid(GedDup.sDaI(3, kj), 1, GedDup.nudOutPlac.Value)),
                                                  GedDup.sDaI(6, kj),
-                                                 IIf(GedDup.sDaI(7, kj) = "", "?", GedDup.sDaI(7, kj)), "") & vbCrLf, "")
+                                                 IIf(GedDup.sDaI(7, kj) = "", "?", Mid(GedDup.sDaI(7, kj), 1, GedDup.nudOutPlac.Value)), "") & vbCrLf, "")
 
                     '7. Speichern als Duplikat
                     If GedDup.iAnzGd = GedDup.iMaxGd Then
@@ -232,9 +232,9 @@ Partial Public Class DupliCheck
                                      IIf(bvglik(0), sCol1, "") & IIf(GedDup.sDaI(0, idx1) = "", "?", GedDup.sDaI(0, idx1)) & IIf(bvglik(0), sCol2, ""),
                                      IIf(bvglik(2), sCol1, "") & GedDup.sDaI(2, idx1) & IIf(bvglik(2), sCol2, "")) &
                   GedDup.Base.InsDat(GedDup.lMs(56),
-                                     IIf(bvglik(3), sCol1, "") & IIf(GedDup.sDaI(3, idx1) = "", "?", GedDup.sDaI(3, idx1)) & IIf(bvglik(3), sCol2, ""),
+                                     IIf(bvglik(3), sCol1, "") & IIf(GedDup.sDaI(3, idx1) = "", "?", Mid(GedDup.sDaI(3, idx1), 1, GedDup.nudOutPlac.Value)) & IIf(bvglik(3), sCol2, ""),
                                      IIf(bvglik(4), sCol1, "") & GedDup.sDaI(6, idx1) & IIf(bvglik(4), sCol2, ""),
-                                     IIf(bvglik(5), sCol1, "") & IIf(GedDup.sDaI(7, idx1) = "", "?", GedDup.sDaI(7, idx1)) & IIf(bvglik(5), sCol2, ""), ""))
+                                     IIf(bvglik(5), sCol1, "") & IIf(GedDup.sDaI(7, idx1) = "", "?", Mid(GedDup.sDaI(7, idx1), 1, GedDup.nudOutPlac.Value)) & IIf(bvglik(5), sCol2, ""), ""))
 
         If GedDup.boUidOnly Then sUid = " {" & GedDup.sDaI(16, idx2) & "}"
         WriteLogH("<br>" & s2,
@@ -243,9 +243,9 @@ Partial Public Class DupliCheck
                                      IIf(bvglik(0), sCol1, "") & IIf(GedDup.sDaI(0, idx2) = "", "?", GedDup.sDaI(0, idx2)) & IIf(bvglik(0), sCol2, ""),
                                      IIf(bvglik(2), sCol1, "") & GedDup.sDaI(2, idx2) & IIf(bvglik(2), sCol2, "")) &
                   GedDup.Base.InsDat(GedDup.lMs(56),
-                                     IIf(bvglik(3), sCol1, "") & IIf(GedDup.sDaI(3, idx2) = "", "?", GedDup.sDaI(3, idx2)) & IIf(bvglik(3), sCol2, ""),
+                                     IIf(bvglik(3), sCol1, "") & IIf(GedDup.sDaI(3, idx2) = "", "?", Mid(GedDup.sDaI(3, idx2), 1, GedDup.nudOutPlac.Value)) & IIf(bvglik(3), sCol2, ""),
                                      IIf(bvglik(4), sCol1, "") & GedDup.sDaI(6, idx2) & IIf(bvglik(4), sCol2, ""),
-                                     IIf(bvglik(5), sCol1, "") & IIf(GedDup.sDaI(7, idx2) = "", "?", GedDup.sDaI(7, idx2)) & IIf(bvglik(5), sCol2, ""), ""))
+                                     IIf(bvglik(5), sCol1, "") & IIf(GedDup.sDaI(7, idx2) = "", "?", Mid(GedDup.sDaI(7, idx2), 1, GedDup.nudOutPlac.Value)) & IIf(bvglik(5), sCol2, ""), ""))
     End Sub
 
     Private Sub CompDupNname_1_1()

@@ -141,7 +141,7 @@ Public Class GedAus
             If IO.File.Exists(GedRed.sGedFiNaM) Then GedRed.DeleteFile(GedRed.sGedFiNaM, "GetGedData")
         End If
         GedRed.Refresh()
-        If GedRed.boGdz Then
+        If GedRed.boGdz AndAlso iAnzI > 0 Then
             GedEin.oLogFile.WriteLine(vbCrLf & Now() & ": " & GedRed.lMb(114))
             ' Copied media replace the unpacked folder, which CreateGedGdz packs; the target
             ' folder stays as it is.
@@ -706,7 +706,7 @@ Public Class GedAus
         oFiW.Close()
         If GedRed.boFiNaTmp Then oFiWT.Close()
         If oLogG > 0 Then GedEin.oLogFile.WriteLine(GedRed.lMs(133) & oLogG)
-        If aYYfail.Count > 0 Then
+        If aYYfail.Count > 0 AndAlso Not GedRed.chkSuppDateInLog.Checked Then
             GedEin.oLogFile.WriteLine(GedRed.lMs(130))
             ' yLogG and aYYfail grow together in BuildDateYYYY, so yLogG equals the list's count.
             For i1 = 0 To yLogG - 1

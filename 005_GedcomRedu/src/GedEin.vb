@@ -114,7 +114,7 @@ Public Class GedEin
     ''' Reads GedRed.sGedFiNaO into the tables. Returns False if the file holds no person.
     ''' </summary>
     Public Function GetGedData() As Boolean
-        Dim s0 As String, lin As New List(Of String)
+        Dim s0 As String, lin As New List(Of String), aTxt As New List(Of String)
         Dim iCnt As Integer = 0
         aRec.Clear() : aTyp.Clear() : aNoLink.Clear()
         For Each al As ArrayList In {GedRed.aLoR, GedRed.aNoR, GedRed.aObR, GedRed.aReR, GedRed.aSoR, GedRed.aIndiRec, GedRed.aNoRresn}
@@ -136,6 +136,7 @@ Public Class GedEin
                     lin(lin.Count - 1) &= s0.Substring(7)
                 Else
                     lin.Add(s0.Replace(" _ASSO ", " ASSO "))
+                    If s0.Substring(2).StartsWith("DATE ") AndAlso GedRed.Base.IsDateFreitext(GedRed.Base.GetMerkmal(s0)) Then aTxt.Add((iCnt + 1).ToString.PadLeft(7) & ": " & GedRed.Base.GetIdNo0(lin(0)) & " -> " & s0)
                 End If
             End If
             iCnt += 1
@@ -176,6 +177,11 @@ Public Class GedEin
         LinkRelatives()
         oLogFile.WriteLine(CStr(Now) & ": " & GedRed.Base.InsDat(GedRed.lMs(43), "INDI, FAM"))
         oLogFile.WriteLine(" INDI: " & GedRed.iRecId & ", FAM: " & GedRed.iRecFd)
+        If GedRed.chkDateListTxt.Checked AndAlso aTxt.Count > 0 Then
+            oLogFile.WriteLine(GedRed.lMb(55) & "-".PadRight(57, "-"c))
+            For Each s As String In aTxt : oLogFile.WriteLine(s) : Next
+            oLogFile.WriteLine(GedRed.Base.InsDat(GedRed.lMb(50), CStr(aTxt.Count)))
+        End If
         Return True
     End Function
 
