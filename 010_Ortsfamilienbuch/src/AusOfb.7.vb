@@ -16,6 +16,7 @@ Partial Public Class AusOfb
 
         ' build OBJE-link
         Dim sFiNa, sPath1, sPath2 As String
+        If boFotRestZei Then tit = tit.Replace("&lt;", "<").Replace("&gt;", ">") : txt = txt.Replace("&lt;", "<").Replace("&gt;", ">")
 
         If boInet Then ' save to Inet
             If boMedCopyInet AndAlso frm <> "URL" Then ' LINK und Imbedded und Media copy to INet

@@ -294,7 +294,7 @@ Partial Public Class AusOfb
     Private Sub AusMedien(ByVal cTyp As Char, Optional ByVal boEnd As Boolean = True)
         If OFB.iRecMed = 0 Then Exit Sub
         Dim sOpen As String = If(cTyp = "9"c, "<tr><td>&nbsp;</td><td colspan=""7"">", "<tr><td>&nbsp;</td><td colspan=3>")
-        Dim s As String = "", k As Integer = 0
+        Dim s As String = "", k As Integer = 0, n As Integer = 0
         For i As Integer = 0 To OFB.iRecMed - 1
             ' Before the end only the media placed there: pictures by the photo radios, links by the link radios; the rest stays.
             If Not boEnd AndAlso If(OFB.iMed(1, i) = 0 AndAlso Not OFB.boFotLnk, OFB.DfOpt.rdbMedPicEnd, OFB.DfOpt.rdbMedLnkEnd).Checked Then
@@ -302,13 +302,17 @@ Partial Public Class AusOfb
                 k += 1 : Continue For
             End If
             Dim fn As String = OFB.sMed(0, i), tit As String = OFB.sMed(1, i)
+            If OFB.boFotRestZei Then tit = tit.Replace("&lt;", "<").Replace("&gt;", ">") : OFB.sMed(2, i) = OFB.sMed(2, i).Replace("&lt;", "<").Replace("&gt;", ">")
             Dim inet As Boolean = fn.StartsWith("http")
             Dim sP1 As String = "", sP2 As String = "", sFiNa As String = ""
             AusMedFnCreate(fn, sP1, sP2, sFiNa, inet)
             If OFB.boMedCopy AndAlso Not inet Then AusMedFileCopy(sFiNa, sP1, inet)
             Dim sSrc As String = If(inet, fn, sP2 & sP1)
             If OFB.iMed(1, i) = 0 AndAlso Not OFB.boFotLnk Then
-                s &= "<a href=""" & sSrc & """ target=""_blank""><img src=""" & sSrc & """ height=""" & OFB.DfOpt.nudFotoPixel.Value & """ alt=""" & tit.Replace("""", "&quot;") & """ title=""" & tit.Replace("""", "&quot;") & """></a> " & If(OFB.sMed(2, i).Length > 0, OFB.sMed(2, i) & " ", "")
+                ' A new row after each "Anzahl der Fotos je Zeile" pictures; "Foto zeigen" without the link to the file.
+                If n > 0 AndAlso n Mod OFB.DfOpt.nudFotoAnzahl.Value = 0 Then s &= "</td></tr>" & sOpen
+                n += 1
+                s &= If(OFB.boFotPic, "", "<a href=""" & sSrc & """ target=""_blank"">") & "<img src=""" & sSrc & """ " & If(OFB.DfOpt.rdbFotoWidth.Checked, "width", "height") & "=""" & OFB.DfOpt.nudFotoPixel.Value & """ alt=""" & tit.Replace("""", "&quot;") & """ title=""" & tit.Replace("""", "&quot;") & """>" & If(OFB.boFotPic, "", "</a>") & " " & If(OFB.sMed(2, i).Length > 0, OFB.sMed(2, i) & " ", "")
             Else
                 s &= If(s.Length > 0, "<br>", "") & "<a href=""" & sSrc & """ target=""_blank"">" & OFB.sSc(0, 38) & If(tit.Length > 0, tit, Path.GetFileName(fn)) & OFB.sSc(1, 38) & "</a> " & OFB.sMed(2, i)
             End If

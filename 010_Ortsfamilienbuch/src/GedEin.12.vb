@@ -382,7 +382,7 @@ Partial Public Class GedEin
         If boEven OrElse boFact Then
             Trans2Tag2Dat(sNot)
 
-            If sPl.Length > 0 Then sNot &= ", " & sPl
+            If sPl.Length > 0 Then sNot &= If(DfOpt.chkNewLineMed.Checked, "", ", ") & sPl
             ' Pending ASSO markers from the substructure are attached to this event and cleared,
             ' so they cannot carry over to the next event.
             If sBezStd.Length > 0 Then

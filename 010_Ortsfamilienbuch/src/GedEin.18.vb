@@ -440,7 +440,7 @@ Partial Public Class GedEin
         Select Case cTyp
             Case "I"c : TransObje2MedX(cLvl, boPrim, OFB.iRecId + 1, fn, tit, OFB.sObr(0, iObj), OFB.sObr(3, iObj), OFB.sObr(5, iObj))
             Case "F"c : TransObje2MedX(cLvl, boPrim, OFB.iRecFd + 1, fn, tit, OFB.sObr(0, iObj), OFB.sObr(3, iObj), OFB.sObr(5, iObj))
-            Case Else : medi &= If(medi.Length > 0, ", ", "") & AusO.BuildObjeLink(fn, tit, OFB.sObr(0, iObj), OFB.sObr(3, iObj), boInet)
+            Case Else : medi &= If(DfOpt.chkNewLineMed.Checked, "<br>", If(medi.Length > 0, ", ", "")) & AusO.BuildObjeLink(fn, tit, OFB.sObr(0, iObj), OFB.sObr(3, iObj), boInet)
         End Select
     End Sub
 

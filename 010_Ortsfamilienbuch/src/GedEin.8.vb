@@ -335,7 +335,7 @@ Partial Public Class GedEin
         'hier Daten - Verarbeitung zur Datei
         If sT <> "@VOID@" Then
             Trans2Tag2Dat(sTyp)
-            If sOBJE.Length > 0 Then sTyp &= ", " & sOBJE
+            If sOBJE.Length > 0 Then sTyp &= If(DfOpt.chkNewLineMed.Checked, "", ", ") & sOBJE
             If sPAre.Length > 0 Then sTyp = OFB.lOu(71) & sPAre & sTyp
             ' Only a 12-character date is turned into a sort key: the first two characters are
             ' dropped and d.m.yyyy is read. For example "05.03.1890" gives 18900305. Any other

@@ -288,8 +288,8 @@ Private Sub GetSubLvlObje(ByVal cLvl As Char, ByVal sLvl As String, ByRef iB As 
 
           Case "X"c '  _Medien   --> MedienListe2
 
-            ' Links accumulate in medi as a comma-separated list.
-            medi &= (IIf(medi.Length > 0, ", ", "") & AusO.BuildObjeLink(fil, objTitle, oti0, objType, boInet))
+            ' Links accumulate in medi comma-separated, or each on a new line ("verlinkte Medien" in neuer Zeile).
+            medi &= (If(DfOpt.chkNewLineMed.Checked, "<br>", If(medi.Length > 0, ", ", "")) & AusO.BuildObjeLink(fil, objTitle, oti0, objType, boInet))
             TransObjeImb(fil)
         End Select
 

@@ -307,6 +307,7 @@ Partial Public Class OfdInOut
                     ParseLine(sVal, D.cmbSort, "¤", D.chkSortK, D.chkSrtLedMut, D.chkSrtUmlDuden, D.chkSortP, "¤", D.chkSrtNnCode46)
                 Case "SortSpec" : ParseLine(sVal, D.chkReliTauf, D.chkOvD, D.chkPvK, D.chkSourName, D.chkSourFam)
                 Case "MediaOpt2"
+                    If Not (w(0).Length > 16 AndAlso w(0)(16) = "1"c) Then D.rdbFotoHeight.Checked = True
                     ParseLine(sVal, D.chkPeFoto, D.chkPeMediaAndere, D.rdbMedKopieAus, D.rdbMedKopieSub, D.chkPaFoto, D.chkPaMediaAndere,
                               D.chkFotoErst, D.chkMedSour, D.rdbMedLnkEnd, D.rdbMedLnkIF, D.chkMedLnkEve, D.rdbMedPicEnd, D.rdbMedPicIF,
                               D.rdbFotoLink, D.rdbFoto, D.rdbFotoAndLink, D.rdbFotoWidth, D.chkMedLoc, D.chkFotoPrim, D.chkFotoNaming,

@@ -77,7 +77,7 @@ Public Class MediaEntryTests
     Public Sub Type9_FamilyPictureAfterTheClosedRow()
         Dim out As String = PictureBook("1 CHIL @I3@", {"1 NOTE Hofübergabe", "1 OBJE", "2 FILE fam.jpg", "2 FORM jpg", "2 TITL Familie"}, 9, partner:=True)
         Dim e As String = File.ReadAllText(Path.Combine(out, "dorf_e9_1.htm"))
-        Assert.Contains("</td></tr><tr><td>&nbsp;</td><td colspan=3><a href=""med/fam.jpg""", e)
+        Assert.Contains("</td></tr><tr><td>&nbsp;</td><td colspan=3><img src=""med/fam.jpg""", e)
         Assert.DoesNotContain("</td></tr></td></tr>", e)
     End Sub
 

@@ -6,7 +6,7 @@ Public Class MediaNoteTests
         For Each typ As Integer In {1, 9}
             Dim e As String = File.ReadAllText(Path.Combine(MediaEntryTests.PictureBook("1 OCCU Bauer",
                 {"1 OBJE", "2 FILE Maria.png", "2 FORM png", "2 TITL Maria", "2 NOTE Aufgenommen in Ulm 1890"}, typ), "dorf_e" & typ & "_1.htm"))
-            Assert.Contains("alt=""Maria"" title=""Maria""></a> , <span class=""fn"">Bemerkung:</span>Aufgenommen in Ulm 1890", e)
+            Assert.Contains("alt=""Maria"" title=""Maria""> , <span class=""fn"">Bemerkung:</span>Aufgenommen in Ulm 1890", e)
             Assert.Equal(1, RegularExpressions.Regex.Matches(e, "<img src=""med/Maria.png""").Count)
         Next
     End Sub
@@ -15,6 +15,6 @@ Public Class MediaNoteTests
     Public Sub PictureTitle_WithQuote_StaysInAttribute()
         Dim e As String = File.ReadAllText(Path.Combine(MediaEntryTests.PictureBook("1 OCCU Bauer",
             {"1 OBJE", "2 FILE Maria.png", "2 FORM png", "2 TITL Maria ""Mia"""}, 1), "dorf_e1_1.htm"))
-        Assert.Contains("alt=""Maria &quot;Mia&quot;"" title=""Maria &quot;Mia&quot;""></a>", e)
+        Assert.Contains("alt=""Maria &quot;Mia&quot;"" title=""Maria &quot;Mia&quot;"">", e)
     End Sub
 End Class

@@ -38,7 +38,7 @@ Public Class MediaPartnerTests
     <Fact>
     Public Sub FamilyPicture_AfterClosedPartnerRow()
         Dim e As String = File.ReadAllText(Path.Combine(Book(), "dorf_e1_1.htm"))
-        Assert.Contains("10.05.1828 Oberdorf</td></tr><tr><td>&nbsp;</td><td colspan=3><a href=""med/fam.jpg""", e)
+        Assert.Contains("10.05.1828 Oberdorf</td></tr><tr><td>&nbsp;</td><td colspan=3><img src=""med/fam.jpg""", e)
         Assert.DoesNotContain("</td></tr></td></tr>", e)
     End Sub
 
