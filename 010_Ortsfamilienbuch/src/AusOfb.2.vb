@@ -102,7 +102,7 @@ Partial Public Class AusOfb
 
         Dim iRnrP As Integer, iRecE As Integer, Index As Integer
         ' The heading comes with the first known partner, so a family without one writes no empty heading.
-        Dim sHead As String = "<tr><td>&nbsp;</td><td colspan=3><span class=""gpn"">" & lOu(102) & "</span></td></tr>"
+        Dim sHead As String = If(boLz3Cmt, sLeerG, "") & "<tr><td>&nbsp;</td><td colspan=3><span class=""gpn"">" & lOu(102) & "</span></td></tr>"
 
         For Index = 0 To iAnzF - 1
             iRnrP = sSortF(0, Index)
@@ -287,7 +287,7 @@ Partial Public Class AusOfb
                     AusAddFamGrp4(CInt(iParams(0, j)), 3, "", sTrenn)
                     AusAddPersGrp24(CInt(iParams(3, j)), 5, lOu(108), IsAllKomp4(CInt(iParams(3, j))), False, boPartnPlac)
                     'Jetzt Außerdem ..., sonst alle Partner als Partner aufgeführt und verwirrend, wenn die als Kinder verknüpft sind
-                    sTrenn = " , "
+                    sTrenn = If(boWeiPaNl, "<br>", " , ")
                 End If
             Next
         End If
@@ -339,7 +339,9 @@ Partial Public Class AusOfb
         ' The array is trimmed to upper bound iAnzK, one spare slot.
         ReDim Preserve iKinder(iAnzK)
 
-        ' The caller reads the sorted children from sSortK and the count from iAnzK.
+        ' The caller reads the sorted children from sSortK and the count from iAnzK; "KEINE Sortierung der Kinder"
+        ' keeps them in the order of their records in the file.
+        If boSortK Then Array.Sort(iKinder, 0, iAnzK)
         If iAnzK > 0 Then
             ReDim sSortK(2, iAnzK - 1)
             For i = 0 To iAnzK - 1
@@ -348,7 +350,7 @@ Partial Public Class AusOfb
                 sSortK(1, i) = IIf(sDaI(3, iKind2) = "0000.00.00", sDaI(6, iKind2), sDaI(3, iKind2))
                 sSortK(2, i) = iDaI(0, iKind2)
             Next
-            If iAnzK > 1 Then
+            If iAnzK > 1 AndAlso Not boSortK Then
                 Base.SortStringZbu(sSortK, 0, iAnzK - 1, 1)
             End If
         End If

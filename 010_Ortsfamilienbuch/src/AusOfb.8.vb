@@ -229,7 +229,7 @@ Partial Public Class AusOfb
         Return True
     End Function
 
-    ' Partners of person j from its families (sDaI 49), sorted by date of marriage:
+    ' Partners of person j from its families (sDaI 49), sorted by date of marriage (in file order with boSortP):
     ' (0) family, (1) date, (2) person, (3) partner (-1 unknown; never for type 9, whose child rows skip it);
     ' iFam > -2: only that family (-1: none).
     Private Sub SelectPartner(ByVal j As Integer, ByRef sArr(,) As String, ByRef iAnz As Integer, ByVal boAll As Boolean, Optional ByVal iFam As Integer = -2)
@@ -246,7 +246,7 @@ Partial Public Class AusOfb
             sArr(2, iAnz) = CStr(j) : sArr(3, iAnz) = CStr(p)
             iAnz += 1
         Next
-        If iAnz > 1 Then Base.SortString_1Z(sArr, 0, iAnz - 1, 1, True)
+        If iAnz > 1 AndAlso Not OFB.boSortP Then Base.SortString_1Z(sArr, 0, iAnz - 1, 1, True)
     End Sub
 
     ' The partners of a child below the child; where no link number (of the child or the partner before) stands
@@ -263,6 +263,8 @@ Partial Public Class AusOfb
                 OfbAus(AusNameSex(p, 3, OFB.bNamFrmOt3, False, False, False, False, True, False, OFB.boAltNamInKlam))
                 AusDatumMD(f, False, False, " ", "", ", ")
                 AusRefIdP(p, " ", False, False)
+                If OFB.bTyp >= 7 AndAlso OFB.boEltPartKind Then AusEltern4Partner(p)
+                If OFB.bTyp >= 7 AndAlso OFB.boPartPartKind Then AusWeiPartner4Partner(p, f)
             Else
                 OfbAus(OFB.lOu(79))
                 AusDatumMD(f, False, False, " ", "", ", ")
@@ -410,7 +412,7 @@ Partial Public Class AusOfb
         Return OFB.sNam(26) & OFB.sDaF(12, j) & OFB.sNamSo(3) & " "
     End Function
 
-    ' Children of the entry's couple sorted by birth into sSortK: father iRec and mother iMa are
+    ' Children of the entry's couple sorted by birth (in file order with boSortK) into sSortK: father iRec and mother iMa are
     ' the records of the entry (sSortP columns 0 and 6, -1 none, -2 a single person).
     Private Sub SelectKinder29(ByVal iRec As Integer, ByVal iMa As Integer, ByVal iFe As Integer)
         Dim lst As New List(Of Integer)
@@ -437,6 +439,6 @@ Partial Public Class AusOfb
             OFB.sSortK(1, i) = If(OFB.sDaI(3, k) = "0000.00.00", OFB.sDaI(6, k), OFB.sDaI(3, k))
             OFB.sSortK(2, i) = CStr(OFB.iDaI(0, k))
         Next
-        If lst.Count > 1 Then Base.SortStringZbu(OFB.sSortK, 0, lst.Count - 1, 1)
+        If lst.Count > 1 AndAlso Not OFB.boSortK Then Base.SortStringZbu(OFB.sSortK, 0, lst.Count - 1, 1)
     End Sub
 End Class

@@ -73,7 +73,7 @@ Partial Public Class OFB
         Else
             boPartner = True : boEltern = If(bTyp = 9, D.chkElternElim.Checked, bTyp <> 2 OrElse Not D.chkElternElim.Checked) : boGeschw = False
             boKind4 = Not (bTyp = 1 AndAlso boNoChild) ' "Unterdrücke alle Kinder" (type 1)
-            boPartPart = False : boAllKomp4 = False : boAllKomp4F = False : bo1Link = False : bo1List = False : bo1Elt = False
+            boPartPart = bTyp = 1 AndAlso boWeiPart : boAllKomp4 = False : boAllKomp4F = False : bo1Link = False : bo1List = False : bo1Elt = False
         End If
         ' Relations and godparents
         boWeiBez = D.chkWeiBez.Checked : boRelaEvent = D.chkRelaEvent.Checked : boRelaDat = D.chkRelaDate.Checked : boRelaOrt = D.chkRelaOrt.Checked
