@@ -67,8 +67,9 @@ Public Class AusCss
         s &= If(f(2).Contains("b"), " font-weight:bold;", " font-weight:normal;")
         If f(2).Contains("i") Then s &= " font-style:italic;"
         If f(2).Contains("u") Then s &= " text-decoration:underline;"
-        If Not boPrint AndAlso f(3).StartsWith("#") Then s &= " color:" & f(3) & ";"
-        If boPrint Then s &= " color:#000000;"
+        ' The print version is black unless "Drucker farbig" (boPrtCol) keeps the colours.
+        If (Not boPrint OrElse OFB.boPrtCol) AndAlso f(3).StartsWith("#") Then s &= " color:" & f(3) & ";"
+        If boPrint AndAlso Not OFB.boPrtCol Then s &= " color:#000000;"
         Return s
     End Function
 
@@ -104,8 +105,8 @@ Public Class AusCss
         End If
         ' Group lines of an entry (partners, children, ...), the name and the separator line.
         sb.AppendLine(".gpn { " & FontCss("FontGrpN", nRed, boPrint) & " }")
-        sb.AppendLine(".gpl { " & FontCss("FontGrpL", nRed, boPrint) & If(boPrint, "", " background-color:" & Ocf("GrpLBg") & ";") & " }")
-        sb.AppendLine(".gps { " & FontCss("FontSepa", nRed, boPrint) & If(boPrint, "", " background-color:" & Ocf("SepaBg") & ";") & " }")
+        sb.AppendLine(".gpl { " & FontCss("FontGrpL", nRed, boPrint) & If(boPrint AndAlso Not OFB.boPrtCol, "", " background-color:" & Ocf("GrpLBg") & ";") & " }")
+        sb.AppendLine(".gps { " & FontCss("FontSepa", nRed, boPrint) & If(boPrint AndAlso Not OFB.boPrtCol, "", " background-color:" & Ocf("SepaBg") & ";") & " }")
         sb.AppendLine(".gpg { " & FontCss("FontVzlGp", nRed, boPrint) & " }")
         sb.AppendLine(".nam { " & FontCss("FontNam", nRed, boPrint) & " }")
         sb.AppendLine("hr { border:0; height:2px; background-color:" & If(boPrint, "#808080", Ocf("SepaBg")) & "; }")

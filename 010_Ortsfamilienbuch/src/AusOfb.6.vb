@@ -26,6 +26,9 @@ Partial Public Class AusOfb
 
     ' Prefix, suffix and title are shown only with child surnames on and a name format other than 0, 3 or 6.
     boNamePrt = OFB.boNnamKind AndAlso OFB.bNamFrm <> 0 AndAlso OFB.bNamFrm <> 3 AndAlso OFB.bNamFrm <> 6
+    ' Child rows open with the indent cell unless "Entferne Einzug vor Liste der Kinder"; then the name spans its columns.
+    Dim sKi0 As String = If(OFB.DfOpt.chkDelChilInd.Checked, "<tr><td>", "<tr><td colspan=2>" & OFB.sSc(0, 43) & "&nbsp;" & OFB.sSc(1, 43) & "</td><td>")
+    Dim sKi1 As String = If(OFB.DfOpt.chkDelChilInd.Checked, "</td><td colspan=3>", "</td><td>")
 
     OfbAus("<tr><td>&nbsp;</td><td colspan=3><span class=""gpn"">" & OFB.lOu(77) & "</span></td></tr>")
 
@@ -61,9 +64,8 @@ Partial Public Class AusOfb
         sGivn = OFB.sDaI(0, j)
 
         If sGivn = "" AndAlso OFB.bDaI(8, j) = 3 Then
-          OfbAusImg("<tr><td colspan=2>" & OFB.sSc(0, 43) & "&nbsp;" & OFB.sSc(1, 43) &
-                                    "</td><td>" & OFB.sSc(0, 43) & AusKindNr(tc7 + 1) & OFB.sSc(1, 43) &
-                                    "</td><td>" & OFB.sSc(0, 43) & OFB.sSc(0, 7) & OFB.sDaI(1, j) & OFB.sSc(1, 7) & sSex)
+          OfbAusImg(sKi0 & OFB.sSc(0, 43) & AusKindNr(tc7 + 1) & OFB.sSc(1, 43) &
+                                    sKi1 & OFB.sSc(0, 43) & OFB.sSc(0, 7) & OFB.sDaI(1, j) & OFB.sSc(1, 7) & sSex)
         Else
 
           If OFB.sDaI(55, j).Length > 0 Then
@@ -112,9 +114,8 @@ Partial Public Class AusOfb
             End If
           End If
 
-          OfbAusImg("<tr><td colspan=2>" & OFB.sSc(0, 43) & "&nbsp;" & OFB.sSc(1, 43) &
-                                    "</td><td>" & OFB.sSc(0, 43) & AusKindNr(tc7 + 1) & OFB.sSc(1, 43) &
-                                    "</td><td>" & OFB.sSc(0, 43) & sNx & sNas & sNy & sSex)
+          OfbAusImg(sKi0 & OFB.sSc(0, 43) & AusKindNr(tc7 + 1) & OFB.sSc(1, 43) &
+                                    sKi1 & OFB.sSc(0, 43) & sNx & sNas & sNy & sSex)
         End If
 
         ' Only the first family whose key matches either parent gets its 1-based number written,
@@ -220,9 +221,8 @@ Partial Public Class AusOfb
 
       ElseIf OFB.bTyp = 1 Then
 
-        OfbAusImg("<tr><td colspan=2>" & OFB.sSc(0, 43) & "&nbsp;" & OFB.sSc(1, 43) &
-                                    "</td><td>" & OFB.sSc(0, 43) & AusKindNr(tc7 + 1) & OFB.sSc(1, 43) &
-                                    "</td><td>" & OFB.sSc(0, 43) & OFB.lOu(300))
+        OfbAusImg(sKi0 & OFB.sSc(0, 43) & AusKindNr(tc7 + 1) & OFB.sSc(1, 43) &
+                                    sKi1 & OFB.sSc(0, 43) & OFB.lOu(300))
         OfbAus(OFB.sSc(1, 43) & "</td></tr>")
 
       End If

@@ -381,7 +381,7 @@ Partial Public Class AusOfb
 
     ' The church book entry row starts with its number, in the book linked back to the top.
     Private Sub AusPersonLinkVon()
-        Dim s As String = OFB.sPreNr & (OFB.iLfdNr + OFB.iAdNr)
+        Dim s As String = OFB.sSc(0, 44) & OFB.sPreNr & (OFB.iLfdNr + OFB.iAdNr) & OFB.sSc(1, 44)
         Ofb1AusB("G"c, "<tr><td>" & If(boRefDel, s, "<a href=""#top"">" & s & "</a>") & "</td>") : Ofb1AusB("E"c, "<tr><td>" & s & "</td>")
     End Sub
 

@@ -163,13 +163,13 @@ Partial Public Class AusOfb
             '
             If OFB.boGesDat Then
                 If boRefDel Then
-                    OFB.oGesaFile.WriteLine("<tr><td colspan=4>" & OFB.sSortP(3, [iF]) & sDum & "</td></tr>")
+                    OFB.oGesaFile.WriteLine("<tr><td colspan=4>" & OFB.sSc(0, 44) & OFB.sSortP(3, [iF]) & OFB.sSc(1, 44) & sDum & "</td></tr>")
                 Else
-                    OFB.oGesaFile.WriteLine("<tr><td colspan=4><a href=""#top"">" & OFB.sSortP(3, [iF]) & "</a>" & sDum & "</td></tr>")
+                    OFB.oGesaFile.WriteLine("<tr><td colspan=4><a href=""#top"">" & OFB.sSc(0, 44) & OFB.sSortP(3, [iF]) & OFB.sSc(1, 44) & "</a>" & sDum & "</td></tr>")
                 End If
             End If
             If OFB.boEinDat Then
-                OFB.oEinzFile.WriteLine("<tr><td colspan=4>" & OFB.sSortP(3, [iF]) & sDum & "</td>")
+                OFB.oEinzFile.WriteLine("<tr><td colspan=4>" & OFB.sSc(0, 44) & OFB.sSortP(3, [iF]) & OFB.sSc(1, 44) & sDum & "</td>")
             End If
             '
             BufferOpenG()

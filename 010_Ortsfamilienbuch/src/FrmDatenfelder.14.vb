@@ -77,7 +77,7 @@ Partial Public Class FrmDatenfelder
         chkDelAmp.Enabled = Not chkRepAmpArab.Checked AndAlso Not chkRepAmpRom.Checked
         txtRepAmp.Enabled = chkRepAmpArab.Checked OrElse chkRepAmpRom.Checked
         chkNaviNmbr.Enabled = chkGesamtDat.Checked
-        pnlFontDfNo.Enabled = chkFontDf.Checked OrElse chkFontNo.Checked OrElse chkFontSo.Checked
+        pnlFontDfNo.Enabled = nudFontDfNo.Value <> 100
         pnlMarkZ.Enabled = chkMarkZei.Checked
         chk1LineBD.Enabled = Not chkNewLineB.Checked
         chkNewLineMuD.Enabled = chkNewLineDf.Checked : chkNewLineMuE.Enabled = chkNewLineE.Checked
@@ -135,6 +135,7 @@ Partial Public Class FrmDatenfelder
     ' The font size of data fields, notes and sources applies only when it differs from 100 %.
     Private Sub NudFontDfNo_ValueChanged(sender As Object, e As EventArgs) Handles nudFontDfNo.ValueChanged
         lblFontDf.ForeColor = If(nudFontDfNo.Value = 100, SystemColors.GrayText, SystemColors.ControlText)
+        SetDeps()
     End Sub
 
     ' Person (cmdDatFeldEinAus) and partner (cmdDfPartEinAus) data fields all on or all off.

@@ -297,14 +297,14 @@ Partial Public Class GedEin
                 Else
                     ' Later entries for the same tag get the separator sTrE instead of the label.
                     ' The TYPE prefix s4 is added only if att does not already contain "(".
-                    tagn = sTrE & IIf(s4.Length > 0 AndAlso att.IndexOf("(") < 0, s4, "") & att & sOut2
+                    tagn = sMuE & IIf(s4.Length > 0 AndAlso att.IndexOf("(") < 0, s4, "") & att & sOut2
                 End If
                 sOutFe(i3) &= tagn
                 boTagFe = True                 'global output activated
             Else
                 i3 = Array.IndexOf(sOutT1TgF, sLvl.Substring(2))
                 If i3 > -1 Then                     ' tag 1 format
-                    sOutT1X(i3) &= IIf(sOutT1X(i3).Length = 0, sOut, sTrE & att) & sOut2
+                    sOutT1X(i3) &= IIf(sOutT1X(i3).Length = 0, sOut, sMuE & att) & sOut2
                     boTagFe = True                 'global output activated
                 End If
             End If

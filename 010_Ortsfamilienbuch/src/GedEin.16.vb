@@ -601,9 +601,9 @@ Partial Public Class GedEin
       End If
 
       If i = 15 Then
-        sOutEv(i) &= IIf(sOutEv(i).Length = 0, "", OFB.sTrE) & sTit & dat
+        sOutEv(i) &= IIf(sOutEv(i).Length = 0, "", OFB.sMuE) & sTit & dat
       Else
-        sOutEv(i) &= IIf(sOutEv(i).Length = 0, "", OFB.sTrE) & dat
+        sOutEv(i) &= IIf(sOutEv(i).Length = 0, "", OFB.sMuE) & dat
       End If
     End If
   End Sub
@@ -623,9 +623,9 @@ Partial Public Class GedEin
       End If
 
       If i = 15 Then
-        sOutFa(i) &= IIf(sOutFa(i).Length = 0, "", OFB.sTrE) & sTit & dat
+        sOutFa(i) &= IIf(sOutFa(i).Length = 0, "", OFB.sMuE) & sTit & dat
       Else
-        sOutFa(i) &= IIf(sOutFa(i).Length = 0, "", OFB.sTrE) & dat
+        sOutFa(i) &= IIf(sOutFa(i).Length = 0, "", OFB.sMuE) & dat
       End If
     End If
   End Sub

@@ -785,7 +785,7 @@ Partial Public Class GedEin
         Dim r As Integer = OFB.iRecId, z As Integer = Array.IndexOf({16, 18, 20, 70}, k)
         If z >= 0 AndAlso v.Length > 0 Then OFB.sDaI(k, r) &= If(OFB.sDaI(k, r).Length > 0, ", ", "") & v
         If z >= 0 Then k = {40, 37, 38, 71}(z)
-        If s.Length > 0 Then OFB.sDaI(k, r) &= If(OFB.sDaI(k, r).Length > 0, ", ", "") & s
+        If s.Length > 0 Then OFB.sDaI(k, r) &= If(OFB.sDaI(k, r).Length > 0, OFB.sMuD, "") & s
     End Sub
 
     ' "Datumformat - nur Jahreszahl" of column k: boDateY 0 education 22, 1 occupation 16, 2 religion 21, 3 living place 18.

@@ -146,6 +146,8 @@ Partial Public Class OFB
         lCrErs = 0 : sCrErs = ""
         If D.chkZeilenschaltung.Checked AndAlso D.txtCrErs.Text.Length > 0 Then sCrErs = D.txtCrErs.Text : lCrErs = sCrErs.Length
         sTrE = If(D.txtTrenMul.Text.Length > 0, D.txtTrenMul.Text, "; ")
+        ' "auch für Mehrfachdaten": several data fields (sMuD) / events (sMuE) of one kind each on a new line.
+        sMuD = If(D.chkNewLineDf.Checked AndAlso D.chkNewLineMuD.Checked, "<br>", ", ") : sMuE = If(D.chkNewLineE.Checked AndAlso D.chkNewLineMuE.Checked, "<br>", sTrE)
         sNamAb = If(D.chkNamLz.Checked, ": ", ":") & " "
         sNamAb = sNamAb.Substring(0, sNamAb.Length - 1)
         sOfbName = txtNameOfbL.Text : sOutTit = txtNameOfbR.Text : sNamTit = sOutTit
@@ -158,4 +160,5 @@ Partial Public Class OFB
     End Sub
 
     Public Shared boOutDbIdSet As Boolean
+    Public Shared sMuD As String = ", ", sMuE As String = "; "
 End Class

@@ -164,11 +164,18 @@ Partial Public Class OFB
             Sc(9, {"", "<b>", "<u>", "<i>"}(Math.Min(k, 3)), {"", "</b>", "</u>", "</i>"}(Math.Min(k, 3)))
         End If
         Sc(16, "<span class=""ref"">", "</span>")
+        ' The running number (44): bold in the bracket of cmbLfdNr; print: references (and with chkPrintLfdNr the number) in the form of cmbPrintLink.
+        If DfOpt.chkLfdNr.Checked Then Sc(44, "<b>" & {"«", "&lt;", "[", "(", "{"}(Math.Max(0, DfOpt.cmbLfdNr.SelectedIndex)), {"»", "&gt;", "]", ")", "}"}(Math.Max(0, DfOpt.cmbLfdNr.SelectedIndex)) & "</b>")
+        Dim pl As Integer = If(boPrnt, Math.Max(0, P.cmbPrintLink.SelectedIndex), 0)
+        If pl > 0 Then Sc(16, sSc(0, 16) & {"", "<i>", "<b>", "<b><i>"}(pl), {"", "</i>", "</b>", "</i></b>"}(pl) & sSc(1, 16))
+        If pl > 0 AndAlso P.chkPrintLfdNr.Checked Then Sc(44, {"", "<i>", "<b>", "<b><i>"}(pl) & sSc(0, 44), sSc(1, 44) & {"", "</i>", "</b>", "</i></b>"}(pl))
         If Inst.chkLocSup.Checked Then Sc(19, "<sup>", "</sup>")
         Sc(13, "<span class=""fn"">", "</span>")
         If DfOpt.chkNoteIta.Checked Then Sc(14, "<i>", "</i>")
         If DfOpt.chkSourIta.Checked Then Sc(15, "<i>", "</i>")
         If boFontDf Then Sc(17, "<span style=""font-size:" & bFontDfNoSo & "%"">", "</span>")
+        If boFontNo Then Sc(14, sSc(0, 14) & "<span style=""font-size:" & bFontDfNoSo & "%"">", "</span>" & sSc(1, 14))
+        If boFontSo Then Sc(15, sSc(0, 15) & "<span style=""font-size:" & bFontDfNoSo & "%"">", "</span>" & sSc(1, 15))
         If boFontChi Then Sc(43, "<span style=""font-size:" & bFontChi & "%"">", "</span>")
         Sc(39, "", " ") ' name prefix (NPFX), suffix and title: followed by a space
     End Sub
