@@ -444,12 +444,12 @@ Partial Public Class GedEin
         End Select
     End Sub
 
-    ' "  [given /surname/ *date]" of the current INDI buffer for log lines.
+    ' "  [given /surname/ *date]" of the current INDI buffer for log lines; the date only with boLogBirtOut.
     Private Function FindName() As String
         Dim s1 As String = "", s2 As String = ""
         For x As Integer = 1 To iBuff - 1
             If s1 = "" AndAlso sBuff(x).StartsWith("1 NAME ") Then s1 = sBuff(x).Substring(7)
-            If s2 = "" AndAlso (sBuff(x).StartsWith("1 BIRT") OrElse sBuff(x).StartsWith("1 CHR")) AndAlso x + 1 < iBuff AndAlso sBuff(x + 1).StartsWith("2 DATE ") Then s2 = " *" & sBuff(x + 1).Substring(7)
+            If s2 = "" AndAlso OFB.boLogBirtOut AndAlso (sBuff(x).StartsWith("1 BIRT") OrElse sBuff(x).StartsWith("1 CHR")) AndAlso x + 1 < iBuff AndAlso sBuff(x + 1).StartsWith("2 DATE ") Then s2 = " *" & sBuff(x + 1).Substring(7)
         Next
         Return If(s1 & s2 = "", "", "  [" & s1 & s2 & "]")
     End Function
@@ -1133,6 +1133,10 @@ Partial Public Class GedEin
         End If
         OFB.sDaF(20, r) = sRecNSRLO.TrimStart("¤"c)
         If iRecMedX > 0 Then TransObjeMedX2IF("F"c)
+        If OFB.DfOpt.chkList2Fam.Checked AndAlso (OFB.iDaF(1, r) = 0 OrElse OFB.iDaF(2, r) = 0) Then
+            Dim p As Integer = OFB.iDaF(1, r) + OFB.iDaF(2, r) - 1
+            aList2Fam.Add("   " & xRef & If(p >= 0, " " & OFB.sDaI(0, p) & " " & OFB.sDaI(1, p), ""))
+        End If
         OFB.iRecFd += 1
     End Sub
 

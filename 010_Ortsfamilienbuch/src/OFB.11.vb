@@ -222,6 +222,7 @@ Partial Public Class OFB
             WriteTss(Base.InsDat(lMs(305), iAnzP.ToString("#,##0"), iAnzF.ToString("#,##0"), "", ""))
         End If
         cmdEditLog.Enabled = File.Exists(Path.ChangeExtension(sGedFile, ".log"))
+        If boLogFile Then Base.EditFile(Path.ChangeExtension(sGedFile, ".log"), sLogTxtEdit, lMb(5), lMb(6))
         Return bo
     End Function
 

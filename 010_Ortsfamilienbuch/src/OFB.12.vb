@@ -23,7 +23,7 @@ Partial Public Class OFB
         ' Data fields start on a new line (sVoD) or follow with the separator the labels bring.
         sVoD = If(D.chkNewLineDf.Checked, "<br>", "") : sVoE = If(D.chkNewLineE.Checked, "<br>", " ")
         boNamNl = D.chkNewLineN.Checked : boGebNl = D.chkNewLineB.Checked : boCdbNl = D.chkNewLineCDB.Checked : boWeiPaNl = D.chkNewLineP.Checked
-        boGesDat = D.chkGesamtDat.Checked OrElse boPrnt : boEinDat = Not boPrnt
+        boGesDat = D.chkGesamtDat.Checked OrElse boPrnt OrElse SetFrm.chkEinDatOut.Checked : boEinDat = Not boPrnt AndAlso Not SetFrm.chkEinDatOut.Checked
         boTrennlinie = D.chkTrennLinie.Checked : boDelAmp = D.chkDelAmp.Checked : boRepAmp = D.chkRepAmpArab.Checked : boRepAmpRom = D.chkRepAmpRom.Checked
         boOutPartUnkn = Not D.chkDelPartUnkn.Checked : boPrtCol = D.chkPrtCol.Checked : boNam3N = Not D.chkNam3.Checked
         boZuDatEin = D.chkZuDatEinord.Checked : bo1LineBD = D.chk1LineBD.Checked : boTypMarr = D.chkTypMarrFront.Checked
