@@ -1216,7 +1216,7 @@ Partial Public Class GedEin
                 Case "1 FORM" : OFB.sObr(3, r) = s2
                 Case "1 TITL" : OFB.sObr(1, r) = s2
                 Case "1 NOTE", "1 SNOTE"
-                    s = "" : GetSubLvlNote("2"c, s1, s2, i, ", ", s, 9, "", "")
+                    s = "" : GetSubLvlNote("2"c, s1, s2, i, ", ", s, 9, sObTgNam(2), "")
                     OFB.sObr(0, r) &= s
                 Case "1 SOUR"
                     s = "" : GetSubLvlSour("2"c, s1, s2, i, ", ", s, 9, "", "")

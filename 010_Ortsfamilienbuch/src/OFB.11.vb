@@ -198,11 +198,23 @@ Partial Public Class OFB
 
     ' GEDCOM file: chosen and read at once.
     Private Sub CmdDataDatei_Click(sender As Object, e As EventArgs) Handles cmdDataDatei.Click
-        fileLade.Filter = "GEDCOM (*.ged)|*.ged|*.*|*.*" : fileLade.FileName = ""
+        fileLade.Filter = "GEDCOM (*.ged;*.gdz)|*.ged;*.gdz|*.*|*.*" : fileLade.FileName = ""
         fileLade.InitialDirectory = If(txtGedDatei.Text.Length > 0 AndAlso Directory.Exists(Path.GetDirectoryName(txtGedDatei.Text)), Path.GetDirectoryName(txtGedDatei.Text), sBaseDir)
         If fileLade.ShowDialog <> DialogResult.OK Then WriteTss(lMb(26)) : Exit Sub
         Ofd.TransOfdData("DataFile", fileLade.FileName)
         ReadGed()
+    End Sub
+
+    ' A .gdz data file is unpacked beside it (gdztmp), as in the sibling tools: sGedFile is its one GEDCOM.
+    Public Sub Prepare_Ged_Gdz()
+        boGdz = sDatFile.ToLower.EndsWith(".gdz") : boGdzErr = False
+        If Not boGdz Then Exit Sub
+        Dim s As String = Base.ExtractGedGdz(sDatFile, sGedFile, boGdz, {lMb(103) & lMb(104), lMb(103) & lMb(105), lMb(103) & lMb(97), lMb(107)})
+        boGdzErr = s.Length > 0
+        If Not boGdzErr Then Exit Sub
+        WriteTss(Base.InsDat(lMb(33), "ged", "", "", ""))
+        If s(0) = "2"c Then Exit Sub
+        If boQuiet Then WriteTss("!" & s.Substring(1)) Else MessageBox.Show(s.Substring(1), lMb(102), MessageBoxButtons.OK, MessageBoxIcon.Hand)
     End Sub
 
     Private Sub CmdGedProDatei_Click(sender As Object, e As EventArgs) Handles cmdGedProDatei.Click

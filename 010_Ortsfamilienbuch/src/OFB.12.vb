@@ -84,7 +84,7 @@ Partial Public Class OFB
         boFotCh = D.chkChFoto.Checked : boMedCh = D.chkChMediaAndere.Checked : boOutCh = boFotCh OrElse boMedCh
         boMedAus = boFotPe OrElse boMedPe OrElse boFotPa OrElse boMedPa OrElse boFotCh OrElse boMedCh
         boTypMed = True
-        sMedPath = D.txtMedienVerz.Text
+        sMedPath = If(boGdz AndAlso Not boGdzErr, Path.GetDirectoryName(sGedFile), D.txtMedienVerz.Text) ' a .gdz brings its media in its unpacked folder
         If sMedPath.Length > 0 AndAlso Not sMedPath.EndsWith("\") Then sMedPath &= "\"
         boMedCopyAus = D.rdbMedKopieAus.Checked : boMedCopyMed = D.rdbMedKopieSub.Checked : boMedCopy = boMedCopyAus OrElse boMedCopyMed
         boMedCopyInet = D.chkInetFiles.Checked : boFot1 = D.chkFotoErst.Checked : boFotPrim = D.chkFotoPrim.Checked

@@ -121,7 +121,7 @@ Partial Public Class OfdInOut
         Try
             Select Case sNam
                 Case "DataFile"
-                    OFB.sDatFile = sVal : OFB.sGedFile = sVal : f.txtGedDatei.Text = sVal
+                    OFB.sDatFile = sVal : OFB.sGedFile = sVal : f.txtGedDatei.Text = sVal : f.Prepare_Ged_Gdz()
                 Case "GedProfFile"
                     OFB.sOgpFile = sVal : f.txtGedProDatei.Text = sVal
                 Case "OutPath"
