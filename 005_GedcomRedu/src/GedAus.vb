@@ -1827,7 +1827,7 @@ Public Class GedAus
         Dim s1 As String = ""
         For i As Integer = 1 To iBuff - 1
             If sBuff(i).StartsWith("1 ") Then s1 = GedRed.Base.GetLvlTag(sBuff(i))
-            If sBuff(i).IndexOf(" DATE ") > 0 AndAlso "1 CREA 1 CHAN 1 _CREAT".IndexOf(s1) < 0 Then ' Is DATE in Subrecord ?
+            If sBuff(i).IndexOf(" DATE ") = 1 AndAlso "1 CREA 1 CHAN 1 _CREAT".IndexOf(s1) < 0 Then ' Is DATE in Subrecord ?
                 ' Substring(0, 7) keeps the level and tag, e.g. "2 DATE ".
                 sBuff(i) = sBuff(i).Substring(0, 7) & BuildDateYYYY(GedRed.Base.GetMerkmal(sBuff(i)), i, s1)
             End If
