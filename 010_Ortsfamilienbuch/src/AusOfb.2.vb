@@ -271,11 +271,11 @@ Partial Public Class AusOfb
         Dim iParams(3, 0) As String
         SelectPartner(iRnrP, iParams, immP, False)
         ' Runs only when the person has more than one partner. The partner already shown above is
-        ' skipped.
+        ' skipped, and so is an unknown partner (as in the partner rows of an entry).
         If immP > 1 Then
             sTrenn = "<br><span class=""fn"">" & lOu(78) & "</span> "
             For j = 0 To immP - 1
-                If iParams(0, j) <> iRnrE Then
+                If iParams(0, j) <> iRnrE AndAlso iParams(3, j) <> "-1" Then
                     ' aRecAll is rebuilt for each further partner and holds only the person and
                     ' that partner's record.
                     boAllF = boAllKomp4F
@@ -340,8 +340,8 @@ Partial Public Class AusOfb
         ReDim Preserve iKinder(iAnzK)
 
         ' The caller reads the sorted children from sSortK and the count from iAnzK; "KEINE Sortierung der Kinder"
-        ' keeps them in the order of their records in the file.
-        If boSortK Then Array.Sort(iKinder, 0, iAnzK)
+        ' keeps them in the order of the parent's CHIL lines in the file.
+        If boSortK Then Array.Sort(Array.ConvertAll(iKinder, Function(k) ChilPos(RnrP, k)), iKinder, 0, iAnzK)
         If iAnzK > 0 Then
             ReDim sSortK(2, iAnzK - 1)
             For i = 0 To iAnzK - 1

@@ -258,7 +258,8 @@ Partial Public Class AusOfb
         If OFB.bTyp >= 7 AndAlso OFB.Base.FindLowest(OFB.iSortP29_0, 0, OFB.iAnzP - 1, OFB.iDaI(0, j), 1) > -1 Then sE = " "
         For i As Integer = 0 To iAnz - 1
             Dim p As Integer = CInt(sArr(3, i)), f As Integer = CInt(sArr(0, i))
-            OfbAus(If((sE & sG).Length > 0, " ", ", "))
+            ' Types 7 and 8: after a partner's parents or further partners the next partner starts a new line.
+            OfbAus(If((sE & sG).Length > 0, " ", If(i > 0 AndAlso OFB.bTyp >= 7 AndAlso (OFB.boEltPartKind OrElse OFB.boPartPartKind), "<br>", ", ")))
             If p > -1 Then
                 OfbAus(AusNameSex(p, 3, OFB.bNamFrmOt3, False, False, False, False, True, False, OFB.boAltNamInKlam))
                 AusDatumMD(f, False, False, " ", "", ", ")
@@ -412,13 +413,14 @@ Partial Public Class AusOfb
         Return OFB.sNam(26) & OFB.sDaF(12, j) & OFB.sNamSo(3) & " "
     End Function
 
-    ' Children of the entry's couple sorted by birth (in file order with boSortK) into sSortK: father iRec and mother iMa are
+    ' Children of the entry's couple sorted by birth (in CHIL line order with boSortK) into sSortK: father iRec and mother iMa are
     ' the records of the entry (sSortP columns 0 and 6, -1 none, -2 a single person).
     Private Sub SelectKinder29(ByVal iRec As Integer, ByVal iMa As Integer, ByVal iFe As Integer)
         Dim lst As New List(Of Integer)
         For p As Integer = 0 To OFB.iRecId - 1
             If iMa > -2 AndAlso OFB.iDaI(2, p) = iRec + 1 AndAlso OFB.iDaI(1, p) = iMa + 1 Then lst.Add(p)
         Next
+        If OFB.boSortK AndAlso Math.Max(iRec, iMa) > -1 Then lst = lst.OrderBy(Function(k) ChilPos(Math.Max(iRec, iMa), k)).ToList()
         FillSortK(lst) : OFB.iAnzK = lst.Count
     End Sub
 
@@ -430,6 +432,12 @@ Partial Public Class AusOfb
         End If
         FillSortK(lst) : iAnzKu = lst.Count
     End Sub
+
+    ' Place of child k among the children of parent par in the file (sDaI 53: the parent's families in file order,
+    ' each with its CHIL lines in their order).
+    Private Function ChilPos(ByVal par As Integer, ByVal k As Integer) As Integer
+        Return Array.IndexOf(OFB.sDaI(53, par).Split("¤"c), CStr(k))
+    End Function
 
     Private Sub FillSortK(ByVal lst As List(Of Integer))
         ReDim OFB.sSortK(2, Math.Max(0, lst.Count - 1))
