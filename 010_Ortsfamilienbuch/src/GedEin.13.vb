@@ -266,7 +266,7 @@ Partial Public Class GedEin
         If boOut Then
             Trans2Tag2Dat(sOut2)      ' Output of 2 of the last sublevel is not shown, but used for redundancy
             If stmp.Length > 0 Then
-                sOut2 &= ", " & stmp
+                sOut2 &= If(DfOpt.chkNewLineMed.Checked, "", ", ") & stmp
             End If
             If sBezStd.Length > 0 Then
                 sOut2 &= sBezStd
