@@ -3,13 +3,13 @@
 <Collection("OFB")>
 Public Class Issue50LayoutTests
     ' The test GEDCOM with two residences of Johann, two census events of the family and Peter married
-    ' (his own entry); the book of type typ (print version with prn) with opt(True), undone by opt(False).
+    ' (his own entry), Johann emigrated twice; the book of type typ (print version with prn) with opt(True), undone by opt(False).
     Private Shared Function Book(typ As Integer, opt As Action(Of Boolean), Optional prn As Boolean = False) As String
         Dim f As OFB = OfbTests.Setup()
         Dim g As New List(Of String)(File.ReadAllLines(OfbTests.GedPath()))
         g.InsertRange(g.IndexOf("1 CHIL @I3@"), {"1 EVEN", "2 TYPE Zensus", "2 DATE 1840", "1 EVEN", "2 TYPE Zensus", "2 DATE 1850"})
         g.InsertRange(g.IndexOf("1 FAMC @F1@"), {"1 FAMS @F2@"})
-        g.InsertRange(g.IndexOf("1 OCCU Bauer"), {"1 RESI", "2 PLAC Hof 1", "1 RESI", "2 PLAC Hof 2"})
+        g.InsertRange(g.IndexOf("1 OCCU Bauer"), {"1 RESI", "2 PLAC Hof 1", "1 RESI", "2 PLAC Hof 2", "1 EMIG", "2 DATE 1850", "1 EMIG", "2 DATE 1852"})
         g.InsertRange(g.IndexOf("0 TRLR"), {"0 @I5@ INDI", "1 NAME Eva /Berg/", "1 SEX F", "1 FAMS @F2@", "0 @F2@ FAM", "1 HUSB @I3@", "1 WIFE @I5@"})
         Dim out As String = OfbTests.UseGed(g)
         f.cmbOfbTyp.SelectedIndex = typ - 1 : f.chkPrint.Checked = prn : opt(True)
@@ -70,6 +70,7 @@ Public Class Issue50LayoutTests
                                            Next
                                        End Sub), "dorf_1.htm")
         Assert.Contains("Hof 1<br>Hof 2", e) : Assert.Contains("1840<br>1850", e)
+        Assert.Contains("1850<br><span class=""fn"">Auswanderung:</span>1852", e) ' a person's own events too
     End Sub
 
     ' 8: child rows without the indent cell, the name over the remaining columns.
