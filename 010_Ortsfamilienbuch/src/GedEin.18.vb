@@ -1216,10 +1216,10 @@ Partial Public Class GedEin
                 Case "1 FORM" : OFB.sObr(3, r) = s2
                 Case "1 TITL" : OFB.sObr(1, r) = s2
                 Case "1 NOTE", "1 SNOTE"
-                    s = "" : GetSubLvlNote("2"c, s1, s2, i, ", ", s, 9, sObTgNam(2), "")
+                    s = "" : GetSubLvlNote("2"c, s1, s2, i, ", ", s, 1, sObTgNam(2), "")
                     OFB.sObr(0, r) &= s
                 Case "1 SOUR"
-                    s = "" : GetSubLvlSour("2"c, s1, s2, i, ", ", s, 9, "", "")
+                    s = "" : GetSubLvlSour("2"c, s1, s2, i, ", ", s, 1, "", "")
                     OFB.sObr(5, r) &= s
                 Case "1 CHAN", "1 _CREAT", "1 CREA", "1 REFN", "1 RIN", "1 _UID" : SkipSubLvl("2"c, i)
                 Case Else : SkipLogFile(s1, i, "", "")

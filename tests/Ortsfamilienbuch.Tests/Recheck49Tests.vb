@@ -1,5 +1,6 @@
 ' Re-check of issue 49: a linked letter under a family's standard event (engagement) starts its own line with
-' "verlinkte Medien" in neuer Zeile, without the ", " before it.
+' "verlinkte Medien" in neuer Zeile, without the ", " before it. An OBJE record whose NOTE and SOUR point to records prepared after it: the book is
+' written, the note labelled.
 <Collection("OFB")>
 Public Class Recheck49Tests
     <Fact>
@@ -10,5 +11,22 @@ Public Class Recheck49Tests
                 If b Then File.WriteAllBytes(Path.Combine(Path.GetDirectoryName(OfbTests.GedPath()), "brief.pdf"), {1})
             End Sub), "dorf_e1_1.htm"))
         Assert.Contains("Unterdorf<br><a href=""med/brief.pdf""", e)
+    End Sub
+
+    <Fact>
+    Public Sub ObjeRecord_NoteAndSourceReference()
+        Dim f As OFB = OfbTests.Setup()
+        Dim g As New List(Of String)(File.ReadAllLines(OfbTests.GedPath()))
+        g.Insert(g.IndexOf("1 OCCU Bauer"), "1 OBJE @O1@")
+        g.InsertRange(g.IndexOf("0 @S1@ SOUR"), {"0 @O1@ OBJE", "1 FILE Georg.jpg", "1 NOTE @N1@", "1 SOUR @S1@"})
+        Dim out As String = OfbTests.UseGed(g), d As String = Path.GetDirectoryName(OfbTests.GedPath())
+        File.WriteAllBytes(Path.Combine(d, "Georg.jpg"), {1, 2, 3})
+        OFB.DfOpt.txtMedienVerz.Text = d : OFB.DfOpt.chkPeFoto.Checked = True
+        Try
+            Assert.True(f.AusgabeStart(), OFB.TssText())
+        Finally
+            OFB.DfOpt.txtMedienVerz.Text = "" : OFB.DfOpt.chkPeFoto.Checked = False
+        End Try
+        Assert.Contains("<span class=""fn"">Bemerkung:</span>Dorfschulze 1840-1850", File.ReadAllText(Path.Combine(out, "dorf_e1_1.htm")))
     End Sub
 End Class
