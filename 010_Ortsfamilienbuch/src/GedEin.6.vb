@@ -239,6 +239,7 @@ Partial Public Class GedEin
                     ' goes to the skip log.
                     If OFB.iDaF(1, i) = 0 AndAlso OFB.iDaF(2, i) = 0 Then
                         OFB.bDaF(4, i) = 4
+                        If OFB.DfOpt.chkList2Fam.Checked Then aList2Fam.Insert(0, "   " & aFamId.Item(i)) ' families without parents first, in file order
                     End If
                     If OFB.bDaF(4, i) = 4 Then
                         OFB.aFamSkip.Add(aFamId.Item(i))

@@ -3,10 +3,10 @@
 <Collection("OFB")>
 Public Class Issue50LogTests
     ' Reads the test GEDCOM plus Karl (RESN, removed: his name goes to the log) and family F2 with Johann alone,
-    ' with the log options set to b; returns the log.
+    ' F3 without parents, with the log options set to b; returns the log.
     Private Shared Function Log(b As Boolean) As String
         Dim f As OFB = OfbTests.Setup(), g As New List(Of String)(File.ReadAllLines(OfbTests.GedPath()))
-        g.InsertRange(g.IndexOf("0 TRLR"), {"0 @I5@ INDI", "1 NAME Karl /Kurz/", "1 BIRT", "2 DATE 1 JAN 1850", "1 RESN confidential", "0 @F2@ FAM", "1 HUSB @I1@"})
+        g.InsertRange(g.IndexOf("0 TRLR"), {"0 @I5@ INDI", "1 NAME Karl /Kurz/", "1 BIRT", "2 DATE 1 JAN 1850", "1 RESN confidential", "0 @F2@ FAM", "1 HUSB @I1@", "0 @F3@ FAM"})
         OfbTests.UseGed(g)
         OFB.DfOpt.chkResnConf.Checked = True : OFB.DfOpt.chkList2Fam.Checked = b : OFB.SetFrm.chkLogBirtOut.Checked = b
         Try
@@ -22,7 +22,7 @@ Public Class Issue50LogTests
         Dim s As String = Log(False)
         Assert.DoesNotContain("Eltern", s) : Assert.Contains("[Karl /Kurz/]", s)
         s = Log(True)
-        Assert.Contains(String.Join(Environment.NewLine, "Familien mit weniger als 2 Eltern", "   @F2@ Johann Müller", "1 Familien mit weniger als 2 Eltern."), s)
+        Assert.Contains(String.Join(Environment.NewLine, "Familien mit weniger als 2 Eltern", "   @F3@", "   @F2@ Johann Müller", "2 Familien mit weniger als 2 Eltern."), s)
         Assert.Contains("[Karl /Kurz/ *1 JAN 1850]", s)
     End Sub
 
