@@ -38,6 +38,6 @@ Public Class Issue49GdzTests
     Public Sub Gdz_WithoutGedcom_ArchiveMessage()
         Dim gz As String = Gdz(Nothing)
         OFB.Ofd.TransOfdData("DataFile", gz)
-        Assert.Equal("Das gdz-Archiv enthält keine ged-Datei.", OFB.TssText())
+        Assert.Equal("Das gdz-Archiv enthält 0 ged-Dateien (erwartet: genau eine).", OFB.TssText())
     End Sub
 End Class
