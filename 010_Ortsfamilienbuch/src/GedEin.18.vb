@@ -372,7 +372,7 @@ Partial Public Class GedEin
 
     ' Marriage (typ 4) or divorce (typ 5): date, place and the further level-2 data.
     Private Sub GetSubLvlMD(ByVal cLvl As Char, ByVal sLvl As String, ByVal typ As Integer, ByRef iB As Integer)
-        Dim s1 As String = "", s2 As String = "", sX As String = ""
+        Dim s1 As String = "", s2 As String = "", sX As String = "", m As String = ""
         Dim i2 As Integer = If(typ = 4, 0, 3)
         For k As Integer = 0 To bOut2T - 1 : sOut2T(k) = "" : Next
         Do While iB < iBuff - 1 AndAlso cLvl <= sBuff(iB + 1)(0)
@@ -392,7 +392,7 @@ Partial Public Class GedEin
                 Case cLvl & " HUSB", cLvl & " WIFE"
                     If boSsT(8) Then BuildAge(iB, sLvl, s1) Else SkipSubLvl(Chr(1 + Asc(cLvl)), iB)
                 Case cLvl & " OBJE"
-                    Dim m As String = "" : GetSubLvlO_IF(cLvl, s1, s2, iB, m, "F"c)
+                    GetSubLvlO_IF(cLvl, s1, s2, iB, m, "F"c)
                 Case cLvl & " ASSO", sTagDef(8, 0) : GetSubLvlAssoF("3"c, s1, s2, iB, 8, boSsT(21), sLvl, typ)
                 Case Else
                     ' Profile definition 5, method 3: MARR with the TYPE line marks a non-marital union.
@@ -404,6 +404,7 @@ Partial Public Class GedEin
         If sOut2T(2).Length > 2 Then Complete_sOut2T(2, OFB.sNam(29), OFB.sNamSo(4))
         If sOut2T(3).Length > 2 Then Complete_sOut2T(3, OFB.sNam(28), OFB.sNamNo(4))
         Trans2Tag2Dat(sRest)
+        If m.Length > 0 Then sRest &= If(DfOpt.chkNewLineMed.Checked, "", ", ") & m
         ' Further data of marriage (10) or divorce (11) follow its date and place.
         If sRest.StartsWith(", ") Then sRest = sRest.Substring(2)
         If sRest.Length > 0 Then OFB.sDaF(10 + i2 \ 3, OFB.iRecFd) &= sRest
@@ -902,7 +903,7 @@ Partial Public Class GedEin
     Private Sub GetSubLvlEventBCDB(ByVal typ As Integer, ByVal sLvl As String, ByRef iB As Integer)
         Dim r As Integer = OFB.iRecId
         Dim i2 As Integer = 3 + 3 * typ
-        Dim s1 As String = "", s2 As String = "", sX As String = ""
+        Dim s1 As String = "", s2 As String = "", sX As String = "", m As String = ""
         For k As Integer = 0 To bOut2T - 1 : sOut2T(k) = "" : Next
         Do While iB < iBuff - 1 AndAlso "2"c <= sBuff(iB + 1)(0)
             iB += 1
@@ -921,7 +922,7 @@ Partial Public Class GedEin
                     SkipSubLvl("3"c, iB)
                 Case "2 AGE" : If typ = 2 Then OFB.sDaI(39, r) &= If(OFB.sDaI(39, r).Length > 0, ", ", "") & "(" & s2 & ")"
                     SkipSubLvl("3"c, iB)
-                Case "2 OBJE" : Dim m As String = "" : GetSubLvlO_IF("2"c, s1, s2, iB, m, "I"c)
+                Case "2 OBJE" : GetSubLvlO_IF("2"c, s1, s2, iB, m, "I"c)
                 Case "2 ADDR"
                     Dim a As String = "" : GetSubLvlAddr("3"c, s1, s2, iB, a)
                     If a.Length > 0 Then sX &= ", " & a
@@ -934,6 +935,7 @@ Partial Public Class GedEin
         If sOut2T(3).Length > 2 Then Complete_sOut2T(3, OFB.sNam(28), OFB.sNamNo(4))
         sOut2T(0) = "" : sOut2T(7) = ""
         Trans2Tag2Dat(sX)
+        If m.Length > 0 Then sX &= If(DfOpt.chkNewLineMed.Checked, "", ", ") & m
         ' Further data of the event (sources, notes, address) follow the date and place (33-36).
         If sX.StartsWith(", ") Then sX = sX.Substring(2)
         OFB.sDaI(33 + typ, r) &= sX
@@ -972,7 +974,7 @@ Partial Public Class GedEin
 
     ' A selected person event or attribute: label, value, type, date, place, notes, sources.
     Private Sub GetSubLvlStdI(ByVal cLvl As Char, ByVal sLvl As String, ByVal att As String, ByRef iB As Integer, ByRef dat As String)
-        Dim s1 As String = "", s2 As String = "", sTyp As String = ""
+        Dim s1 As String = "", s2 As String = "", sTyp As String = "", m As String = ""
         Dim t As String = sLvl.Substring(2)
         Dim j As Integer = aTagI.BinarySearch(t)
         Dim sNm As String = ""
@@ -998,7 +1000,7 @@ Partial Public Class GedEin
                 Case "2 ADDR"
                     Dim a As String = "" : GetSubLvlAddr("3"c, s1, s2, iB, a)
                     If a.Length > 0 Then sOut2T(6) &= ", " & a
-                Case "2 OBJE" : Dim m As String = "" : GetSubLvlO_IF("2"c, s1, s2, iB, m, "I"c)
+                Case "2 OBJE" : GetSubLvlO_IF("2"c, s1, s2, iB, m, "I"c)
                 Case Else
                     GetSubLvl2Base(sLvl, s1, s2, iB, "I"c, "G"c, 0, OFB.boDaI(0, OFB.iRecId))
             End Select
@@ -1007,6 +1009,7 @@ Partial Public Class GedEin
         If sOut2T(3).Length > 2 Then Complete_sOut2T(3, OFB.sNam(28), OFB.sNamNo(4))
         Dim sRest As String = ""
         Trans2Tag2Dat(sRest)
+        If m.Length > 0 Then sRest &= If(DfOpt.chkNewLineMed.Checked, "", ", ") & m
         If sRest.StartsWith(", ") AndAlso att.Length = 0 Then sRest = sRest.Substring(2)
         dat = sNm & att & sTyp & sRest
         If att.Length = 0 AndAlso sTyp.Length = 0 AndAlso sRest.Length = 0 Then dat = ""
