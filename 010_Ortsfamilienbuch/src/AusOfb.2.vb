@@ -79,6 +79,7 @@ Partial Public Class AusOfb
                 ' A birth date of "0000.00.00" counts as unknown, so the sort falls back to column
                 ' 6.
                 sSortK(1, iKind) = IIf(sDaI(3, Index) = "0000.00.00", sDaI(6, Index), sDaI(3, Index))
+                If boSrtEnd AndAlso sSortK(1, iKind) = "0000.00.00" Then sSortK(1, iKind) = "9999.99.99"
                 sSortK(2, iKind) = iDaI(0, Index)
             Next iKind
 
@@ -348,6 +349,7 @@ Partial Public Class AusOfb
                 iKind2 = iKinder(i)
                 sSortK(0, i) = iKind2
                 sSortK(1, i) = IIf(sDaI(3, iKind2) = "0000.00.00", sDaI(6, iKind2), sDaI(3, iKind2))
+                If boSrtEnd AndAlso sSortK(1, i) = "0000.00.00" Then sSortK(1, i) = "9999.99.99"
                 sSortK(2, i) = iDaI(0, iKind2)
             Next
             If iAnzK > 1 AndAlso Not boSortK Then

@@ -242,7 +242,7 @@ Partial Public Class AusOfb
             If iFam > -2 AndAlso k <> iFam Then Continue For
             Dim p As Integer = If(OFB.iDaF(1, k) - 1 = j, OFB.iDaF(2, k), OFB.iDaF(1, k)) - 1
             If p < 0 AndAlso (OFB.bTyp = 9 OrElse Not (boAll OrElse OFB.boOutPartUnkn) AndAlso OFB.sDaF(17, k).Length = 0) Then Continue For
-            sArr(0, iAnz) = CStr(k) : sArr(1, iAnz) = If(OFB.sDaF(0, k) = "0000.00.00", "9999.99.99", OFB.sDaF(0, k))
+            sArr(0, iAnz) = CStr(k) : sArr(1, iAnz) = If(OFB.sDaF(0, k) = "0000.00.00" AndAlso OFB.boSrtEnd, "9999.99.99", OFB.sDaF(0, k))
             sArr(2, iAnz) = CStr(j) : sArr(3, iAnz) = CStr(p)
             iAnz += 1
         Next
@@ -445,6 +445,7 @@ Partial Public Class AusOfb
             Dim k As Integer = lst(i)
             OFB.sSortK(0, i) = CStr(k)
             OFB.sSortK(1, i) = If(OFB.sDaI(3, k) = "0000.00.00", OFB.sDaI(6, k), OFB.sDaI(3, k))
+            If OFB.boSrtEnd AndAlso OFB.sSortK(1, i) = "0000.00.00" Then OFB.sSortK(1, i) = "9999.99.99"
             OFB.sSortK(2, i) = CStr(OFB.iDaI(0, k))
         Next
         If lst.Count > 1 AndAlso Not OFB.boSortK Then Base.SortStringZbu(OFB.sSortK, 0, lst.Count - 1, 1)

@@ -113,7 +113,7 @@ Partial Public Class OFB
         sDiaKey = txtDiaKey.Text : boDelDiaKey = chkDiaDef.Checked AndAlso sDiaKey.Length > 0
         ' Sorting
         boSortP = D.chkSortP.Checked : boSortK = D.chkSortK.Checked : boSrtLedMut = D.chkSrtLedMut.Checked : boSrtUmlDud = D.chkSrtUmlDuden.Checked
-        boSrtSoDat = D.chkSoDat.Checked : boSrtSoDatAus = D.chkSoDatAus.Checked : boSrtModNNofb = D.chkSrtNnCode46.Checked
+        boSrtSoDat = D.chkSoDat.Checked : boSrtSoDatAus = D.chkSoDatAus.Checked : boSrtModNNofb = D.chkSrtNnCode46.Checked : boSrtEnd = D.rdbDatSrt2.Checked
         bSort = Math.Max(0, D.cmbSort.SelectedIndex) : boSrt4Nam = bSort = 0
         ' Special groups
         boSgiAus = D.chkSpGrpPers.Checked : boSgfAus = D.chkSpGrpEhe.Checked
