@@ -83,9 +83,9 @@ Partial Public Class AusOfb
 			If boNoKomp OrElse boHrNoDel Then OfbAusImg(sHr9)
 		Else
 			If boNoKomp Then OfbAusImg(sHr9)
-			' Screen mode nests the children in an inner table inside this outer row. It is closed
-			' after the loop.
-			OfbAus("<tr><td>" & sSc(0, 43) & "&nbsp;" & sSc(1, 43) & "</td><td>" & sSc(0, 43))
+			' Screen mode nests the children in an inner table inside this outer row (without the indent cell with
+			' "Entferne Einzug vor Liste der Kinder"). It is closed after the loop.
+			OfbAus(If(DfOpt.chkDelChilInd.Checked, "<tr><td colspan=2>", "<tr><td>" & sSc(0, 43) & "&nbsp;" & sSc(1, 43) & "</td><td>") & sSc(0, 43))
 			OfbAus("<table style=""width:100%""" & sBorder & ">")
 			OfbAus("<colgroup><col width=""20px""><col width=""30%""><col width=""25%""><col width=""8px""><col></colgroup>")
 		End If

@@ -73,10 +73,11 @@ Public Class Issue50LayoutTests
         Assert.Contains("1850<br><span class=""fn"">Auswanderung:</span>1852", e) ' a person's own events too
     End Sub
 
-    ' 8: child rows without the indent cell, the name over the remaining columns.
+    ' 8: child rows without the indent cell, the name over the remaining columns; type 9: the children's table.
     <Fact>
     Public Sub ChildRows_WithoutIndent()
         Assert.Contains("Kinder:</span></td></tr><tr><td><span style=""font-size:100%"">1.</span></td><td colspan=3>",
                         Read(Book(1, Sub(b) OFB.DfOpt.chkDelChilInd.Checked = b), "dorf_1.htm"))
+        Assert.Contains("<tr><td colspan=2><span style=""font-size:100%""><table", Read(Book(9, Sub(b) OFB.DfOpt.chkDelChilInd.Checked = b), "dorf_9.htm"))
     End Sub
 End Class
