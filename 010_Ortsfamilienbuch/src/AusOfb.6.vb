@@ -118,11 +118,11 @@ Partial Public Class AusOfb
                                     sKi1 & OFB.sSc(0, 43) & sNx & sNas & sNy & sSex)
         End If
 
-        ' Only the first family whose partner (1-based, 0 unknown) is either parent gets its 1-based number written,
+        ' Only the first family of the entry whose CHIL lines hold the child (sDaI 54) gets its 1-based number written,
         ' and that number is stored for the child's partner entry.
         If OFB.boTyp48 AndAlso iAnzE4 > 1 Then
           For i = 0 To iAnzE4 - 1
-            If OFB.iDaI(1, j) = sSortE4(3, i) + 1 OrElse OFB.iDaI(2, j) = sSortE4(3, i) + 1 Then
+            If Array.IndexOf(OFB.sDaI(54, j).Split("¤"c), sSortE4(0, i)) > -1 Then
               OfbAus(", " & OFB.Base.InsDat(OFB.sNamLn(2), OFB.sSign(4) & (i + 1), "", "", ""))
               If OFB.boVzAhnPart Then
                 For n6 = 0 To OFB.iAnzP - 1

@@ -414,11 +414,11 @@ Partial Public Class AusOfb
     End Function
 
     ' Children of the entry's couple sorted by birth (in CHIL line order with boSortK) into sSortK: father iRec and mother iMa are
-    ' the records of the entry (sSortP columns 0 and 6, -1 none, -2 a single person).
+    ' the records of the entry (sSortP columns 0 and 6, -1 none, -2 a single person); of its family iFe (column 4) when one.
     Private Sub SelectKinder29(ByVal iRec As Integer, ByVal iMa As Integer, ByVal iFe As Integer)
         Dim lst As New List(Of Integer)
         For p As Integer = 0 To OFB.iRecId - 1
-            If iMa > -2 AndAlso OFB.iDaI(2, p) = iRec + 1 AndAlso OFB.iDaI(1, p) = iMa + 1 Then lst.Add(p)
+            If iMa > -2 AndAlso OFB.iDaI(2, p) = iRec + 1 AndAlso OFB.iDaI(1, p) = iMa + 1 AndAlso (iFe < 0 OrElse Array.IndexOf(OFB.sDaI(54, p).Split("¤"c), CStr(iFe)) > -1) Then lst.Add(p)
         Next
         If OFB.boSortK AndAlso Math.Max(iRec, iMa) > -1 Then lst = lst.OrderBy(Function(k) ChilPos(Math.Max(iRec, iMa), k)).ToList()
         FillSortK(lst) : OFB.iAnzK = lst.Count
