@@ -556,10 +556,10 @@ Partial Public Class GedEin
     'ein erstes Leerzeichen wird abgeschnitten
     Dim bRet As Boolean
     ' With iSpace = 2, the span or link is expected after two or three leading blanks instead of
-    ' none or one.
+    ' none or one; data starting on a new line ("<br>") take no comma either.
     If iSpace = 2 Then
       bRet = sDat.StartsWith("  <span class=""sup"">") OrElse sDat.StartsWith("   <span class=""ref"">") OrElse
-          sDat.StartsWith("   <a href=")
+          sDat.StartsWith("   <a href=") OrElse sDat.StartsWith("<br>")
     Else
       bRet = sDat.StartsWith("<span class=""sup"">") OrElse sDat.StartsWith(" <span class=""ref"">") OrElse sDat.StartsWith(" <a href=")
     End If

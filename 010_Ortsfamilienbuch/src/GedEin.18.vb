@@ -437,6 +437,7 @@ Partial Public Class GedEin
         If fn.Length = 0 Then Exit Sub
         boFot = IsObjeFoto(fn, OFB.sObr(3, iObj) = "URL")
         boInet = IsObjeInet(fn, OFB.sObr(3, iObj) = "URL")
+        If cLvl > "1"c Then CheckMedLinkTyp(cTyp)
         Dim tit As String = If(sCropTit.Length > 0, sCropTit, OFB.sObr(1, iObj))
         Select Case cTyp
             Case "I"c : TransObje2MedX(cLvl, boPrim, OFB.iRecId + 1, fn, tit, OFB.sObr(0, iObj), OFB.sObr(3, iObj), OFB.sObr(5, iObj))
