@@ -220,11 +220,11 @@ Partial Public Class AusOfb
             End If
 		Next
 
-        ' Print mode closes the outer cell and row; screen mode also closes the inner table.
+        ' Print mode closes the outer cell and row; screen mode also closes the inner table and its font span.
         If boPrnt Then
             OfbAus("</td></tr>")
         Else
-            OfbAus("</table></td></tr>")
+            OfbAus("</table>" & sSc(1, 43) & "</td></tr>")
         End If
 	End Sub
 
@@ -336,7 +336,7 @@ Partial Public Class AusOfb
                 OfbAus(sT)
                 AusDatumZfF(RnrC, 4, 0, False, False, "", "", False)          ' F 4
                 If (boOutDbId) Then AusDbId(RnrC, "F"c, True, ", ")              ' Debug ausgabe D/InDbase
-                edZ = "</td><td>" & sSc(0, 43) & "&nbsp;" & sSc(1, 43) & "</td><td>" & sSc(0, 43)
+                edZ = sSc(1, 43) & "</td><td>" & sSc(0, 43) & "&nbsp;" & sSc(1, 43) & "</td><td>" & sSc(0, 43)
                 OfbAusImgRef(edZ & AusNameSex(RnrPa, 2, bNamFrm, boDf(0, 24), False, True, True, True, False, False))
                 If (bDaI(8, RnrPa) <> 3) Then
                     ' AusRefIdF9 takes 1-based record numbers with the "M" person first, so the

@@ -118,8 +118,8 @@ Partial Public Class AusOfb
             If iRecMeI > 0 Then SelectMedienI(iDaI(0, j), 0)                           'ohne Bemerkung
         End If
 
-        ' Closes the font span that was appended to sT at the start.
-        If boFontDf Then OfbAus(sSc(1, 17))
+        ' Closes the font span that was appended to sT at the start (written only with some output).
+        If boFontDf AndAlso boPrt Then OfbAus(sSc(1, 17))
     End Sub
 
     '--------------------------------------------------------------------------------------------------------------
