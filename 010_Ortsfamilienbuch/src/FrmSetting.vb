@@ -84,6 +84,7 @@ Public Class FrmSetting
 			Dim filOfb As New IO.StreamWriter(OFB.sOfbIniDir & "\OfbSetting.ini", False, System.Text.Encoding.Default)
 			filOfb.WriteLine(OFB.Ofd.PrepSettings())
 			filOfb.Close() : OFB.sBaseSetOld = OFB.Ofd.PrepSettings()
+			OFB.sLogTxtEdit = txtLogTextEdit.Text
 			If boClick Then
 				WriteTss(OFB.Base.InsDat(OFB.lMs(111), "OfbSetting.ini", "", "", ""))
 			End If

@@ -711,7 +711,7 @@ Partial Public Class GedEin
                     Dim g As Integer = TagGroupI(t)
                     If g >= 0 Then
                         s = "" : GetSubLvlStdI("2"c, sTag, att, i, s)
-                        If s.Length > 0 Then sEve(g) &= If(sEve(g).Length > 0, OFB.sMuE, "") & s
+                        If s.Length > 0 Then sEve(g) &= If(sEve(g).Length > 0 AndAlso Not s.StartsWith(OFB.sMuE), OFB.sMuE, "") & s
                     ElseIf sTag = sTagDef(2, 0) AndAlso sTag.Length > 0 Then
                         AddDef(20, 2, sTag, att, i)
                     ElseIf sTag = sTagDef(14, 0) AndAlso sTag.Length > 0 Then
