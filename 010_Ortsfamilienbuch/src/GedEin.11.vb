@@ -116,7 +116,7 @@ Partial Public Class GedEin
                             sT2 = ""
                             GetSubLvlO_S(cLvl, sT1, sTz1, iB, sT2)
                             If DfOpt.chkMedSour.Checked AndAlso sT2 <> "" Then
-                                sOutSU(5) &= ", " & sT2.Replace(", ,", ",")
+                                sOutSU(5) &= If(sT2.StartsWith("<br>"), "", ", ") & sT2.Replace(", ,", ",")
                             End If
                         End If
                     Case cLvl & " QUAY"
@@ -172,7 +172,7 @@ Partial Public Class GedEin
                             sT2 = ""
                             GetSubLvlO_S(cLvl, sT1, sTz1, iB, sT2)
                             If DfOpt.chkMedSour.Checked AndAlso sT2 <> "" Then
-                                sOutSE(5) &= ", " & sT2.Replace(", ,", ",")
+                                sOutSE(5) &= If(sT2.StartsWith("<br>"), "", ", ") & sT2.Replace(", ,", ",")
                             End If
                         End If
                     Case cLvl & " QUAY" ' 6.0 

@@ -1,4 +1,4 @@
-' Re-check of issue 49: a linked letter under a family's standard event (engagement) starts its own line with
+' Re-check of issue 49: a linked letter under a family's standard event (engagement) or a source citation starts its own line with
 ' "verlinkte Medien" in neuer Zeile, without the ", " before it. An OBJE record whose NOTE and SOUR point to records prepared after it: the book is
 ' written, the note labelled.
 <Collection("OFB")>
@@ -11,6 +11,13 @@ Public Class Recheck49Tests
                 If b Then File.WriteAllBytes(Path.Combine(Path.GetDirectoryName(OfbTests.GedPath()), "brief.pdf"), {1})
             End Sub), "dorf_e1_1.htm"))
         Assert.Contains("Unterdorf<br><a href=""med/brief.pdf""", e)
+        ' The same under a source citation (final pass).
+        e = File.ReadAllText(Path.Combine(MediaEntryTests.PictureBook("1 OCCU Bauer", {"1 SOUR @S1@", "2 PAGE S. 7", "2 OBJE", "3 FILE beleg.pdf", "3 FORM pdf"}, 1,
+            Sub(b)
+                OFB.DfOpt.chkMedSour.Checked = b : OFB.DfOpt.chkNewLineMed.Checked = b : OFB.DfOpt.chkQuelleP.Checked = b
+                If b Then File.WriteAllBytes(Path.Combine(Path.GetDirectoryName(OfbTests.GedPath()), "beleg.pdf"), {1})
+            End Sub), "dorf_e1_1.htm"))
+        Assert.Contains("S. 7<br>", e)
     End Sub
 
     <Fact>
