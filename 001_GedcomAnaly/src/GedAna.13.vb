@@ -145,7 +145,7 @@ Partial Public Class GedAna
                 Select Case sTag_Att(lvl, 0)
                     Case "DATE"
                         CheckMissAttr(lvl)
-                        If iTag > lvl Then CheckAddr(lvl + 1)
+                        If iTag > lvl Then CheckDate7(lvl + 1)
 
                     Case "COPR"
                         CheckMissAttr(lvl)
