@@ -332,9 +332,9 @@ Partial Public Class GedAna
             sLine = strRd.ReadLine   ' read 1 record
             strWr.WriteLine(sDist & sLine & "<br>")
             sLine = strRd.ReadLine   ' read 1 record
-            ' Copies lines until the next level-0 record. Needs a non-empty line each time and a
-            ' following level-0 line, since ReadLine returns Nothing at end of file.
-            Do While sLine(0) <> "0"
+            ' Copies lines until the next level-0 record or the end of the file, where ReadLine
+            ' returns Nothing.
+            Do While sLine IsNot Nothing AndAlso Not sLine.StartsWith("0")
                 ' Everything from the first "http" to the end of the line becomes the link target
                 ' and the link text, opened in a new window.
                 i = sLine.IndexOf("http")
@@ -594,6 +594,7 @@ Partial Public Class GedAna
             sBuffer = Base.InsDat(lMb(3), fina)
             MessageBox.Show(sBuffer, Base.InsDat(lMb(21), "gasd"),
                             MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            oFiR.Close()
             Exit Sub
         End If
         ' == Unterscheidung high, low und alpha-version --> laden für existierendes File-Update
@@ -609,6 +610,7 @@ Partial Public Class GedAna
                             Base.InsDat(lMb(21), "gasd"),
                             MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
             If erg = DialogResult.No Then
+                oFiR.Close()
                 WriteTss(lMb(26))
                 InitForm()
                 Exit Sub
