@@ -57,6 +57,8 @@ Partial Public Class GedAna
                                 If iTag > lvl Then
                                     Mark_sOut(8) 'remove
                                 End If
+                            Else
+                                CheckTagU_Code_8_0(lvl)
                             End If
                         End If
                     Else
@@ -487,11 +489,9 @@ Partial Public Class GedAna
                             If sTag_Att(lvl, 0) = "PHRASE" Then  '                RecTag7 {GedL-rPHRASE.PHRASE7 } CALN.PHRASE7
                                 CheckPhrase7(lvl)
                             Else
-                                ' When the child of MEDI is not PHRASE, it passes unmarked if it
-                                ' is the last level; only levels below it are marked.
-                                If iTag > lvl Then
-                                    Mark_sOut(8)
-                                End If
+                                ' When the child of MEDI is not PHRASE, it is handed to the
+                                ' unknown-tag check.
+                                CheckTagU_Code_8_0(lvl)
                             End If
                         End If
                     Else
