@@ -257,6 +257,7 @@ Public Class GedEin
         ' Chr(1 + Asc(digit)) gives the next level digit; level 1 gives "2". SkipSubLvl then
         ' passes over the whole subtree of the skipped tag.
         SkipSubLvl(CChar(Chr(1 + Asc(lvl.ToString))), iB)
+        If GedAna.chkAnalyRecord.Checked AndAlso iB = iBuff - 1 AndAlso asTag2(1).Length > 0 Then Add_sTag2(asTag2(0) & asTag2(1))
       Else
 
         ' When the level drops, slots from that level down are cleared, so tags of a finished
