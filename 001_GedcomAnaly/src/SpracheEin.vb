@@ -38,6 +38,7 @@ Public Class SpracheEin
         ' Encoding.Default is the system ANSI code page on .NET Framework, so the file must be
         ' saved in that code page and not as UTF-8.
         reader = New StreamReader(sLngF, System.Text.Encoding.Default)
+        Try
         'Zeilen einlesen
         sLine = reader.ReadLine() 'erste Zeile lesen
         While Not sLine Is Nothing 'Ende erreicht ?
@@ -106,7 +107,9 @@ Public Class SpracheEin
             End If
             sLine = reader.ReadLine() 'nächste Zeile lesen
         End While
-        reader.Close()
+        Finally
+            reader.Close()
+        End Try
     End Sub
 
     ''' <summary>
