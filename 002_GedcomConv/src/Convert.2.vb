@@ -149,7 +149,7 @@ Partial Public Class Convert
     Dim bchkPlac As Boolean, beliPlaceTxt As Boolean
     If iPlac > 0 Then
       bchkPlac = My.Forms.GedcomConverterForm.chkPlac.Checked AndAlso bCntO(2).ToString("#,##0") > 0
-      beliPlaceTxt = My.Forms.GedcomConverterForm.chkEliTxtKlam.Checked AndAlso My.Forms.GedcomConverterForm.txtEliTxtKlam.Left > 0
+      beliPlaceTxt = My.Forms.GedcomConverterForm.chkEliTxtKlam.Checked AndAlso My.Forms.GedcomConverterForm.txtEliTxtKlam.Text.Length > 0
       sTxt0 &= Base.InsDat(Messages(15), iPlac.ToString("#,##0"), "PLAC", "", "") 'Summary PLACEs:
 
       ' The block is entered on the sum of both counters, but each line also needs its own option
