@@ -561,6 +561,8 @@ Partial Public Class Convert
                         End If
                         If CurrentIndex = 0 Then Exit Sub
                         CurrentIndex -= 1
+                    Else
+                        CurrentIndex -= 1
                     End If
                 End If
             End If
