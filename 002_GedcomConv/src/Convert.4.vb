@@ -39,6 +39,7 @@ Partial Public Class Convert
                     If aBuff(iDiv).ToString <> sVl Then GedcomConverterForm.bCntS(31) += 1
                 End If
                 If GedcomConverterForm.chkDelPlacTrailCom.Checked Then
+                    sVl = aBuff(iDiv).ToString
                     aBuff(iDiv) = aBuff(iDiv).trimend(",")
                     If aBuff(iDiv).ToString <> sVl Then GedcomConverterForm.bCntS(81) += 1
                 End If
@@ -103,7 +104,7 @@ Partial Public Class Convert
     Private Sub DeleteSpiKlam()   'delete <...> in TEXT, SOUR, NOTE
     Dim s As String = GedcomConverterForm.Base.ConvAL2ST(aBuff, "¤"c)
     Dim i As Integer = s.IndexOf("<")
-    Dim j As Integer = s.IndexOf(">")
+    Dim j As Integer = s.IndexOf(">", Math.Max(i, 0))
     Dim bDo(2) As Boolean
     Dim iDiv, k As Integer
     bDo(0) = GedcomConverterForm.chkDelSpiKlaNote.Checked
@@ -156,12 +157,12 @@ End Sub
         'delete <...>
         sT = sVal
         iEn = sT.IndexOf("<")
-        iSp = sT.IndexOf(">")
+        iSp = sT.IndexOf(">", Math.Max(iEn, 0))
         Do While iEn >= 0 AndAlso iSp > iEn
             s &= sT.Substring(0, iEn)
             sT = sT.Substring(iSp + 1)
             iEn = sT.IndexOf("<")
-            iSp = sT.IndexOf(">")
+            iSp = sT.IndexOf(">", Math.Max(iEn, 0))
             GedcomConverterForm.bCntS(New Integer() {67, 68, 73}(typ)) += 1
         Loop
         If sT.Length > 0 Then s &= sT
@@ -426,7 +427,7 @@ End Sub
                     s = GetSubLvlDate(CurrentIndex)
                     If s.Length > 0 Then Exit Sub   'more than place for subtags
                 End If
-                If aBuff(CurrentIndex).StartsWith("1 CHR") Then
+                If aBuff(CurrentIndex).StartsWith("1 CHR ") OrElse CStr(aBuff(CurrentIndex)) = "1 CHR" Then
                     i4 = CurrentIndex
                     s = GetSubLvlDate(CurrentIndex)
                     If s.Length = 0 Then Exit Sub   'more than only date
@@ -457,8 +458,8 @@ End Sub
                     aBuff(CurrentIndex + 1).Substring(2).StartsWith("CONC") Then
                     Do While aBuff(CurrentIndex + 1).Substring(2).StartsWith("CONC")
                         ' "2 CONC " is 7 characters, so the continuation text is appended without
-                        ' a space. A bare "2 CONC" line makes Substring(7) throw.
-                        aBuff(CurrentIndex) &= aBuff(CurrentIndex + 1).Substring(7)
+                        ' a space. A bare "2 CONC" line adds nothing.
+                        aBuff(CurrentIndex) &= aBuff(CurrentIndex + 1).Substring(Math.Min(7, aBuff(CurrentIndex + 1).Length))
                         aBuff.RemoveAt(CurrentIndex + 1)
                         If CurrentIndex = aBuff.Count - 1 Then Exit Do
                     Loop
