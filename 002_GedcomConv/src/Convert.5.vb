@@ -196,7 +196,7 @@ Start:
                             sAr(1) = sDateRaPe(bAtt, 1) & sAr(1)
                             sResult = Join(sAr, " ")
                         ElseIf j <= 2 AndAlso k <= 2 Then
-                            sAr(0) = sDateRaPe(bAtt, 0) & sAr(0) & sAr(1).Substring(j)      ' Nur der Monat 
+                            sAr(0) = sDateRaPe(bAtt, 0) & sAr(0) & sAr(1).Substring(Math.Min(j, k))      ' Nur der Monat 
                             sAr(1) = sDateRaPe(bAtt, 1) & sAr(1)
                             sResult = Join(sAr, " ")
                         End If
@@ -238,7 +238,7 @@ Start:
                 End If
             End If
             ' Whenever sResult differs from sD here, the filler pass below is skipped.
-            If sResult <> sD Then                                           ' NICHT IDENTISCHE AUSGEBAUT
+            If sResult <> sD AndAlso sResult <> s Then                      ' NICHT IDENTISCHE AUSGEBAUT
                 GedcomConverterForm.bCntS(20) += 1
                 boFill = False
             End If
@@ -521,7 +521,7 @@ lReturn:
         Dim s As String = ""
 
         If aBuff.Count > 1 Then
-            Do While i < aBuff.Count - 2
+            Do While i < aBuff.Count - 1
                 If aBuff(i).ToString.StartsWith("1 EVEN") AndAlso aBuff(i + 1).ToString.StartsWith("2 CON") Then
                     s = GedcomConverterForm.Base.GetMerkmal(aBuff(i).ToString)      ' nach Merkmalen suchen
                     ' With a value found, the EVEN line keeps only its tag and the value becomes a
