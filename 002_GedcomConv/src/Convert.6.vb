@@ -47,7 +47,7 @@ Partial Public Class Convert
                     End If
                 End If
                 CurrentIndex += 1
-            Loop While CurrentIndex < aBuff.Count - 1
+            Loop While CurrentIndex < aBuff.Count
             ' iBuff must follow the real line count, because GetConc uses it as its bound.
             iBuff = aBuff.Count
         End If
@@ -245,10 +245,12 @@ Partial Public Class Convert
                             aBuff(iZ) = Join(sName, "/")
                         Else
                             aBuff(iZ) = "2 SURN " & sName(0)
-                            ' Restores the prefix so the comparison below is made against the full
-                            ' original line.
-                            sZeile = "2 SURN " & sZeile
                         End If
+                    End If
+                    If Not IsName Then
+                        ' Restores the prefix so the comparison below is made against the full
+                        ' original line.
+                        sZeile = "2 SURN " & sZeile
                     End If
                     If sZeile <> aBuff(iZ) Then
                         ' Index 0 counts upper-case changes and index 1 counts capitalised
@@ -422,7 +424,7 @@ Partial Public Class Convert
     Private Sub ModifyAddr2Resi()
         Const cLvl As Char = "1"  ' nur vom gegebenen Tag-Level aus drehen
         CurrentIndex = 1
-        Do
+        Do While CurrentIndex < aBuff.Count
             If aBuff(CurrentIndex).StartsWith("1 ADDR") Then
                 Dim sX As String = aBuff(CurrentIndex)                   ' "change ADDR to RESI + Level"
                 aBuff(CurrentIndex) = "1 RESI"
@@ -439,7 +441,7 @@ Partial Public Class Convert
             Else
                 CurrentIndex += 1
             End If
-        Loop While CurrentIndex < aBuff.Count
+        Loop
         iBuff = aBuff.Count
     End Sub
 
@@ -465,8 +467,8 @@ Partial Public Class Convert
                 CurrentIndex += 1
                 While CurrentIndex < aBuff.Count AndAlso cLvl < aBuff(CurrentIndex).Chars(0)
                     If aBuff(CurrentIndex).Substring(2).StartsWith("NOTE") Then
-                        ' Replace acts on the whole line, not only on the tag.
-                        aBuff(CurrentIndex) = aBuff(CurrentIndex).replace("NOTE", "CONT")
+                        ' Only the tag is replaced; the note text stays as it is.
+                        aBuff(CurrentIndex) = aBuff(CurrentIndex).Substring(0, 2) & "CONT" & aBuff(CurrentIndex).Substring(6)
                         IsMod = True
 
                         GedcomConverterForm.bCntS(29) += 1
@@ -518,6 +520,8 @@ Partial Public Class Convert
                                     For i = 1 To CurrentIndex - ix ' delete superflus lines
                                         aBuff.RemoveAt(ix + 1)
                                     Next i
+                                    iBuff = aBuff.Count
+                                    CurrentIndex = ix
                                 End If
                             End If
                         End If
