@@ -282,6 +282,7 @@ Partial Public Class Convert
                     ' _EVN nur in ASSO suchen
                     If aBuff(CurrentIndex).ToString.StartsWith("1 ASSO") Then
                         iPosJ = CurrentIndex
+                        boEvn = False
                         CurrentIndex += 1
                         While CurrentIndex < aBuff.Count AndAlso aBuff(CurrentIndex).ToString.Chars(0) > "1"
                             ' A line whose own tag is _EVN has it at index 1, so only a " _EVN "
@@ -301,6 +302,8 @@ Partial Public Class Convert
                             ' Steps back so the increment below lands on the line that moved up
                             ' into the removed block's place.
                             CurrentIndex -= 1 ' zurück auf die vorherige Zeile
+                        Else
+                            CurrentIndex -= 1
                         End If
                     End If
                     CurrentIndex += 1
@@ -375,6 +378,7 @@ Partial Public Class Convert
                                 End While
                             Else
                                 aBuff.RemoveAt(CurrentIndex)
+                                CurrentIndex -= 1
                             End If
                             ' Counts every _EVN line with a positive number, found or not.
                             GedcomConverterForm.bCntS(19) += 1
