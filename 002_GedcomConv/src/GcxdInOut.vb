@@ -175,9 +175,10 @@ Public Class GcxdInOut
 
         TransMaskGcsdData(GedcomConverterForm.MskNew)   ' aktuelle Maskendaten lokalisieren
 
+        Dim oFo As StreamWriter = Nothing
         Try
             ' The encoding follows boGcsdAusUtf8, which InitFormGcsd sets to True.
-            Dim oFo As StreamWriter = GedcomConverterForm.Base.FileOpen4Write([File], GedcomConverterForm.boGcsdAusUtf8)
+            oFo = GedcomConverterForm.Base.FileOpen4Write([File], GedcomConverterForm.boGcsdAusUtf8)
 
 #Region "Kommentarzeilen"
             oFo.WriteLine("// " & GedcomConverterForm.Messages(1) & ", Version " & GedcomConverterForm.PgmVer)
@@ -217,6 +218,12 @@ Public Class GcxdInOut
 #End Region
 
         Catch ex As Exception
+            If oFo IsNot Nothing Then
+                Try
+                    oFo.Close()
+                Catch
+                End Try
+            End If
             ' The error is reported to the user and not rethrown, so the caller carries on after a
             ' failed write.
             GedcomConverterForm.WriteTss(GedcomConverterForm.Messages(4))
