@@ -10,7 +10,7 @@ Partial Public Class GedcomConverterForm
 
     Const cIndent As String = "&nbsp; &nbsp; "
     Dim oFiRh As StreamReader
-    Dim oFiWh As StreamWriter
+    Dim oFiWh As StreamWriter = Nothing
     Dim sHtmFiNa, sTxtB, sTxtA, sHrefTxt, sTxtR As String
 
     If File.Exists(sGedFiNaO) Then
@@ -18,6 +18,7 @@ Partial Public Class GedcomConverterForm
       ' Each preview overwrites the same file next to the GEDCOM file.
       sHtmFiNa = Path.GetDirectoryName(sGedFiNaO) & "\HeadTmp.html"
       oFiRh = FileOpen4Read(sGedFiNaO, True)
+      Try
       oFiWh = FileOpen4Write(sHtmFiNa, True)
 
       oFiWh.WriteLine("<!DOCTYPE HTML PUBLIC ""-//W3C//DTD HTML 4.01 Transitional//EN"">")
@@ -36,7 +37,7 @@ Partial Public Class GedcomConverterForm
       sTxtR = oFiRh.ReadLine ' get the second line
 
       ' Lines are copied until the next level-0 line, which ends the HEAD record.
-      While sTxtR(0) <> "0"
+      While sTxtR IsNot Nothing AndAlso Not sTxtR.StartsWith("0")
         ' Everything from the first "http" to the end of the line becomes both the link target and
         ' its text, HTML-encoded.
         Dim nHref As Integer = sTxtR.IndexOf("http")
@@ -53,8 +54,10 @@ Partial Public Class GedcomConverterForm
 
       oFiWh.WriteLine("</table></body></html>")
 
+      Finally
       oFiRh.Close()
-      oFiWh.Close()
+      If oFiWh IsNot Nothing Then oFiWh.Close()
+      End Try
 
       If File.Exists(sHtmFiNa) Then
         Try
@@ -93,8 +96,8 @@ Partial Public Class GedcomConverterForm
         Try
           Process.Start(sArg)
         Catch ex As Exception
-          MessageBox.Show(InsDat(lMb(5), "WinMerge", "Process.Start(" & sArg & ")", "", "") & ex.Message,
-                          lMb(6), MessageBoxButtons.OK, MessageBoxIcon.Error)
+          MessageBox.Show(InsDat(lMb(6), "WinMerge", "Process.Start(" & sArg & ")", "", "") & ex.Message,
+                          lMb(5), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
       End If
 
@@ -212,6 +215,7 @@ Partial Public Class GedcomConverterForm
       If IsColorOk() Then
         If Not boCodingOk Then
           WriteTss(lMb(42))
+          cmdConv.Enabled = True
           Exit Sub
         End If
         If IsReady4Conv() Then
@@ -761,7 +765,7 @@ Partial Public Class GedcomConverterForm
     If sDat Like "*##*" Then
       SplitTextKlammer(sDat, sKla)
       sKonv = sDat.ToUpper & sKla
-      If sKonv <> sDat Then
+      If sDat.ToUpper <> sDat Then
         bCntS(79) += 1 ' count modified dates
       End If
     Else
