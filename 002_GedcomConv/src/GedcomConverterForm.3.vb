@@ -370,15 +370,15 @@ ex:     If chkDel_XXXinHead.Checked Then
                         If chkHWC0.Checked OrElse chkHWC1.Checked Then
                             sWortT = GetIdNo0(sIn)   'Aufbau einer Branch-idno mehrerer Levels tiefer
                         End If
-                    ElseIf chkOrphSour.Checked AndAlso sIn.IndexOf("@ SOUR") > 3 Then
+                    ElseIf chkOrphanRecs.Checked AndAlso chkOrphSour.Checked AndAlso sIn.IndexOf("@ SOUR") > 3 Then
                         aIdSour.Add(GetIdNo0(sIn))
-                    ElseIf chkOrphNote.Checked AndAlso (sIn.IndexOf("@ SNOTE") > 3 OrElse sIn.IndexOf("@ NOTE") > 3) Then
+                    ElseIf chkOrphanRecs.Checked AndAlso chkOrphNote.Checked AndAlso (sIn.IndexOf("@ SNOTE") > 3 OrElse sIn.IndexOf("@ NOTE") > 3) Then
                         aIdNote.Add(GetIdNo0(sIn))  'keine weiteren bearbeitungen nötig, Record fertig!!!
-                    ElseIf chkOrphObje.Checked AndAlso sIn.IndexOf("@ OBJE") > 3 Then
+                    ElseIf chkOrphanRecs.Checked AndAlso chkOrphObje.Checked AndAlso sIn.IndexOf("@ OBJE") > 3 Then
                         aIdObje.Add(GetIdNo0(sIn))
-                    ElseIf chkOrph_Loc.Checked AndAlso sIn.IndexOf("@ _LOC") > 3 Then
+                    ElseIf chkOrphanRecs.Checked AndAlso chkOrph_Loc.Checked AndAlso sIn.IndexOf("@ _LOC") > 3 Then
                         aIdLoc.Add(GetIdNo0(sIn))
-                    ElseIf chkOrphRepo.Checked AndAlso sIn.IndexOf("@ REPO") > 3 Then
+                    ElseIf chkOrphanRecs.Checked AndAlso chkOrphRepo.Checked AndAlso sIn.IndexOf("@ REPO") > 3 Then
                         aIdRepo.Add(GetIdNo0(sIn))
                     End If
                 ElseIf sIn Like "*FAM[CS] @*" Then            'Tag Grundaufbau15 (oder 0 FAM, aber das ist kein Reference)
@@ -433,7 +433,7 @@ ex:     If chkDel_XXXinHead.Checked Then
             '   'ANFANG Deleting all kind of Orphan Families, Notes and Co
             If aIdFam.Count > 0 Then 'Es sind welche vorhanden, also durchsuchen
                 For [iN] = 0 To aIdFam.Count - 1         'wenn nicht referenziert, entfernen
-                    If daInd.BinarySearch(aIdFam([iN])) < 0 Then
+                    If daInd.BinarySearch(aIdFam([iN])) < 0 AndAlso aFamx2Rem.BinarySearch(aIdFam([iN])) < 0 Then
                         aRec2Rem.Add(aIdFam([iN]))
                         iR += 1
                     End If
