@@ -475,6 +475,8 @@ Partial Public Class GedcomConverterForm
 
                 End If
 
+                sRela = ""
+
                 sRec = GedEinAll()
                 ' After the inner loop, sRec already holds the next unread line, so the outer loop
                 ' must not read again.
@@ -492,7 +494,7 @@ Partial Public Class GedcomConverterForm
 
                                 ' The event number starts one character after "_EVN".
                                 iRID = CInt(sMerk.Substring(i + 5))
-                                s = sMerk.Substring(0, i - 6)
+                                s = sMerk.Substring(0, Math.Max(0, i - 6))
 
                             End If
 
@@ -872,7 +874,8 @@ Partial Public Class GedcomConverterForm
             System.IO.File.Move(h, sGedFiNaM)
 
         Catch ex As Exception
-
+            MessageBox.Show(InsDat(lMb(6), "ReadWriteEmptyRecData", h, "", "") &
+                            ex.Message, lMb(5), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         prbMain.Visible = False
