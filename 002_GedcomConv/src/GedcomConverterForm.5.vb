@@ -258,7 +258,8 @@ Partial Public Class GedcomConverterForm
       File.Move(sTmpFi, sGedFiNaT)
 
     Catch ex As Exception
-
+      MessageBox.Show(InsDat(lMb(6), "DeleteMultiRecId", sTmpFi, "", "") &
+                      ex.Message, lMb(5), MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Try
 
     prbMain.Visible = False
