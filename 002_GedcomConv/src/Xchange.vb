@@ -246,12 +246,14 @@ Dim oFiW As StreamWriter
                                 End If
                                 If iPosB > -1 Then
                                     sTask = aIndiDat.Item(iPosB).ToString
-                                    iPosC = 2 + sTask.IndexOf("¤1")
+                                    iPosC = sTask.IndexOf("¤1", 2 + sTask.IndexOf("¤1"))
+                                    If iPosC = -1 Then iPosC = sTask.Length
                                     ' The put-text goes in front of the person's second level-1
                                     ' line. For "0 @I1@ INDI¤1 NAME A /B/¤1 SEX M" the first "¤1"
-                                    ' is at 11, so iPosC is 13. The next "¤1" is 10 further on, so
-                                    ' the insert lands at 23, before "¤1 SEX M".
-                                    aIndiDat.Item(iPosB) = sTask.Insert(iPosC + sTask.Substring(iPosC).IndexOf("¤1"), sTagXT(i).Replace("%1", sData))
+                                    ' is at 11, so the search resumes at 13 and finds the next "¤1"
+                                    ' at 23, before "¤1 SEX M". Without a second level-1 line the
+                                    ' put-text is appended at the end of the record.
+                                    aIndiDat.Item(iPosB) = sTask.Insert(iPosC, sTagXT(i).Replace("%1", sData))
 
                                     aFamDat.Item(iFamI) = aFamDat.Item(iFamI).ToString.Remove(iPosA - 1, 1 + sWork.Length)
 
@@ -316,8 +318,9 @@ Dim oFiW As StreamWriter
 
                                 If iPosB > -1 Then
                                     sTask = aIndiDat.Item(iPosB).ToString
-                                    iPosC = 2 + sTask.IndexOf("¤1")
-                                    aIndiDat.Item(iPosB) = sTask.Insert(iPosC + sTask.Substring(iPosC).IndexOf("¤1"), sTagXT(i).Replace("%1", sData))
+                                    iPosC = sTask.IndexOf("¤1", 2 + sTask.IndexOf("¤1"))
+                                    If iPosC = -1 Then iPosC = sTask.Length
+                                    aIndiDat.Item(iPosB) = sTask.Insert(iPosC, sTagXT(i).Replace("%1", sData))
 
                                     aFamDat.Item(iFamI) = sNewF
 
@@ -508,12 +511,13 @@ Dim oFiW As StreamWriter
         oFiR.Close()
 
         oFiW.Close()
-        ' Any failure here is ignored, and the new file then stays under the .tmp name.
+        ' On a failure here the new file stays under the .tmp name.
         Try
             File.Delete(GedcomConverterForm.sGedFiNaM)
             File.Move(sTmpF, GedcomConverterForm.sGedFiNaM)
         Catch ex As Exception
-
+            MessageBox.Show(GedcomConverterForm.Base.InsDat(GedcomConverterForm.lMb(6), "ReadWriteGedData", sTmpF, "", "") &
+                            ex.Message, GedcomConverterForm.lMb(5), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
