@@ -1269,11 +1269,13 @@ Partial Public Class DupliCheck
         Dim s As String
 
         Do While i >= 0
-            s = sTxt.Remove(i - 1)
+            s = sTxt.Remove(Math.Max(i - 1, 0))
             sTxt = sTxt.Substring(i + 1)
             i = sTxt.IndexOf("]")
-            If i > 0 Then
+            If i >= 0 Then
                 sTxt = s & sTxt.Substring(i + 1)
+            Else
+                sTxt = s
             End If
             i = sTxt.IndexOf("[")
         Loop
