@@ -816,6 +816,7 @@ Partial Friend Class GedDup
                 End If
             End If
         Catch ex As Exception
+            WriteTss("!" & ex.Message)
         End Try
     End Sub
 
