@@ -428,12 +428,12 @@ Partial Public Class frmMerge
         Dim iI As Int32
         Dim sN1 As String = lblIndiN1.Text
         Dim sR As String = ""
-        Dim sR1 As String
+        Dim sR1 As String = ""
         Dim saBuf() As String
 
-        ' lstFamN must hold at least its header item here.
-        sR1 = Base.GetIdNo(CStr(lstFamN.Items(0)))
-        If lstFam2.Items.Count > 1 Then Base.GetIdNo(CStr(lstFam2.Items(0)))
+        ' lstFamN may be empty; its header item is read only when present.
+        If lstFamN.Items.Count > 0 Then sR1 = Base.GetIdNo(CStr(lstFamN.Items(0)))
+        If lstFam2.Items.Count > 1 Then sR = Base.GetIdNo(CStr(lstFam2.Items(0)))
 
         If sRefI.Length > 0 Then
             saBuf = sRefI.Split("¤"c)
