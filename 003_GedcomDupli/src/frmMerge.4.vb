@@ -34,6 +34,7 @@ Partial Public Class frmMerge
     Else
       For lSrc = 1 To lstFam2.Items.Count - 1
         If lstFam2.Items(lSrc).ToString.StartsWith(sF) Then
+          lBu = lstFamN.Items.Count - 1
           boMoveHWC = True
           FamReferenzHwcMove = CheckAndCopy_Pointer(lBu, lSrc, "F")
           boMoveHWC = False
