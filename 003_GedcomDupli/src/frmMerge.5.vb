@@ -317,9 +317,9 @@ Partial Public Class frmMerge
                 sHIdx = sHwc.Substring(0, sHwc.LastIndexOf(" INDI")).Substring(2)
 
                 For idx = 0 To sArr.Length - 1
-                    ' Each family line must be at least 6 characters long, or Substring throws.
+                    ' Family lines shorter than 6 characters are padded before the tag is compared.
                     ' For "1 HUSB @I5@", Substring(7) gives "@I5@".
-                    If (boHW AndAlso -1 < Array.IndexOf(Of String)(strHwc, sArr(idx).Substring(0, 6))) OrElse (boChil AndAlso sArr(idx).StartsWith("1 CHIL")) Then
+                    If (boHW AndAlso -1 < Array.IndexOf(Of String)(strHwc, sArr(idx).PadRight(6).Substring(0, 6))) OrElse (boChil AndAlso sArr(idx).StartsWith("1 CHIL")) Then
                         sHwc = PrepListBox_1_2_HWC(sArr(idx).Substring(7).Trim, sHIdx, 0)
                     Else
                         sHwc = ""
@@ -364,7 +364,7 @@ Partial Public Class frmMerge
             If arrFams.Length > 1 Then  ' > 1 -> at least "1 FAM ..." and one line below
                 For i As Integer = 1 To arrFams.Length - 1
                     ' HUSB WIFE CHIL:
-                    If (boHW AndAlso -1 < Array.IndexOf(Of String)(strHwc, arrFams(i).Substring(0, 6))) OrElse (boChil AndAlso arrFams(i).StartsWith("1 CHIL")) Then
+                    If (boHW AndAlso -1 < Array.IndexOf(Of String)(strHwc, arrFams(i).PadRight(6).Substring(0, 6))) OrElse (boChil AndAlso arrFams(i).StartsWith("1 CHIL")) Then
                         sHwc = PrepListBox_1_2_HWC(arrFams(i).Substring(7).Trim, sIdx, 0)
                     Else
                         sHwc = ""
