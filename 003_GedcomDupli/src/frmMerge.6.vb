@@ -764,7 +764,7 @@ Partial Public Class frmMerge
                         ' Lines starting with two blanks are removed from lstIndi2, and j steps
                         ' back so that the line moved into their place is checked.
                         lstIndi2.Items.RemoveAt(j)
-                        aColI2.RemoveAt(idx)
+                        aColI2.RemoveAt(j)
                         j -= 1
                     ElseIf lstIndi2.Items(j).ToString.Substring(0, 1) < "2" Then
                         Exit Do
