@@ -293,9 +293,9 @@ Partial Public Class frmSync
     Private Function NewLstHeight(ByVal iItemHeight As Integer, ByVal iPanelHeight As Integer, ByVal typ As Char) As Integer
         Dim iHeight As Integer
         Dim iKorr = CInt(IIf(typ = "I", 57, 32))
-        ' Multiplication binds before \, so the result is iPanelHeight minus iKorr and is not
-        ' rounded to whole items. With item height 16, panel 300 and "I", 16 * 243 \ 16 = 243.
-        iHeight = (iItemHeight * (iPanelHeight - iKorr) \ iItemHeight)
+        ' The result is iPanelHeight minus iKorr, rounded down to whole items. With item height
+        ' 16, panel 300 and "I", 16 * (243 \ 16) = 240.
+        iHeight = iItemHeight * ((iPanelHeight - iKorr) \ iItemHeight)
         Return iHeight
     End Function
 #End Region
