@@ -238,7 +238,7 @@ Partial Public Class GedEin
                         ElseIf s1 = "txtBueOrt" Then
                             Dim va() As String = s2.Split(";"c)
                             For z = 2 To va.Length - 1
-                                If sBuOr(z) = "0" Then va(z) = "Heimatort"
+                                If z >= sBuOr.Length OrElse sBuOr(z) = "0" Then va(z) = "Heimatort"
                             Next
                             s2 = Join(va, ";")
                         End If
@@ -2435,6 +2435,7 @@ Partial Public Class GedEin
         For i1 = 0 To 3
             If sZusSelF(i1, 0) = sLvl Then
                 iB = iK
+                s = ""
                 If boZusSelET(i1, 0) Then
                     If boZusSelET(i1, 1) Then
                         s = GetSubLvlZus2(sZusSelF(i1, 1), sZusSelF(i1, 2), iB)
@@ -2533,6 +2534,7 @@ Partial Public Class GedEin
         For i = 0 To iOutIdxMax
             ' Like matching, so "1 *" selects every level-1 tag.
             If sLvl Like sOutSelF(i, 0) Then
+                s = ""
                 If boOutSelET(i, 0) Then
                     If boOutSelET(i, 1) Then
                         s = GetSubLvlOut2(sOutSelF(i, 1), sOutSelF(i, 2), iB)
