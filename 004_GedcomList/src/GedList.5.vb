@@ -212,13 +212,14 @@ Partial Public Class GedList
         Dim sFile As String
         Dim sData As String
         Dim SR As StreamReader
-        Dim SW As StreamWriter
+        Dim SW As StreamWriter = Nothing
 
         If File.Exists(sGedFiNaO) Then
             ' The HEAD record is written as a temporary HTML page next to the GED file, opened
             ' with the associated program and deleted after a 10 second wait.
             sFile = Path.GetDirectoryName(sGedFiNaO) & "\HeadTmp.html"
             SR = Base.FileOpen4Read(sGedFiNaO, True)
+            Try
             SW = Base.FileOpen4Write(sFile, True)
             SW.WriteLine("<!DOCTYPE HTML PUBLIC ""-//W3C//DTD HTML 4.01 Transitional//EN"">")
             SW.WriteLine("<html><head><title>HEAD</title>")
@@ -235,7 +236,7 @@ Partial Public Class GedList
             sData = SR.ReadLine()
             ' The first line is the level-0 HEAD line. Every following line belongs to the header
             ' until the next line that starts with level 0.
-            Do While Not sData(0) = "0"
+            Do While sData IsNot Nothing AndAlso Not sData.StartsWith("0")
                 Dim itmp As Integer = sData.IndexOf("http")
                 Dim sUrl As String
                 Dim sBeg As String
@@ -251,6 +252,14 @@ Partial Public Class GedList
             Loop
 
             SW.WriteLine("</table></body></html>")
+            Catch
+                SR.Close()
+                If SW IsNot Nothing Then
+                    SW.Close()
+                    File.Delete(sFile)
+                End If
+                Throw
+            End Try
             SR.Close()
             SW.Close()
             If File.Exists(sFile) Then
@@ -372,7 +381,7 @@ Partial Public Class GedList
     Public Sub SetGedFileColor(ByVal sFina As String, ByVal grp As Char)   ' Color of GedTextBox environment
 
         If File.Exists(sFina) AndAlso sFina.ToLower.EndsWith(".ged") Then
-            If txtGedDatei.ForeColor.ToString = "Color [Pink]" Then Call WriteTss("")
+            If txtGedDatei.BackColor.ToString = "Color [Pink]" Then Call WriteTss("")
             txtGedDatei.BackColor = SystemColors.Control
             ' Start is enabled only for an existing .ged file whose output folder passes the
             ' check.
