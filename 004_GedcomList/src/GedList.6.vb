@@ -427,6 +427,7 @@ Partial Public Class GedList
     Dim boMerkPn() As Boolean 'Merker, ob für ik bereits schon selektiert wurde -> keine neuerliche Auswertung
     Dim boMerkNK() As Boolean
     Dim iVkI As Integer
+    Dim boVis() As Boolean
     Dim alId1, alId2 As ArrayList
     Dim iGenV As Integer
     Dim iGenNk As Integer
@@ -450,6 +451,8 @@ Partial Public Class GedList
         alId2.Clear()
         alId2.Add(iFndI(iI))
         boMerkPn(CInt(alId2(0))) = True
+        ReDim boVis(iRecId - 1)
+        boVis(CInt(alId2(0))) = True
         ' The count includes the start person. 1 selects only the start person, and 3 selects the
         ' start person plus two levels reached through field 44.
         If iGenV > 1 Then
@@ -462,10 +465,11 @@ Partial Public Class GedList
                 sArr = sDaI(44, CInt(alId1(iJ))).Split(";")
                 For iVkI = 0 To sArr.Length - 1
                   iIxKndM = CInt(sArr(iVkI))
-                  ' Marks are shared by all start persons, so someone already reached from an
-                  ' earlier start person is not queued again from a later one.
-                  If Not boMerkPn(iIxKndM) Then
+                  ' Result marks are shared by all start persons; boVis holds who was already
+                  ' queued for the current start person.
+                  If Not boVis(iIxKndM) Then
                     alId2.Add(iIxKndM)
+                    boVis(iIxKndM) = True
                     boMerkPn(iIxKndM) = True
                   End If
                 Next iVkI
@@ -524,6 +528,8 @@ Partial Public Class GedList
         alId2.Clear()
         alId2.Add(iFndI(iI))
         boMerkNK(CInt(alId2(0))) = True
+        ReDim boVis(iRecId - 1)
+        boVis(CInt(alId2(0))) = True
         If iGenNk > 1 Then
           For iP = 2 To iGenNk
             alId1 = DirectCast(alId2.Clone(), ArrayList)
@@ -535,8 +541,9 @@ Partial Public Class GedList
                 iIxKndM = CInt(iIxM(0, iIx))
                 Do While alId1(iJ) = iM(1, iIxKndM)
                   iK = iM(0, iIxKndM)
-                  If Not boMerkNK(iK) Then
+                  If Not boVis(iK) Then
                     alId2.Add(iK)
+                    boVis(iK) = True
                     boMerkNK(iK) = True
                   End If
                   iIxKndM += 1
