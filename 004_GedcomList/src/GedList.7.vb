@@ -23,6 +23,7 @@ Partial Public Class GedList
         ' Encoding.Default is the system ANSI code page. Label or user text outside it is written
         ' as replacement characters.
         oFiWl = New StreamWriter(sListFile, False, System.Text.Encoding.Default)
+        Try
         ' The first line carries the current time (Now) and PgmVer.
         oFiWl.WriteLine(InsDat(lMb(36), Now, "", "", "") & "  -  GedcomList: " & PgmVer)
         oFiWl.WriteLine(lMs(10) & InsDat(lMb(83), cmbGlsdDatei.Text, File.GetLastWriteTime(cmbGlsdDatei.Text), "", ""))
@@ -45,7 +46,7 @@ Partial Public Class GedList
             If chkVorF.Checked Then sB1 &= IIf(sB1.Length > 0, vbCrLf, "") & sB & chkVorF.Text & " -> " & lblGeneratVorF.Text & " " & nudGeneratVorF.Value
             If chkNachK.Checked Then sB1 &= IIf(sB1.Length > 0, vbCrLf, "") & sB & chkNachK.Text & " -> " & lblGeneratNachK.Text & " " & nudGeneratNachK.Value
             ' lblWarn.Text must hold at least 25 characters, or Substring throws and the list file
-            ' stays open and incomplete. The warning line is added only when a direction was
+            ' stays incomplete. The warning line is added only when a direction was
             ' chosen and nudWarn is above 0.
             If sB1.Length > 0 AndAlso nudWarn.Value > 0 Then sB1 &= vbCrLf & sB & lblWarn.Text.Substring(0, 25) & "...: " & nudWarn.Text ' nur 25 Buchstaben ab lblWarn
             If sB1.Length > 0 Then ListAus(grpAnceDesc.Text, sB1)
@@ -400,7 +401,9 @@ Partial Public Class GedList
         oFiWl.WriteLine("*****")
         ' Close flushes the writer. It must come before WriteTss so the user is told only after
         ' the file is complete.
-        oFiWl.Close()
+        Finally
+            oFiWl.Close()
+        End Try
         ' Reports the path of the list file that was written.
         WriteTss(InsDat(lMb(84), sListFile, "", "", ""))
     End Sub
