@@ -119,6 +119,7 @@ Public Class GlxdInOut
     bReWrite = "2.0.1c" > h.Substring(1 + h.LastIndexOf(" ")).PadRight(6, " "c)
 
     ' The header line itself passes through this loop and is skipped as a comment.
+    Try
     While h IsNot Nothing
       If h.Length > 0 Then            'Leerzeilen und Kommentar raus!
         If h.StartsWith("//") = False Then 'Kommentar
@@ -132,7 +133,9 @@ Public Class GlxdInOut
       End If                            'end-if h.Length
       h = oFiR.ReadLine
     End While
-    oFiR.Close()
+    Finally
+      oFiR.Close()
+    End Try
 
     ' The rewrite rebuilds the file from the dialog, not from the lines read, so it must follow
     ' the loop. Older keys such as "GlpdFile" or "OthOpt" are then stored under the names
