@@ -45,6 +45,7 @@ Public Class SpracheEin
         ' byte order mark must be saved in that code page, or umlauts come out wrong. If a byte
         ' order mark is present, the reader uses it instead.
         SR = New IO.StreamReader(LngDatei, System.Text.Encoding.Default)
+        Try
         strRow = SR.ReadLine
 
         Do Until strRow Is Nothing
@@ -124,7 +125,9 @@ Public Class SpracheEin
             End If
             strRow = SR.ReadLine
         Loop
-        SR.Close()
+        Finally
+            SR.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Handles one [FormTextL] line of the form name=text. Lines with an empty name are ignored.
