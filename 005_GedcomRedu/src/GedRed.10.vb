@@ -26,19 +26,19 @@ Partial Public Class GedRed
     End Sub
 
     Private Sub CmdTagRec_Click(sender As Object, e As EventArgs) Handles cmdTagRec.Click
-        ' The state of the Note switch decides for all five. Switching them off also disables
-        ' them.
-        Dim boCheck As Boolean = Not chkRecNote.Checked
-        chkRecNote.Checked = boCheck
-        chkRecNote.Enabled = boCheck
-        chkRecSour.Checked = boCheck
-        chkRecSour.Enabled = boCheck
-        chkRecRepo.Checked = boCheck
-        chkRecRepo.Enabled = boCheck
-        chkRecLoc.Checked = boCheck
-        chkRecLoc.Enabled = boCheck
-        chkRecAsso.Checked = boCheck
-        chkRecAsso.Enabled = boCheck
+        ' If any switch is on, all five are switched off; otherwise those found by the scan are
+        ' switched on. Switching them off also disables them.
+        Dim boCheck As Boolean = Not (chkRecNote.Checked OrElse chkRecSour.Checked OrElse chkRecRepo.Checked OrElse chkRecLoc.Checked OrElse chkRecAsso.Checked)
+        chkRecNote.Checked = boCheck AndAlso boRecTag(0)
+        chkRecNote.Enabled = boCheck AndAlso boRecTag(0)
+        chkRecSour.Checked = boCheck AndAlso boRecTag(1)
+        chkRecSour.Enabled = boCheck AndAlso boRecTag(1)
+        chkRecRepo.Checked = boCheck AndAlso boRecTag(2)
+        chkRecRepo.Enabled = boCheck AndAlso boRecTag(2)
+        chkRecLoc.Checked = boCheck AndAlso boRecTag(3)
+        chkRecLoc.Enabled = boCheck AndAlso boRecTag(3)
+        chkRecAsso.Checked = boCheck AndAlso boRecTag(4) AndAlso chkAsso.Checked
+        chkRecAsso.Enabled = boCheck AndAlso boRecTag(4) AndAlso chkAsso.Checked
     End Sub
 
     Private Sub CmdLvl1Tag_Click(sender As Object, e As EventArgs) Handles cmdLvl1Tag.Click
