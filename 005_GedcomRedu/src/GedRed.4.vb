@@ -147,7 +147,7 @@ Partial Public Class GedRed
         'ToolTip3
         '
         Me.ToolTip3.AutoPopDelay = 20000
-        Me.ToolTip3.InitialDelay = iMaxProb
+        Me.ToolTip3.InitialDelay = 500
         Me.ToolTip3.ReshowDelay = 100
         '
         'lblDprSfDeat
