@@ -349,6 +349,7 @@ Partial Public Class GedRed
       Dim fiS As String = Path.GetDirectoryName(sGedFiNaO) + "\HeadTmp.html"
       Dim DatR As StreamReader = Base.FileOpen4Read(sGedFiNaO, True)
       Dim DatW As StreamWriter = Base.FileOpen4Write(fiS, True)
+      Try
       DatW.WriteLine("<!DOCTYPE HTML PUBLIC ""-//W3C//DTD HTML 4.01 Transitional//EN"">")
       DatW.WriteLine("<html><head><title>HEAD</title>")
       DatW.WriteLine("<style type=""text/css"" >")
@@ -362,7 +363,7 @@ Partial Public Class GedRed
       DatW.WriteLine(sV + System.Net.WebUtility.HtmlEncode(sRes) + "<br>")
       sRes = DatR.ReadLine()
       ' Lines are copied until the next level-0 line, which ends the HEAD record.
-      While Not sRes(0) = "0"
+      While sRes IsNot Nothing AndAlso Not sRes.StartsWith("0", StringComparison.Ordinal)
         ' Text from "http" to the end of the line becomes a link. Both parts are HTML-encoded
         ' separately.
         Dim il As Integer = sRes.IndexOf("http")
@@ -377,8 +378,10 @@ Partial Public Class GedRed
         sRes = DatR.ReadLine()
       End While
       DatW.WriteLine("</table></body></html>")
-      DatR.Close()
-      DatW.Close()
+      Finally
+        DatR.Close()
+        DatW.Close()
+      End Try
       If File.Exists(fiS) Then
         Try
           Process.Start(fiS)
