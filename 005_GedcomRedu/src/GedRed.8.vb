@@ -504,7 +504,7 @@ Partial Public Class GedRed
             ' The old temporary file is deleted before its name is replaced, because after that it
             ' is no longer tracked.
             If sGedFiNaTmp <> "" AndAlso File.Exists(sGedFiNaTmp) Then DeleteFile(sGedFiNaTmp, "GetFiNaM")
-            sGedFiNaTmp = sGedFiNaM + ".part"
+            sGedFiNaTmp = sFn + ".part"
 
             sDsPersFile = sGedFiNaL.Replace("_red.txt", lMs(94) + ".txt")
             If File.Exists(sDsPersFile) Then DeleteFile(sDsPersFile, "GetFiNaM")
