@@ -130,7 +130,7 @@ Partial Public Class GedRed
             If chkOrtHeirat.Checked Then t1 = t1 & ", " & chkOrtHeirat.Text
             If chkOrtResiF.Checked Then t1 = t1 & ", " & chkOrtResiF.Text
             If chkOrtEvenF.Checked Then t1 = t1 & ", " & chkOrtEvenF.Text
-            If (t1.Length > 0) AndAlso (s.Length > 0) Then s = s & vbCrLf & C1 & t1.Substring(2)
+            If t1.Length > 0 Then s = s & If(s.Length > 0, vbCrLf, "") & C1 & t1.Substring(2)
             If s.Length > 0 Then ListAus(tabLoc.Text.Trim, s, True)
 
             s = ""
