@@ -84,7 +84,7 @@ Public Class GrxdInOut
             Exit Sub
         End If
         '
-        If "3.1.1" > sLin.Substring(1 + sLin.LastIndexOf(" ")).Substring(0, 5) Then
+        If "3.1.1" > sLin.Substring(1 + sLin.LastIndexOf(" ")).PadRight(5, " "c).Substring(0, 5) Then
             sLin = GedRed.Base.InsDat(GedRed.lMb(3), fina)
             MessageBox.Show(sLin, GedRed.Base.InsDat(GedRed.lMb(21), "grsd"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             oFiR.Close()
@@ -95,18 +95,21 @@ Public Class GrxdInOut
         ' "3.1.5" are not.
         oldVers = oldVers OrElse ("3.1.4b" > sLin.Substring(1 + sLin.LastIndexOf(" ")).PadRight(6, " "c))
         '
-        Do While Not sLin Is Nothing
-            ' The header lines written by WriteGrsdData start with "//", so they are skipped here,
-            ' including the version line. Only name=value lines reach TransData.
-            If sLin.Length > 0 AndAlso Not sLin.StartsWith("//") Then
-                sTxt = ""
-                nam = ""
-                GedRed.Base.SplitNameText(nam, sTxt, sLin, "="c)
-                TransData(nam, sTxt)
-            End If
-            sLin = oFiR.ReadLine()
-        Loop
-        oFiR.Close()
+        Try
+            Do While Not sLin Is Nothing
+                ' The header lines written by WriteGrsdData start with "//", so they are skipped here,
+                ' including the version line. Only name=value lines reach TransData.
+                If sLin.Length > 0 AndAlso Not sLin.StartsWith("//") Then
+                    sTxt = ""
+                    nam = ""
+                    GedRed.Base.SplitNameText(nam, sTxt, sLin, "="c)
+                    TransData(nam, sTxt)
+                End If
+                sLin = oFiR.ReadLine()
+            Loop
+        Finally
+            oFiR.Close()
+        End Try
         ' An old file is rewritten in the current layout and header only after all its keys have
         ' been applied, so the next load finds a current version.
         If oldVers Then WriteGrsdData(fina)
@@ -131,7 +134,7 @@ Public Class GrxdInOut
     ''' not appended.
     ''' </summary>
     Sub WriteGrsdData(fina As String)
-        Dim oFiw As IO.StreamWriter          ' File Writer für Initialisierungsdatei ...
+        Dim oFiw As IO.StreamWriter = Nothing          ' File Writer für Initialisierungsdatei ...
         Dim i As Byte
         '
         TransMaskGrsdData(GedRed.MskNewS)
@@ -156,6 +159,12 @@ Public Class GrxdInOut
             GedRed.WriteTss(GedRed.lMb(29))  ' <- "Ausgabedatei mit data erstellt ..."
             '
         Catch ex As Exception
+            If oFiw IsNot Nothing Then
+                Try
+                    oFiw.Close()
+                Catch
+                End Try
+            End If
             GedRed.WriteTss(GedRed.lMs(4))
             MessageBox.Show(GedRed.Base.InsDat(GedRed.lMb(6), "WriteGrsdData", "StreamWriter") & ex.Message, GedRed.lMb(5), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
