@@ -638,7 +638,7 @@ Partial Public Class SpracheEin
           Case "lblExplTitel"
             GedRed.ShExp.lblExplTitel.Text = sTxt
           Case "lblTagTypeExpl1"
-            frmShowExpl.lblTagTypeExpl1.Text = sTxt
+            GedRed.ShExp.lblTagTypeExpl1.Text = sTxt
           Case "lblTagTypeExpl2"
             GedRed.ShExp.lblTagTypeExpl2.Text = sTxt
           Case "lblTagTypeExpl3"
