@@ -113,7 +113,7 @@ Partial Public Class GedRen
 
 
     Private Sub CmdEditGedN_Click(sender As System.Object, e As System.EventArgs) Handles cmdEditGedN.Click
-        Base.EditFile(lblGedNeuFile.Text, sGedTxtEdit, lMb(5), lMb(6))
+        Base.EditFile(sGedFiNaM, sGedTxtEdit, lMb(5), lMb(6))
     End Sub
 
     Private Sub CmdEditGedN_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles cmdEditGedN.MouseDown
@@ -123,11 +123,11 @@ Partial Public Class GedRen
                 If e.Button = MouseButtons.Right Then
                     Dim testGedShow As String = sAppDir & "\GedShow.exe"
                     If File.Exists(testGedShow) Then
-                        Base.EditFile(lblGedNeuFile.Text, testGedShow, lMb(5), lMb(6))
+                        Base.EditFile(sGedFiNaM, testGedShow, lMb(5), lMb(6))
                     Else
                         testGedShow = ProjectAppDir & "\Util\GedShow\GedShow\bin\Release\GedShow.exe"
                         If File.Exists(testGedShow) Then
-                            Base.EditFile(lblGedNeuFile.Text, testGedShow, lMb(5), lMb(6))
+                            Base.EditFile(sGedFiNaM, testGedShow, lMb(5), lMb(6))
                         End If
                     End If
                 End If
@@ -168,7 +168,7 @@ Partial Public Class GedRen
             ' Copies the HEAD record: the first line, then every following line up to the next
             ' line starting with level "0". Any text from "http" to the end of the line becomes a
             ' link.
-            While sZeile(0) <> "0"c
+            While sZeile IsNot Nothing AndAlso (sZeile.Length = 0 OrElse sZeile(0) <> "0"c)
                 iIndex = sZeile.IndexOf("http")
                 If iIndex > -1 Then
                     sVorher = sZeile.Substring(0, iIndex)
@@ -243,7 +243,7 @@ Partial Public Class GedRen
         ' The renumber button is enabled only for an existing ".ged" file, in any letter case,
         ' whose output folder check passes.
         If File.Exists(sFina) AndAlso sFina.ToLower.EndsWith(".ged") Then
-            If txtGedDatei.ForeColor.ToString = "Color [Pink]" Then
+            If txtGedDatei.BackColor.ToString = "Color [Pink]" Then
                 WriteTss("")
             End If
             txtGedDatei.BackColor = SystemColors.Control
