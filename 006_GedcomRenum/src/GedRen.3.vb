@@ -86,7 +86,7 @@ Partial Public Class GedRen
         chkFam.Checked = "1" = saVal.Chars(4)
         chkObje.Checked = "1" = saVal.Chars(5)
 
-        sPrt = (sStr(1) + ";1;1;1;1;1;1").Split(CChar(";"))
+        sPrt = (If(sStr(1).Length = 0, "1", sStr(1)) + ";1;1;1;1;1;1").Split(CChar(";"))
         nudNoteStart.Value = Math.Min(Math.Max(CType(sPrt(0), Int32), nudNoteStart.Minimum), nudNoteStart.Maximum)
         nudSourStart.Value = Math.Min(Math.Max(CType(sPrt(1), Int32), nudSourStart.Minimum), nudSourStart.Maximum)
         nudRepoStart.Value = Math.Min(Math.Max(CType(sPrt(2), Int32), nudRepoStart.Minimum), nudRepoStart.Maximum)
