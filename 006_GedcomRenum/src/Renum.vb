@@ -161,6 +161,7 @@ Partial Public Class Renum
         Loop Until bo = False
 
 
+        Try
         oLogFile.WriteLine(GedRen.Base.InsDat(GedRen.lMb(36), Now, "", "", "") & "  -  Gedcom-Renum: " & GedRen.PgmVer)
         oLogFile.WriteLine(GedRen.Base.InsDat(GedRen.lMb(37), GedRen.sGedFiNaO, System.IO.File.GetLastWriteTime(GedRen.sGedFiNaO), GedRen.sCharSet, "") _
             & IIf(GedRen.boGdz, GedRen.Base.InsDat(GedRen.lMb(106), GedRen.sDatFile, System.IO.File.GetLastWriteTime(GedRen.sDatFile), "", ""), "") _
@@ -315,6 +316,11 @@ Partial Public Class Renum
 
         '--- Final
         oLogFile.Close()
+        Catch
+            If oFiW IsNot Nothing Then oFiW.Close()
+            oLogFile.Close()
+            Throw
+        End Try
 
         GedRen.cmdEditLog.Enabled = True
     End Sub
@@ -868,6 +874,15 @@ Partial Public Class Renum
 
         '--- Prüfen auf doppelte
         Dim sRef(,) As String = sRefn.Clone
+        ' Leading zeros are dropped for the comparison, as they are for the new ids, and all
+        ' values are padded to one width so that the text sort stays in number order.
+        Dim iLen As Integer = 0
+        For i = 0 To GedRen.iAnzI - 1
+            iLen = Math.Max(iLen, sRef(1, i).Length)
+        Next
+        For i = 0 To GedRen.iAnzI - 1
+            If IsNumeric(sRef(1, i)) AndAlso Char.IsDigit(sRef(1, i), 0) Then sRef(1, i) = sRef(1, i).TrimStart("0"c).PadLeft(iLen, "0"c)
+        Next
         ' A sorted copy puts equal REFN values next to each other, and the original sRefn keeps
         ' its order for CalcNewIndiNr.
         GedRen.Base.SortString_1Z(sRef, 0, GedRen.iAnzI - 1, 1, True)   'Sort by refn
