@@ -282,12 +282,19 @@ Partial Public Class GedSor
         ReDim sOutS(aFixSourTag1.Count - 1)
         ReDim sOutL(aFixLocTag1.Count - 1)
 
-        If boGedErr Then Exit Sub
+        If boGedErr Then
+            Call BlockButtons(False)
+            Exit Sub
+        End If
         Call ReadGedDataInitial()
-        If boCancel Then Exit Sub
+        If boCancel Then
+            Call BlockButtons(False)
+            Exit Sub
+        End If
         ' Fewer than two individuals is treated as an error and stops the sort.
         If iAnzIndi < 2 Then
             WriteTss(lMs(16))
+            oLogFile.Close()
             boGedErr = True
         End If
         iAnzIndi = 0
