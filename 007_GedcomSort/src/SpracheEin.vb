@@ -61,6 +61,7 @@ Public Class SpracheEin
         'Einlesen Sprachdatei
         'Read in language file
         SpLng = New StreamReader(sLngFileToRead, System.Text.Encoding.Default)
+        Try
 
         ' Without a byte order mark the file is read in the system's ANSI code page, so a file
         ' saved in another encoding shows wrong non-ASCII characters.
@@ -178,7 +179,9 @@ Public Class SpracheEin
 
         Loop Until sLine Is Nothing
 
-        SpLng.Close()
+        Finally
+            SpLng.Close()
+        End Try
 
     End Sub 'GetLngData
 
