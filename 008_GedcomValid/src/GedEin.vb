@@ -600,6 +600,8 @@ Partial Public Class GedEin
         iBuff += 1
       End If
       sTxt0 = GedVal.oFiR.ReadLine
+      ' A file without trailer still closes its last record.
+      If sTxt0 Is Nothing AndAlso bRtyp <> 99 Then sTxt0 = "0 TRLR"
     Loop
 
     GedVal.WriteTss(GedVal.lMb(31) & iCntGed.ToString("#,##0") & " (=> " & GedVal.iCntGedMax.ToString("#,##0") & ")")
@@ -682,6 +684,7 @@ Partial Public Class GedEin
         End If
 
         sTxt1 = GedVal.oFiR.ReadLine()
+        If sTxt1 Is Nothing AndAlso bRtyp <> 99 Then sTxt1 = "0 TRLR"
       Loop
 
       GedVal.WriteTss(GedVal.lMb(31) & iCntGed.ToString("#,##0") & " (=> " & GedVal.iCntGedMax.ToString("#,##0") & ")")
@@ -747,7 +750,7 @@ Partial Public Class GedEin
 
     ' Only FILE lines are checked; values starting with "http" are exempt. Any "/" or "\" counts
     ' as a path, so "1 FILE C:\Bilder\a.jpg" is logged and "1 FILE a.jpg" is not.
-    If sTxt.Substring(2).StartsWith("FILE") Then
+    If sTxt.Length > 2 AndAlso sTxt.Substring(2).StartsWith("FILE") Then
       Dim sAtt As String = GedVal.Base.GetMerkmal(sTxt)
       Dim sTmp As String = sAtt.Replace("\", "/")
       If sTmp.ToLower.StartsWith("http") Then
@@ -1334,7 +1337,7 @@ Partial Public Class GedEin
         Select Case sAttExcl
 
           Case "1 CHAN", "1 _CREAT"
-            SkipSubLvl("2"c, iBuff - 1)
+            SkipSubLvl("2"c, xLin)
             ' -----------------
           Case "2 DATE"
             CheckDateGP(sAttTmp, att4DaG, xLin)
@@ -1732,7 +1735,7 @@ Partial Public Class GedEin
 
               ' boFound starts True, so an entry without STAT passes. Each STAT needs a 3 DATE,
               ' and the last STAT decides. SLGC also needs a 2 FAMC.
-              Case "1 BAPM", "1 CONL", "1 ENDL", "1 INIL", "1 SLGC", "1 SLGS"
+              Case "1 BAPL", "1 CONL", "1 ENDL", "1 INIL", "1 SLGC", "1 SLGS"
                 lstrt = i
                 iStrt = iCntGed - (iBuff - i)
                 Dim bFAMC As Boolean = (sAttExcl <> "1 SLGC")
