@@ -453,7 +453,7 @@ Partial Friend Class GedVal
             chkMissDatesDB2.Checked = False
         End If
         chkMissDatesTag.Enabled = (chkMissDatesDB1.Checked OrElse chkMissDatesDB2.Checked OrElse chkMissDatesBC1.Checked OrElse chkMissDatesBC2.Checked)
-        chkMissDatesTag.Enabled = Not chkMissDatesBCDB.Checked
+        chkMissDatesTag.Enabled = chkMissDatesTag.Enabled AndAlso Not chkMissDatesBCDB.Checked
     End Sub
 
     Private Sub ChkMissDatesDB11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
