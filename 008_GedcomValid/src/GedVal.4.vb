@@ -54,14 +54,19 @@ Partial Friend Class GedVal
 
         Do While ii < lstDataOut.Items.Count
             ' This is a prefix match on the spinner value as text, so 1 also removes rows starting
-            ' with "10" or "12". Only list rows go; arrNoDat and iNoDat stay as they are.
+            ' with "10" or "12". The same index is removed from arrNoDat, which is index-aligned.
             If lstDataOut.Items.Item(ii).ToString.StartsWith(sAnf) Then
                 ' RemoveAt shifts later rows up, so ii only advances when nothing was removed.
                 lstDataOut.Items.RemoveAt(ii)
+                arrNoDat.RemoveAt(ii)
             Else
                 ii = ii + 1
             End If
         Loop
+        iNoDat = arrNoDat.Count
+        cmdNoDat.Text = "NoDat: " & iNoDat
+        lblNoDatInFile.Text = iNoDat & lMs(88)
+        boAddNoDat = True
     End Sub
 
     Private Sub WriteOutLst()
