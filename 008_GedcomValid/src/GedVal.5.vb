@@ -166,10 +166,11 @@ Partial Friend Class GedVal
     Public Sub PutNodaData()
         Dim i As Integer
         Dim sFiNa As String
+        Dim oFiW As System.IO.StreamWriter = Nothing
         Try
             ' The backup is made before the file is overwritten.
             FileBackup(sNoDatFile)
-            Dim oFiW As New System.IO.StreamWriter(sNoDatFile, False, System.Text.Encoding.UTF8)
+            oFiW = New System.IO.StreamWriter(sNoDatFile, False, System.Text.Encoding.UTF8)
             ' Without loaded version lines, a new two-line header is written.
             If arrVersNoDat.Count = 0 Then
                 oFiW.WriteLine("// " & lMs(90) & Now)
@@ -204,6 +205,12 @@ Partial Friend Class GedVal
             lblNoDatInFile.Text = CStr(iNoDat) & lMs(88)
             WriteTss(lMb(29))
         Catch ex As Exception
+            If oFiW IsNot Nothing Then
+                Try
+                    oFiW.Close()
+                Catch
+                End Try
+            End If
             WriteTss(lMs(4))
             MessageBox.Show(Base.InsDat(lMb(6), "PutNodaData", "StreamWriter", "", "") & ex.Message, lMb(5), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -227,6 +234,15 @@ Partial Friend Class GedVal
             ' Set only after the footer was written and the file closed.
             boDateFile = True
         Catch ex As Exception
+            If oFiDate IsNot Nothing Then
+                Try
+                    oFiDate.Close()
+                Catch
+                End Try
+            End If
+            boDateFile = True
+            WriteTss(lMs(4))
+            MessageBox.Show(Base.InsDat(lMb(6), "DateLiFuss", "StreamWriter", "", "") & ex.Message, lMb(5), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
