@@ -267,10 +267,10 @@ Public Class ValiData
             ' The checkbox text must contain " -"; without it IndexOf gives -1 and Substring
             ' throws.
             sStep3 = sLz & GedVal.chkNamText.Text.Substring(0, GedVal.chkNamText.Text.IndexOf(" -")) & ":" & vbCrLf
-            ' Search terms are separated by ";". IndexOf is case-sensitive, and an empty term,
-            ' e.g. from a trailing ";", is found in every name. A name hit by several terms is
+            ' Search terms are separated by ";". IndexOf is case-sensitive, and empty terms,
+            ' e.g. from a trailing ";", are dropped. A name hit by several terms is
             ' logged once per term.
-            Dim saTxtArr() As String = GedVal.txtNamText.Text.Split(CChar(";"))
+            Dim saTxtArr() As String = GedVal.txtNamText.Text.Split(New Char() {CChar(";")}, StringSplitOptions.RemoveEmptyEntries)
 
             For c = 0 To iRecId - 1
                 If c Mod iRecStep = 0 Then _
@@ -302,6 +302,7 @@ Public Class ValiData
                 ' compared.
                 If iDaF(1, c) > 0 AndAlso _
                     iDaF(2, c) > 0 AndAlso _
+                    sDaI(1, iDaF(1, c) - 1).Length > 0 AndAlso _
                     sDaI(1, iDaF(1, c) - 1) = sDaI(1, iDaF(2, c) - 1) Then
                     WriteLogC(98, sStep3, Base.InsDat(lMs(113), sDaF(2, c), "", "", "") & _
                               Base.InsDat(lMs(114), sDaI(1, iDaF(1, c) - 1), sDaI(11, iDaF(1, c) - 1), sDaI(11, iDaF(2, c) - 1), ""), "", 5)
@@ -971,9 +972,8 @@ Public Class ValiData
                 Loop
 
                 If sKzA.Length > 0 Then
-                    ' Math.Min keeps the index in range when the last run reached the end of
-                    ' the table.
-                    q = CInt(sOthrRec(2, Math.Min(c, iOthrRec)).Substring(0, 1))
+                    ' The tag digit is taken from the key of the first record of the run.
+                    q = CInt(sKzN.Substring(0, 1))
                     sKzO = "0 " & sKz & " " & sRecN(q) & sKzO
 
                     aMultiRec.Add(sKzN & sKzO & vbCrLf & lMs(151) & sKzA.Substring(2))
@@ -1802,8 +1802,10 @@ Public Class ValiData
         If GedVal.chkMissDatesBC1.Checked Then _
      boRet = MissDateBCDB(2, iRec, True, sEv)
 
-        If GedVal.chkMissDatesBC2.Checked Then _
-      boRet = MissDateBCDB(2, iRec, False, sEv)
+        If GedVal.chkMissDatesBC2.Checked Then
+            sEv = ""
+            boRet = MissDateBCDB(2, iRec, False, sEv)
+        End If
 
         Return boRet
     End Function
