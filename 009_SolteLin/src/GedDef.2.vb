@@ -378,8 +378,8 @@ Partial Public Class GedDef
             Dim sHinw As String = ""
             If sGxpdFile.Length > 0 Then
                 sHinw = Base.InsDat(lMb(19).Substring(2), sGxpdFile, "", "", "") 'Datei is not vorhanden. Ändern/Erstellen mit "Speichern"
-                fileSave.FileName = sGxpdFile
-                fileSave.InitialDirectory = Path.GetDirectoryName(sGxpdFile)
+                fileLade.FileName = sGxpdFile
+                fileLade.InitialDirectory = Path.GetDirectoryName(sGxpdFile)
             Else
                 sHinw = Base.InsDat(lMb(34), "gxpd", "", "", "") ' ..-Datei wurde nicht definiert.
                 fileLade.FileName = ""          'no file defined 
