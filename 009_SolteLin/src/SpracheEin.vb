@@ -43,6 +43,7 @@ Public Class SpracheEin
     ' Encoding.Default is the system ANSI code page. A file saved in another encoding will show
     ' wrong special characters.
     rReadFile = New IO.StreamReader(sLine, System.Text.Encoding.Default)
+    Try
 
     sLine = rReadFile.ReadLine
 
@@ -117,7 +118,9 @@ Public Class SpracheEin
       sLine = rReadFile.ReadLine
     End While
 
-    rReadFile.Close()
+    Finally
+      rReadFile.Close()
+    End Try
 
   End Sub
 
