@@ -655,12 +655,12 @@ Partial Public Class AusOfb
                         End If
                     End If
                     If immO > -1 Then AusRefIdP9(immO, False)
+                    ' After the first entry, later entries follow on the same line after " ; ".
+                    sTz = " ; "
                 End If
-                ' After the first entry, later entries follow on the same line after " ; ".
-                sTz = " ; "
             Next
-            ' Only typ 4 opened its own row, so only then is it closed.
-            If typ = 4 Then
+            ' Only typ 4 opened its own row, and only when an entry was written, so only then is it closed.
+            If typ = 4 AndAlso AusBezBCM9 Then
                 OfbAus("</td></tr>")
             End If
         End If
