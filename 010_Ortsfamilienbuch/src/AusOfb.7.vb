@@ -392,7 +392,7 @@ Partial Public Class AusOfb
             sRec = sDaI(54, k).Split(CChar("¤"))
             If sRec.Length > 1 Then
                 For i = 0 To sRec.Length - 1
-                    If aRec(0) = iDaF(1, CInt(sRec(i))) - 1 AndAlso aRec(0) = iDaF(1, CInt(sRec(i))) - 1 Then
+                    If aRec(0) = iDaF(1, CInt(sRec(i))) - 1 AndAlso aRec(1) = iDaF(2, CInt(sRec(i))) - 1 Then
                         idx = CInt(sRec(i))
                         Exit For
                     End If
