@@ -281,7 +281,7 @@ Partial Public Class AusOfb
                     Case 1 ' 'Berufe'
                         If 0 < OFB.iRecSf Then AusSpGroupF(OFB.iDaF(0, j), sTab, boMed, True)
                     Case 2 ' "Name" :
-                        If 0 < OFB.sDaF(8, j).Length Then AusWeiBezStd(sTab & OFB.sNam(23).Replace("<br>", ""), 32, -CDbl(OFB.sDaF(8, j).Replace("<br>", OFB.sTrK)), 7, "") : boMed = True
+                        If 0 < OFB.sDaF(8, j).Length Then AusWeiBezStd(sTab & OFB.sNam(23).Replace("<br>", ""), 32, OFB.sDaF(8, j).Replace("<br>", OFB.sTrK), 7, "") : boMed = True
                     Case 3 ' "Namensbildung" :
                         If 0 < OFB.sDaF(9, j).Length Then AusWeiBezStd(sTab & OFB.sNam(15).Replace("<br>", ""), 32, OFB.sDaF(9, j).Replace("<br>", OFB.sTrK), 7, "") : boMed = True
                     Case 4 ' "SoundexFam" :
