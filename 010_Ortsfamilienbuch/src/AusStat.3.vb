@@ -287,7 +287,8 @@ Partial Public Class AusStat
                                         aDatNnVn_We(j) = sDaI(0, recID) & " " & sDaI(1, recID) & " - ( " & sTmp & lOu(259) & " )"
                                     End If
                                 End If
-                            ElseIf ix > zAnz(j + 2) Then
+                            End If
+                            If ix > zAnz(j + 2) Then
                                 zAnz(j + 2) = ix
                                 aDatNnVn_We(j + 2) = sDaI(0, recID) & " " & sDaI(1, recID) & " - ( " & sTmp & lOu(259) & " )"
                             End If
