@@ -198,7 +198,7 @@ Partial Public Class AusStat
         ElseIf bStTyp = 23 Then
           sj = GetYearValue_Int(sDaI(3, j).Substring(0, 4), bDaI(0, j), True)
         Else
-          sj = GetYearValue_Int(sDaI(9, j).Substring(0, 4), bDaI(0, j), True)
+          sj = GetYearValue_Int(sDaI(9, j).Substring(0, 4), bDaI(4, j), True)
         End If
         If sj <> "" Then
           If bStTyp = 21 Then
@@ -554,7 +554,7 @@ Partial Public Class AusStat
                   If sAr2(iM) > -1 AndAlso sDaI(3, iNr).Substring(4, 4) <> ".00." Then
                     s1 = CheckDate(sDaI(33, iNr))
                     If s1 <> "" AndAlso s1 < sElternM AndAlso _
-                       IsDateOk2Use(sElternM, bDaI(0, iNr), True) Then
+                       IsDateOk2Use(s1, bDaI(0, iNr), True) Then
                       sElternM = s1
                     End If
                   End If
