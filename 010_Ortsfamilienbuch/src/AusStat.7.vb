@@ -462,7 +462,7 @@ Partial Public Class AusStat
         Else
             w = 2
         End If
-        If iDif Mod iStu > 0 Then w += 1  ' Bei Rest ... entsteht ein zusätzlicher Abschnitt
+        If iStu > 0 AndAlso iDif Mod iStu > 0 Then w += 1  ' Bei Rest ... entsteht ein zusätzlicher Abschnitt
         z = iV : ReDim iFeld(w - 1) : iFeld(0) = z
 
         ' Grenzen bestimmen
@@ -576,7 +576,7 @@ Partial Public Class AusStat
                 If iStu = 1 Then
                     iAnz = iAlt : iSch = 0
                 Else
-                    iDif = iAlt : iAnz = CInt(Int(iDif / iStu)) : If iDif Mod iStu = 0 Then iAnz += 1
+                    iDif = iAlt : iAnz = CInt(1 + Int(iDif / iStu))
                 End If
                 iAgeBis = 1 : iAgeDif = iStu - 1
 
