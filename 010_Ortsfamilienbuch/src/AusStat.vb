@@ -71,7 +71,7 @@ Partial Public Class AusStat
 
         Call OFB.AusC.BuildModCss("S"c, sCssFb, sCssFs, sCssFc, sCssFd)
 
-        sMonTtmp = OFB.sMonT    'Behelfsbemaßnahme...
+        sMonTtmp = CType(OFB.sMonT.Clone(), String())    'Behelfsbemaßnahme...
         bDatFrmTmp = OFB.bDatFrm
         cDeliFrmTmp = OFB.cDeliFrm
         ' Date formats above 5 are replaced by format 5 with "." for the statistics run. They are
@@ -581,7 +581,7 @@ Partial Public Class AusStat
                     i2 = ahn(1, i3)
 
                     ' Generation indirekt
-                    ax(i3) = ax2(i2)
+                    If i2 > -1 Then ax(i3) = ax2(i2)
 
                 Next
             Else
