@@ -306,7 +306,7 @@ Partial Public Class AusVl
                 If j = 0 Then
                     j = sz1.IndexOf(">")
                     k = sz1.IndexOf("</span>")
-                    sz1 = sz1.Substring(j + 1, k - j).Trim.TrimEnd({","c})
+                    sz1 = sz1.Substring(j + 1, k - j - 1).Trim.TrimEnd({","c})
                 ElseIf j > 0 Then
                     sz1 = sz1.Remove(j).Trim.TrimEnd({","c})
                 End If
