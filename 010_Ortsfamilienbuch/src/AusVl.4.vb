@@ -209,7 +209,7 @@ Partial Public Class AusVl
                         ' Same step rule as the frame menu. Row 5 of sSortP is first cleared, then
                         ' set to "1" at each linked position.
                         i3 = Math.Min(iAnzP - 1, 1 + i * i2)
-                        If iAnzV = i3 Then
+                        If iAnzP - 1 = i3 Then
                             Exit For
                         End If
                         s3 = sLink & IIf(i > 9, i - 10, i) & "</a>&nbsp;"
