@@ -431,7 +431,8 @@ Partial Public Class AusVl
         Dim iDat As Integer = 0
         Dim sSave As String = "<tr><td colspan=3><span class=""lzt"">&nbsp;</span></td></tr>"
 
-        ' One day's entries are collected here, with room for 501 entries (indices 0 to 500). Only
+        ' One day's entries are collected here, starting with room for 501 entries (indices 0 to 500)
+        ' and grown when a day has more. Only
         ' row 0 is written; rows 1 and 2 hold the sort keys taken from sVerzLst columns 2 and 4.
         Dim sSP(,) As String = New String(2, 500) {}
         Dim oldSorIdx As Integer = 0
@@ -510,6 +511,7 @@ Partial Public Class AusVl
                 sSP(2, 0) = sVerzLst(4, iDat)
                 oldSorIdx = 1
             Else
+                If oldSorIdx > sSP.GetUpperBound(1) Then ReDim Preserve sSP(2, sSP.GetUpperBound(1) * 2 + 1)
                 sSP(0, oldSorIdx) = sVerzLst(1, iDat)
                 sSP(1, oldSorIdx) = sVerzLst(2, iDat)
                 sSP(2, oldSorIdx) = sVerzLst(4, iDat)
