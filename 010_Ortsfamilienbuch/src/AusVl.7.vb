@@ -446,8 +446,8 @@ Partial Public Class AusVl
         iLen = sOri.Length - 1
         For i = 1 To iLen
             If sOri.Chars(i).ToString.ToLower <> letzter OrElse letzter Like "[0-9]" Then     'eliminiere doppeltes vokal/konsonant hintereinander
-                letzter = sOri.Chars(i)
-                RemoveDoubleChars &= letzter
+                letzter = CChar(sOri.Chars(i).ToString.ToLower)
+                RemoveDoubleChars &= sOri.Chars(i)
             End If
         Next i
 
@@ -498,7 +498,7 @@ Partial Public Class AusVl
                 sZ = t.Split(CChar(sVlSepB))
         End Select
         For i = 0 To sZ.GetUpperBound(0)
-            If Not boExclOrt OrElse Not boIsOrt OrElse NoSkipOrt(sZ(i)) Then
+            If Not boExclOrt OrElse Not boIsOrt OrElse NoSkipOrt(sZ(i).Trim) Then
                 sSortR(0, iAnzR) = sNr
                 sSortR(2, iAnzR) = sZ(i).Trim
                 sSortR(3, iAnzR) = sSortR(2, iAnzR)
