@@ -505,7 +505,7 @@ Partial Public Class AusVl
         For iid = 0 To iRecId - 1
             For jid = 0 To 1
                 ' Single-letter entries in both columns 0 and 1 are uppercased.
-                If sDaI(jid, iid).Length = 1 AndAlso sDaI(jid, iid) Like "[a-x]" Then
+                If sDaI(jid, iid).Length = 1 AndAlso sDaI(jid, iid) Like "[a-z]" Then
                     sDaI(jid, iid) = sDaI(jid, iid).ToUpper
                 End If
             Next jid
