@@ -126,7 +126,7 @@ Partial Public Class AusVl
 		aSkipNN.Sort()
 		' The month names, date format and delimiter are saved here and put back at the end of
 		' this method, because list output may change them.
-		sMonTtmp = OFB.sMonT
+		sMonTtmp = CType(OFB.sMonT.Clone(), String())
 		bDatFrmTmp = OFB.bDatFrm
 		cDeliFrmTmp = OFB.cDeliFrm
 		' Date formats above 5 are limited to format 5 with "." as delimiter while the lists are
