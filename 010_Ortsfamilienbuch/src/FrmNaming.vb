@@ -89,6 +89,7 @@ Public Class FrmNaming
                    MessageBoxDefaultButton.Button2)
             ' Answering No restores the defaults and leaves the file unread.
             If res = Windows.Forms.DialogResult.No Then
+                ReadStr.Close()
                 WriteTss(lMb(26))
                 Call InitOndData()
                 Exit Sub
@@ -359,7 +360,7 @@ Public Class FrmNaming
                                 sSouVal = sSouVal & "%aText für ""CHIL @VOID@"" (Platzhalter);" & _
                                     lOu(300)
                             Else
-                                sSouVal = sSouVal & "%aText For ""CHIL @VOID@"" (Placeholder);" & _
+                                sSouVal = sSouVal & "%aText for ""CHIL @VOID@"" (Placeholder);" & _
                                     lOu(300)
                             End If
                         End If
@@ -573,13 +574,13 @@ Public Class FrmNaming
 
     ''' <summary>
     ''' Close stays disabled while text waits in the edit boxes, so pending input is not lost.
-    ''' Groups 7, 14 and 15 check both boxes; all others check only the replacement.
+    ''' Groups 7, 14, 15 and 18 check both boxes; all others check only the replacement.
     ''' </summary>
     Private Sub CheckTxtNamInhalt()
         Dim bOk As Boolean
 
         Select Case bDatTyp
-            Case 7, 14, 15  ' Relationsbenennung, Codetyp, Sonstige Codes
+            Case 7, 14, 15, 18  ' Relationsbenennung, Codetyp, Sonstige Codes, Exid.Typen
                 bOk = txtNam1.Text = "" AndAlso txtNam2.Text = ""
             Case Else
                 bOk = txtNam2.Text = ""
@@ -883,7 +884,7 @@ Public Class FrmNaming
     End Sub
 
     ''' <summary>
-    ''' An empty list leaves arr as it was, and the count becomes its length. Otherwise arr is
+    ''' An empty list leaves arr with a single empty entry and a count of 0. Otherwise arr is
     ''' resized to the row count.
     ''' </summary>
     Private Sub TransVari2Arr(ByRef arr() As String, ByRef anz As Integer)
@@ -895,8 +896,11 @@ Public Class FrmNaming
             For i = 0 To anz_alt - 1
                 arr(i) = lstNamVari.Items(i).ToString.Replace(sTrZ, ";")
             Next
+        Else
+            ReDim arr(0)
+            arr(0) = ""
         End If
-        anz = arr.Length
+        anz = anz_alt
     End Sub
 
     ''' <summary>
@@ -1102,40 +1106,40 @@ Public Class FrmNaming
                 Call Init_sNamO(bTyp)
                 Call TransArr2Frm(1)
             Case 2  ' Benennung der Namen (Attribute) für Personendaten
-                Call FillLstBox(sIattrO, grp)
+                Call FillLstBox(sIattrO.Clone, grp)
                 sIattr = sIattrO.Clone
             Case 3  ' Benennung der Namen (Ereignisse) für Personendaten
-                Call FillLstBox(sIevenO, grp)
+                Call FillLstBox(sIevenO.Clone, grp)
                 sIeven = sIevenO.Clone
             Case 4  ' Benennung der Namen (Ereignisse) für Ehen und Familien
-                Call FillLstBox(sFevenO, grp)
+                Call FillLstBox(sFevenO.Clone, grp)
                 sFeven = sFevenO.Clone
             Case 5  ' Benennung der Namen (Ereignisse) für LDS-Entries
-                Call FillLstBox(sLevenO, grp)
+                Call FillLstBox(sLevenO.Clone, grp)
                 sLeven = sLevenO.Clone
             Case 6  ' Benennung der Namensvarianten
-                Call FillLstBox(sBaseNamO, grp)
+                Call FillLstBox(sBaseNamO.Clone, grp)
                 sBaseNam = sBaseNamO.Clone
             Case 7  ' Benennung der Relationstypen
                 bRelaNam = FillVariFrm(sRelaNamO, grp)
                 sRelaNam = sRelaNamO.Clone
             Case 8  ' Benennung der Monate
-                Call FillLstBox(sMonO, grp)
+                Call FillLstBox(sMonO.Clone, grp)
                 sMon = sMonO.Clone
             Case 9   ' Präfixe für die Datumsausgabe
-                Call FillLstBox(sDatVO, grp)
+                Call FillLstBox(sDatVO.Clone, grp)
                 sDatV = sDatVO.Clone
             Case 10  ' Benennung der Ausgabetexte
-                Call FillLstBox(sOutTextO, grp)
+                Call FillLstBox(sOutTextO.Clone, grp)
                 sOutText = sOutTextO.Clone
             Case 11  ' Benennung der Quellenfelder
-                Call FillLstBox(sSourNamO, grp)
+                Call FillLstBox(sSourNamO.Clone, grp)
                 sSourNam = sSourNamO.Clone
             Case 12  ' Benennung der Repository-Felder
-                Call FillLstBox(sRepoNamO, grp)
+                Call FillLstBox(sRepoNamO.Clone, grp)
                 sRepoNam = sRepoNamO.Clone
             Case 13  ' Benennung der Medienfelder
-                Call FillLstBox(sObjeNamO, grp)
+                Call FillLstBox(sObjeNamO.Clone, grp)
                 sObjeNam = sObjeNamO.Clone
             Case 14  ' Benennung der Codetypen
                 bCodeTypeNam = FillVariFrm(sCodeTypeNamO, grp)
@@ -1145,10 +1149,10 @@ Public Class FrmNaming
                 If bSoCoNam = 1 AndAlso sSoCoNam(0) = "" Then bSoCoNam = 0
                 sSoCoNam = sSoCoNamO.Clone
             Case 16  ' Benennung der Sekundären Variationen 2
-                Call FillLstBox(sBase2NamO, grp)
+                Call FillLstBox(sBase2NamO.Clone, grp)
                 sBase2Nam = sBase2NamO.Clone
             Case 17  ' Benennung der Ortsfelder
-                Call FillLstBox(sLocNamO, grp)
+                Call FillLstBox(sLocNamO.Clone, grp)
                 sLocNam = sLocNamO.Clone
             Case 18  ' Benennung der Exid.Types
                 bExidTypeNam = FillVariFrm(sExidTypeNamO, grp)
