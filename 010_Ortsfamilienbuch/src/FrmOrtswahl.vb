@@ -32,6 +32,13 @@ Public Class FrmOrtswahl
         Dim b As Boolean = chkOrtBestatt.Checked OrElse chkOrtBuerger.Checked OrElse chkOrtHeirat.Checked OrElse chkOrtLeben.Checked OrElse chkOrtSterbe.Checked OrElse chkOrtTauf.Checked _
                      OrElse chkOrtGeburt.Checked OrElse chkOrtEvenI.Checked OrElse chkOrtEvenF.Checked OrElse chkOrtResiI.Checked OrElse chkOrtResiF.Checked
 
+        ' Datenfelder GroupBox
+        If b OrElse Not (OFB.chkDokOrtsNam.Checked OrElse chkSelOrt.Checked) Then
+            grpOrtFeld.ForeColor = SystemColors.Highlight
+        Else
+            grpOrtFeld.ForeColor = Color.Red
+        End If
+
         ' Suchtext GroupBox
         If chkSelOrt.Checked Then
             If b AndAlso txtOrtFilt.Text.Length > 0 Then
@@ -55,6 +62,9 @@ Public Class FrmOrtswahl
                 grpOrtFeld.ForeColor = SystemColors.Highlight
             End If
         End If
+
+        ' Suchtext-Farbe
+        ChkSelOrt_CheckedChanged(sender, e)
     End Sub
 
     Private Sub CmdNeu_Click(sender As Object, e As EventArgs) Handles cmdNeu.Click
