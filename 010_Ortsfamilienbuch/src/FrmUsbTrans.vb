@@ -183,14 +183,12 @@ Public Class FrmUsbTrans
         End If
     End Sub
     Private Sub ChkAuto_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkAuto.CheckedChanged
-        If chkAuto.Checked Then Call IsReady4Start()
+        Call IsReady4Start()
     End Sub
     Private Sub ChkStartRename_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkStartRename.CheckedChanged
         pnlStartRename.Enabled = chkStartRename.Checked
         Call GetStartFileName()
-        If chkStartRename.Checked Then
-            Call IsReady4Start()
-        End If
+        Call IsReady4Start()
     End Sub
     Private Sub RdbRenameTitOfb_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdbRenameTitEig.CheckedChanged, rdbRenameTitOfb.CheckedChanged
         txtRenameTitEig.Enabled = rdbRenameTitEig.Checked
@@ -230,8 +228,11 @@ Public Class FrmUsbTrans
             End If
         End If
         iCop = 0
-        ' Close stays disabled because DoEvents during copying lets button clicks run.
+        ' Close, Start and delete stay disabled because DoEvents during copying lets button clicks run.
         cmdEnde.Enabled = False
+        cmdStart.Enabled = False
+        cmdDelUsbFold.Enabled = False
+        Try
         Call CopyAus2Usb(dirAusDat, sUsbDirDat)
         If boMedSep Then Call CopyAus2Usb(dirAusMed, sUsbRoot & "\med")
         If chkStartRename.Checked Then
@@ -261,11 +262,15 @@ Public Class FrmUsbTrans
         ' Only top-level entries are counted.
         Call GetTransFiles(iCntF, iCntD, iCntM)
         If iCntF > 0 Then sTxt = iCntF & lMs(247) Else sTxt = ""
-        If iCntD > 0 Then sTxt &= IIf(sTxt = "", "", " + " & iCntD & lMs(132))
-        If iCntM > 0 Then sTxt &= IIf(sTxt = "", "", " + " & lMs(248) & iCntM & lMs(131))
+        If iCntD > 0 Then sTxt &= IIf(sTxt = "", "", " + ") & iCntD & lMs(132)
+        If iCntM > 0 Then sTxt &= IIf(sTxt = "", "", " + ") & lMs(248) & iCntM & lMs(131)
         MessageBox.Show(InsDat(lMs(241), sTxt, sUsbRoot, "", ""), lMs(240), MessageBoxButtons.OK, MessageBoxIcon.Information)
         lblPrbMain.Text = ""
+        Finally
         cmdEnde.Enabled = True
+        cmdStart.Enabled = True
+        cmdDelUsbFold.Enabled = True
+        End Try
     End Sub
     ''' <summary>
     ''' Any error, such as a missing folder, leaves all three counts at zero.
@@ -315,7 +320,7 @@ Public Class FrmUsbTrans
         ' False overwrites any existing autorun.inf. Encoding.Default writes in the system ANSI
         ' code page.
         objAutoRunInf = New StreamWriter(ff, False, System.Text.Encoding.Default)
-
+        Try
         objAutoRunInf.WriteLine("[AutoRun]")
         objAutoRunInf.WriteLine("shellexecute=" & ssStart & txtStartFile.Text)
         ' The icon line is written if either icon exists. The application icon is copied only when
@@ -324,7 +329,9 @@ Public Class FrmUsbTrans
             objAutoRunInf.WriteLine("icon=ofb.ico")
             If Not File.Exists(buOfb) Then File.Copy(bi, buOfb)
         End If
+        Finally
         objAutoRunInf.Close()
+        End Try
     End Sub
     Private Sub CopyAus2Usb(ByVal sourceDirectory As String, ByVal targetDirectory As String)
         Dim diSource As New DirectoryInfo(sourceDirectory)
