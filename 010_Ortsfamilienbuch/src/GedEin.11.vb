@@ -352,7 +352,7 @@ Partial Public Class GedEin
                 Case cLvl & " EVEN" 'Rückgang auf alten Standard??? Nein bleibt zz auch im neuen Standard. 
                     ' An EVEN is kept only when the next line is a ROLE one level deeper. The
                     ' ROLE value is read ahead and consumed at 343.
-                    If iB + 1 < iBuff - 1 AndAlso sBuff(iB + 1).StartsWith(App & " ROLE") Then
+                    If iB < iBuff - 1 AndAlso sBuff(iB + 1).StartsWith(App & " ROLE") Then
                         sT1 = GetMerkmal(sBuff(iB + 1))
                         If boSsT(57) Then
                             ' BinarySearch needs aTagAllEve to be sorted, with aNamAllEve
