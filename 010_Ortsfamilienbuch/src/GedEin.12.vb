@@ -115,6 +115,11 @@ Partial Public Class GedEin
                         att = BuildDateGP(sAtt, OFB.boDaI(0, RecId), sLvl, iB, "")
                     End If
                     If att.Length > 0 AndAlso OFB.boSgiAus Then
+                        If OFB.iRecSi >= iMaxSi - 4 Then
+                            iMaxSi += OFB.P50
+                            ReDim Preserve OFB.sSgI(1, iMaxSi)
+                            ReDim Preserve OFB.iSgI(iMaxSi)
+                        End If
                         OFB.iSgI(OFB.iRecSi) = RecId + 1
                         OFB.sSgI(0, OFB.iRecSi) = sNamT(j)
                         OFB.sSgI(1, OFB.iRecSi) = att
@@ -409,7 +414,7 @@ Partial Public Class GedEin
         Else
             ' The second argument tells the log whether the tag was not selected at all, as
             ' opposed to being dropped by its TYPE.
-            SkipLogFileEF(sLvl, Not boEven AndAlso Not boFact, iRec)
+            SkipLogFileEF(sLvl, Not ((sLvl.StartsWith("1 EVEN") AndAlso aTagF.BinarySearch("EVEN") >= 0) OrElse (sLvl.StartsWith("1 FACT") AndAlso aTagF.BinarySearch("FACT") >= 0)), iRec)
         End If
 
     End Sub
@@ -453,9 +458,9 @@ Partial Public Class GedEin
         End While
         sDt &= sDe                                                          ' compile Date Tag member
 
-        If sDt.Length > 0 Then dat = dat & sDt & sDe                        ' do just date , if not more set
+        If sDt.Length > 0 Then dat = dat & sDt                              ' do just date , if not more set
         ' build EVEN as substruct of evens with 3 TAG
-        dat = sEvL & sDt
+        dat = sEvL & dat
     End Sub
 
     Private Sub GetSubLvlEvenSC(ByVal cLvl As Char, ByVal sLvl As String, ByVal att As String, ByRef iB As Integer)
