@@ -121,6 +121,11 @@ Partial Public Class GedEin
                     End If
 
                     If 0 < att.Length AndAlso boSgfAus Then
+                        If iRecSf >= iMaxSf - 4 Then
+                            iMaxSf += E50
+                            ReDim Preserve sSgF(1, iMaxSf)
+                            ReDim Preserve iSgF(iMaxSf)
+                        End If
                         iSgF(iRecSf) = RecId + 1
                         sSgF(0, iRecSf) = sNamT(j)
                         sSgF(1, iRecSf) = att
