@@ -263,7 +263,7 @@ Partial Public Class GedEin
                         If sTag = "1 _GOV" Then
                             sLor(2, iAnzLr) = sMerkmal
                         Else
-                            For j = 1 To 2
+                            For j = 1 To Math.Min(2, iBuff - 1 - i)
                                 If sBuff(i + j).StartsWith("2 LATI") Then
                                     sLor(3, iAnzLr) = OFB.Base.GetMerkmal(sBuff(i + j))
                                 ElseIf sBuff(i + j).StartsWith("2 LONG") Then
