@@ -151,8 +151,8 @@ Partial Public Class GedEin
       att = TrimPlacKomma(att)
     End If
     If att.IndexOf(",") > 0 Then att = ReducePlacKomma(att, iPlacKomma)
-    ' Under binary comparison, only a single lowercase letter a to x is uppercased.
-    If att.Length = 1 AndAlso att Like "[a-x]" Then att = att.ToUpper
+    ' Under binary comparison, only a single lowercase letter a to z is uppercased.
+    If att.Length = 1 AndAlso att Like "[a-z]" Then att = att.ToUpper
 
     'Leichen separieren
     If OFB.iEliSpChar(2) > 0 AndAlso OFB.boEliRead Then
