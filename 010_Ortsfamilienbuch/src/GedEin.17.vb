@@ -218,6 +218,7 @@ Partial Public Class GedEin
                 Case 2
             End Select
         Catch ex As Exception
+            sInetExMsg = ex.Message
         End Try
         Return server
     End Function
@@ -249,13 +250,15 @@ Partial Public Class GedEin
         Dim gS As New Rectangle(iLeft, iTop, iWidth, iHeight), gT As New Rectangle(0, 0, iWidth, iHeight)
         g.DrawImage(bmpOrinial, gT, gS, GraphicsUnit.Pixel)
 
-        ' The extension match is case-sensitive.
-        Select Case sExt
+        ' The extension match ignores case; other extensions keep the original file.
+        Select Case sExt.ToLower
             Case ".jpg", ".jpeg" : bmpCropped.Save(sFoNa, Imaging.ImageFormat.Jpeg)
             Case ".gif" : bmpCropped.Save(sFoNa, Imaging.ImageFormat.Gif)
             Case ".bmp" : bmpCropped.Save(sFoNa, Imaging.ImageFormat.Bmp)
             Case ".png" : bmpCropped.Save(sFoNa, Imaging.ImageFormat.Png)
+            Case Else : sFoNa = sFiNa
         End Select
+        g.Dispose() : bmpCropped.Dispose() : bmpOrinial.Dispose()
         Return sFoNa
     End Function
 
