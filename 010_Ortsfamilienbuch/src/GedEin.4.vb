@@ -138,6 +138,8 @@ Partial Public Class GedEin
                         If i3 >= 0 Then
                             If sMerk.Length > 0 Then
                                 sBuff(i2) = sBuff(i2).Replace(sMerk, CStr(aSourEId(i3)))
+                            Else
+                                sBuff(i2) = sBuff(i2).Substring(0, 2) & "SOUR " & CStr(aSourEId(i3))
                             End If
                         Else
                             sid_n = "@SE_X" & iNewSourRec & "@"
@@ -257,8 +259,8 @@ Partial Public Class GedEin
                                 ' ("2 PLAC" stops at the next "2 ..." or "1 ..." line). That line
                                 ' stays in sLine and is checked again by the outer loop, so a
                                 ' directly following PLAC is still seen.
-                                Do Until cRecI >= sLine.Chars(0)
-                                    sLine = sLine.Substring(2)
+                                Do Until sLine.Length > 0 AndAlso cRecI >= sLine.Chars(0)
+                                    sLine = sLine.Substring(Math.Min(2, sLine.Length))
                                     If sLine.StartsWith("_GOV ") Then
                                         sPlace(0) = sLine.Substring(5)
                                     ElseIf sLine.StartsWith("LATI ") Then
