@@ -141,7 +141,7 @@ Partial Public Class GedEin
 
         ' The NOTE value counts only when the exact line sTagDef(12,1) was among the sublines.
         If bBaby Then
-            If NotiT >= "1" AndAlso NotiT <= "4" Then
+            If NotiT.Length = 1 AndAlso NotiT >= "1" AndAlso NotiT <= "4" Then
                 bDaI(8, iRecId) = CType(NotiT, Byte)
             End If
         End If
@@ -180,11 +180,11 @@ Partial Public Class GedEin
                 If att >= "1" AndAlso att <= "4" Then
                     bDaI(8, iRecId) = CType(att, Byte)
                 End If
-            ElseIf (bTAtt OrElse bTNul) AndAlso (NotiT >= "1" AndAlso NotiT <= "4") Then
+            ElseIf (bTAtt OrElse bTNul) AndAlso (NotiT.Length = 1 AndAlso NotiT >= "1" AndAlso NotiT <= "4") Then
                 bDaI(8, iRecId) = CType(NotiT, Byte)
             End If
         ElseIf bTAtt Then
-            If (NotiT >= "1" AndAlso NotiT <= "4") Then
+            If (NotiT.Length = 1 AndAlso NotiT >= "1" AndAlso NotiT <= "4") Then
                 bDaI(8, iRecId) = CType(NotiT, Byte)
             End If
         End If
