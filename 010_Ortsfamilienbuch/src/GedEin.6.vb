@@ -411,6 +411,7 @@ Partial Public Class GedEin
                     ' Token 2 onward are the value parts. Example: "034y" -> "34y". An all-digit
                     ' "007" -> "7" -> "07".
                     For iX = 2 To (saTmp.Length - 1)
+                        If saTmp(iX) = "<" OrElse saTmp(iX) = ">" Then Continue For
                         saTmp(iX) = saTmp(iX).TrimStart("0"c)
                         If saTmp(iX).Length = 1 Then saTmp(iX) = "0" & saTmp(iX)
                     Next
@@ -429,6 +430,10 @@ Partial Public Class GedEin
         ' pointer repair.
         If iBuff > 0 AndAlso (sBuff(0).StartsWith("0 @SU_X") OrElse sBuff(0).StartsWith("0 @SE_X")) Then
             ' without further error or continuation handling
+            If iBuff >= iMaxBuf Then
+                iMaxBuf += 30
+                ReDim Preserve sBuff(iMaxBuf)
+            End If
             sBuff(iBuff) = sTxt
             iBuff += 1
             Exit Sub
@@ -481,6 +486,7 @@ Partial Public Class GedEin
             ' neue Zeile nicht mit CONC
             If iX > -1 AndAlso boAlia Then
                 sTxt = sTxt.Replace(" ALIA @", " ASSO @")
+                If iBuff + 1 > UBound(sBuff) Then iMaxBuf += 30 : ReDim Preserve sBuff(iMaxBuf)
                 sBuff(iBuff) = sTxt
                 sBuff(iBuff + 1) = "2 RELA Alias"
 
@@ -514,7 +520,7 @@ Partial Public Class GedEin
         End If
 
         If iY = 1 Then
-            If iBuff >= 0 AndAlso sTxt.Length > 6 Then
+            If iBuff > 0 AndAlso sTxt.Length > 6 Then
                 If sBuff(iBuff - 1).EndsWith(" NOTE") OrElse sBuff(iBuff - 1).EndsWith(" TEXT") Then
                     ' erste fortsetzende CONC nach NOTE/ TEXT mit Leerzeichen
                     sBuff(iBuff - 1) &= " " & sLz & sTxt.Remove(0, iY + 6)
@@ -546,7 +552,7 @@ Partial Public Class GedEin
         For i = 0 To iBuff - 1
             ' A "¤" inside a line would clash with the join separator, so processing stops, except
             ' for lines next to "1 _SOUR_" lines.
-            If sBuff(i).IndexOf("¤") > -1 AndAlso Not sBuff(i).StartsWith("1 _SOUR_") AndAlso Not sBuff(i + 1).StartsWith("1 _SOUR_") Then
+            If sBuff(i).IndexOf("¤") > -1 AndAlso Not sBuff(i).StartsWith("1 _SOUR_") AndAlso (i + 1 >= iBuff OrElse Not sBuff(i + 1).StartsWith("1 _SOUR_")) Then
                 OFB.boGedErr = True
                 OFB.WriteTss(OFB.lMb(26))
                 OFB.prbMain.Visible = False
