@@ -532,7 +532,7 @@ Private Sub GetSubLvlPlac(ByVal cLvl As Char, _
         info = ""
         GetSubLvlNote(sSub, src0, inf0, iB, ", ", info, iRecTyp, IIf(cLvl < "3" OrElse boNam3N, sNam(28), ""), sNamNo(4))
         If boSsT(23) Then
-          dat &= IIf(dat.Length > 0 AndAlso Not info.StartsWith(","), ", ", "") & info
+          dat &= IIf(dat.Length > 0 AndAlso info.Length > 0 AndAlso Not info.StartsWith(","), ", ", "") & info
         End If
 
 
