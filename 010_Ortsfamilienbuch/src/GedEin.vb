@@ -148,7 +148,7 @@ Partial Public Class GedEin
                     Exit Sub
                 Case "txtNonMar"
                     If boGedDef(5) Then
-                        un = (u & ";;").Split(";"c)
+                        un = (u & ";;;;").Split(";"c)
                         If "1" = sGed(0) Then
                             SplitTagMerkmal(pm1, pm2, "1 " & un(0))
                             sTagDef(5, 0) = "1 " & un(0) : sTagDef(5, 1) = pm1 : sTagDef(5, 2) = pm2
