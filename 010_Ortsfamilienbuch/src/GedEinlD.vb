@@ -367,7 +367,7 @@ L0:             If sDatA(0).Length > 0 Then Build2_1Date(iBd, sDat1, True, sDatA
         End If
         ' Without a year, month and day are cleared too.
         If sDat1(0, 0) = "0000" Then sDat1(0, 1) = "00" : sDat1(0, 2) = "00"
-        sT = sDat1(0, 0) & "." & sDat1(0, 1) & "." & sDat1(0, 2)
+        sT = sDat1(0, 0) & sDatSep & sDat1(0, 1) & sDatSep & sDat1(0, 2)
 L1:     Return sT
     End Function
 
