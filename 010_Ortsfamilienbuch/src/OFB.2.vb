@@ -403,7 +403,7 @@ Partial Public Class OFB
                         w.WriteLine(lOu(163))
                     End If
                 End If
-                If chkDprSfDeat.Checked OrElse chkDprSfAddNoDate.Checked Then
+                If chkDprSfRemKiElt.Checked OrElse chkDprSfRemPP.Checked OrElse chkDprSfRemEltKi.Checked OrElse chkDprSfRemNoDE.Checked Then
                     If chkDprSfRemKiElt.Checked Then
                         w.WriteLine(Base.InsDat(lOu(287), sDatAftKiEl, "", "", ""))
                     End If
