@@ -51,6 +51,7 @@ Partial Public Class OFB
                 CheckTransGrafik = True
                 GoTo NoTransGrafik
             End If
+            sGrafFehl = "1.gif"
             Refresh()
         End If
         If boGrafOk Then      ' Grafiken sind installiert und werden kopiert
