@@ -104,6 +104,7 @@ Partial Public Class OfdInOut
 
         OFB.sDefDir = IO.Path.GetDirectoryName(OFB.cmbOfdDatei.Text)
         objReader = New IO.StreamReader(OFB.cmbOfdDatei.Text, System.Text.Encoding.Default)
+        Try
 
         line = objReader.ReadLine()
         ' The first line must end in a version token of at least five characters, because only the
@@ -220,8 +221,9 @@ Partial Public Class OfdInOut
             End If
             line = objReader.ReadLine()
         End While
-
-        objReader.Close()
+        Finally
+            objReader.Close()
+        End Try
         ' A directory shorter than three characters, such as "" for a bare file name, falls back
         ' to the base directory.
         If OFB.sDefDir.Length < 3 Then OFB.sDefDir = OFB.sBaseDir
