@@ -40,7 +40,7 @@ Prut:
     End Function
 
     Public Shared Function GetMultiLineIniFile(sIniFile As String, sAppIniFile As String) As String()
-        ' Holds at most 101 lines, indexes 0 to 100.
+        ' Starts with 101 lines, indexes 0 to 100, and grows as needed.
         Dim sRet(100) As String
         Dim line As String
         Dim sIni As String = ""
@@ -62,6 +62,7 @@ Prut:
             End If
             line = sr.ReadLine()
             Do While line IsNot Nothing
+                If nr > sRet.GetUpperBound(0) Then ReDim Preserve sRet(nr * 2)
                 sRet(nr) = line
                 nr += 1
                 line = sr.ReadLine()
@@ -889,7 +890,11 @@ nextln:
         ' Reading goes through the copy. Each NOTE shifts later lines two slots down, and writing
         ' into sTxt would otherwise overwrite lines not yet read.
         iTxt = CType(sTxt.Clone(), String())
-        If j >= sTxt.Length - 1 Then ReDim Preserve sTxt(j + 1) ' anlegen fals noWriteHead
+        Dim nNote As Integer = 0
+        For m As Integer = 0 To j - 1
+            If iTxt(m).StartsWith("1 NOTE") Then nNote += 1
+        Next
+        ReDim Preserve sTxt(Math.Max(iTxt.Length, j) - 1 + 2 * Math.Max(nNote, 1)) ' anlegen fals noWriteHead
         Do While i < j
             sTxt(k) = iTxt(i)
             ' Every header NOTE gets the two info lines after its last continuation line. "2 CON"
@@ -913,7 +918,12 @@ nextln:
         If found Then
             sTxt(k) = "1 NOTE " & sMsg1 & DateTime.Now.ToString("d")
             sTxt(k + 1) = "2 CONT " & sMsg2
+            k += 2
         End If
+        For m As Integer = j To iTxt.Length - 1
+            sTxt(k) = iTxt(m)
+            k += 1
+        Next
     End Sub
 
     Public Shared Function CalcRemainingTime(startTick As Long, iNr As Integer, iAnz As Integer) As Long
