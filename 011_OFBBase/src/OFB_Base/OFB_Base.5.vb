@@ -542,6 +542,16 @@ Partial Public Class OFB_Base
                         t &= AnselSkip(IpStr, iAs)
                 End Select
                 iAs += 1
+            ElseIf IpStr(iAs) = Chr(&HEA) AndAlso iAEnd > iAs Then
+                Select Case IpStr(iAs + 1)
+                    Case "A"
+                        t &= "Å"
+                    Case "a"
+                        t &= "å"
+                    Case Else
+                        t &= AnselSkip(IpStr, iAs)
+                End Select
+                iAs += 1
             ElseIf IpStr(iAs) = Chr(&HF0) AndAlso iAEnd > iAs Then
                 Select Case IpStr(iAs + 1)
                     Case "C"
@@ -552,6 +562,11 @@ Partial Public Class OFB_Base
                         t &= AnselSkip(IpStr, iAs)
                 End Select
                 iAs += 1
+            ElseIf tr = &HA1 Then
+                ' L and l with stroke have no ANSI letter and keep their base letter.
+                t &= "L"
+            ElseIf tr = &HB1 Then
+                t &= "l"
             End If
         Loop
         Return t
@@ -593,6 +608,17 @@ Partial Public Class OFB_Base
         Return New String(utf8Chars)
     End Function
 
+    Private Shared Function IsUtf8NoBom(ByVal sFiNa As String) As Boolean
+        Dim b As Byte() = File.ReadAllBytes(sFiNa)
+        If Array.TrueForAll(b, Function(x) x < &H80) Then Return False
+        Try
+            Dim s As String = New UTF8Encoding(False, True).GetString(b)
+            Return True
+        Catch ex As DecoderFallbackException
+            Return False
+        End Try
+    End Function
+
     ''' <summary>
     ''' Returns True when the file is not UTF-8 and was left unconverted. A missing file, a
     ''' converted file, or a path starting "C:\Program" returns False.
@@ -610,7 +636,7 @@ Partial Public Class OFB_Base
             ' come before CurrentEncoding is checked. A UTF-8 file without a BOM reports the ANSI
             ' code page.
             strTxt = sr.ReadLine
-            boUtfNeed = sr.CurrentEncoding.BodyName <> "utf-8"
+            boUtfNeed = sr.CurrentEncoding.BodyName <> "utf-8" AndAlso Not IsUtf8NoBom(sFiNaO)
             If boConv AndAlso boUtfNeed Then
                 If sFiNaO.StartsWith("C:\Program") Then
                     boUtfNeed = False
@@ -657,7 +683,7 @@ Partial Public Class OFB_Base
         If File.Exists(sFiNaO) Then
             sr = New StreamReader(sFiNaO, Encoding.Default)
             strTxt = sr.ReadLine
-            boUtfNeed = sr.CurrentEncoding.BodyName = "utf-8"
+            boUtfNeed = sr.CurrentEncoding.BodyName = "utf-8" OrElse IsUtf8NoBom(sFiNaO)
             If boConv AndAlso Not boUtfNeed Then
                 Dim sFiNaN As String = sFiNaO & ".tmp"
                 If File.Exists(sFiNaN) Then File.Delete(sFiNaN)
@@ -687,13 +713,13 @@ Partial Public Class OFB_Base
         Return siFS.ToString.Replace(",", ".")
     End Function
     Public Shared Function ConvStr2Sin(ByVal sTxt As String) As Single
-        ' Both attempts parse with the current culture. A FormatException from the retry reaches
-        ' the caller.
+        ' Both attempts parse with the invariant culture after a comma becomes a dot. A
+        ' FormatException from the retry reaches the caller.
         Try
-            Return Convert.ToSingle(sTxt)
+            Return Convert.ToSingle(sTxt.Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
         Catch ex As FormatException
             sTxt = sTxt.Replace(",", ".")
-            Return Convert.ToSingle(sTxt)
+            Return Convert.ToSingle(sTxt, System.Globalization.CultureInfo.InvariantCulture)
         End Try
     End Function
     ''' <summary>
