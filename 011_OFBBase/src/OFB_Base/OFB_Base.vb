@@ -679,7 +679,7 @@ Partial Public Class OFB_Base
         IsGermDateOk = True
 
         If k > 2 Then
-            Exit Function
+            Return False
         End If
 
         a = 2 - k
