@@ -1201,7 +1201,7 @@ Partial Class FrmGedcom
         Me.rdbRuf3.AutoSize = True
         Me.rdbRuf3.BackColor = System.Drawing.SystemColors.Control
         Me.rdbRuf3.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.rdbRuf3.Location = New System.Drawing.Point(iDaysSave, 12)
+        Me.rdbRuf3.Location = New System.Drawing.Point(360, 12)
         Me.rdbRuf3.Name = "rdbRuf3"
         Me.rdbRuf3.Size = New System.Drawing.Size(136, 17)
         Me.rdbRuf3.TabIndex = 2
