@@ -51,9 +51,9 @@ Partial Public Class OfbStart
     SetSpecButton()
 
     ' The minimum height grows by 23 pixels for each further row of six buttons, e.g. iButMax = 20
-    ' gives 549; more than 48 and more than 54 both give 664.
+    ' gives 549; more than 54 gives 687.
     If iButMax > 54 Then
-      Me.MinimumSize = New Size(540, 664)
+      Me.MinimumSize = New Size(540, 687)
     ElseIf iButMax > 48 Then
       Me.MinimumSize = New Size(540, 664)
     ElseIf iButMax > 42 Then
