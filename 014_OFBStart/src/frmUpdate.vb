@@ -46,7 +46,7 @@ Public Class frmUpdate
     End Sub
 
     Private Sub cmdCheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCheck.Click
-        Dim wc As WebClient = New WebClient()
+        Using wc As WebClient = New WebClient()
         ServicePointManager.Expect100Continue = True : ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
 
         If CheckInetConn() Then
@@ -77,6 +77,7 @@ Public Class frmUpdate
             If System.IO.File.Exists(sDownDirU) Then System.IO.File.Delete(sDownDirU)
             If System.IO.File.Exists(sDownDirI) Then System.IO.File.Delete(sDownDirI)
         End If
+        End Using
     End Sub
 
     Private Function CheckInetConn() As Boolean
@@ -108,7 +109,7 @@ Public Class frmUpdate
     End Function
 
     Private Sub cmdDownload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDownload.Click
-        Dim wc As WebClient = New WebClient()
+        Using wc As WebClient = New WebClient()
         Dim sMes As String, iNr As Integer = 0
         If boUguide Then
             If chkUg1.Checked Then iNr += 1
@@ -149,6 +150,7 @@ Public Class frmUpdate
             WriteTss("! Down: " & sMes)
         End Try
         prbMain.Visible = False
+        End Using
     End Sub
 
     Private Sub cmdInstall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdInstall.Click
@@ -178,7 +180,7 @@ Public Class frmUpdate
     End Sub
 
     Private Sub GetHandbuch()
-        Dim wc As WebClient = New WebClient()
+        Using wc As WebClient = New WebClient()
         Dim sDest As String, boModules As Boolean()
         boModules = New Boolean() {chkUg1.Checked, chkUg2.Checked, chkUg3.Checked, chkUg4.Checked, chkUg5.Checked, chkUg6.Checked _
                                    , chkUg7.Checked, chkUg8.Checked, chkUg9.Checked, chkUg10.Checked, chkUg11.Checked _
@@ -221,6 +223,7 @@ Public Class frmUpdate
             sDest = sOfbIniDir & "\" & lMs(42)
             If System.IO.File.Exists(sDest) Then System.IO.File.Delete(sDest)
         End If
+        End Using
     End Sub
 
     Private Sub CompareVersions()
