@@ -35,6 +35,7 @@ Public Class SpracheEin
         ' with a BOM is read in that encoding. Without a BOM the bytes are read in the system ANSI
         ' code page, and a UTF-8 file without a BOM shows its umlauts garbled.
         Lr = New StreamReader(sHeader, System.Text.Encoding.Default)  ' ANSI lesen
+        Try
 
         '-------- Read in values -------------------------------------
         s = Lr.ReadLine
@@ -125,7 +126,9 @@ Public Class SpracheEin
             End If
             s = Lr.ReadLine
         Loop
-        Lr.Close()
+        Finally
+            Lr.Close()
+        End Try
 
 
     End Sub
