@@ -396,10 +396,9 @@ ShowDupEx:
     Private Function NewLstHeight(iItemHeight As Integer, iPanelHeight As Integer, cIF As Char) As Integer
         Dim iTmp As Integer
         Dim iSub As Integer = IIf(cIF = "I", 57, 32)
-        ' Multiplying and then dividing by the item height cancels out, so the result is the panel
-        ' height minus 57 for "I" or minus 32 otherwise. A panel of 300 gives 243 for persons and
-        ' 268 for families.
-        iTmp = (iItemHeight * (iPanelHeight - iSub)) \ iItemHeight
+        ' The panel height minus 57 for "I" or minus 32 otherwise, rounded down to whole items. A
+        ' panel of 300 and item height 16 give 240 for persons and 256 for families.
+        iTmp = iItemHeight * ((iPanelHeight - iSub) \ iItemHeight)
         Return iTmp
     End Function
 
