@@ -231,7 +231,7 @@ Public Class GxpdInOut
                 GedDef.Base.SplitNameText(sKey, sTxt, sLin, CChar("="))     ' Findet raus welche Variable beschrieben werden soll (sKey). Also a='blabla', sTxt ist dann blabla
                 ' The conversion relies on grpBueOrtMeth coming before txtBueOrt in the file.
                 ' Otherwise "00000" is used and every field from the third on becomes "Heimatort".
-                ' The flag string needs at least as many characters as txtBueOrt has fields.
+                ' A field beyond the end of the flag string counts as flag "0".
                 If boOwnLocalStruct Then
                     Select Case sKey
                         Case "grpBueOrtMeth"                          ' Relevante Methode für Hinweis in Form txtBueOrt zur Behandlung des Kirchenortes merken
@@ -239,7 +239,7 @@ Public Class GxpdInOut
                         Case "txtBueOrt"
                             ua = sTxt.Split(";"c)
                             For j = 2 To ua.Length - 1
-                                If sGrpBueOrtMeth.Chars(j) = "0" Then ua(j) = "Heimatort"
+                                If j >= sGrpBueOrtMeth.Length OrElse sGrpBueOrtMeth.Chars(j) = "0" Then ua(j) = "Heimatort"
                             Next
                             sTxt = Join(ua, ";")
                     End Select
