@@ -88,6 +88,15 @@ Public Class GedcomRenumTests
         Assert.Contains("@I3@: REFN 2", sLog) : Assert.Contains("@I12@: REFN 2", sLog)
     End Sub
 
+    ' REFN 2 and REFN 02 would both give the id P2, so they are duplicates too.
+    <Fact>
+    Public Sub RefnDifferingOnlyByLeadingZeroIsADuplicate()
+        Dim frm As GedRen = Setup("RenumI=01¤0;1011;0;1¤P¤1", Ged.Select(Function(l) If(l = "1 REFN 1", "1 REFN 02", l)).ToArray)
+        Run(frm, "CmdRenum_Click", Nothing, EventArgs.Empty)
+        Assert.False(File.Exists(GedRen.sGedFiNaM))
+        Assert.Contains("Abbruch: doppelte REFN-Werte:", File.ReadAllText(GedRen.sLogFile))
+    End Sub
+
     <Fact>
     Public Sub SettingsSaveAndLoadKeepTheOptions()
         Dim frm As GedRen = Setup("RenumI=10¤2;0100;1;5¤K¤0" & vbLf & "RenumFNSRL=100010¤3;1;1;1;7;1¤M;S;R;L;G;O")
