@@ -305,8 +305,9 @@ Partial Public Class GedAna
     Public Sub WriteGasdData(ByVal fina As String)
         TransMaskGasdData(MskNew)
         Base.Copy2Bak(fina)
+        Dim oFiw As IO.StreamWriter = Nothing
         Try
-            Dim oFiw As New IO.StreamWriter(fina, False, System.Text.Encoding.UTF8)
+            oFiw = New IO.StreamWriter(fina, False, System.Text.Encoding.UTF8)
             oFiw.WriteLine("// " & lMs(1) & ", Version " & PgmVer)
             oFiw.WriteLine("// " & Base.InsDat(lMb(16), PgmName))
             For Each s As String In MskNew
@@ -315,6 +316,12 @@ Partial Public Class GedAna
             oFiw.Close()
             WriteTss(lMb(29))
         Catch ex As Exception
+            If oFiw IsNot Nothing Then
+                Try
+                    oFiw.Close()
+                Catch
+                End Try
+            End If
             WriteTss(lMs(51))
             MessageBox.Show(Base.InsDat(lMb(6), "WriteGasdData", "StreamWriter") & ex.Message, lMb(5), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
