@@ -57,6 +57,7 @@ Public Class SpracheEin
 
         ' The file is read as UTF-8. ReadLine returns Nothing at end of file, which ends the loop.
         objSr = New StreamReader(sDateiName, System.Text.Encoding.UTF8)
+        Try
         sCurLine = objSr.ReadLine()
 
         Do Until sCurLine Is Nothing
@@ -167,7 +168,9 @@ Public Class SpracheEin
 
         Loop
 
-        objSr.Close()
+        Finally
+            objSr.Close()
+        End Try
 
     End Sub
 
