@@ -144,4 +144,13 @@ Public Class GedAnaTests
         Assert.False(File.Exists(Path.Combine(Dir, "del_ana.log")))
         Assert.False(f.cmdEditLog.Enabled OrElse f.cmdDelLog.Enabled)
     End Sub
+
+    <Fact>
+    Public Sub Job1_HeadSourceDataDateTakesTimeButNoAddressLine()
+        f.TransData("MarkOption", "1000100001")
+        f.TransData("AnalyOption", "0")
+        Dim sLog As String = Analyse("headdate.ged", Ged.Replace("1 GEDC|", "1 SOUR Prog|2 DATA Daten|3 DATE 1 JAN 2000|4 TIME 12:00|4 CITY X|1 GEDC|"))
+        Assert.Matches("(?m)^\s+1\s+X\S*\s+HEAD\.SOUR\.DATA\.DATE\.CITY\r?$", sLog)
+        Assert.DoesNotMatch("X\S*\s+HEAD\.SOUR\.DATA\.DATE\.TIME", sLog)
+    End Sub
 End Class

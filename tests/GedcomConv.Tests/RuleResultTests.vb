@@ -11,4 +11,31 @@ Partial Public Class ConvTests
         Assert.Equal(1, sLog.Split({"DATE ca. 1.2.1905 =>"}, StringSplitOptions.None).Length - 1)
     End Sub
 
+    ' A person record with only its level-0 line, a bare CONC after an event and a date range with a
+    ' one-digit end are converted; each stopped the run with an exception.
+    <Fact>
+    Public Sub ShortRecordLineAndDate_AreConverted()
+        Dim s() As String = Convert("short", "0 HEAD|1 CHAR UTF-8|0 @I1@ INDI|0 @I2@ INDI|1 EVEN Feier|2 CONC|1 BIRT|" &
+            "2 DATE 12-5|0 TRLR", "DateOpt=100¤0010¤000¤-_¤30|StruktOpt34=00000000000001000001")
+        Assert.Equal({"0 @I1@ INDI", "0 @I2@ INDI", "1 EVEN Feier", "1 BIRT", "2 DATE BET 12 AND 5", "0 TRLR"}, s.Skip(4).ToArray)
+    End Sub
+
+    ' Link notes over CONC lines become WWW lines, also when two follow each other in a record.
+    <Fact>
+    Public Sub Note2Www_SeveralLinkNotes_AllConverted()
+        Dim s() As String = Convert("www", "0 HEAD|1 CHAR UTF-8|0 @S1@ SOUR|1 NOTE <a href=""http://a.|2 CONC de"">A</a>|" &
+            "1 NOTE <a href=""http://b.|2 CONC de"">B</a>|1 TITL T|1 NOTE <a href=""http://c.|2 CONC de"">C</a>|0 TRLR",
+            "StruktOpt34=0000000000000000001")
+        Assert.Equal({"0 @S1@ SOUR", "1 WWW http://a.de", "1 WWW http://b.de", "1 TITL T", "1 WWW http://c.de", "0 TRLR"},
+                     s.Skip(4).ToArray)
+    End Sub
+
+    ' A family text moved to a husband whose record has a single level-1 line is put after that line.
+    <Fact>
+    Public Sub Exchange_FamilyTextToHusbandWithOneLine_AppendedAsNewLine()
+        Dim s() As String = Convert("xch", "0 HEAD|1 CHAR UTF-8|0 @I1@ INDI|1 NAME Hans /Meier/|0 @F1@ FAM|1 HUSB @I1@|" &
+            "1 EVEN Bauer|0 TRLR", "TextOpt1=0¤0¤01|[XchText]|1 EVEN %1¤1 OCCU %1¤F¤H")
+        Assert.Equal({"0 @I1@ INDI", "1 NAME Hans /Meier/", "1 OCCU Bauer", "0 @F1@ FAM", "1 HUSB @I1@", "0 TRLR"}, s.Skip(4).ToArray)
+    End Sub
+
 End Class
