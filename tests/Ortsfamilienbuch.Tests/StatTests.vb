@@ -66,4 +66,22 @@ Public Class StatTests
         Assert.Contains("<tr><td>1</td><td>Unterdorf</td><td>1</td><td>0</td></tr>", tr("09"))
         Assert.Contains("<tr><td>1800 bis 1819</td><td>2</td><td>0</td><td>0</td><td>0</td><td>0</td><td></td></tr>", tr("10"))
     End Sub
+
+    ' Child mortality in steps of two years up to age 5: the columns reach "5 J.", so the child that
+    ' died at four is counted beside the one that died at one.
+    <Fact>
+    Public Sub Statistics_ChildMortalityStepsReachTheMaximumAge()
+        Dim f As OFB = OfbTests.Setup(), S As FrmStatistik = OFB.StFrm
+        Dim sOut As String = OfbTests.UseGed({"0 HEAD", "1 CHAR UTF-8",
+            "0 @I1@ INDI", "1 NAME Johann /Maier/", "1 SEX M", "1 FAMS @F1@", "0 @I2@ INDI", "1 NAME Anna /Maier/", "1 SEX F", "1 FAMS @F1@",
+            "0 @I3@ INDI", "1 NAME Peter /Maier/", "1 SEX M", "1 BIRT", "2 DATE 5 FEB 1830", "1 DEAT", "2 DATE 9 MAR 1834", "1 FAMC @F1@",
+            "0 @I4@ INDI", "1 NAME Eva /Maier/", "1 SEX F", "1 BIRT", "2 DATE 9 OCT 1833", "1 DEAT", "2 DATE 1 DEC 1834", "1 FAMC @F1@",
+            "0 @F1@ FAM", "1 HUSB @I1@", "1 WIFE @I2@", "1 MARR", "2 DATE 10 MAY 1828", "1 CHIL @I3@", "1 CHIL @I4@", "0 TRLR"})
+        S.chkChilD.Checked = True : S.nudChilD4.Value = 2
+        Assert.True(f.ReadGed()) : Assert.True(f.AusgabeStart(), OFB.TssText())
+        S.chkChilD.Checked = False : S.nudChilD4.Value = 1
+        Dim r() As String = File.ReadAllLines(Path.Combine(sOut, "s15_" & OFB.sOfbFNam & ".htm")).Where(Function(l) l.Contains("<td>")).ToArray
+        Assert.Equal({"<tr><td></td><td></td><td>1 J.</td><td>3 J.</td><td>5 J.</td></tr>",
+                      "<tr><td>1820 bis 1839</td><td>2 von 2</td><td>0</td><td>1</td><td>1</td></tr>"}, r.Take(2))
+    End Sub
 End Class
