@@ -113,4 +113,26 @@ Public Class OfbTests
         Assert.False(f.ReadGed())
         Assert.Equal("Keine GEDCOM-Datei gewählt.", OFB.TssText())
     End Sub
+
+    ' Aliases read as associations: an ALIA line in the last slot after a record of 30 lines, a
+    ' blank line after a place with the places section on, and a place record ending in a bare MAP.
+    <Fact>
+    Public Sub ReadGedcom_AliasInLastSlotBlankLineAndBareMap_Read()
+        Dim f As OFB = Setup()
+        Dim g As New List(Of String) From {"0 HEAD", "1 CHAR UTF-8", "0 @I1@ INDI", "1 NAME Hans /Kunz/"}
+        For n As Integer = 1 To 28 : g.Add("1 OCCU Bauer " & n) : Next
+        g.AddRange({"0 @I2@ INDI", "1 NAME Eva /Berg/"})
+        For n As Integer = 1 To 27 : g.Add("1 OCCU Magd " & n) : Next
+        g.AddRange({"1 ALIA @I1@", "1 BIRT", "2 PLAC Tal", "", "3 _LOC @L1@", "0 @L1@ _LOC", "1 NAME Tal", "1 MAP", "0 TRLR"})
+        File.WriteAllLines(Path.Combine(Dir, "dorf.ogp"), {"// OFB GEDCOM profile, Version 8.1.5", "grpSpezDefN=010000000000000", "grpRelMeth=00001", "txtRel2=x", "grpStdDef=1101"})
+        OFB.Ofd.TransOfdData("GedProfFile", Path.Combine(Dir, "dorf.ogp"))
+        UseGed(g)
+        OFB.DfOpt.chkPlaces.Checked = True
+        Try
+            Assert.True(f.ReadGed(), OFB.TssText())
+            Assert.Equal(2, OFB.iAnzP)
+        Finally
+            OFB.DfOpt.chkPlaces.Checked = False
+        End Try
+    End Sub
 End Class

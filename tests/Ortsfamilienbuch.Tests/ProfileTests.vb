@@ -24,4 +24,15 @@ Public Class ProfileTests
         Assert.True(f.AusgabeStart(), OFB.TssText())
         Assert.DoesNotContain("Meierhof", File.ReadAllText(Path.Combine(out, "dorf_1.htm")))
     End Sub
+
+    ' Non-marital union method 4 with a value of one field only, as a hand-written profile has it.
+    <Fact>
+    Public Sub NonMaritalMethod4_ShortValue_ProfileRead()
+        Dim f As OFB = OfbTests.Setup()
+        Dim ogp As String = Path.Combine(Path.GetDirectoryName(OfbTests.GedPath()), "dorf.ogp")
+        File.WriteAllLines(ogp, {"// OFB GEDCOM profile, Version 8.1.5", "grpSpezDefN=000001000000000", "grpNonMarMeth=0001", "txtNonMar=_STAT PARTNER", "grpStdDef=1101"})
+        OFB.Ofd.TransOfdData("GedProfFile", ogp) : OFB.Ofd.TransOfdData("DataFile", OfbTests.GedPath())
+        Assert.True(f.ReadGed(), OFB.TssText())
+        Assert.Equal(4, OFB.iAnzP)
+    End Sub
 End Class
