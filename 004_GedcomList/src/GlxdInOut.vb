@@ -157,7 +157,7 @@ Public Class GlxdInOut
   ''' </summary>
   Public Sub WriteGlsdData(ByVal fina As String)
     Dim z As Byte
-    Dim oFiW As IO.StreamWriter
+    Dim oFiW As IO.StreamWriter = Nothing
 
     'Ablosung altes BakFile -> komprimiertes Bac
     TransMaskGlsdData(MskNewS)
@@ -180,6 +180,12 @@ Public Class GlxdInOut
       oFiW.Close()
       GedList.WriteTss(lMb(29))
     Catch ex As Exception
+      If oFiW IsNot Nothing Then
+        Try
+          oFiW.Close()
+        Catch
+        End Try
+      End If
       GedList.WriteTss(lMs(4))
       MessageBox.Show(Base.InsDat(lMb(6), "WriteGlsdData", "StreamWriter", "", "") & ex.Message, lMb(5), MessageBoxButtons.OK, MessageBoxIcon.Error)
       Exit Sub

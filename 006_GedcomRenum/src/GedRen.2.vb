@@ -701,7 +701,7 @@ Partial Public Class GedRen
     End Sub
 
     Public Overloads Sub WriteGnsdData(fina As String)
-        Dim sWriter As StreamWriter
+        Dim sWriter As StreamWriter = Nothing
         Dim byMsk As Byte
 
         TransMaskGnsdData(MskNewN)
@@ -721,6 +721,12 @@ Partial Public Class GedRen
             sWriter.Close()
             WriteTss(lMb(29))
         Catch exc As Exception
+            If sWriter IsNot Nothing Then
+                Try
+                    sWriter.Close()
+                Catch
+                End Try
+            End If
             WriteTss(lMs(4))
             MessageBox.Show(Base.InsDat(lMb(6), "WriteGnsdData", "StreamWriter") & exc.Message, lMb(5), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
