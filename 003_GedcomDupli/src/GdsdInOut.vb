@@ -55,6 +55,7 @@ Public Class GdsdInOut
         Else
             oFiR = New System.IO.StreamReader(fina, System.Text.Encoding.Default)
         End If
+        Try
 
         GedDup.WriteTss("")
         zz = oFiR.ReadLine
@@ -119,7 +120,9 @@ Public Class GdsdInOut
             End If
             zz = oFiR.ReadLine
         End While
-        oFiR.Close()
+        Finally
+            oFiR.Close()
+        End Try
         ' The rewrite takes its values from the controls just filled, so keys that TransData
         ' ignores are dropped from the file.
         If bReadOnly OrElse bOlder360 OrElse bNew311c OrElse bNew3c Then
@@ -139,8 +142,9 @@ Public Class GdsdInOut
         ' The mask is rebuilt from the controls first so the file holds the current screen state.
         TransMaskGdsdData(GedDup.MskNew)
         GedDup.Base.Copy2Bak(fina)
+        Dim oFiW As System.IO.StreamWriter = Nothing
         Try
-            Dim oFiW As New System.IO.StreamWriter(fina, False, System.Text.Encoding.UTF8)
+            oFiW = New System.IO.StreamWriter(fina, False, System.Text.Encoding.UTF8)
             ' The last word of this line is the version ReadGdsdData compares against the constant
             ' "5.1.3". Both must change together.
             oFiW.WriteLine("// " & GedDup.lMs(1) & ", Version 5.1.3")
@@ -152,6 +156,12 @@ Public Class GdsdInOut
             oFiW.Close()
             GedDup.WriteTss(GedDup.lMb(29))
         Catch ex As Exception
+            If oFiW IsNot Nothing Then
+                Try
+                    oFiW.Close()
+                Catch
+                End Try
+            End If
             GedDup.WriteTss(GedDup.lMs(4))
             MessageBox.Show(GedDup.Base.InsDat(GedDup.lMb(6), "WriteGdsdData", "StreamWriter", "", "") & ex.Message,
                             GedDup.lMb(5), MessageBoxButtons.OK, MessageBoxIcon.Error)

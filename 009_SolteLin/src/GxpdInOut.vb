@@ -193,6 +193,7 @@ Public Class GxpdInOut
         Else
             oFiR = New StreamReader(GedDef.sGxpdFile, System.Text.Encoding.Default) ' oder mit Default-Zeichencodierung geöffnet
         End If
+        Try
 
         GedDef.WriteTss("")                                           ' Löscht Tss
 
@@ -248,7 +249,9 @@ Public Class GxpdInOut
             End If
             sLin = oFiR.ReadLine
         Loop
-        oFiR.Close()                                                  ' Schliesst Datei
+        Finally
+            oFiR.Close()                                              ' Schliesst Datei
+        End Try
 
         'Speichern der neuen (aktuellen) Konterfeis um eine gegebenenfalls vorhandene Alte zu sichern.
         If boSave OrElse boNeu OrElse boOwnLocalStruct Then WriteGxpdData()
@@ -260,7 +263,7 @@ Public Class GxpdInOut
 
     Sub WriteGxpdData()
         ' Speichert GxpdFile mit Änderungen in Umgebungsvariablen
-        Dim swW As StreamWriter
+        Dim swW As StreamWriter = Nothing
         Call TransMaskGxpdData(GedDef.MskNew)
         ' The backup is made before the file is overwritten and outside the Try, so a failure here
         ' is not handled below.
@@ -282,6 +285,12 @@ Public Class GxpdInOut
             swW.Close()                                     ' Datei Schließen
             GedDef.WriteTss(GedDef.lMb(29))                           ' gxpd-Datei wurde geschrieben in TsStat und StatusBox
         Catch ex As Exception
+            If swW IsNot Nothing Then
+                Try
+                    swW.Close()
+                Catch
+                End Try
+            End If
             GedDef.WriteTss(GedDef.lMs(4))                            ' Fehler bei Zugriff auf GxpdFile in StatusBox und TssStat
             MessageBox.Show(GedDef.Base.InsDat(GedDef.lMb(6), "WriteGxpdData", "StreamWriter") & ex.Message, GedDef.lMb(5), MessageBoxButtons.OK, MessageBoxIcon.Error) '### C Fehler beim Zugriff auf Datei '{1}' in Methode {0}. Datei wird nicht gespeichert...
         End Try
