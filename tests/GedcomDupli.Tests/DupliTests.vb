@@ -176,6 +176,15 @@ Public Class DupliTests
     End Sub
 
     <Fact>
+    Public Sub SettingsFileWithTooShortFirstLineIsClosedAgain()
+        Frm()
+        Dim sFile As String = Path.Combine(NewDir(), "kurz.gdsd")
+        File.WriteAllText(sFile, "x" & vbCrLf)
+        Assert.ThrowsAny(Of ArgumentOutOfRangeException)(Sub() GedDup.Gdsd.ReadGdsdData(sFile))
+        File.Open(sFile, FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
+    End Sub
+
+    <Fact>
     Public Sub NotDuplicateListAddSaveLoadAndSkip()
         Dim d As String = NewDir()
         Dim f As GedDup = CheckNames(Frm())

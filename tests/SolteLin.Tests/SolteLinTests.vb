@@ -51,6 +51,15 @@ Public Class SolteLinTests
     End Sub
 
     <Fact>
+    Public Sub ProfileWithTooShortFirstLine_IsClosedAgain()
+        Setup()
+        GedDef.sGxpdFile = NewFile("kurz.gxpd")
+        File.WriteAllText(GedDef.sGxpdFile, "x" & vbCrLf)
+        Assert.ThrowsAny(Of ArgumentOutOfRangeException)(Sub() GedDef.Gxpd.ReadGxpdData())
+        File.Open(GedDef.sGxpdFile, FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
+    End Sub
+
+    <Fact>
     Public Sub ProfileList_WrittenBesideTheProfile_AndDeleted()
         Dim frm As GedDef = Setup()
         GedDef.sGxpdFile = NewFile("liste.gxpd")
