@@ -1255,7 +1255,7 @@ Partial Public Class GedRed
         'ToolTip2
         '
         Me.ToolTip2.AutoPopDelay = 10000
-        Me.ToolTip2.InitialDelay = iMaxProb
+        Me.ToolTip2.InitialDelay = 500
         Me.ToolTip2.ReshowDelay = 100
         '
         'cmdEditList
