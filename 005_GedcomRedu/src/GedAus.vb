@@ -556,14 +556,16 @@ Public Class GedAus
                         Dim b1 As Boolean = GedRed.boDateYYYY
                         GedRed.boDateYYYY = False
                         If GedRed.boFiNaTmp Then GedAusTmp()
+                        Dim nNote As Integer = sBuff.Take(iBuff).Count(Function(s) s.StartsWith("1 NOTE"))
                         i1 = GedRed.Text.IndexOf("  - ")
                         If i1 > -1 Then
                             GedRed.Base.HeaderAddInfoS(sBuff, iBuff, GedRed.Base.InsDat(GedRed.lMb(51), GedRed.Text.Insert(i1, " V " & GedRed.PgmVer), "", "", ""), GedRed.Base.InsDat(GedRed.lMb(52), GedRed.sGedFiNaO, GedRed.cmbGrsdDatei.Text, "", ""))
                         Else
                             GedRed.Base.HeaderAddInfoS(sBuff, iBuff, GedRed.Base.InsDat(GedRed.lMb(51), GedRed.Text & "  - V " & GedRed.PgmVer, "", "", ""), GedRed.Base.InsDat(GedRed.lMb(52), GedRed.sGedFiNaO, GedRed.cmbGrsdDatei.Text, "", ""))
                         End If
-                        ' Counts the two lines added to sBuff by HeaderAddInfoS.
-                        iBuff += 2
+                        ' Counts the two lines added to sBuff by HeaderAddInfoS for each header NOTE, or
+                        ' for the new NOTE.
+                        iBuff += 2 * Math.Max(1, nNote)
                         l()
                         GedRed.boDateYYYY = b1
                     Case "I"c ' INDI
@@ -691,6 +693,8 @@ Public Class GedAus
                 iBuff += 1
             End If
             s0 = oFiR.ReadLine()
+            ' A file without trailer still gets its last record handled; the added line is not counted.
+            If s0 Is Nothing AndAlso cRtyp <> "T"c Then s0 = "0 TRLR" : GedRed.iCntGed -= 1
         Loop
         ' The last buffered record, normally TRLR, is handled here, and unknown records are
         ' written before it.
