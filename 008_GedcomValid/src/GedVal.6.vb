@@ -118,6 +118,8 @@ Partial Friend Class GedVal
                 End If
             End If
             sLine = oFiR.ReadLine
+            ' A file without trailer still gets its last record handled; the added line is not counted.
+            If sLine Is Nothing AndAlso cTyp <> "T" Then sLine = "0 TRLR" : iCntOrg -= 1
         Loop
         ' Writes the last buffered record, normally the trailer.
         If aBuff.Count > 0 Then GedAusBuff()
