@@ -130,7 +130,7 @@ Public Class GvsdInOut
             ' Versions compare as text, character by character, on the last space-separated word
             ' of the header line. The order is right only while each version part is a single
             ' digit: "4.1.3" is below "4.2.2" because '1' sorts before '2'.
-            If "4.2.2" > dat1.Substring(1 + dat1.LastIndexOf(" ")).Substring(0, 5) Then
+            If "4.2.2" > dat1.Substring(1 + dat1.LastIndexOf(" ")).PadRight(5, " "c).Substring(0, 5) Then
                 'gvsd-Version ist zu alt
                 dat1 = GedVal.Base.InsDat(GedVal.lMb(3), fina, "", "", "")
                 Windows.Forms.MessageBox.Show(dat1, GedVal.Base.InsDat(GedVal.lMb(21), "gvsd", "", "", ""), Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Warning)
@@ -173,6 +173,7 @@ Public Class GvsdInOut
         bConvert4_4_3 = "4.4.3a" > dat1.Substring(1 + dat1.LastIndexOf(" ")).PadRight(6, " "c)
 
         'alle Parameter einlesen
+        Try
         While Not dat1 Is Nothing
             ' Leerzeilen und Kommentare ignorieren
             If dat1.Length > 0 AndAlso Not dat1.StartsWith("//") Then
@@ -206,7 +207,9 @@ Public Class GvsdInOut
             End If
             dat1 = oFiR.ReadLine()
         End While
-        oFiR.Close()
+        Finally
+            oFiR.Close()
+        End Try
 
         'Datums-Schalter aus DuplOpt übernehmen
         If sOtoc0 <> "" Then
@@ -254,8 +257,8 @@ Public Class GvsdInOut
         GedVal.Base.Copy2Bak(fina)
 
         ' Kopfdatensätze und Konfigdaten schreiben
+        Dim oFiw As System.IO.StreamWriter = Nothing
         Try
-            Dim oFiw As System.IO.StreamWriter
             ' Encoding.UTF8 writes a byte order mark at the start of the file.
             oFiw = New System.IO.StreamWriter(fina, False, System.Text.Encoding.UTF8)
             ' ReadGvsdData reads the version as the text after the last space of this first line,
@@ -274,6 +277,12 @@ Public Class GvsdInOut
             ' error branch.
             GedVal.WriteTss(GedVal.lMb(29))
         Catch ex As Exception
+            If oFiw IsNot Nothing Then
+                Try
+                    oFiw.Close()
+                Catch
+                End Try
+            End If
             GedVal.WriteTss(GedVal.lMs(4))
             Windows.Forms.MessageBox.Show(GedVal.Base.InsDat(GedVal.lMb(6), "WriteGvsdData", "StreamWriter", "", "") & ex.Message, GedVal.lMb(5), Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
         End Try
