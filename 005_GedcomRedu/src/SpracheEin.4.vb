@@ -22,6 +22,7 @@ Partial Public Class SpracheEin
         End If
 
         SR = New IO.StreamReader(LngDatei, System.Text.Encoding.Default)
+        Try
         strRow = SR.ReadLine
         Do Until strRow Is Nothing
             If strRow.StartsWith("//") OrElse strRow.StartsWith(" ") OrElse strRow.Length = 0 Then
@@ -56,7 +57,9 @@ Partial Public Class SpracheEin
             End If
             strRow = SR.ReadLine
         Loop
-        SR.Close()
+        Finally
+            SR.Close()
+        End Try
     End Sub
 
 End Class

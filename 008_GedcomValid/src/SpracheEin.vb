@@ -46,6 +46,7 @@ Public Class SpracheEin
 
         ' Daten aus Sprache-Datei in Array einlesen
         srSr = New IO.StreamReader(sFi, System.Text.Encoding.UTF8)
+        Try
         ' The file is read as UTF-8 unless a byte order mark says otherwise. ReadLine returns
         ' Nothing at end of file, which ends the loop.
         sLine = srSr.ReadLine
@@ -128,10 +129,12 @@ Public Class SpracheEin
             End If
             sLine = srSr.ReadLine
         End While
+        Finally
+            srSr.Close()
+        End Try
         ' The block below copies captions that LngFrmTextBuild has just set, so it must stay after
         ' the read loop. A caption whose key is missing from the file gives whatever text the
         ' control had before.
-        srSr.Close()
 
 
         ' Datumsbeschreibung in Checkbutton vorbesetzen
