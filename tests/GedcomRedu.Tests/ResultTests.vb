@@ -15,6 +15,26 @@ Public Class ResultTests
     End Sub
 
     <Fact>
+    Public Sub Header_TwoNotesKeepAllHeaderLines()
+        ' A 28-line header with two notes: each NOTE gets the two info lines, and the lines after the notes stay.
+        Dim d As String = Fx.Dir(), sCont As String = String.Concat(Enumerable.Repeat("2 CONT Zeile|", 10))
+        File.WriteAllText(Path.Combine(d, "test.ged"), Fx.Ged.Replace("1 CHAR UTF-8|", "1 NOTE Erste|" & sCont & "1 NOTE Zweite|" & sCont & "1 CHAR UTF-8|1 LANG German|").Replace("|", vbCrLf) & vbCrLf, New UTF8Encoding(True))
+        Dim s As String = Fx.Redu(d, "SelectLoc=10000000000¤1Bern*¤1")
+        Dim h() As String = s.Substring(0, s.IndexOf("0 @")).Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        Assert.Equal(32, h.Length)
+        Assert.Equal({"1 CHAR UTF-8", "1 LANG German"}, h.Skip(30))
+    End Sub
+
+    <Fact>
+    Public Sub FileWithoutTrailer_LastRecordIsReducedToo()
+        ' The unused source @S2@ is the last record and no 0 TRLR follows: it is left out all the same.
+        Dim d As String = Fx.Dir()
+        File.WriteAllText(Path.Combine(d, "test.ged"), Fx.Ged.Replace("|0 TRLR", "").Replace("|", vbCrLf) & vbCrLf, New UTF8Encoding(True))
+        Dim s As String = Fx.Redu(d, "SelectLoc=10000000000¤1Bern*¤1")
+        Assert.Contains("0 @S1@ SOUR", s) : Assert.DoesNotContain("@S2@", s)
+    End Sub
+
+    <Fact>
     Public Sub Media_FileTagUnchangedWithoutCopy()
         Dim d As String = Fx.Dir()
         File.WriteAllText(Path.Combine(d, "test.ged"), Fx.Ged.Replace("1 FILE foto.jpg", "1 FILE bilder/foto.jpg").Replace("|", vbCrLf) & vbCrLf, New UTF8Encoding(True))

@@ -59,6 +59,14 @@ Public Class GedcomValidTests
     End Sub
 
     <Fact>
+    Public Sub FileWithoutTrailerChecksItsLastRecord()
+        ' The family is the last record and no 0 TRLR follows: its child-after-death conflict is still found.
+        Dim frm As GedVal = Setup(Ged.Take(Array.IndexOf(Ged, "0 @S1@ SOUR")).ToArray)
+        frm.ValidGed()
+        Assert.Contains("30: Geburt Kind nach Tod Mutter - 1", File.ReadAllText(GedVal.sLogFile))
+    End Sub
+
+    <Fact>
     Public Sub DateReportAndSteppingThroughConflicts()
         Dim frm As GedVal = Validated()
         Run(frm, "CmdStepDa_Click", frm.cmdAddDa1, EventArgs.Empty)

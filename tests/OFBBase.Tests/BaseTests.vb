@@ -75,6 +75,12 @@ Public Class FileTests
     End Sub
 
     <Fact>
+    Public Sub Ansel2Ansi_LWithStrokeAndRingAboveKeepTheirLetters()
+        Assert.Equal("Lódz Pawel", Ansel2Ansi(Chr(&HA1) & Chr(&HE2) & "odz Pawe" & Chr(&HB1)))
+        Assert.Equal("Ångström", Ansel2Ansi(Chr(&HEA) & "Angstr" & Chr(&HE8) & "om"))
+    End Sub
+
+    <Fact>
     Public Sub Umlaut2Duden_And_RemMultBlank()
         Assert.Equal("Muller", Umlaut2Duden("Müller"))
         Assert.Equal("a b c", RemMultBlank("a  b" & ChrW(160) & ChrW(160) & "c"))
