@@ -1227,6 +1227,7 @@ Partial Public Class GedEin
                         ' so it is read like other ASSO entries.
                         If boAlia AndAlso s1.IndexOf("1 ALIA @") > -1 Then
                             s1 = s1.Replace(" ALIA @", " ASSO @")
+                            If iBuff + 1 > UBound(sBuff) Then iMaxBuf += 30 : ReDim Preserve sBuff(iMaxBuf)
                             sBuff(iBuff) = s1
                             sBuff(iBuff + 1) = "2" & sRelaRole & " Alias"
                             iBuff += 2
