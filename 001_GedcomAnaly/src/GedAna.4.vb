@@ -589,8 +589,8 @@ Partial Public Class GedAna
             Exit Sub
         End If
         ' Takes the text after the last space of the first line and compares its first 5
-        ' characters with sOldVers. That token must have at least 5 characters.
-        If sOldVers > sBuffer.Substring(1 + sBuffer.LastIndexOf(" ")).Substring(0, 5) Then ' Vergleich alte Version UTF8
+        ' characters with sOldVers. A shorter token is padded with blanks, so it counts as old.
+        If sOldVers > sBuffer.Substring(1 + sBuffer.LastIndexOf(" ")).PadRight(5, " "c).Substring(0, 5) Then ' Vergleich alte Version UTF8
             sBuffer = Base.InsDat(lMb(3), fina)
             MessageBox.Show(sBuffer, Base.InsDat(lMb(21), "gasd"),
                             MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -106,7 +106,7 @@ Public Class GlxdInOut
     ' The text after the last space of the first line is the version that WriteGlsdData puts
     ' there. Its first five characters are compared as text, so "1.1.1" is refused and "2.0.1c"
     ' (read as "2.0.1") passes. A refused file is closed without changing any dialog value.
-    If "1.1.2" > h.Substring(1 + h.LastIndexOf(" ")).Substring(0, 5) Then
+    If "1.1.2" > h.Substring(1 + h.LastIndexOf(" ")).PadRight(5, " "c).Substring(0, 5) Then
       h = Base.InsDat(lMb(3), fina, "", "", "")
       MessageBox.Show(h, Base.InsDat(lMb(21), "glsd", "", "", ""), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
       oFiR.Close()
