@@ -30,6 +30,7 @@ Public Class GedEin
 
   Public Sub ReadGedData()
     Dim sI As String
+    Dim boNoTrlr As Boolean
 
     'Initialisierungen
     aHttpFtpTxt.Clear()
@@ -155,7 +156,10 @@ Public Class GedEin
         If bRtyp <> 98 Then CheckTag(Base.GetTag(sI))
       End If
       sI = oFiR.ReadLine
+      ' A file without trailer still gets its last record analysed; the added line is not counted.
+      If sI Is Nothing AndAlso bRtyp <> 99 Then sI = "0 TRLR" : boNoTrlr = True
     Loop
+    If boNoTrlr Then iCntGed -= 1
     iBuff = aBuff.Count
     ' Saves the last analysed type. The record still buffered (normally TRLR) is not analysed.
     If iRecAlt > -1 Then TransArr2Ori(iRecAlt)
@@ -165,7 +169,7 @@ Public Class GedEin
 
     ' The file counts as incomplete unless the last level-0 line was "0 TRLR"; a record after TRLR
     ' also triggers this.
-    If bRtyp <> 99 Then
+    If bRtyp <> 99 OrElse boNoTrlr Then
       iLogG += 1
       GedAna.WriteOut(lMb(94), "¤"c) 'Datei unvollständig 
     End If

@@ -151,6 +151,8 @@ Partial Public Class GedcomConverterForm
             End If
 
             sRec = GedEinAll()
+            ' A file without trailer still gets place data in its last record.
+            If sRec Is Nothing AndAlso cTyp <> "T"c Then sRec = "0 TRLR"
 
         End While
 

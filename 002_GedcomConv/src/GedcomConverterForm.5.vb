@@ -243,6 +243,8 @@ Partial Public Class GedcomConverterForm
       End If
 
       sBuff = _inputFileReader.ReadLine
+      ' A file without trailer still gets its last record checked.
+      If sBuff Is Nothing AndAlso bRtyp <> 99 Then sBuff = "0 TRLR"
     Loop
 
     ' The last buffered record, normally the trailer, has no following level-0 line, so it is
