@@ -202,6 +202,22 @@ Public Class GedcomListTests
         Assert.Equal("Color [Pink]", frm.txtGxpdDatei.BackColor.ToString)
     End Sub
 
+    ' A family of 30 lines leaves the buffer one slot short; an alias in the next record's 30th line
+    ' then needs two slots.
+    <Fact>
+    Public Sub Alias_InLastSlotAfterThirtyLineFamily()
+        Dim frm As GedList = Setup("SelectOpt", "10100000000000;00;00;5")
+        Dim fam As New List(Of String) From {"0 @F3@ FAM", "1 HUSB @I5@"}
+        Dim ind As New List(Of String) From {"0 @I6@ INDI", "1 NAME Otto /Alias/", "1 SEX M"}
+        For i As Integer = 1 To 28 : fam.Add("1 NOTE f" & i) : Next
+        For i As Integer = 1 To 26 : ind.Add("1 NOTE i" & i) : Next
+        ind.Add("1 ALIA @I1@")
+        File.WriteAllLines(Path.Combine(Dir, "test.ged"), Ged.Take(Ged.Length - 3).Concat(fam).Concat(ind).Concat(Ged.Skip(Ged.Length - 3)))
+        File.WriteAllLines(Path.Combine(Dir, "test.gxpd"), {"// GEDCOM-Profil, Version 3.3.1", "grpSpezDef=1000000", "grpRelaMeth=0001", "rdbChr=2"})
+        frm.StartList()
+        Assert.True(File.Exists(Path.Combine(Dir, "list", "test_test.csv")))
+    End Sub
+
     <Fact>
     Public Sub Browser_WithoutListReportsMissingFile()
         Dim frm As GedList = Setup()
