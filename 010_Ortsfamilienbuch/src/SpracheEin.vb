@@ -67,6 +67,7 @@ Partial Public Class SpracheEin
             End If
 
             sr = New StreamReader(sLngFil(k), Encoding.UTF8)
+            Try
             line = sr.ReadLine()
 
             Do Until line Is Nothing
@@ -156,7 +157,9 @@ Partial Public Class SpracheEin
                 End If
                 line = sr.ReadLine()
             Loop
-            sr.Close()
+            Finally
+                sr.Close()
+            End Try
 
             ' The output text is only rebuilt when this call loads the output file alone.
             If iTyp = 1 Then
