@@ -73,9 +73,10 @@ Public Class FrmNaming
         Base.CheckAndConvert2Utf8N(sOndFile, True)
         ' Einlesen Benennungsdatei
         Dim ReadStr As New StreamReader(sOndFile, System.Text.Encoding.Default)
+        Try
         ' The first line must end with the version after its last space. PutNamData writes such a
         ' header, so files saved here are read back as the current version.
-        sSou = ReadStr.ReadLine
+        sSou = If(ReadStr.ReadLine, "")
         sSouKey = sSou.Substring(sSou.LastIndexOf(" ") + 1)
         sSouVal = PgmVers
         ' Both strings are padded to the same length before the ordinal comparison. For example,
@@ -97,7 +98,7 @@ Public Class FrmNaming
         End If
         ' Files below 7.1.4 are refused outright and boOgpOk is cleared. Only the first five
         ' characters of the version take part in this test.
-        If "7.1.4" > sSou.Substring(sSou.LastIndexOf(" ") + 1).Substring(0, 5) Then
+        If "7.1.4" > sSou.Substring(sSou.LastIndexOf(" ") + 1).PadRight(5, " "c).Substring(0, 5) Then
             ReadStr.Close()
             sSou = Base.InsDat(lMb(3), sOndFile, "", "", "")
             MessageBox.Show(sSou, Base.InsDat(lMb(21), "ond", "", "", ""), MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -405,7 +406,9 @@ Public Class FrmNaming
             sSou = ReadStr.ReadLine
         Loop
 
-        ReadStr.Close()
+        Finally
+            ReadStr.Close()
+        End Try
         ' Any applied upgrade, or Base.IsLastSaveOlderThan returning true, rewrites the file. It
         ' is written from the in-memory arrays with the current version header, so the same
         ' upgrades do not run again on the next load.
