@@ -20,6 +20,7 @@ Partial Public Class GedRed
         If File.Exists(sListFile) Then File.Delete(sListFile)
         ' With Encoding.UTF8 the writer puts a byte order mark at the start of the file.
         oFiWl = New StreamWriter(sListFile, False, Encoding.UTF8)
+        Try
 
         ' CStr(Now) uses the current culture, so the time format in the header follows the user's
         ' regional settings.
@@ -466,7 +467,9 @@ Partial Public Class GedRed
         ' The closing marker is written before Close, which flushes the writer. The status message
         ' naming the file follows only after the file is closed.
         oFiWl.WriteLine("*****")
-        oFiWl.Close()
+        Finally
+            oFiWl.Close()
+        End Try
         WriteTss(Base.InsDat(lMb(84), sListFile, "", "", ""))
     End Sub
 
