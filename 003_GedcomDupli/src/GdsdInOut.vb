@@ -68,7 +68,7 @@ Public Class GdsdInOut
         End If
         ' The version is the last space-separated word of the first line, compared as text
         ' character by character. Files below 4.1.4 are refused outright.
-        If "4.1.4" > zz.Substring(1 + zz.LastIndexOf(" ")).Substring(0, 5) Then
+        If "4.1.4" > zz.Substring(1 + zz.LastIndexOf(" ")).PadRight(5, " "c).Substring(0, 5) Then
             zz = GedDup.Base.InsDat(GedDup.lMb(3), fina, "", "", "")
             MessageBox.Show(zz, GedDup.Base.InsDat(GedDup.lMb(21), "gdsd", "", "", ""), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             oFiR.Close()

@@ -622,7 +622,7 @@ Partial Public Class GedRen
             sReader.Close()
             Exit Sub
         End If
-        If sOldVers > sZeile.Substring(1 + sZeile.LastIndexOf(" ")).Substring(0, 5) Then
+        If sOldVers > sZeile.Substring(1 + sZeile.LastIndexOf(" ")).PadRight(5, " "c).Substring(0, 5) Then
             sReader.Close()
             sTxt = Base.InsDat(lMb(3), fina)
             MessageBox.Show(sTxt, Base.InsDat(lMb(21), "gnsd"), MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -208,8 +208,8 @@ Public Class GxpdInOut
 
         ' The version is taken from the first five characters after the last space of the first
         ' line, e.g. "// ..., Version 4.1.1" gives "4.1.1". Fewer than five characters there
-        ' throw.
-        sTxt = sLin.Substring(1 + sLin.LastIndexOf(" ")).Substring(0, 5)                       ' aus Kommentar Versionsangabe Piktogramme herausziehen
+        ' are padded with spaces.
+        sTxt = sLin.Substring(1 + sLin.LastIndexOf(" ")).PadRight(5, " "c).Substring(0, 5)                       ' aus Kommentar Versionsangabe Piktogramme herausziehen
         ' Versions are compared as strings, so this check only holds while each part of a version
         ' stays a single digit.
         If "3.0.0" > sTxt Then                                        ' Prüfung ob Version der gxpd.xml passt
