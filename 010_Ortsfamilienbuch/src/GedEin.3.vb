@@ -471,6 +471,8 @@ Partial Public Class GedEin
             Else : BufferFill_Conc(sTmp)
             End If
             sTmp = oGedR.ReadLine
+            ' A file without trailer still gets its last record written.
+            If sTmp Is Nothing AndAlso cRtyp <> "T"c Then sTmp = "0 TRLR"
         Loop
         oGedR.Close()
 
