@@ -179,8 +179,8 @@ Public Class DupliTests
     Public Sub SettingsFileWithTooShortFirstLineIsClosedAgain()
         Frm()
         Dim sFile As String = Path.Combine(NewDir(), "kurz.gdsd")
-        File.WriteAllText(sFile, "x" & vbCrLf)
-        Assert.ThrowsAny(Of ArgumentOutOfRangeException)(Sub() GedDup.Gdsd.ReadGdsdData(sFile))
+        File.WriteAllText(sFile, "// 4.2" & vbCrLf)
+        GedDup.Gdsd.ReadGdsdData(sFile)
         File.Open(sFile, FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
     End Sub
 

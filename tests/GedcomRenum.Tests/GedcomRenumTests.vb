@@ -114,6 +114,16 @@ Public Class GedcomRenumTests
         Assert.Equal("I", frm.txtIndiMark.Text) : Assert.Equal(1D, frm.nudIndiStart.Value)
     End Sub
 
+    ' A version of fewer than five characters is compared padded, so the file is read.
+    <Fact>
+    Public Sub SettingsFileWithShortVersionIsRead()
+        Dim frm As GedRen = Setup("RenumI=10¤2;0100;1;5¤K¤0")
+        Dim sFile As String = Path.Combine(Path.GetDirectoryName(GedRen.sDatFile), "kurz.gnsd")
+        File.WriteAllText(sFile, "// GedcomRenum Steuerdatei, Version 3.2" & vbLf & "RenumI=10¤2;0100;1;7¤K¤0" & vbLf)
+        Run(frm, "ReadGnsdData", sFile)
+        Assert.Equal(7D, frm.nudIndiStart.Value)
+    End Sub
+
     <Fact>
     Public Sub ReadyCheckNeedsARecordTypeAndDistinctMarks()
         Dim frm As GedRen = Setup("RenumI=00¤1;1011;1;1¤I¤0" & vbLf & "RenumFNSRL=000000¤1;1;1;1;1;1¤N;S;R;L;F;O")

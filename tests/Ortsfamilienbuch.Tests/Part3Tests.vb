@@ -158,6 +158,30 @@ Public Class Part3Tests
         Assert.Equal("Jänner", OFB.sMonT(0))
     End Sub
 
+    ' Job 3: an empty .ond is refused with the version message and closed again.
+    <Fact>
+    Public Sub Naming_EmptyOndIsRefusedAndClosed()
+        Setup()
+        Dim sOnd As String = Path.Combine(Dir, "leer.ond")
+        File.WriteAllText(sOnd, "")
+        OFB.sOndFile = sOnd
+        Dim sMsg As String = ""
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim a(Application.OpenForms.Count - 1) As Form : CType(Application.OpenForms, System.Collections.ICollection).CopyTo(a, 0)
+                               For Each o As Form In a
+                                   If o.GetType.Name <> "MessageBoxForm" Then Continue For
+                                   t.Stop() : sMsg = CStr(o.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o))
+                                   o.DialogResult = DialogResult.OK
+                               Next
+                           End Sub
+        t.Start()
+        OFB.NaFrm.GetNamData()
+        t.Stop()
+        Assert.Contains("leer.ond", sMsg)
+        File.Open(sOnd, FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
+    End Sub
+
     ' Job 3: the phonetic sort order of the main window and the list file it writes: sound-alike
     ' surnames share one code, each name once.
     <Fact>

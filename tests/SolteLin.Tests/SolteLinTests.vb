@@ -54,8 +54,8 @@ Public Class SolteLinTests
     Public Sub ProfileWithTooShortFirstLine_IsClosedAgain()
         Setup()
         GedDef.sGxpdFile = NewFile("kurz.gxpd")
-        File.WriteAllText(GedDef.sGxpdFile, "x" & vbCrLf)
-        Assert.ThrowsAny(Of ArgumentOutOfRangeException)(Sub() GedDef.Gxpd.ReadGxpdData())
+        File.WriteAllText(GedDef.sGxpdFile, "// 4.2" & vbCrLf)
+        GedDef.Gxpd.ReadGxpdData()
         File.Open(GedDef.sGxpdFile, FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
     End Sub
 
