@@ -221,6 +221,8 @@ Partial Public Class Convert
                 aBuff.Add(sTxt)
             End If
             sTxt = ReadGedLine() 'sZeile einlesen
+            ' A file without trailer still gets its last record converted.
+            If sTxt Is Nothing AndAlso cRtyp <> "T"c Then sTxt = "0 TRLR"
             ' Each line must be a single digit, a space, then an uppercase letter, "_" or "@". "10
             ' CONT" fails, so levels above 9 stop the run. An empty line equals Nothing here,
             ' skips the check and is dropped by the length test.

@@ -484,7 +484,7 @@ Partial Public Class GedcomConverterForm
                 ' must not read again.
                 boFw = False
 
-                While sRec(0) >= "2"
+                While sRec IsNot Nothing AndAlso sRec(0) >= "2"
 
                     Base.SplitTagMerkmal(sTag, sMerk, sRec, True)
 
