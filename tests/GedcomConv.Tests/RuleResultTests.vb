@@ -38,4 +38,14 @@ Partial Public Class ConvTests
         Assert.Equal({"0 @I1@ INDI", "1 NAME Hans /Meier/", "1 OCCU Bauer", "0 @F1@ FAM", "1 HUSB @I1@", "0 TRLR"}, s.Skip(4).ToArray)
     End Sub
 
+    ' A file without trailer whose last person ends in an ASSO block with an event number: the reading
+    ' of the associations stopped with an exception, and the last record was left unconverted.
+    <Fact>
+    Public Sub Evn2Asso_FileWithoutTrailer_LastRecordConverted()
+        Dim s() As String = Convert("asso", "0 HEAD|1 CHAR UTF-8|0 @I1@ INDI|1 NAME Hans /Meier/|1 BIRT|2 _EVN 1|" &
+            "0 @I2@ INDI|1 NAME Karl /Zeuge/|1 ASSO @I1@|2 RELA Zeuge _EVN 1", "StruktOpt121=0¤0¤1")
+        Assert.Equal({"0 @I1@ INDI", "1 NAME Hans /Meier/", "1 BIRT", "2 ASSO @I2@", "3 RELA Witness", "0 @I2@ INDI",
+                      "1 NAME Karl /Zeuge/", "0 TRLR"}, s.Skip(4).ToArray)
+    End Sub
+
 End Class
