@@ -58,7 +58,7 @@ Partial Public Class GedAna
 
     ''' <summary>
     ''' Clears the Shared counters and lists of an earlier run and builds the option flags and code
-    ''' tables that the reader (GedEin) and the markers (GedAna.5-13) read.
+    ''' tables that the reader (GedEin) and the markers (GedAna.Mark*.vb) read.
     ''' </summary>
     Private Sub InitAnalData()
         Dim bo7 As Boolean = CBool(boGedVers7)
