@@ -1,4 +1,0 @@
-Partial Public Class GedList
-    Inherits System.Windows.Forms.Form
-
-End Class
