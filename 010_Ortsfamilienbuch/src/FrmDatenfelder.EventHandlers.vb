@@ -316,7 +316,7 @@ Partial Public Class FrmDatenfelder
         sNam = Nothing
         Select Case cmbDatGrp.SelectedIndex
             Case 0 : n = OFB.bAnzOutI : sNam = {chkHofname, chkKarteiNr, chkLebensOrt, chkBuergOrt, chkAusbild, chkBeruf, chkQuelleP, chkReligion, chkDivers,
-                chkSpGrpPers, chkStdAtt, chkStdEvePers, chkStdLds, chkKommPers, chkAdresse}.Select(Function(c) c.Text).ToArray : Return OFB.bOutIo ' fields 1-15 as dfI (OFB.12.vb)
+                chkSpGrpPers, chkStdAtt, chkStdEvePers, chkStdLds, chkKommPers, chkAdresse}.Select(Function(c) c.Text).ToArray : Return OFB.bOutIo ' fields 1-15 as dfI (OFB.OptionTransfer.vb)
             Case 1 : n = OFB.bAnzOutF : sNam = {chkSpGrpEhe, chkStdLds, chkStdEveEhe, chkQuelleE, chkKommEhe, chkAdresseF}.Select(Function(c) c.Text).ToArray : Return OFB.bOutFo ' as dfF
             Case 2 : n = OFB.bIattr : sNam = OFB.sIattr : Return OFB.bOutIao
             Case 3 : n = OFB.bIeven : sNam = OFB.sIeven : Return OFB.bOutIeo

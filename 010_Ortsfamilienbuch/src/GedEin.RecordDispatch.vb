@@ -743,7 +743,7 @@ Partial Public Class GedEin
         If iRecMedX > 0 Then TransObjeMedX2IF("I"c)
     End Sub
 
-    ' True when sTag is the level-1 tag of a special group of kind grp (bSgI/bSgF, GedEin.2).
+    ' True when sTag is the level-1 tag of a special group of kind grp (bSgI/bSgF, GedEin.TagProfileInit.vb).
     Private Function IsSpGrp(ByVal sTag As String, ByVal bSg(,) As Integer, ByVal sTdef(,) As String, ByVal grp As Integer) As Boolean
         For j As Integer = 0 To 7
             If bSg(j, 0) = grp AndAlso sTdef(j, 0) = sTag Then Return True

@@ -1,4 +1,0 @@
-Partial Class FrmPrintOpt
-    Inherits System.Windows.Forms.Form
-
-End Class

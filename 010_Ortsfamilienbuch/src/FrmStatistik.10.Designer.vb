@@ -1,4 +1,0 @@
-Partial Class FrmStatistik
-    Inherits System.Windows.Forms.Form
-
-End Class
