@@ -38,7 +38,7 @@ Public Class GedAnaTests
     End Function
 
     <Fact>
-    Public Sub Job1_AnalyseWritesTagStatisticsToLogAndList()
+    Public Sub AnalyseWritesTagStatisticsToLogAndList()
         Dim sLog As String = Analyse("family.ged", Ged)
         Assert.Matches("(?m)^\s+2\s+INDI\r?$", sLog)
         Assert.Matches("(?m)^\s+2\s+INDI\.NAME xxx\r?$", sLog)
@@ -49,7 +49,7 @@ Public Class GedAnaTests
     End Sub
 
     <Fact>
-    Public Sub Job1_MarksAndCodeChecksFollowTheGedcomRules()
+    Public Sub MarksAndCodeChecksFollowTheGedcomRules()
         f.TransData("MarkOption", "1000100001")
         Dim sLog As String = Analyse("marks.ged", Ged.Replace("1 SEX F", "1 SEX Q|1 _FOO bar").Replace("1 NAME Anna /Beispiel/", "1 NAME"))
         Assert.Matches("(?m)U\s+INDI\.SEX Q\r?$", sLog)
@@ -58,7 +58,7 @@ Public Class GedAnaTests
     End Sub
 
     <Fact>
-    Public Sub Job1_DatesAndFileErrorsAreListed()
+    Public Sub DatesAndFileErrorsAreListed()
         Dim sLog As String = Analyse("dates.ged", Ged.Replace("2 DATE 12 MAR 1875", "2 DATE 32 FOO 1875").Replace("|0 TRLR", "||0 @X1@ _LOC"))
         Assert.Matches("1\s+ABT xxx", sLog)
         Assert.Matches("1\s+BET xxx AND xxx", sLog)
@@ -68,7 +68,7 @@ Public Class GedAnaTests
     End Sub
 
     <Fact>
-    Public Sub Job1_OptionsAddRecordLayoutIdsAndTagNamesAndSkipTags()
+    Public Sub OptionsAddRecordLayoutIdsAndTagNamesAndSkipTags()
         f.TransData("AnalyOption", "111101010111")
         f.TransData("SortOption", "010")
         f.TransData("SpecOption", "1000000010")
@@ -84,7 +84,7 @@ Public Class GedAnaTests
     End Sub
 
     <Fact>
-    Public Sub Job1_NoFileChosenStopsBeforeAnyLog()
+    Public Sub NoFileChosenStopsBeforeAnyLog()
         f.TransData("GedFile", Path.Combine(Dir, "missing.ged"))
         Handler("CmdAnal_Click")
         Assert.True(GedAna.boGedErr)
@@ -93,7 +93,7 @@ Public Class GedAnaTests
     End Sub
 
     <Fact>
-    Public Sub Job2_GasdSavesLoadsAndResetsTheOptions()
+    Public Sub GasdSavesLoadsAndResetsTheOptions()
         Dim sGasd As String = Path.Combine(Dir, "opt.gasd")
         f.TransData("GedFile", WriteGed("opt.ged", Ged))
         f.TransData("SortOption", "011")
@@ -110,7 +110,7 @@ Public Class GedAnaTests
     End Sub
 
     <Fact>
-    Public Sub Job3_GdzIsUnpackedAndItsHeadIsReadable()
+    Public Sub GdzIsUnpackedAndItsHeadIsReadable()
         Dim sGdz As String = Path.Combine(Dir, "pack.gdz")
         File.Delete(sGdz)
         Using z = IO.Compression.ZipFile.Open(sGdz, IO.Compression.ZipArchiveMode.Create)
@@ -127,7 +127,7 @@ Public Class GedAnaTests
     End Sub
 
     <Fact>
-    Public Sub Job4_ShowMarkListsTheMarksFound()
+    Public Sub ShowMarkListsTheMarksFound()
         f.TransData("MarkOption", "1000100000")
         Analyse("show.ged", Ged.Replace("1 SEX F", "1 SEX Q"))
         Handler("CmdMark_Click")
@@ -138,7 +138,7 @@ Public Class GedAnaTests
     End Sub
 
     <Fact>
-    Public Sub Job5_LogIsDeletedAndTheButtonsSwitchOff()
+    Public Sub LogIsDeletedAndTheButtonsSwitchOff()
         Analyse("del.ged", Ged)
         Handler("CmdDelLog_Click")
         Assert.False(File.Exists(Path.Combine(Dir, "del_ana.log")))
@@ -146,7 +146,7 @@ Public Class GedAnaTests
     End Sub
 
     <Fact>
-    Public Sub Job1_HeadSourceDataDateTakesTimeButNoAddressLine()
+    Public Sub HeadSourceDataDateTakesTimeButNoAddressLine()
         f.TransData("MarkOption", "1000100001")
         f.TransData("AnalyOption", "0")
         Dim sLog As String = Analyse("headdate.ged", Ged.Replace("1 GEDC|", "1 SOUR Prog|2 DATA Daten|3 DATE 1 JAN 2000|4 TIME 12:00|4 CITY X|1 GEDC|"))

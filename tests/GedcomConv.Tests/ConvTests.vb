@@ -48,7 +48,7 @@ Public Class ConvTests
         Run("GcsdLade", "B"c)
     End Sub
 
-    ' Job 1: a GEDCOM is converted with a rule set loaded from a definition file.
+    ' A GEDCOM is converted with a rule set loaded from a definition file.
     <Fact>
     Public Sub Convert_WithRuleSet_WritesFileAndLog()
         Dim sGed As String = Fresh("tree.ged", GED)
@@ -117,7 +117,7 @@ Public Class ConvTests
                       "1 WIFE @I2@", "1 MARR", "2 DATE 1875", "0 TRLR"}, s.Skip(4).ToArray)
     End Sub
 
-    ' Job 2: a definition is saved, the form reset, and the saved definition loaded again.
+    ' A definition is saved, the form reset, and the saved definition loaded again.
     <Fact>
     Public Sub Definition_SaveResetLoad_KeepsAllSettings()
         Dim sGed As String = Fresh("def.ged", GED)
@@ -141,7 +141,7 @@ Public Class ConvTests
         Assert.True(F.rdbCharsAnsi.Checked)
     End Sub
 
-    ' Job 3: entries go into the lists, are sorted, taken back for editing and deleted.
+    ' Entries go into the lists, are sorted, taken back for editing and deleted.
     <Fact>
     Public Sub Lists_EditEntries_UpdateTables()
         Fresh("lst.ged", GED)
@@ -176,7 +176,7 @@ Public Class ConvTests
         Assert.Equal(0, CInt(GedcomConverterForm._exchangeTextCount))
     End Sub
 
-    ' Job 4: new names of the source texts are used when SOUR records become text.
+    ' New names of the source texts are used when SOUR records become text.
     <Fact>
     Public Sub SourceNames_EditedNames_UsedForSourText()
         Dim t As FrmTextDef = Global.GedcomConv.My.MyProject.Forms.FrmTextDef
@@ -198,7 +198,7 @@ Public Class ConvTests
         Assert.Equal(GedcomConverterForm.sSourNamO(0), GedcomConverterForm.sSourNam(1, 0))
     End Sub
 
-    ' Job 5: choosing the GEDCOM file sets the file names and reads its coding; a missing file is marked.
+    ' Choosing the GEDCOM file sets the file names and reads its coding; a missing file is marked.
     <Fact>
     Public Sub ChooseGedcom_SetsNamesAndCoding_MissingFileIsMarked()
         Dim sGed As String = Fresh("pick.ged", GED)

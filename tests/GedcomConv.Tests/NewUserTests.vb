@@ -1,4 +1,4 @@
-' Faults that a pass as a new user found. Part of ConvTests, which shares the form's default instance.
+' Runs as a new user. Part of ConvTests, which shares the form's default instance.
 Partial Public Class ConvTests
 
     ' Empty records found in one run are not taken as empty in the next run of the session.

@@ -1,4 +1,4 @@
-' Faults that a pass as a new user found. Part of GedcomListTests, whose Setup writes the GEDCOM and settings.
+' Runs as a new user. Part of GedcomListTests, whose Setup writes the GEDCOM and settings.
 Partial Public Class GedcomListTests
 
     ' A NOTE record left out as "~" private in one run is read as a normal note in the next run of the session.

@@ -165,7 +165,7 @@ Public Class BookTests
         OFB.DfOpt.chkGesamtDat.Checked = True
         For t As Integer = 0 To 8
             f.cmbOfbTyp.SelectedIndex = t
-            If t >= 3 AndAlso t <= 7 Then Issue19Tests.Proband("johann", "müller")
+            If t >= 3 AndAlso t <= 7 Then ProbandTypeTests.Proband("johann", "müller")
             Assert.True(f.AusgabeStart(), (t + 1) & ": " & OFB.TssText())
             Assert.StartsWith("Familienbuch mit ", OFB.TssText())
             Assert.True(Page("dorf_" & (t + 1) & ".htm").Contains("Müller"), (t + 1) & ": " & Page("dorf_" & (t + 1) & ".htm"))

@@ -21,7 +21,7 @@ Public Class ChildRowTests
         Dim Out As String = OfbTests.UseGed(If(ged, g.Concat({"0 TRLR"})))
         OFB.DfOpt.chkKind.Checked = True : OFB.DfOpt.chkPartnership.Checked = True
         If bEnd Then OFB.DfOpt.rdbDatSrt2.Checked = True Else OFB.DfOpt.rdbDatSrt1.Checked = True
-        f.cmbOfbTyp.SelectedIndex = t - 1 : Issue19Tests.Proband("hans", "kunz")
+        f.cmbOfbTyp.SelectedIndex = t - 1 : ProbandTypeTests.Proband("hans", "kunz")
         Assert.True(f.AusgabeStart(), OFB.TssText())
         f.cmbOfbTyp.SelectedIndex = 0
         Return File.ReadAllText(Path.Combine(Out, "dorf_" & t & ".htm"))

@@ -9,7 +9,7 @@ Public Class EndnoteChildTests
         g.InsertRange(g.IndexOf("2 DATE 17 AUG 1833") + 2, {"2 SOUR @S1@", "3 PAGE S. 40"})
         Dim out As String = OfbTests.UseGed(g)
         f.cmbOfbTyp.SelectedIndex = 3 : f.chkDokSour.Checked = True : f.chkDokFuNo.Checked = True
-        Issue19Tests.Proband("peter", "müller")
+        ProbandTypeTests.Proband("peter", "müller")
         Assert.True(f.AusgabeStart(), OFB.TssText())
         f.chkDokSour.Checked = False : f.chkDokFuNo.Checked = False : f.cmbOfbTyp.SelectedIndex = 0
         Dim l As String = File.ReadAllText(Path.Combine(out, "dorf_s.htm")), n As Integer = 0

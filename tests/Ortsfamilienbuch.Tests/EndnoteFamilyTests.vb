@@ -14,13 +14,13 @@ Public Class EndnoteFamilyTests
             "0 @S1@ SOUR", "1 TITL Kirchenbuch", "0 TRLR"}
         Dim out As String = OfbTests.UseGed(g)
         f.chkDokSour.Checked = True : f.chkDokFuNo.Checked = True : D.chkAllKomp4.Checked = True : D.chkAllKomp4F.Checked = True
-        f.cmbOfbTyp.SelectedIndex = 5 : Issue19Tests.Proband("peter", "müller")
+        f.cmbOfbTyp.SelectedIndex = 5 : ProbandTypeTests.Proband("peter", "müller")
         Assert.True(f.AusgabeStart(), OFB.TssText())
         Dim l1 As String = File.ReadAllText(Path.Combine(out, "dorf_s.htm"))
         ' Next run: family 0 is now a couple outside the book.
         OfbTests.UseGed({"0 HEAD", "1 CHAR UTF-8", "0 @I1@ INDI", "1 NAME Fritz /Zeller/", "1 FAMS @F1@", "0 @F1@ FAM", "1 HUSB @I1@", "1 MARR", "2 SOUR @S1@", "3 PAGE Seite 55",
             "0 @I3@ INDI", "1 NAME Peter /Müller/", "1 BIRT", "2 DATE 5 FEB 1830", "2 SOUR @S1@", "3 PAGE Seite 3", "0 @S1@ SOUR", "1 TITL Kirchenbuch", "0 TRLR"})
-        Issue19Tests.Proband("peter", "müller")
+        ProbandTypeTests.Proband("peter", "müller")
         Assert.True(f.AusgabeStart(), OFB.TssText())
         Dim l As String = File.ReadAllText(Path.Combine(out, "dorf_s.htm"))
         f.chkDokSour.Checked = False : f.chkDokFuNo.Checked = False : D.chkAllKomp4.Checked = False : D.chkAllKomp4F.Checked = False : f.cmbOfbTyp.SelectedIndex = 0

@@ -10,7 +10,7 @@ Public Class IndexFrameLinkTests
         For t As Integer = 1 To 10
             For Each x As String In Directory.GetFiles(out) : File.Delete(x) : Next
             f.cmbOfbTyp.SelectedIndex = Math.Min(t, 9) - 1 : f.chkDokPerson.Checked = t = 10
-            If t >= 4 AndAlso t <= 8 Then Issue19Tests.Proband("peter", "müller")
+            If t >= 4 AndAlso t <= 8 Then ProbandTypeTests.Proband("peter", "müller")
             Assert.True(f.AusgabeStart(), OFB.TssText())
             Assert.Equal(t = 10, File.Exists(Path.Combine(out, "vf9_all.htm")))
             For Each p As String In Directory.GetFiles(out, "*.htm*")

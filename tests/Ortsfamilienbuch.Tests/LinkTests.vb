@@ -25,7 +25,7 @@ Public Class LinkTests
         Dim b As String = ""
         For Each t As Integer In {2, 4}
             f.cmbOfbTyp.SelectedIndex = t - 1
-            If t = 4 Then Issue19Tests.Proband("johann", "müller") : OFB.DfOpt.chkEltern.Checked = False
+            If t = 4 Then ProbandTypeTests.Proband("johann", "müller") : OFB.DfOpt.chkEltern.Checked = False
             Assert.True(f.AusgabeStart(), OFB.TssText())
             b = File.ReadAllText(Path.Combine(out, "dorf_" & t & ".htm"))
             Assert.Matches("%"">Johann <span style=""font-weight:bold;"">Müller</span>[^\n]*?<a href=""dorf_" & t & ".htm#i\d+"">", b)

@@ -1,4 +1,4 @@
-' Issue 42: while another window holds the main form (Mono's ShowDialog switches the shown
+' While another window holds the main form (Mono's ShowDialog switches the shown
 ' forms off and on again), the ticked options stay; an option that cannot be used is still switched off.
 <Collection("OFB")>
 Public Class ModalWindowTests

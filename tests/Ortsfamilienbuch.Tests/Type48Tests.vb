@@ -21,7 +21,7 @@ Public Class Type48Tests
         OFB.Ofd.TransOfdData("OutPath", Out)
         D.chkGesamtDat.Checked = True
         Dim Book As Func(Of Integer, String, String) = Function(t, v)
-                                                           f.cmbOfbTyp.SelectedIndex = t - 1 : Issue19Tests.Proband(v, "a")
+                                                           f.cmbOfbTyp.SelectedIndex = t - 1 : ProbandTypeTests.Proband(v, "a")
                                                            Assert.True(f.AusgabeStart(), OFB.TssText())
                                                            Return File.ReadAllText(Path.Combine(Out, "dorf_" & t & ".htm"))
                                                        End Function
