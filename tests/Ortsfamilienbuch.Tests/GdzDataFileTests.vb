@@ -16,6 +16,7 @@ Public Class GdzDataFileTests
 
     <Fact>
     Public Sub Gdz_PicturesFromArchive_RecordNoteLabelled()
+        OfbTests.Setup() ' the standard GEDCOM, not one an earlier test left
         Dim g As New List(Of String)(File.ReadAllLines(OfbTests.GedPath()))
         g.Insert(g.IndexOf("1 OCCU Bauer"), "1 OBJE @O1@")
         g.InsertRange(g.IndexOf("0 TRLR"), {"0 @O1@ OBJE", "1 FILE Bilder\Georg.jpg", "2 FORM jpg", "2 TITL Georg", "1 NOTE mit Rosen"})
