@@ -556,16 +556,12 @@ Public Class GedAus
                         Dim b1 As Boolean = GedRed.boDateYYYY
                         GedRed.boDateYYYY = False
                         If GedRed.boFiNaTmp Then GedAusTmp()
-                        Dim nNote As Integer = sBuff.Take(iBuff).Count(Function(s) s.StartsWith("1 NOTE"))
                         i1 = GedRed.Text.IndexOf("  - ")
                         If i1 > -1 Then
-                            GedRed.Base.HeaderAddInfoS(sBuff, iBuff, GedRed.Base.InsDat(GedRed.lMb(51), GedRed.Text.Insert(i1, " V " & GedRed.PgmVer), "", "", ""), GedRed.Base.InsDat(GedRed.lMb(52), GedRed.sGedFiNaO, GedRed.cmbGrsdDatei.Text, "", ""))
+                            iBuff += GedRed.Base.HeaderAddInfoS(sBuff, iBuff, GedRed.Base.InsDat(GedRed.lMb(51), GedRed.Text.Insert(i1, " V " & GedRed.PgmVer), "", "", ""), GedRed.Base.InsDat(GedRed.lMb(52), GedRed.sGedFiNaO, GedRed.cmbGrsdDatei.Text, "", ""))
                         Else
-                            GedRed.Base.HeaderAddInfoS(sBuff, iBuff, GedRed.Base.InsDat(GedRed.lMb(51), GedRed.Text & "  - V " & GedRed.PgmVer, "", "", ""), GedRed.Base.InsDat(GedRed.lMb(52), GedRed.sGedFiNaO, GedRed.cmbGrsdDatei.Text, "", ""))
+                            iBuff += GedRed.Base.HeaderAddInfoS(sBuff, iBuff, GedRed.Base.InsDat(GedRed.lMb(51), GedRed.Text & "  - V " & GedRed.PgmVer, "", "", ""), GedRed.Base.InsDat(GedRed.lMb(52), GedRed.sGedFiNaO, GedRed.cmbGrsdDatei.Text, "", ""))
                         End If
-                        ' Counts the two lines added to sBuff by HeaderAddInfoS for each header NOTE, or
-                        ' for the new NOTE.
-                        iBuff += 2 * Math.Max(1, nNote)
                         l()
                         GedRed.boDateYYYY = b1
                     Case "I"c ' INDI

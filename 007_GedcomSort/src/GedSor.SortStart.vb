@@ -408,18 +408,14 @@ Partial Public Class GedSor
                 If chkTrim.Checked Then TrimBuffer()
                 If chkEmpty.Checked Then DeleteEmptyConx()
                 If cRtyp = "H"c Then
-                    Dim nNote As Integer = sBuff.Take(iBuff).Count(Function(s) s.StartsWith("1 NOTE"))
                     ' The version is inserted before the "  - " part of the title, or appended if
                     ' there is none.
                     i = Me.Text.IndexOf("  - ")
                     If i > -1 Then
-                        Base.HeaderAddInfoS(sBuff, iBuff, Base.InsDat(lMb(51), Me.Text.Insert(i, " V 4.1.6"), "", "", ""), Base.InsDat(lMb(52), sGedFiNaO, cmbGssdDatei.Text, "", ""))
+                        iBuff += Base.HeaderAddInfoS(sBuff, iBuff, Base.InsDat(lMb(51), Me.Text.Insert(i, " V 4.1.6"), "", "", ""), Base.InsDat(lMb(52), sGedFiNaO, cmbGssdDatei.Text, "", ""))
                     Else
-                        Base.HeaderAddInfoS(sBuff, iBuff, Base.InsDat(lMb(51), Me.Text & "  - V 4.1.6", "", "", ""), Base.InsDat(lMb(52), sGedFiNaO, cmbGssdDatei.Text, "", ""))
+                        iBuff += Base.HeaderAddInfoS(sBuff, iBuff, Base.InsDat(lMb(51), Me.Text & "  - V 4.1.6", "", "", ""), Base.InsDat(lMb(52), sGedFiNaO, cmbGssdDatei.Text, "", ""))
                     End If
-                    ' The two added header lines for each header NOTE, or for the new NOTE, are
-                    ' counted so the write loop includes them.
-                    iBuff += CType(2 * Math.Max(1, nNote), Short)
                 End If
                 ' The finished record is written before Check1Date and before cRtyp changes, so
                 ' the copy keeps each record's lines in their original order.

@@ -881,7 +881,8 @@ nextln:
     ''' <param name="j">index of last head-line </param>
     ''' <param name="sMsg1">Info 1</param>
     ''' <param name="sMsg2">Info 2</param>
-    Public Shared Sub HeaderAddInfoS(ByRef sTxt() As String, j As Integer, sMsg1 As String, sMsg2 As String)
+    ''' <returns>the number of lines added: two for each header NOTE, or two for the new NOTE</returns>
+    Public Shared Function HeaderAddInfoS(ByRef sTxt() As String, j As Integer, sMsg1 As String, sMsg2 As String) As Integer
 
         Dim iTxt() As String
         Dim i As Integer = 0
@@ -924,7 +925,8 @@ nextln:
             sTxt(k) = iTxt(m)
             k += 1
         Next
-    End Sub
+        Return 2 * Math.Max(nNote, 1)
+    End Function
 
     Public Shared Function CalcRemainingTime(startTick As Long, iNr As Integer, iAnz As Integer) As Long
         ' Ticks are 100 ns, so dividing by 10000 gives milliseconds. startTick must be in the same
