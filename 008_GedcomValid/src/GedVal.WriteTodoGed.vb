@@ -362,7 +362,8 @@ Partial Friend Class GedVal
                     iIdx += 1
                 Loop
                 If iIdx <= iAnz Then GedAusRest(iIdx, iAnz)
-
+            Case Else ' kein TODO: no layout to recognise, the buffer is written as is
+                GedAusRest(iIdx, iAnz)
         End Select
     End Sub
 

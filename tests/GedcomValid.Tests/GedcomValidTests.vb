@@ -143,6 +143,17 @@ Public Class GedcomValidTests
     End Sub
 
     <Fact>
+    Public Sub SavingWithNoTodoLayoutKeepsAllRecords()
+        ' Layout "kein TODO" (index 0) with delete checked: every person and family line is still written.
+        Dim frm As GedVal = Validated()
+        frm.cmbTodoDarst.SelectedIndex = 0
+        frm.chkDelTodo.Checked = True
+        Dim sOut As String = CStr(Run(frm, "GetFiNaM"))
+        Run(frm, "ReadWriteGedData", sOut)
+        Assert.Empty(Ged.Except(File.ReadAllLines(sOut)))
+    End Sub
+
+    <Fact>
     Public Sub RecordWindowAndCheckExplanation()
         Dim frm As GedVal = Setup()
         frm.chkNoteRec.Checked = True
