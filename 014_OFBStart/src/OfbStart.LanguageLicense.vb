@@ -214,7 +214,8 @@ Partial Public Class OfbStart
     Private Sub LoadLngFile(ByVal sLng As String)   ' sLng is fully qualified
         Dim sActFil As String = Path.GetFileName(sLng)
         ' Only the file name is kept, and GetLngData reads it from sLngDir. A file picked from
-        ' another folder is only found if a file of the same name lies in sLngDir.
+        ' another folder is copied there, unless a file of the same name lies in sLngDir.
+        If Not File.Exists(sLngDir & sActFil) Then File.Copy(sLng, sLngDir & sActFil)
         If sOfbLng(0) <> sActFil Then   ' No Action if the same Language
             sOfbLng(0) = sActFil
             ' Example: "ofb-de.lng" becomes "ofbout-de.lng".

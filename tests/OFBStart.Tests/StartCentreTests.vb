@@ -71,6 +71,28 @@ Public Class StartCentreTests
         Assert.Equal("S&chließen", frm.cmdEnde.Text)
     End Sub
 
+    ' A language file picked from another folder: the program keeps running, and the next start
+    ' (DefineDirs_Lng, as the Load calls it) takes the language from ofblng.ini. Without the file in
+    ' the lng folder GetLngData shows its message box and ends, so the pick runs on its own thread.
+    <Fact>
+    Public Sub LanguageFileFromAnotherFolderIsKeptForTheNextStart()
+        Dim d As String = NewDir(), sOther As String = NewDir()
+        Directory.CreateDirectory(Path.Combine(d, "lng")) : Directory.CreateDirectory(Path.Combine(d, "img"))
+        File.Copy(Path.Combine(BinDir, "lng", "ofb-de.lng"), Path.Combine(d, "lng", "ofb-de.lng"))
+        File.Copy(Path.Combine(BinDir, "img", "fl_usa_82_18.jpg"), Path.Combine(d, "img", "fl_usa_82_18.jpg"))
+        File.Copy(Path.Combine(BinDir, "lng", "ofb-en.lng"), Path.Combine(sOther, "ofb-en.lng"))
+        Dim frm As OfbStart = WithTexts(d)
+        SetField(frm, "sLngDir", d & "/lng/")
+        SetField(frm, "sOfbLng", New String() {"ofb-de.lng", "ofbout-de.lng"})
+        Dim t As New Threading.Thread(Sub() Run(frm, "LoadLngFile", Path.Combine(sOther, "ofb-en.lng"))) With {.IsBackground = True}
+        t.Start()
+        Assert.True(t.Join(30000))
+        Assert.Equal("&Close", frm.cmdEnde.Text)
+        Dim sIniDir As String = "", sLngDir As String = "", lng() As String = {"ofb-de.lng", "ofbout-de.lng"}
+        OFB_Base.OFB_Base.DefineDirs_Lng(d, d, "C:\OFB-Projekt", "C:\OFB-Projekt\lng", sIniDir, sLngDir, False, lng, "o"c)
+        Assert.Equal("ofb-en.lng", lng(0))
+    End Sub
+
     <Fact>
     Public Sub LicenceImportMergesNewPairsButNoKeyVerifies()
         Dim d As String = NewDir()
