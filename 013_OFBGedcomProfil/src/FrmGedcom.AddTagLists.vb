@@ -168,7 +168,7 @@ Partial Public Class FrmGedcom
             lstAdd2Name.ClearSelected() : lstAdd2BCDB.ClearSelected() : lstAdd2MD.ClearSelected() : lstAdd2Add1.ClearSelected() : lstAdd2Spec.ClearSelected()
         End If
     End Sub
-    Private Sub LstAdd2Name_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstAdd2Name.SelectedIndexChanged, lstAdd2Spec.SelectedIndexChanged
+    Private Sub LstAdd2Name_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstAdd2Name.SelectedIndexChanged
         WriteTss("")
         If lstAdd2Name.SelectedItems.Count > 0 Then
             lstAdd2Std.ClearSelected() : lstAdd2BCDB.ClearSelected() : lstAdd2MD.ClearSelected() : lstAdd2Add1.ClearSelected() : lstAdd2Spec.ClearSelected()
@@ -328,17 +328,17 @@ Partial Public Class FrmGedcom
         sTrn = txtAdd1Tag.Text.ToUpper
         Select Case idx
             Case 0
-                If 0 <= lstAdd1Iat.FindStringExact(sTrn) Then flg = True
+                If 0 <= lstAdd1Iat.FindString(sTrn & sTrT) Then flg = True
             Case 1
-                If 0 <= lstAdd1Iev.FindStringExact(sTrn) Then flg = True
+                If 0 <= lstAdd1Iev.FindString(sTrn & sTrT) Then flg = True
             Case 2
-                If 0 <= lstAdd1F.FindStringExact(sTrn) Then flg = True
+                If 0 <= lstAdd1F.FindString(sTrn & sTrT) Then flg = True
             Case 3
-                If 0 <= lstAdd1N.FindStringExact(sTrn) Then flg = True
+                If 0 <= lstAdd1N.FindString(sTrn & sTrT) Then flg = True
             Case 4
-                If 0 <= lstAdd1R.FindStringExact(sTrn) Then flg = True
+                If 0 <= lstAdd1R.FindString(sTrn & sTrT) Then flg = True
             Case 5
-                If 0 <= lstAdd1S.FindStringExact(sTrn) Then flg = True
+                If 0 <= lstAdd1S.FindString(sTrn & sTrT) Then flg = True
         End Select
         If flg Then
             txtAdd1Tag.ForeColor = Drawing.Color.Red
@@ -408,17 +408,17 @@ Partial Public Class FrmGedcom
         sTrn = txtAdd2Tag.Text.ToUpper
         Select Case idx
             Case 0
-                If 0 <= lstAdd2Std.FindStringExact(sTrn) Then flg = True
+                If 0 <= lstAdd2Std.FindString(sTrn & sTrT) Then flg = True
             Case 1
-                If 0 <= lstAdd2Name.FindStringExact(sTrn) Then flg = True
+                If 0 <= lstAdd2Name.FindString(sTrn & sTrT) Then flg = True
             Case 2
-                If 0 <= lstAdd2BCDB.FindStringExact(sTrn) Then flg = True
+                If 0 <= lstAdd2BCDB.FindString(sTrn & sTrT) Then flg = True
             Case 3
-                If 0 <= lstAdd2MD.FindStringExact(sTrn) Then flg = True
+                If 0 <= lstAdd2MD.FindString(sTrn & sTrT) Then flg = True
             Case 4
-                If 0 <= lstAdd2Add1.FindStringExact(sTrn) Then flg = True
+                If 0 <= lstAdd2Add1.FindString(sTrn & sTrT) Then flg = True
             Case 5
-                If 0 <= lstAdd2Spec.FindStringExact(sTrn) Then flg = True
+                If 0 <= lstAdd2Spec.FindString(sTrn & sTrT) Then flg = True
         End Select
         If flg Then
             txtAdd2Tag.ForeColor = Drawing.Color.Red

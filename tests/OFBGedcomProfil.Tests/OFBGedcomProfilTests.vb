@@ -127,6 +127,32 @@ Public Class OFBGedcomProfilTests
     End Sub
 
     <Fact>
+    Public Sub ExtraTags_ATagAlreadyInTheChosenListIsRefused_InBothGroups()
+        Dim frm As FrmGedcom = Setup()
+        Dim msg() As String = CType(GetF(frm, "Messages"), String())
+        frm.cmbAdd1Grp.SelectedIndex = 3 : frm.cmbAdd2Grp.SelectedIndex = 1
+        For Each t As String() In {New String() {"_RUF", "Rufname"}, New String() {"_RU", "Kurz"}, New String() {"_RUF", "Nochmal"}}
+            frm.txtAdd1Tag.Text = t(0) : frm.txtAdd1Name.Text = t(1)
+            Run(frm, "CmdAdd1Add_Click", Nothing, EventArgs.Empty)
+            frm.txtAdd2Tag.Text = t(0) : frm.txtAdd2Name.Text = t(1)
+            Run(frm, "CmdAdd2Add_Click", Nothing, EventArgs.Empty)
+        Next
+        Assert.Equal({"_RUF = Rufname", "_RU = Kurz"}, frm.lstAdd1N.Items.Cast(Of String).ToArray())
+        Assert.Equal({"_RUF = Rufname", "_RU = Kurz"}, frm.lstAdd2Name.Items.Cast(Of String).ToArray())
+        Assert.Equal(" " & msg(6).Remove(0, 1), frm.tssLabel.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ExtraTags2_ASpecEntryClickedAfterANameEntryStaysSelected()
+        Dim frm As FrmGedcom = Setup()
+        frm.lstAdd2Name.Items.Add("_RUF = Rufname") : frm.lstAdd2Spec.Items.Add("_ABC = Spezial")
+        frm.lstAdd2Name.SelectedIndex = 0
+        frm.lstAdd2Spec.SelectedIndex = 0
+        Assert.Equal(0, frm.lstAdd2Spec.SelectedIndex)
+        Assert.Equal(-1, frm.lstAdd2Name.SelectedIndex)
+    End Sub
+
+    <Fact>
     Public Sub Close_UnchangedProfileAsksNothing_AndTheIniKeepsTheProfile()
         Dim frm As FrmGedcom = Setup()
         Dim f As String = NewFile("dorf.ogp")
