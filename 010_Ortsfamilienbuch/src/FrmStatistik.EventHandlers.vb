@@ -215,7 +215,7 @@ Partial Public Class FrmStatistik
     End Sub
     ''' <summary>
     ''' typ 99 resets every section, and 0 to 33 reset the one section whose button passes that
-    ''' number. Any other value changes nothing. Codes 3 and 30 reset the same controls.
+    ''' number. Any other value changes nothing.
     ''' </summary>
     Public Sub InitStat(typ As Integer)
         If typ = 99 OrElse typ = 0 Then
@@ -388,10 +388,10 @@ Partial Public Class FrmStatistik
             chkMarTagH.Checked = False
         End If
         If typ = 99 OrElse typ = 30 Then
-            nud1ChiBV.Value = 20
-            nud1ChiBB.Value = 50
-            nud1ChiB2.Value = 10
-            chk1ChiBH.Checked = False
+            nud1ChiM2.Value = 0
+            nud1ChiM3.Value = 12
+            nud1ChiM4.Value = 1
+            chk1ChiMH.Checked = False
         End If
         If typ = 99 OrElse typ = 31 Then
             nudAhnGen2.Value = 0

@@ -18,7 +18,7 @@ Partial Public Class OfdInOut
 
         ' sSort is the single character written into the VerzListOpt1 line directly after the "¤"
         ' that follows the phonetic settings.
-        If OFB.rdbVzSortBC.Checked Then sSort = "1" Else If OFB.rdbVzSortBC.Checked Then sSort = "2" Else sSort = "0"
+        If OFB.rdbVzSortBC.Checked Then sSort = "1" Else If OFB.rdbVzSortDB.Checked Then sSort = "2" Else sSort = "0"
 
         ' Arr is filled in place, one entry per index, and the index decides which key is written.
         For i = 0 To OFB.MskMax

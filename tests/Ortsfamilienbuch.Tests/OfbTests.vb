@@ -77,6 +77,17 @@ Public Class OfbTests
     End Sub
 
     <Fact>
+    Public Sub ProjectFile_DirectorySortByDeathYearSavedAndLoaded()
+        Dim f As OFB = Setup()
+        f.rdbVzSortDB.Checked = True
+        Dim p As String = Path.Combine(Dir, "dorf.ofd")
+        f.SaveOfd(p)
+        Click(f, "CmdNeu_Click")
+        f.LoadOfd(p)
+        Assert.True(f.rdbVzSortDB.Checked)
+    End Sub
+
+    <Fact>
     Public Sub SettingsAndLanguage_WrittenAndReadBack()
         Dim f As OFB = Setup()
         OFB.sOfbIniDir = Dir

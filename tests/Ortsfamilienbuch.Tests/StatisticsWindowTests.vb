@@ -32,6 +32,18 @@ Public Class StatisticsWindowTests
     End Sub
 
     <Fact>
+    Public Sub FirstChildByMarriage_ResetButtonResetsItsSection()
+        OfbTests.Setup()
+        Dim S As FrmStatistik = OFB.StFrm
+        S.nud1ChiB2.Value = 20 : S.nud1ChiM3.Value = 24 : S.nud1ChiM4.Value = 2 : S.chk1ChiMH.Checked = True
+        OfbTests.Click(S, "Cmd1ChiM_Click")
+        Dim b2 As Decimal = S.nud1ChiB2.Value
+        S.nud1ChiB2.Value = 10
+        Assert.Equal({12D, 1D, 20D}, {S.nud1ChiM3.Value, S.nud1ChiM4.Value, b2})
+        Assert.False(S.chk1ChiMH.Checked)
+    End Sub
+
+    <Fact>
     Public Sub PartnerOrigins_SumRowWithoutMarker()
         Dim f As OFB = Setup()
         OFB.StFrm.chkOrtBPart.Checked = True : OFB.StFrm.txtOrtHeim.Text = "Oberdorf"
