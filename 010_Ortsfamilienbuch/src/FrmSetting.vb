@@ -108,6 +108,8 @@ Public Class FrmSetting
 
 		If fileLade.ShowDialog = Windows.Forms.DialogResult.OK Then
 			txtOutLng.Text = IO.Path.GetFileName(fileLade.FileName)
+			' A file picked from another folder is copied into sLngDir, where GetLngData reads it.
+			If Not IO.File.Exists(OFB.sLngDir & txtOutLng.Text) Then IO.File.Copy(fileLade.FileName, OFB.sLngDir & txtOutLng.Text)
 			OFB.sOfbLng(1) = txtOutLng.Text : OFB.LngR.GetLngData(1) : OFB.AfterLngLoad()
 		Else
 			WriteTss(OFB.lMb(26))
